@@ -1,0 +1,6 @@
+Partial Class DataSetImp
+    Partial Class DetalleFacturaDataTable
+
+    End Class
+
+End Class

@@ -1,0 +1,5 @@
+Imports System.Threading
+Public Class DatosOnline
+    Private hilo As System.Threading.Thread
+
+End Class

@@ -1,0 +1,202 @@
+Imports System.Data.SqlClient
+
+Public Class dlgConfigSQL
+    Inherits System.Windows.Forms.Form
+    ''' <summary>
+    ''' Chooses the column read and written (basePrincipal or base) and whether the test uses
+    ''' conexionPrincipal or Conexion; set it before the form loads, because LeerRegistro reads it
+    ''' in Load.
+    ''' </summary>
+    Public principal As Boolean
+    ''' <summary>
+    ''' True only after a successful connection test; Cancel sets it to False.
+    ''' </summary>
+    Public ok As Boolean
+
+    Private Sub txtServidor_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtServidor.TextChanged
+        FormatoTextBox(sender, 55)
+    End Sub
+
+    Private Sub txtBaseDatos_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtBaseDatos.TextChanged
+        FormatoTextBox(sender, 55)
+    End Sub
+
+    Private Sub txtUsuario_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtUsuario.TextChanged
+        FormatoTextBox(sender, 55)
+    End Sub
+
+    Private Sub txtContraseña_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtContraseña.TextChanged
+        FormatoTextBox(sender, 55)
+    End Sub
+
+    Private Sub dlgConfigSQL_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        CambiarEstilo(Me)
+        LeerRegistro()
+    End Sub
+
+    Private Sub dlgConfigSQL_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+        ' KeyPreview lets the form see Enter whichever control has focus.
+        If e.KeyCode = Keys.Enter Then
+            SendEnter(Me)
+        End If
+    End Sub
+
+    Private Sub LeerRegistro()
+        ' Only the first row is read; any further rows are ignored.
+        If dsConex.ConexionSQL.Rows.Count > 0 Then
+            txtServidor.Text = ExtraeCampo(dsConex.ConexionSQL.Rows(0).Item("Servidor"), "(local)\QUAVORIA")
+            If principal = True Then
+                txtBaseDatos.Text = ExtraeCampo(dsConex.ConexionSQL.Rows(0).Item("basePrincipal"), "GestServicios")
+            Else
+                txtBaseDatos.Text = ExtraeCampo(dsConex.ConexionSQL.Rows(0).Item("base"), "GestServicios")
+            End If
+
+            txtUsuario.Text = ExtraeCampo(dsConex.ConexionSQL.Rows(0).Item("Usuario"), "sa")
+            txtContraseña.Text = ExtraeCampo(dsConex.ConexionSQL.Rows(0).Item("Contraseña"), "1234")
+        Else
+            txtServidor.Text = "(local)\QUAVORIA"
+            If principal = True Then
+                txtBaseDatos.Text = "GestServicios"
+            Else
+                txtBaseDatos.Text = "GestServicios"
+            End If
+            txtUsuario.Text = "sa"
+            txtContraseña.Text = "1234"
+        End If
+    End Sub
+
+    Private Sub GuardarRegistro()
+        If dsConex.ConexionSQL.Rows.Count > 0 Then
+            dsConex.ConexionSQL.Rows(0).Item("Servidor") = txtServidor.Text
+            If principal = True Then
+                dsConex.ConexionSQL.Rows(0).Item("basePrincipal") = txtBaseDatos.Text
+            Else
+                dsConex.ConexionSQL.Rows(0).Item("base") = txtBaseDatos.Text
+            End If
+
+            dsConex.ConexionSQL.Rows(0).Item("Usuario") = txtUsuario.Text
+            dsConex.ConexionSQL.Rows(0).Item("Contraseña") = txtContraseña.Text
+        Else
+            ' With no row yet, only the column matching principal receives the database name and
+            ' the other gets an empty string.
+            dsConex.ConexionSQL.AddConexionSQLRow(txtServidor.Text, IIf(principal = True, "", txtBaseDatos.Text), txtUsuario.Text, txtContraseña.Text, IIf(principal = True, txtBaseDatos.Text, ""))
+        End If
+    End Sub
+
+    Private Sub btnAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAceptar.Click
+        ' The values are saved before the connection test, so dsConex keeps what was typed even
+        ' when the test fails and the dialog stays open.
+        GuardarRegistro()
+        Dim CadConex As String
+        ' Pooling=false makes Open create a new physical connection, so the test cannot pass on a
+        ' pooled one; Connect Timeout=30 can keep the form waiting up to 30 seconds.
+        CadConex = "workstation id=" + txtServidor.Text + ";packet size=4096;" + "data source=" + txtServidor.Text + ";user id=" + txtUsuario.Text + ";" + "pwd=" + txtContraseña.Text + ";" + "Connect Timeout=30; Pooling= false;" + "initial catalog=" + txtBaseDatos.Text + ";"
+        ' These globals change before the test, so they hold the new name even if the connection
+        ' fails.
+        BaseDatosApli = txtBaseDatos.Text
+        BaseConectada = txtBaseDatos.Text
+
+        Dim ocurrioError As Boolean = False
+        Dim msgError As String = ""
+        If principal Then
+            Try
+                conexionPrincipal = New SqlConnection(CadConex)
+                ' Open followed at once by Close only checks the settings; the connection object
+                ' stays in the global.
+                conexionPrincipal.Open()
+                conexionPrincipal.Close()
+            Catch ex As Exception
+                ocurrioError = True
+                msgError = ex.Message
+            End Try
+            If ocurrioError Then
+                MsgBox("No se ha podido acceder a la base de datos sucedió el siguiente error:" & Chr(13) & Chr(10) & msgError & Chr(13) & Chr(10) & "Revise que los datos introducidos sean correctos", MsgBoxStyle.Critical)
+                SetFocus2(txtServidor)
+                ' The dialog stays open and ok keeps its previous value, so the user can correct
+                ' the fields.
+                Exit Sub
+            Else
+                ok = True
+                Me.Close()
+            End If
+
+        Else
+            Try
+                Conexion = New SqlConnection(CadConex)
+                Conexion.Open()
+                Conexion.Close()
+            Catch ex As Exception
+                ocurrioError = True
+                msgError = ex.Message
+            End Try
+
+            If ocurrioError Then
+                MsgBox("No se ha podido acceder a la base de datos sucedió el siguiente error:" & Chr(13) & Chr(10) & msgError & Chr(13) & Chr(10) & "Revise que los datos introducidos sean correctos", MsgBoxStyle.Critical)
+                SetFocus2(txtServidor)
+                Exit Sub
+            Else
+                ok = True
+                Me.Close()
+            End If
+        End If
+
+    End Sub
+
+    Private Sub btnCancelar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelar.Click
+        ok = False
+        Me.Close()
+    End Sub
+
+    Private Sub btnCopia_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCopia.Click
+        Dim CadConex As String
+        ' Connecting to Master means the check does not depend on the typed database existing on
+        ' the server.
+        CadConex = "workstation id=" + txtServidor.Text + ";packet size=4096;" + _
+                                 "data source=" + txtServidor.Text + ";user id=" + txtUsuario.Text + ";" + _
+                                     "pwd=" + txtContraseña.Text + ";" + _
+                                     "Connect Timeout=30; Pooling= false;" + _
+                                     "initial catalog=Master;"
+        BaseDatosApli = txtBaseDatos.Text
+        Dim ocurrioError As Boolean = False
+        Dim msgError As String = ""
+        Try
+            Conexion = New SqlConnection(CadConex)
+            Conexion.Open()
+            Conexion.Close()
+            Dim copia As New dlgCopiasSeguridad
+            copia.Owner = Me
+            ' The backup dialog runs inside the Try, so any exception it raises also shows the
+            ' connection error message.
+            copia.ShowDialog()
+        Catch ex As Exception
+            ocurrioError = True
+            msgError = ex.Message
+            MsgBox("No se ha podido establecer una conexión con el servidor de base de " & _
+            "datos, compruebe que los datos introducidos sean corectos" & vbCrLf & "Error: " _
+            & msgError, MsgBoxStyle.Critical)
+        End Try
+    End Sub
+
+    Private Sub btnBuscarServidor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarServidor.Click
+        Dim frmConfig As New dlgListaSQLServ
+        frmConfig.Owner = Me
+        If frmConfig.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            txtServidor.Text = frmConfig.lstServidores.SelectedItem
+        End If
+    End Sub
+
+    Private Sub btnBuscarBD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarBD.Click
+        ' The database list needs a server name, so an empty one only shows a message.
+        If txtServidor.Text <> "" Then
+            Dim frmConfig As New dlgListaBaseDatos
+            frmConfig.Owner = Me
+            frmConfig.Servidor = txtServidor.Text
+            If frmConfig.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                txtBaseDatos.Text = frmConfig.lstBases.SelectedItem
+            End If
+        Else
+            MsgBox("Introduzca un nombre de servidor para consultar las bases de datos", MsgBoxStyle.Information)
+        End If
+    End Sub
+
+End Class

@@ -1,0 +1,208 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class dlgIntervaloFestivos
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents btnAceptar As System.Windows.Forms.Button
+    Friend WithEvents btnCancelar As System.Windows.Forms.Button
+    Friend WithEvents txtHoras As TextBoxConFormatoVB.FormattedTextBoxVB
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents dtDia As System.Windows.Forms.DateTimePicker
+    Friend WithEvents opHoras As System.Windows.Forms.RadioButton
+    Friend WithEvents opDias As System.Windows.Forms.RadioButton
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents dtHasta As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtDesde As System.Windows.Forms.DateTimePicker
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(dlgIntervaloFestivos))
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox
+        Me.btnAceptar = New System.Windows.Forms.Button
+        Me.btnCancelar = New System.Windows.Forms.Button
+        Me.txtHoras = New TextBoxConFormatoVB.FormattedTextBoxVB
+        Me.Label5 = New System.Windows.Forms.Label
+        Me.Label4 = New System.Windows.Forms.Label
+        Me.dtDia = New System.Windows.Forms.DateTimePicker
+        Me.opHoras = New System.Windows.Forms.RadioButton
+        Me.opDias = New System.Windows.Forms.RadioButton
+        Me.Label2 = New System.Windows.Forms.Label
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.dtHasta = New System.Windows.Forms.DateTimePicker
+        Me.dtDesde = New System.Windows.Forms.DateTimePicker
+        Me.GroupBox1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'GroupBox1
+        '
+        Me.GroupBox1.Controls.Add(Me.txtHoras)
+        Me.GroupBox1.Controls.Add(Me.Label5)
+        Me.GroupBox1.Controls.Add(Me.Label4)
+        Me.GroupBox1.Controls.Add(Me.dtDia)
+        Me.GroupBox1.Controls.Add(Me.opHoras)
+        Me.GroupBox1.Controls.Add(Me.opDias)
+        Me.GroupBox1.Controls.Add(Me.Label2)
+        Me.GroupBox1.Controls.Add(Me.Label1)
+        Me.GroupBox1.Controls.Add(Me.dtHasta)
+        Me.GroupBox1.Controls.Add(Me.dtDesde)
+        Me.GroupBox1.Location = New System.Drawing.Point(6, 3)
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.Size = New System.Drawing.Size(372, 78)
+        Me.GroupBox1.TabIndex = 0
+        Me.GroupBox1.TabStop = False
+        '
+        'btnAceptar
+        '
+        Me.btnAceptar.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnAceptar.Image = CType(resources.GetObject("btnAceptar.Image"), System.Drawing.Image)
+        Me.btnAceptar.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnAceptar.Location = New System.Drawing.Point(198, 87)
+        Me.btnAceptar.Name = "btnAceptar"
+        Me.btnAceptar.Size = New System.Drawing.Size(85, 27)
+        Me.btnAceptar.TabIndex = 1
+        Me.btnAceptar.Text = "Aceptar"
+        Me.btnAceptar.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'btnCancelar
+        '
+        Me.btnCancelar.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnCancelar.Image = CType(resources.GetObject("btnCancelar.Image"), System.Drawing.Image)
+        Me.btnCancelar.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnCancelar.Location = New System.Drawing.Point(105, 87)
+        Me.btnCancelar.Name = "btnCancelar"
+        Me.btnCancelar.Size = New System.Drawing.Size(85, 27)
+        Me.btnCancelar.TabIndex = 2
+        Me.btnCancelar.Text = "Cancelar"
+        Me.btnCancelar.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'txtHoras
+        '
+        Me.txtHoras.Decimals = CType(2, Byte)
+        Me.txtHoras.DecSeparator = Global.Microsoft.VisualBasic.ChrW(44)
+        Me.txtHoras.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtHoras.Format = TextBoxConFormatoVB.tbFormats.DoubleSign
+        Me.txtHoras.Location = New System.Drawing.Point(273, 45)
+        Me.txtHoras.Name = "txtHoras"
+        Me.txtHoras.Size = New System.Drawing.Size(51, 21)
+        Me.txtHoras.TabIndex = 18
+        Me.txtHoras.Text = ""
+        Me.txtHoras.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtHoras.UserValues = Nothing
+        Me.txtHoras.Visible = False
+        '
+        'Label5
+        '
+        Me.Label5.Location = New System.Drawing.Point(225, 48)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Size = New System.Drawing.Size(45, 15)
+        Me.Label5.TabIndex = 20
+        Me.Label5.Text = "Horas:"
+        Me.Label5.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.Label5.Visible = False
+        '
+        'Label4
+        '
+        Me.Label4.Location = New System.Drawing.Point(75, 48)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(45, 15)
+        Me.Label4.TabIndex = 19
+        Me.Label4.Text = "Día:"
+        Me.Label4.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.Label4.Visible = False
+        '
+        'dtDia
+        '
+        Me.dtDia.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.dtDia.Location = New System.Drawing.Point(123, 45)
+        Me.dtDia.Name = "dtDia"
+        Me.dtDia.Size = New System.Drawing.Size(93, 21)
+        Me.dtDia.TabIndex = 17
+        Me.dtDia.Visible = False
+        '
+        'opHoras
+        '
+        Me.opHoras.Location = New System.Drawing.Point(9, 48)
+        Me.opHoras.Name = "opHoras"
+        Me.opHoras.Size = New System.Drawing.Size(57, 15)
+        Me.opHoras.TabIndex = 16
+        Me.opHoras.Text = "Horas"
+        '
+        'opDias
+        '
+        Me.opDias.Checked = True
+        Me.opDias.Location = New System.Drawing.Point(9, 21)
+        Me.opDias.Name = "opDias"
+        Me.opDias.Size = New System.Drawing.Size(51, 15)
+        Me.opDias.TabIndex = 11
+        Me.opDias.TabStop = True
+        Me.opDias.Text = "Días"
+        '
+        'Label2
+        '
+        Me.Label2.Location = New System.Drawing.Point(225, 21)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(45, 15)
+        Me.Label2.TabIndex = 15
+        Me.Label2.Text = "Hasta:"
+        Me.Label2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'Label1
+        '
+        Me.Label1.Location = New System.Drawing.Point(75, 21)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(45, 15)
+        Me.Label1.TabIndex = 13
+        Me.Label1.Text = "Desde:"
+        Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'dtHasta
+        '
+        Me.dtHasta.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.dtHasta.Location = New System.Drawing.Point(273, 18)
+        Me.dtHasta.Name = "dtHasta"
+        Me.dtHasta.Size = New System.Drawing.Size(93, 21)
+        Me.dtHasta.TabIndex = 14
+        '
+        'dtDesde
+        '
+        Me.dtDesde.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.dtDesde.Location = New System.Drawing.Point(123, 18)
+        Me.dtDesde.Name = "dtDesde"
+        Me.dtDesde.Size = New System.Drawing.Size(93, 21)
+        Me.dtDesde.TabIndex = 12
+        '
+        'dlgIntervaloFestivos
+        '
+        Me.AutoScaleBaseSize = New System.Drawing.Size(6, 14)
+        Me.ClientSize = New System.Drawing.Size(384, 121)
+        Me.ControlBox = False
+        Me.Controls.Add(Me.btnAceptar)
+        Me.Controls.Add(Me.btnCancelar)
+        Me.Controls.Add(Me.GroupBox1)
+        Me.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.KeyPreview = True
+        Me.Name = "dlgIntervaloFestivos"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.Text = "Intervalo Festivos"
+        Me.GroupBox1.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+
+End Class

@@ -1,0 +1,6 @@
+Partial Class dsRelacionados
+    Partial Class RelacionadosDataTable
+
+    End Class
+
+End Class

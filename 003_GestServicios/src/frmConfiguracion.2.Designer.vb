@@ -1,0 +1,4 @@
+Partial Class frmConfiguracion
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class frmContabilidad
+    Inherits System.Windows.Forms.Form
+
+End Class

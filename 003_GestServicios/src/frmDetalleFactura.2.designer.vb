@@ -1,0 +1,60 @@
+Partial Class frmDetalleFactura
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtObservaciones As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents btnEliminarLinea1 As System.Windows.Forms.Button
+    Friend WithEvents btnAñadirLinea1 As System.Windows.Forms.Button
+    Friend WithEvents cbSerie As System.Windows.Forms.ComboBox
+    Friend WithEvents chObservaciones As System.Windows.Forms.CheckBox
+    Friend WithEvents ppdImpresion As System.Windows.Forms.PrintPreviewDialog
+    Friend WithEvents lbNFactura As System.Windows.Forms.Label
+    Friend WithEvents chDescuento As System.Windows.Forms.CheckBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents lbTotal As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents lbImporteIVA As System.Windows.Forms.Label
+    Friend WithEvents cbFormaPago As System.Windows.Forms.ComboBox
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents btnFPago As System.Windows.Forms.Button
+    Friend WithEvents lbNFPago As System.Windows.Forms.Label
+    Friend WithEvents btnBuscarFPago As System.Windows.Forms.Button
+    Friend WithEvents lbFPago As System.Windows.Forms.Label
+    Friend WithEvents btnEliminarVto As System.Windows.Forms.Button
+    Friend WithEvents btnAñadirVto As System.Windows.Forms.Button
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents lblTotalVencim As System.Windows.Forms.Label
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents frResumen As System.Windows.Forms.GroupBox
+    Friend WithEvents frFormaPago As System.Windows.Forms.GroupBox
+    Friend WithEvents frVencimientos As System.Windows.Forms.GroupBox
+    Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents lbBase As System.Windows.Forms.Label
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents cbCuentas As System.Windows.Forms.ComboBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents txtDtoPPago As TextBoxConFormatoVB.FormattedTextBoxVB
+    Friend WithEvents frComercial As System.Windows.Forms.GroupBox
+    Friend WithEvents txtNComercial As System.Windows.Forms.TextBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents lbComercial As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents txtPorcentaje As System.Windows.Forms.TextBox
+    Friend WithEvents btnBuscarComercial As System.Windows.Forms.Button
+    Friend WithEvents txtFoco As System.Windows.Forms.TextBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents cbTipoRetencion As System.Windows.Forms.ComboBox
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents lbImporteRetencion As System.Windows.Forms.Label
+
+End Class

@@ -1,0 +1,28 @@
+Partial Class frmDetallePedido
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Documento As System.Drawing.Printing.PrintDocument
+    Friend WithEvents ppdImpresion As System.Windows.Forms.PrintPreviewDialog
+    Friend WithEvents txtCliente As System.Windows.Forms.TextBox
+    Friend WithEvents chValorado As System.Windows.Forms.CheckBox
+    Friend WithEvents btnEliminarLinea1 As System.Windows.Forms.Button
+    Friend WithEvents btnAñadirLinea1 As System.Windows.Forms.Button
+    Friend WithEvents btnBuscarArticulos1 As System.Windows.Forms.Button
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents lbTotalMateriales As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents opPVP As System.Windows.Forms.RadioButton
+    Friend WithEvents opNeto As System.Windows.Forms.RadioButton
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents lbTotalNetoMateriales As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents frEstado As System.Windows.Forms.GroupBox
+    Friend WithEvents lbNPedido As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents txtNManual As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents chOcultarImporte As System.Windows.Forms.CheckBox
+    Friend WithEvents txtFoco As System.Windows.Forms.TextBox
+End Class

@@ -1,0 +1,12 @@
+namespace GarreTo
+{
+    /// <summary>
+    /// Internal severity levels; not visible to COM clients.
+    /// </summary>
+    enum ExceptionType
+    {
+        Error,
+        Warning,
+        Info
+    }
+}
