@@ -7,6 +7,12 @@ Partial Public Class Datos
         Private tableMaterialesPartida As MaterialesPartidaDataTable
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me.tableMaterialesPartida = CType(Me.Table,MaterialesPartidaDataTable)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Sub SetConceptoNull()
             Me(Me.tableMaterialesPartida.ConceptoColumn) = Global.System.Convert.DBNull
         End Sub
