@@ -1,0 +1,3 @@
+Public Class frmImprimir
+
+End Class
