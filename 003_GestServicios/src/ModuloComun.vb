@@ -27,9 +27,23 @@ Partial Public Module ModuloComun
     Public dsLector As dsEscaner
 #End Region
 
-#Region "Empresa"
+#Region "Empresa y versión"
     Public Empresa As String = "00"
     Public NombreEmpresa As String
+    ' Código de la edición comprada (registro VersionProducto) y la edición que le corresponde (1 a 4).
+    Public VersionProducto As String
+    Public VersionNornelor As Integer
+    Public VersionDemostrativa As Boolean
+    Public calculoRespectoPvp As Boolean
+    Public RutaPresupuestos As String
+    Public RutaArchivoBaselec As String
+    Public ContraseñaBaselec As String
+    ' Último código leído por el escáner del puerto serie.
+    Public DatosEscaner As String
+    ' Pestañas de la ventana principal.
+    Public EliminandoMDIChild As Boolean
+    Public UltimoMDIChildActivo As Integer
+    Public ActualMDIChildActivo As Integer
 #End Region
 
 #Region "Consultas SQL"
@@ -140,6 +154,187 @@ Partial Public Module ModuloComun
         ConsultaSQL("SELECT GETDATE()", Datos)
         Return ExtraeCampo(Datos.Tables(0).Rows(0).Item(0), Now)
     End Function
+
+    ''' <summary>
+    ''' Consulta con parámetros @p0, @p1... que toman los valores dados, en el orden dado.
+    ''' </summary>
+    Private Function ConsultaParametros(ByVal Sql As String, ByVal Con As SqlConnection, ByVal ParamArray Valores() As Object) As DataTable
+        Dim Tabla As New DataTable
+        Dim Comando As New SqlCommand(Sql, Con)
+        For i As Integer = 0 To Valores.Length - 1
+            Comando.Parameters.AddWithValue("@p" & i, Valores(i))
+        Next
+        Try
+            Dim Adaptador As New SqlDataAdapter(Comando)
+            Adaptador.Fill(Tabla)
+        Catch ex As Exception
+            MsgBox("Error en la consulta a la base de datos:" & vbCrLf & ex.Message & vbCrLf & Sql, MsgBoxStyle.Critical)
+        Finally
+            Con.Close()
+        End Try
+        Return Tabla
+    End Function
+#End Region
+
+#Region "Empresa"
+    ''' <summary>
+    ''' Nombre de la empresa activa en la tabla Empresas; la empresa "00" es la empresa maestra.
+    ''' </summary>
+    Public Function ObtenerNombreEmpresa() As String
+        Dim Tabla As DataTable = ConsultaParametros("SELECT Empresa FROM Empresas WHERE NEmpresa=@p0", conexionPrincipal, Empresa)
+        If Tabla.Rows.Count > 0 Then
+            Return ExtraeCampo(Tabla.Rows(0).Item("Empresa"), "")
+        End If
+        Return "Empresa maestra"
+    End Function
+
+    ''' <summary>
+    ''' Vacía el registro de transacciones de la base de datos dada. Si el servidor no lo admite
+    ''' no se hace nada: el programa sigue igual.
+    ''' </summary>
+    Public Sub BorraLog(ByVal BaseDatos As String)
+        Try
+            Dim Comando As New SqlCommand("BACKUP LOG [" & Replace(BaseDatos, "]", "]]") & "] WITH TRUNCATE_ONLY", conexionPrincipal)
+            conexionPrincipal.Open()
+            Comando.ExecuteNonQuery()
+        Catch ex As Exception
+        Finally
+            conexionPrincipal.Close()
+        End Try
+    End Sub
+#End Region
+
+#Region "Usuarios y permisos"
+    ' Permisos de la aplicación (ID, Nombre) y subpermisos (ID, IdPermiso, Nombre); Valor dice si
+    ' el usuario validado los tiene.
+    Public DatosPermisos As DataTable
+    Public DatosSubpermisos As DataTable
+
+    ''' <summary>
+    ''' Carga los permisos de la aplicación, todos sin conceder hasta que se valide un usuario.
+    ''' </summary>
+    Public Sub GenerarDatasetPermisos()
+        Dim Datos As DataSet
+        ConsultaSQLPrincipal("SELECT Id AS ID, Nombre FROM PermisosAplicacion ORDER BY Id", Datos)
+        DatosPermisos = Datos.Tables(0)
+        DatosPermisos.Columns.Add("Valor", GetType(Boolean))
+        ConsultaSQLPrincipal("SELECT Id AS ID, IdPermiso, Nombre FROM SubpermisosPermisos ORDER BY Id", Datos)
+        DatosSubpermisos = Datos.Tables(0)
+        DatosSubpermisos.Columns.Add("Valor", GetType(Boolean))
+    End Sub
+
+    ''' <summary>
+    ''' Dice si el usuario actual tiene el permiso (por su nombre en PermisosAplicacion) o, con
+    ''' Subpermiso, ese subpermiso del permiso (p. ej. "SOLO LECTURA", "ELIMINAR").
+    ''' </summary>
+    Public Function ValidarPermiso(ByVal Permiso As String, ByVal Subpermiso As String, ByVal MostrarMensaje As Boolean) As Boolean
+        Dim Concedido As Boolean = False
+        For Each Fila As DataRow In DatosPermisos.Rows
+            If ExtraeCampo(Fila("Nombre"), "") = Permiso Then
+                If Subpermiso = "" Then
+                    Concedido = ExtraeCampo(Fila("Valor"), False)
+                Else
+                    For Each FilaSub As DataRow In DatosSubpermisos.Rows
+                        If ExtraeCampo(FilaSub("IdPermiso"), "") & "" = Fila("ID") & "" And ExtraeCampo(FilaSub("Nombre"), "") = Subpermiso Then
+                            Concedido = ExtraeCampo(FilaSub("Valor"), False)
+                        End If
+                    Next
+                End If
+            End If
+        Next
+        If MostrarMensaje And Not Concedido Then
+            MsgBox("No tiene permiso para acceder a " & Permiso, MsgBoxStyle.Exclamation)
+        End If
+        Return Concedido
+    End Function
+#End Region
+
+#Region "Estado de los controles"
+    ' Anchos de las columnas de las listas y rejillas de cada formulario; se guardan al salir en
+    ' EstadoControles.xml junto al ejecutable.
+    Public dsEstadoControles As DataSet
+
+    Public Sub GenerarDatasetEstadoControles()
+        dsEstadoControles = New DataSet("EstadoControles")
+        Dim Tabla As DataTable = dsEstadoControles.Tables.Add("Control")
+        Tabla.Columns.Add("Formulario", GetType(String))
+        Tabla.Columns.Add("Control", GetType(String))
+        Tabla.Columns.Add("Valor", GetType(String))
+        If System.IO.File.Exists(Application.StartupPath & "\EstadoControles.xml") Then
+            dsEstadoControles.ReadXml(Application.StartupPath & "\EstadoControles.xml")
+        End If
+    End Sub
+
+    Public Sub GuardarDatasetEstadoControles()
+        dsEstadoControles.WriteXml(Application.StartupPath & "\EstadoControles.xml")
+    End Sub
+
+    ''' <summary>
+    ''' Aplica a las columnas de las listas y rejillas del formulario los anchos guardados. Clave
+    ''' distingue estados distintos de un mismo formulario.
+    ''' </summary>
+    Public Sub CargarEstadoControlesForm(ByVal Formulario As Form, ByVal Clave As String)
+        EstadoControles(Formulario.Name & Clave, Formulario, False)
+    End Sub
+
+    Public Sub GuardarEstadoControlesForm(ByVal Formulario As Form, ByVal Clave As String)
+        EstadoControles(Formulario.Name & Clave, Formulario, True)
+    End Sub
+
+    Private Sub EstadoControles(ByVal Nombre As String, ByVal Padre As Control, ByVal Guardar As Boolean)
+        For Each Hijo As Control In Padre.Controls
+            Dim Columnas As IList = Nothing
+            If TypeOf Hijo Is ListView Then Columnas = CType(Hijo, ListView).Columns
+            If TypeOf Hijo Is DataGridView Then Columnas = CType(Hijo, DataGridView).Columns
+            If Columnas IsNot Nothing AndAlso Columnas.Count > 0 Then
+                Dim Filas() As DataRow = dsEstadoControles.Tables("Control").Select("Formulario='" & Replace(Nombre, "'", "''") & "' AND Control='" & Replace(Hijo.Name, "'", "''") & "'")
+                If Guardar Then
+                    Dim Anchos(Columnas.Count - 1) As String
+                    For i As Integer = 0 To Columnas.Count - 1
+                        Anchos(i) = Columnas(i).Width
+                    Next
+                    If Filas.Length = 0 Then
+                        dsEstadoControles.Tables("Control").Rows.Add(Nombre, Hijo.Name, Join(Anchos, ";"))
+                    Else
+                        Filas(0)("Valor") = Join(Anchos, ";")
+                    End If
+                ElseIf Filas.Length > 0 Then
+                    Dim Anchos() As String = Split(ExtraeCampo(Filas(0)("Valor"), ""), ";")
+                    For i As Integer = 0 To Math.Min(Anchos.Length, Columnas.Count) - 1
+                        Columnas(i).Width = Val(Anchos(i))
+                    Next
+                End If
+            End If
+            EstadoControles(Nombre, Hijo, Guardar)
+        Next
+    End Sub
+#End Region
+
+#Region "Cifrado"
+    ' El cifrado propio del programa (la fecha de instalación cifrada, las claves del registro de las
+    ' ediciones con licencia) no está en el repositorio y no se reconstruye: sólo lo usan las
+    ' ediciones con licencia.
+    Public CadenaParaElCifrado As String
+
+    Public Function Encripta(ByVal Texto As String) As String
+        Throw New NotSupportedException("El cifrado del programa no está disponible.")
+    End Function
+
+    Public Function Desencripta(ByVal Texto As Object) As String
+        Throw New NotSupportedException("El cifrado del programa no está disponible.")
+    End Function
 #End Region
 
 End Module
+
+''' <summary>
+''' Cifrado de los datos de la licencia: no está en el repositorio y no se reconstruye (ver ModuloComun).
+''' </summary>
+Public Class Cifrado
+    Public Sub New(ByVal Clave As String)
+    End Sub
+
+    Public Function EncriptarDatos(ByVal Datos As Object) As String
+        Throw New NotSupportedException("El cifrado del programa no está disponible.")
+    End Function
+End Class
