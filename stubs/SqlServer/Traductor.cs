@@ -466,7 +466,6 @@ public sealed class Traductor
             desde = " FROM " + string.Join(", ", qs.FromClause.TableReferences.Select(t => Desde(t, a)));
         var partes = new List<string>();
         var cols = new List<(string Nombre, Tipo Tipo)>();
-        var alias = new Dictionary<string, Tipo>(StringComparer.OrdinalIgnoreCase);
         foreach (var el in qs.SelectElements)
         {
             switch (el)
@@ -495,7 +494,6 @@ public sealed class Traductor
                         string nombre = se.ColumnName?.Value ?? e.Nombre ?? "";
                         partes.Add(e.S + (se.ColumnName != null ? " AS " + Q(nombre) : ""));
                         cols.Add((nombre, e.T));
-                        if (se.ColumnName != null) alias[nombre] = e.T;
                         break;
                     }
                 default:
@@ -520,8 +518,13 @@ public sealed class Traductor
             {
                 string s;
                 Tipo t;
-                if (e.Expression is ColumnReferenceExpression { MultiPartIdentifier.Count: 1 } cr && alias.TryGetValue(cr.MultiPartIdentifier.Identifiers[0].Value, out t))
-                    s = Q(alias.Keys.First(k => k.Equals(cr.MultiPartIdentifier.Identifiers[0].Value, CI)));
+                int enLista = e.Expression is ColumnReferenceExpression { MultiPartIdentifier.Count: 1 } cr
+                    ? cols.FindIndex(c => c.Nombre.Equals(cr.MultiPartIdentifier.Identifiers[0].Value, CI)) : -1;
+                if (enLista >= 0)
+                {
+                    s = (enLista + 1).ToString(Inv);
+                    t = cols[enLista].Tipo;
+                }
                 else if (e.Expression is IntegerLiteral il)
                 {
                     s = il.Value;
@@ -569,6 +572,7 @@ public sealed class Traductor
                 {
                     string l = Desde(j.FirstTableReference, a);
                     string r = Desde(j.SecondTableReference, a);
+                    if (j.SecondTableReference is JoinTableReference) r = "(" + r + ")";
                     string tipo = j.QualifiedJoinType switch
                     {
                         QualifiedJoinType.Inner => "INNER JOIN",
