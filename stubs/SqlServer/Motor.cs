@@ -82,6 +82,7 @@ public sealed class Base
     public SqliteConnection Con;
     public readonly SemaphoreSlim Puerta = new(1, 1);
     public SesionTds Duenio;
+    public bool Borrada;
     Dictionary<string, Tabla> tablas;
 
     public Dictionary<string, Tabla> Tablas
@@ -180,6 +181,12 @@ public static class Motor
         if (b.Duenio == s) return false;
         if (!b.Puerta.Wait(TimeSpan.FromSeconds(30))) throw new ErrorSql(1222, "Lock request time out period exceeded.");
         b.Duenio = s;
+        if (b.Borrada)
+        {
+            b.Duenio = null;
+            b.Puerta.Release();
+            throw new ErrorSql(911, $"Database '{b.Nombre}' does not exist. Make sure that the name is entered correctly.");
+        }
         try { Abrir(b); } catch { b.Duenio = null; b.Puerta.Release(); throw; }
         return true;
     }
@@ -251,6 +258,9 @@ public static class Motor
                 case BeginTransactionStatement: Comenzar(s, r); r.Hecho(0, 0, false); return;
                 case CommitTransactionStatement: Confirmar(s, r); r.Hecho(0, 0, false); return;
                 case RollbackTransactionStatement: Deshacer(s, r); r.Hecho(0, 0, false); return;
+                case PrintStatement pr:
+                    r.Info(0, (pr.Expression as StringLiteral)?.Value ?? "");
+                    return;
                 case PredicateSetStatement:
                 case SetCommandStatement:
                     return; // SET NOCOUNT, SET DATEFORMAT...: this stand-in always reads dates day first
@@ -356,6 +366,7 @@ public static class Motor
         try
         {
             Cerrar(b);
+            b.Borrada = true;
             lock (bases) bases.Remove(b.Nombre);
             foreach (var f in new[] { b.Fichero, b.Fichero + "-wal", b.Fichero + "-shm" })
                 if (File.Exists(f)) File.Delete(f);
