@@ -474,7 +474,7 @@ public sealed class Respuesta
 
     public void FinLote()
     {
-        if (ultimoHecho < 0) Hecho(HuboError ? 2 : 0, 0, false);
+        if (ultimoHecho < 0 || m.Position != ultimoHecho + 13) Hecho(HuboError ? 2 : 0, 0, false);
         w.Flush();
         var b = m.GetBuffer();
         b[ultimoHecho + 1] &= 0xFE; // the last DONE has no DONE_MORE

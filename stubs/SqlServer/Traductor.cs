@@ -88,6 +88,7 @@ public sealed class Traductor
             case AlterTableAddTableElementStatement ad: p.Sql.AddRange(Anadir(ad)); p.CambiaEsquema = true; return p;
             case AlterTableDropTableElementStatement dr: p.Sql.AddRange(Quitar(dr)); p.CambiaEsquema = true; return p;
             case AlterTableAlterColumnStatement ac: p.Sql.AddRange(CambiarColumna(ac)); p.CambiaEsquema = true; return p;
+            case AlterTableConstraintModificationStatement: return p; // CHECK / NOCHECK CONSTRAINT: constraints are not enforced here
             case DropTableStatement dt:
                 foreach (var o in dt.Objects)
                 {
@@ -327,7 +328,10 @@ public sealed class Traductor
             res.Add("ALTER TABLE " + Q(t.Nombre) + " ADD COLUMN " + DefColumna(cd, true));
         }
         foreach (var tc in ad.Definition.TableConstraints)
-            if (tc is not (CheckConstraintDefinition or ForeignKeyConstraintDefinition)) throw NoSoportado(tc, "adding this constraint");
+        {
+            if (tc is DefaultConstraintDefinition { Column: not null } d) res.AddRange(PonerDefecto(t, d));
+            else if (tc is not (CheckConstraintDefinition or ForeignKeyConstraintDefinition)) throw NoSoportado(tc, "adding this constraint");
+        }
         return res;
     }
 
@@ -351,9 +355,27 @@ public sealed class Traductor
     /// <summary>ALTER TABLE t ALTER COLUMN c type: SQLite rebuilds the table with the new column definition.</summary>
     IEnumerable<string> CambiarColumna(AlterTableAlterColumnStatement ac)
     {
-        if (ac.DataType == null || ac.AlterTableAlterColumnOption is not (AlterTableAlterColumnOption.NoOptionDefined or AlterTableAlterColumnOption.Null or AlterTableAlterColumnOption.NotNull)) throw NoSoportado(ac, "this ALTER COLUMN");
+        if (ac.DataType == null || ac.AlterTableAlterColumnOption is not (AlterTableAlterColumnOption.NoOptionDefined or AlterTableAlterColumnOption.Null or AlterTableAlterColumnOption.NotNull))
+            throw NoSoportado(ac, "this ALTER COLUMN");
         var t = TablaDe(ac.SchemaObjectName);
         var col = t.Buscar(ac.ColumnIdentifier.Value) ?? throw new ErrorSql(4924, $"ALTER TABLE ALTER COLUMN failed because column '{ac.ColumnIdentifier.Value}' does not exist in table '{t.Nombre}'.");
+        string decl = Declarado(ac.DataType);
+        var tipo = Tipo.Desde(decl);
+        return Reconstruir(t, col, (pk, defecto, noNulo) => Q(col.Nombre) + " " + decl
+            + (tipo.Clase == Clase.Text ? " COLLATE " + (ac.Collation?.Value.Contains("_AI", CI) == true ? "CIAI" : "CI") : "")
+            + pk + defecto + (ac.AlterTableAlterColumnOption == AlterTableAlterColumnOption.NotNull ? " NOT NULL" : ""));
+    }
+
+    /// <summary>ALTER TABLE t ADD [CONSTRAINT x] DEFAULT v FOR c: the table is rebuilt with the default.</summary>
+    IEnumerable<string> PonerDefecto(Tabla t, DefaultConstraintDefinition d)
+    {
+        var col = t.Buscar(d.Column.Value) ?? throw new ErrorSql(1752, $"Column '{d.Column.Value}' in table '{t.Nombre}' is invalid for creating a default constraint.");
+        string defecto = " DEFAULT " + Defecto(d.Expression, col.Tipo);
+        return Reconstruir(t, col, null, defecto);
+    }
+
+    IEnumerable<string> Reconstruir(Tabla t, Columna col, Func<string, string, string, string> definicion, string nuevoDefecto = null)
+    {
         string sql;
         using (var c = b.Con.CreateCommand())
         {
@@ -368,21 +390,21 @@ public sealed class Traductor
         for (int i = ini + 1; i < fin; i++)
         {
             char ch = sql[i];
-            if (ch == '\'' ) comillas = !comillas;
+            if (ch == '\'') comillas = !comillas;
             else if (!comillas && ch == '(') prof++;
             else if (!comillas && ch == ')') prof--;
             else if (!comillas && ch == ',' && prof == 0) { partes.Add(sql.Substring(desde, i - desde).Trim()); desde = i + 1; }
         }
         partes.Add(sql.Substring(desde, fin - desde).Trim());
-        int k = partes.FindIndex(p => p.StartsWith(Q(col.Nombre), CI));
-        if (k < 0) throw NoSoportado(ac, "ALTER COLUMN on this table");
-        string decl = Declarado(ac.DataType);
-        var tipo = Tipo.Desde(decl);
-        string def = Q(col.Nombre) + " " + decl + (tipo.Clase == Clase.Text ? " COLLATE " + (ac.Collation?.Value.Contains("_AI", CI) == true ? "CIAI" : "CI") : "");
-        if (partes[k].Contains("PRIMARY KEY", CI)) def += " PRIMARY KEY";
-        if (partes[k].Contains(" DEFAULT ", CI)) def += partes[k].Substring(partes[k].IndexOf(" DEFAULT ", CI));
-        if (ac.AlterTableAlterColumnOption == AlterTableAlterColumnOption.NotNull) def += " NOT NULL";
-        partes[k] = def;
+        int k = partes.FindIndex(p => p.StartsWith(Q(col.Nombre) + " ", CI));
+        if (k < 0) throw new ErrorSql(50000, $"The SQL Server stand-in can't change column '{col.Nombre}' of table '{t.Nombre}'.");
+        string viejo = partes[k];
+        var m = System.Text.RegularExpressions.Regex.Match(viejo, @" DEFAULT \((?:[^()']|'[^']*'|\((?:[^()']|'[^']*')*\))*\)");
+        string defecto = nuevoDefecto ?? (m.Success ? m.Value : "");
+        string pk = viejo.Contains(" PRIMARY KEY", CI) ? " PRIMARY KEY" : "";
+        bool noNulo = viejo.Contains(" NOT NULL", CI);
+        if (definicion != null) partes[k] = definicion(pk, defecto, noNulo ? " NOT NULL" : "");
+        else partes[k] = (m.Success ? viejo.Remove(m.Index, m.Length) : viejo) + defecto;
         string nueva = Q(t.Nombre + "__nueva");
         string lista = string.Join(", ", t.Columnas.Select(c => Q(c.Nombre)));
         return new[]
@@ -846,7 +868,8 @@ public sealed class Traductor
             case GlobalVariableExpression g:
                 switch (g.Name.ToUpperInvariant())
                 {
-                    case "@@IDENTITY": return new Ex { S = "last_insert_rowid()", T = Tipo.Decimal(38, 0) };
+                    case "@@IDENTITY":
+                        return new Ex { S = "last_insert_rowid()", T = Tipo.Decimal(38, 0) };
                     case "@@ROWCOUNT": return new Ex { S = "changes()", T = Tipo.Int };
                     case "@@TRANCOUNT": return new Ex { S = sesion.NivelTransaccion.ToString(Inv), T = Tipo.Int };
                     case "@@VERSION": return new Ex { S = L("Microsoft SQL Server (stand-in on SQLite)"), T = Tipo.NVarChar(300) };
@@ -1139,6 +1162,9 @@ public sealed class Traductor
                     int largo = col.Tipo.Clase switch { Clase.Text => col.Tipo.Max ? -1 : col.Tipo.Largo * 2, Clase.Bit => 1, Clase.Int => 4, Clase.Binary => -1, Clase.Decimal => 9, _ => 8 };
                     return new Ex { S = largo.ToString(Inv), T = Tipo.Int };
                 }
+            case "SCOPE_IDENTITY":
+            case "IDENT_CURRENT":
+                return new Ex { S = "last_insert_rowid()", T = Tipo.Decimal(38, 0) };
             case "DB_NAME":
                 Args(0);
                 return new Ex { S = L(b.Nombre), T = Tipo.NVarChar(128) };
