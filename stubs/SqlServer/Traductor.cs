@@ -669,7 +669,8 @@ public sealed class Traductor
         string Valor(object v) => v is string s ? L(s) : Convert.ToString(v, Inv);
         string sql = filas.Count == 0
             ? "SELECT " + string.Join(", ", cols.Select(c => "NULL AS " + Q(c.Item1))) + " WHERE 0"
-            : string.Join(" UNION ALL ", filas.Select(f => "SELECT " + string.Join(", ", f.Select((v, i) => Valor(v) + " AS " + Q(cols[i].Item1)))));
+            : "SELECT " + string.Join(", ", cols.Select((c, i) => "column" + (i + 1) + " AS " + Q(c.Item1)))
+              + " FROM (VALUES " + string.Join(", ", filas.Select(f => "(" + string.Join(", ", f.Select(Valor)) + ")")) + ")";
         return (sql, cols);
     }
 
