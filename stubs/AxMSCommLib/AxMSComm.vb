@@ -2,10 +2,13 @@
 ' (MSCommLib), over System.IO.Ports.SerialPort, with the members the code calls. Port n is COMn on
 ' Windows; elsewhere it is the device "COMn" in the devices folder (the variable
 ' NORNELOR_DISPOSITIVOS, e.g. a link to a pty) when that is there, else /dev/ttyS(n-1).
-' Text is sent and read one byte a character (Latin-1). Mono raises no DataReceived event, so a
-' timer looks for received bytes and raises OnComm when RThreshold of them are waiting.
+' Text goes out and comes in one byte a character in the ANSI code page (1252), as with the control.
+' Mono raises no DataReceived event, so a timer looks for received bytes and raises OnComm when
+' RThreshold of them are waiting.
 Imports System.IO
 Imports System.IO.Ports
+Imports System.Reflection
+Imports System.Runtime.Serialization
 
 Namespace MSCommLib
 
@@ -56,10 +59,14 @@ Namespace AxMSCommLib
             Set(ByVal value As Boolean)
                 If value AndAlso Not Puerto.IsOpen Then
                     Puerto.PortName = NombrePuerto(CommPort)
-                    Puerto.Encoding = System.Text.Encoding.GetEncoding(28591)
+                    Puerto.Encoding = System.Text.Encoding.GetEncoding(1252)
                     Puerto.RtsEnable = RTSEnable
                     Puerto.DtrEnable = DTREnable
-                    Puerto.Open()
+                    Try
+                        Puerto.Open()
+                    Catch ex As IOException When Type.GetType("Mono.Runtime") IsNot Nothing
+                        AbrirSinLineasDeModem()
+                    End Try
                     Esperando = 0
                     Vigilancia.Enabled = RThreshold > 0
                 ElseIf Not value AndAlso Puerto.IsOpen Then
@@ -68,6 +75,23 @@ Namespace AxMSCommLib
                 End If
             End Set
         End Property
+
+        ' Mono's SerialPort always sets DTR on opening, which a device with no modem lines (a pty)
+        ' refuses. There the port's stream is made as Mono's SerialPort makes it, less that step.
+        Private Sub AbrirSinLineasDeModem()
+            Dim Privado As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Static
+            Dim Tipo As Type = GetType(SerialPort).Assembly.GetType("System.IO.Ports.SerialPortStream")
+            Dim Flujo As Object = FormatterServices.GetUninitializedObject(Tipo)
+            Dim Descriptor As Integer = CInt(Tipo.GetMethod("open_serial", Privado).Invoke(Nothing, New Object() {Puerto.PortName}))
+            If Descriptor = -1 OrElse Not CBool(Tipo.GetMethod("set_attributes", Privado).Invoke(Nothing, New Object() {Descriptor, Puerto.BaudRate, Puerto.Parity, Puerto.DataBits, Puerto.StopBits, Puerto.Handshake})) Then
+                Throw New IOException("No se puede abrir " & Puerto.PortName)
+            End If
+            Tipo.GetField("fd", Privado).SetValue(Flujo, Descriptor)
+            Tipo.GetField("read_timeout", Privado).SetValue(Flujo, SerialPort.InfiniteTimeout)
+            Tipo.GetField("write_timeout", Privado).SetValue(Flujo, SerialPort.InfiniteTimeout)
+            GetType(SerialPort).GetField("stream", Privado).SetValue(Puerto, Flujo)
+            GetType(SerialPort).GetField("is_open", Privado).SetValue(Puerto, True)
+        End Sub
 
         ' Write-only, as in the control: a String or an array of bytes.
         Public Property Output() As Object
