@@ -8,7 +8,8 @@ Imports System.Globalization
 
 Namespace TextBoxConFormatoVB
 
-    ' The names that the designer files use; several are synonyms.
+    ' The names that the designer files use; several are synonyms. dlgGrupos sets 7 on the margin box
+    ' that dlgSubfamilias sets to Porcentaje.
     Public Enum tbFormats
         Number = 0
         Numeric = 1
