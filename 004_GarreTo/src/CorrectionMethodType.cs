@@ -11,6 +11,7 @@ namespace GarreTo {
         
         [System.Xml.Serialization.XmlEnumAttribute("01")]
         Rectificacion_integra,
+        [System.Xml.Serialization.XmlIgnore] Rectificaciónporclaves = Rectificacion_integra,
         
         [System.Xml.Serialization.XmlEnumAttribute("02")]
         Rectificacion_por_diferencias,

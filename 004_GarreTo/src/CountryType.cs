@@ -602,6 +602,8 @@ namespace GarreTo {
         
         [System.Xml.Serialization.XmlEnumAttribute("ESP")]
         SPAIN,
+
+        [System.Xml.Serialization.XmlIgnore] ES = SPAIN,
         
         [System.Xml.Serialization.XmlEnumAttribute("LKA")]
         SRI_LANKA,

@@ -12,7 +12,11 @@ using GarreTo.XML.Facturae32;
 using GarreTo;
 
 using System.IO;
+using System.Security.Cryptography.Xml;
 using System.Security.Cryptography.Xml.Xades;
+using SignedXml = System.Security.Cryptography.Xml.Xades.SignedXml;
+using DataObject = System.Security.Cryptography.Xml.Xades.DataObject;
+using Reference = System.Security.Cryptography.Xml.Reference;
 using System.Security.Cryptography;
 
 namespace GarreTo
@@ -198,7 +202,7 @@ namespace GarreTo
             OcspValidador.URLOcsp = urlServidor;
             OcspValidador.Debug = true;
 
-            foreach (object keyinfo in this.signedXml.KeyInfo.KeyInfoClauses)
+            foreach (object keyinfo in this.signedXml.KeyInfo)
             {
                 if (keyinfo is KeyInfoX509Data)
                 {
@@ -576,7 +580,7 @@ namespace GarreTo
             xad.AddReference(reference2);
 
             Reference reference3 = new Reference();
-            reference3.Type = "http://uri.etsi.org/01903/v1.2.2#SignedProperties";
+            reference3.Type = "http://uri.etsi.org/01903/v1.3.2#SignedProperties";
 
             reference3.Uri = "#Signature-SignedPropertiesXades";
 

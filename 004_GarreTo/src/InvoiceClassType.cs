@@ -16,6 +16,7 @@ namespace GarreTo {
         Recapitulativa,
         [System.Xml.Serialization.XmlEnumAttribute("CO")]
         Copia_original,
+        [System.Xml.Serialization.XmlIgnore] Duplicate = Copia_original,
         [System.Xml.Serialization.XmlEnumAttribute("CR")]
         Copia_rectificativa,
         [System.Xml.Serialization.XmlEnumAttribute("CC")]

@@ -11,6 +11,8 @@ namespace GarreTo {
         
         [System.Xml.Serialization.XmlEnumAttribute("FC")]
         Completa,
+
+        [System.Xml.Serialization.XmlIgnore] Factura = Completa,
         
         [System.Xml.Serialization.XmlEnumAttribute("FA")]
         Abreviada,

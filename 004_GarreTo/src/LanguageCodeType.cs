@@ -29,6 +29,7 @@ namespace GarreTo
 		Ingles,
 		[XmlEnum("es")]
 		Español,
+		[XmlIgnore] Spanish = Español,
 		[XmlEnum("et")]
 		Estonio,
 		[XmlEnum("eu")]

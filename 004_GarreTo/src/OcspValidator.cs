@@ -14,6 +14,9 @@ using Org.BouncyCastle.Ocsp;
 using Org.BouncyCastle.Pkcs;
 using Org.BouncyCastle.X509;
 using GarreTo;
+using X509Certificate = Org.BouncyCastle.X509.X509Certificate;
+using X509Extension = Org.BouncyCastle.Asn1.X509.X509Extension;
+using OcspRespGenerator = Org.BouncyCastle.Ocsp.OcspRespStatus;
 
 namespace GarreTo
 {
@@ -199,11 +202,11 @@ namespace GarreTo
             gen.AddRequest(id);
 
             BigInteger nonce = BigInteger.ValueOf(DateTime.Now.Ticks);
-            ArrayList oids = new ArrayList();
+            List<DerObjectIdentifier> oids = new List<DerObjectIdentifier>();
             oids.Add(OcspObjectIdentifiers.PkixOcspNonce);
-            ArrayList values = new ArrayList();
+            Dictionary<DerObjectIdentifier, X509Extension> values = new Dictionary<DerObjectIdentifier, X509Extension>();
 
-            values.Add(new X509Extension(false, new DerOctetString(nonce.ToByteArray())));
+            values.Add(OcspObjectIdentifiers.PkixOcspNonce, new X509Extension(false, new DerOctetString(nonce.ToByteArray())));
             gen.SetRequestExtensions(new X509Extensions(oids, values));
 
             return gen.Generate();
@@ -264,11 +267,11 @@ namespace GarreTo
             String commonName = null;
 
             int index = 0;
-            foreach (DerObjectIdentifier id in certificadoResponseOCSP.SubjectDN.GetOids())
+            foreach (DerObjectIdentifier id in certificadoResponseOCSP.SubjectDN.GetOidList())
             {
                 if (id.ToString().Equals("2.5.4.3"))
                 {
-                    commonName = certificadoResponseOCSP.SubjectDN.GetValues()[index].ToString();
+                    commonName = certificadoResponseOCSP.SubjectDN.GetValueList()[index].ToString();
                 }
                 index++;
             }

@@ -11,6 +11,7 @@ namespace GarreTo
 	{
 		[XmlEnum("01")]
 		Al_contado,
+		[XmlIgnore] Efectivo = Al_contado,
 		[XmlEnum("02")]
 		Recibo_Domiciliado,
 		[XmlEnum("03")]
@@ -27,6 +28,7 @@ namespace GarreTo
 		Letra_de_cambio,
 		[XmlEnum("09")]
 		Pagare_a_la__Orden,
+		[XmlIgnore] Pagare = Pagare_a_la__Orden,
 		[XmlEnum("10")]
 		Pagare_No_a_la_Orden,
 		[XmlEnum("11")]

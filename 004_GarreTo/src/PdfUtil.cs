@@ -8,6 +8,8 @@ using System.Collections.ObjectModel;
 using System.Security.Cryptography.X509Certificates;
 using System.IO;
 using System.Xml;
+using PRStream = iTextSharp.text.pdf.PrStream;
+using PdfPKCS7 = iTextSharp.text.pdf.PdfPkcs7;
 
 
 namespace GarreTo
@@ -60,7 +62,7 @@ namespace GarreTo
                 
                 // Embedded files are recognised by whether the object's text form contains the
                 // EmbeddedFile name. Null entries and non-stream objects are skipped.
-                if (dataObj != null && dataObj.IsStream() && dataObj.ToString().Contains(iTextSharp.text.pdf.PdfName.EMBEDDEDFILE.ToString()))
+                if (dataObj != null && dataObj.IsStream() && dataObj.ToString().Contains(iTextSharp.text.pdf.PdfName.Embeddedfile.ToString()))
                 {
                     
                     
@@ -138,7 +140,7 @@ namespace GarreTo
             
             PdfSignatureAppearance signatureappearance = stamper.SignatureAppearance;
             // The private key and chain come from the certificate file loaded above.
-            signatureappearance.SetCrypto(certificado.Akp, certificado.Chain, null, PdfSignatureAppearance.WINCER_SIGNED);
+            signatureappearance.SetCrypto(certificado.Akp, certificado.Chain, null, PdfSignatureAppearance.WincerSigned);
             
             // Reason, contact and location are stored in the signature dictionary and are read
             // back by GetFirmas as Razon and Localizacion.
@@ -290,7 +292,7 @@ namespace GarreTo
             AcroFields af = reader.AcroFields;
             PdfSignatureCollection mSig = new PdfSignatureCollection();
             
-            System.Collections.ArrayList names = af.GetSignatureNames();
+            System.Collections.Generic.IList<string> names = af.GetSignatureNames();
             
             // When the document has no signatures, an empty collection is returned.
             for (int k = 0; k < names.Count; ++k)
@@ -323,7 +325,7 @@ namespace GarreTo
                 mpdfsignature.EsValida = pk.Verify();
                 
                 // Properties holds the signer's subject fields as returned by GetFields.
-                mpdfsignature.setProperties(PdfPKCS7.GetSubjectFields(pk.SigningCertificate).GetFields());
+                mpdfsignature.setProperties(new Hashtable((IDictionary)PdfPKCS7.GetSubjectFields(pk.SigningCertificate).GetFields()));
                 // Converts the BouncyCastle certificate to a .NET X509Certificate2 through its DER
                 // encoding.
                 mpdfsignature.Certificado = new X509Certificate2(pk.SigningCertificate.GetEncoded());

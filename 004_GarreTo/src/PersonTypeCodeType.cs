@@ -11,6 +11,7 @@ namespace GarreTo
 	{
 		[XmlEnum("F")]
 		Fisica,
+		[XmlIgnore] F = Fisica, [XmlIgnore] Física = Fisica, [XmlIgnore] Physical = Fisica,
 		[XmlEnum("J")]
 		Juridica
 	}

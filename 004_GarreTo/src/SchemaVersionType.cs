@@ -15,6 +15,7 @@ namespace GarreTo
 		[XmlEnum("3.1")]
 		Version31,
 		[XmlEnum("3.2")]
-		Version32
+		Version32,
+		[XmlIgnore] V_3_2 = Version32
 	}
 }

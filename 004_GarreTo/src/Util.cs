@@ -256,9 +256,9 @@ namespace GarreTo
         private static System.Drawing.Bitmap CreateBarCode(string texto)
         {
 
-            iTextSharp.text.pdf.BarcodePDF417 pdf417 = new iTextSharp.text.pdf.BarcodePDF417();
+            iTextSharp.text.pdf.BarcodePdf417 pdf417 = new iTextSharp.text.pdf.BarcodePdf417();
             // Macro PDF417 allows the text to be split into numbered segments.
-            pdf417.Options = iTextSharp.text.pdf.BarcodePDF417.PDF417_USE_MACRO;
+            pdf417.Options = iTextSharp.text.pdf.BarcodePdf417.PDF417_USE_MACRO;
             pdf417.ErrorLevel = 5;
             string s = texto;
             // Segment count rounds up: 2500 characters give 2 plus 1, so 3 segments, the last of
@@ -279,7 +279,7 @@ namespace GarreTo
                     1000 * k, length);
                 pdf417.SetText(t);
             }
-            return new System.Drawing.Bitmap(pdf417.CreateDrawingImage(System.Drawing.Color.Black, System.Drawing.Color.White));
+            return new System.Drawing.Bitmap(pdf417.CreateDrawingImage(System.Drawing.Color.Black, System.Drawing.Color.White).Encode(SkiaSharp.SKEncodedImageFormat.Png, 100).AsStream());
 
         }
 

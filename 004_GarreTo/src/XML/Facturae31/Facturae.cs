@@ -2,6 +2,7 @@ using System;
 using System.IO;
 using System.Xml;
 using System.Xml.Serialization;
+using PhysicalOrJuridicalEntityType = GarreTo.PersonTypeCodeType;
 
 
 namespace GarreTo.XML.Facturae31

@@ -265,7 +265,7 @@ namespace GarreTo.XML.Facturae31 {
         retorno.TaxAmount.TotalAmount = new DoubleTwoDecimalType(impuesto.Importe);
 
         // Comprobar que se se informe la base imponible , importe y o el recargo en la equivalencia a Euros
-        if (impuesto.Factura.TipoMoneda != GarreTo.XML.Facturae31.CurrencyCodeType.EUR) {
+        if (impuesto.Factura.TipoMoneda != GarreTo.CurrencyCodeType.EUR) {
           retorno.TaxableBase.EquivalentInEuros = new DoubleTwoDecimalType(impuesto.BaseImponible * impuesto.Factura.ValorCambioMoneda.Value);
           retorno.TaxAmount.EquivalentInEuros = new DoubleTwoDecimalType(impuesto.Importe * impuesto.Factura.ValorCambioMoneda.Value);
         }
@@ -278,7 +278,7 @@ namespace GarreTo.XML.Facturae31 {
           retorno.SpecialTaxAmount.TotalAmount = new DoubleTwoDecimalType(impuesto.ImporteEspecial.Value);
 
           // Comprobar que se se informe la base imponible especial o el importe especial a la equivalencia en Euros
-          if (impuesto.Factura.TipoMoneda != GarreTo.XML.Facturae31.CurrencyCodeType.EUR) {
+          if (impuesto.Factura.TipoMoneda != GarreTo.CurrencyCodeType.EUR) {
             retorno.SpecialTaxableBase.EquivalentInEuros = new DoubleTwoDecimalType(impuesto.BaseImponibleEspecial * impuesto.Factura.ValorCambioMoneda.Value);
             retorno.SpecialTaxAmount.EquivalentInEuros = new DoubleTwoDecimalType(impuesto.ImporteEspecial.Value * impuesto.Factura.ValorCambioMoneda.Value);
           }
@@ -289,7 +289,7 @@ namespace GarreTo.XML.Facturae31 {
           retorno.EquivalenceSurchargeAmount.TotalAmount = new DoubleTwoDecimalType(impuesto.ImporteRecargo.Value);
 
           // Comprobar que se se informe el recargo de equivalencia a Euros
-          if (impuesto.Factura.TipoMoneda != GarreTo.XML.Facturae31.CurrencyCodeType.EUR) {
+          if (impuesto.Factura.TipoMoneda != GarreTo.CurrencyCodeType.EUR) {
             retorno.EquivalenceSurchargeAmount.EquivalentInEuros = new DoubleTwoDecimalType(impuesto.ImporteRecargo.Value * impuesto.Factura.ValorCambioMoneda.Value);
           }
         }

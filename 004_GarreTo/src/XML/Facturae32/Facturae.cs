@@ -2,6 +2,7 @@
 
 namespace GarreTo.XML.Facturae32 {
     using System.Xml.Serialization;
+    using FileHeaderPartyTypePersonTypeCode = GarreTo.PersonTypeCodeType;
     
     
     /// <remarks/>

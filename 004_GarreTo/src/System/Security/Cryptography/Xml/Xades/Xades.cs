@@ -13,7 +13,7 @@ namespace System.Security.Cryptography.Xml.Xades
     internal class Xades
     {
 
-        public const string XmlXadesNamespaceUrl = "http://uri.etsi.org/01903/v1.2.2#";
+        public const string XmlXadesNamespaceUrl = "http://uri.etsi.org/01903/v1.3.2#";
 
         private System.Xml.XmlDocument documento;
         private DateTime t_signingTime;
