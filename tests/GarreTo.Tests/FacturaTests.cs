@@ -1,0 +1,51 @@
+using System;
+using System.IO;
+using System.Xml;
+using GarreTo;
+using Xunit;
+
+namespace GarreTo.Tests
+{
+    public class FacturaTests
+    {
+        [Fact]
+        public void CalculaLosTotalesDeLaFactura()
+        {
+            Facturae facturae = Datos.Factura();
+            facturae.Calculate();
+            Factura factura = (Factura)facturae.Facturas[0];
+            // 10 x 5 = 50, -10 % = 45 bruto; -2 % pronto pago = 44.10; IVA 21 % de 45 = 9.45; IRPF 15 % de 45 = 6.75
+            Assert.Equal(45, factura.TotalBruto, 6);
+            Assert.Equal(44.1, factura.TotalBrutoAntesdeTasas, 6);
+            Assert.Equal(9.45, factura.TotalImpuestoRepercutidos.Value, 6);
+            Assert.Equal(6.75, factura.TotalImpuestoRetenidos, 6);
+            Assert.Equal(46.8, factura.TotalFactura, 6);
+            Assert.Equal(46.8, facturae.TotalAEjecutar, 6);
+        }
+
+        [Theory]
+        [InlineData(SchemaVersionType.Version30, "http://www.facturae.es/Facturae/2007/v3.0/Facturae")]
+        [InlineData(SchemaVersionType.Version31, "http://www.facturae.es/Facturae/2007/v3.1/Facturae")]
+        [InlineData(SchemaVersionType.V_3_2, "http://www.facturae.es/Facturae/2009/v3.2/Facturae")]
+        public void GuardaYCargaCadaVersion(SchemaVersionType version, string espacio)
+        {
+            string ruta = Path.Combine(Datos.Carpeta(), "A0001.xml");
+            Datos.Factura().Guardar(ruta, false, version);
+
+            XmlDocument doc = new XmlDocument();
+            doc.Load(ruta);
+            Assert.Equal(espacio, doc.DocumentElement.NamespaceURI);
+            Assert.Equal(version, Facturae.GetVersion(ruta));
+
+            Facturae cargada = new Facturae();
+            cargada.CargaFactura(ruta);
+            cargada.Calculate();
+            Factura factura = (Factura)cargada.Facturas[0];
+            Assert.Equal("A0001", factura.NumeroFactura);
+            Assert.Equal("Cliente Ejemplo SA", ((InterlocutorJuridico)cargada.Comprador).RazonSocial);
+            Assert.Equal(CountryType.SPAIN, ((InterlocutorJuridico)cargada.Comprador).Direccion.Pais);
+            Assert.Equal(46.8, factura.TotalFactura, 6);
+            Assert.Equal("ES7620770024003102575766", ((Vencimiento)factura.Vencimientos[0]).CuentaCredito.IBAN);
+        }
+    }
+}
