@@ -186,7 +186,7 @@ namespace GarreTo
                 // the file was loaded.
                 foreach (PdfAttachmentStream fil in this.lst_attach)
                 {
-                    pdfw.AddFileAttachment(fil.Descripcion, fil.GetBuffer(), null, fil.Nombre);
+                    pdfw.AddFileAttachment(fil.Descripcion, fil.GetBuffer(), "", fil.Nombre);
                 }
             }
             pst.Close();

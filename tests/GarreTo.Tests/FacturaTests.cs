@@ -47,5 +47,26 @@ namespace GarreTo.Tests
             Assert.Equal(46.8, factura.TotalFactura, 6);
             Assert.Equal("ES7620770024003102575766", ((Vencimiento)factura.Vencimientos[0]).CuentaCredito.IBAN);
         }
+    
+        [Fact]
+        public void ValidaLaFacturaYExigeLosDatosObligatorios()
+        {
+            Facturae facturae = Datos.Factura();
+            facturae.Validar();
+
+            ((InterlocutorJuridico)facturae.Comprador).RazonSocial = null;
+            Exception error = Assert.ThrowsAny<Exception>(() => facturae.Validar());
+            Assert.Contains("CorporateName", error.Message);
+            Assert.Contains("ref- 2.2.", error.Message);
+        }
+
+        [Fact]
+        public void NoCargaUnaFacturaConLosTotalesDescuadrados()
+        {
+            string ruta = Path.Combine(Datos.Carpeta(), "A0001.xml");
+            Datos.Factura().Guardar(ruta, false);
+            File.WriteAllText(ruta, File.ReadAllText(ruta).Replace("<InvoiceTotal>46.80<", "<InvoiceTotal>50.00<"));
+            Assert.ThrowsAny<Exception>(() => new Facturae().CargaFactura(ruta));
+        }
     }
 }

@@ -1,0 +1,67 @@
+using System;
+using System.Drawing;
+using System.IO;
+using GarreTo;
+using iTextSharp.text;
+using iTextSharp.text.pdf;
+using Xunit;
+
+namespace GarreTo.Tests
+{
+    public class PdfTests
+    {
+        private static string Pdf(string carpeta)
+        {
+            string ruta = Path.Combine(carpeta, "factura.pdf");
+            using (FileStream fs = File.Create(ruta))
+            {
+                Document documento = new Document();
+                PdfWriter.GetInstance(documento, fs);
+                documento.Open();
+                documento.Add(new Paragraph("Factura A0001"));
+                documento.Close();
+            }
+            return ruta;
+        }
+
+        [Fact]
+        public void AdjuntaLaFacturaAlPdfYLoFirma()
+        {
+            string carpeta = Datos.Carpeta();
+            string xml = Path.Combine(carpeta, "A0001.xml");
+            Datos.Factura().Guardar(xml, false);
+
+            PdfUtil pdf = new PdfUtil();
+            pdf.LoadPdfFile(Pdf(carpeta));
+            pdf.AddAttachFile(xml, "A0001.xml", "Factura electrónica");
+            pdf.ProcesarAdjuntos();
+            PdfMetaData metadatos = new PdfMetaData();
+            metadatos.Titulo = "Factura A0001";
+            metadatos.FirmaRazon = "Emisión";
+            pdf.FirmaPdf(Certificados.Nuevo("Firmante", null).GuardaPfx(carpeta), Certificados.Clave, metadatos);
+            string salida = Path.Combine(carpeta, "firmada.pdf");
+            pdf.SaveToFile(salida);
+
+            PdfUtil leido = new PdfUtil();
+            leido.LoadPdfFile(salida);
+            Assert.Single(leido.Attachments);
+            Assert.True(leido.Attachments[0].IsFacturae());
+            Assert.Equal(SchemaVersionType.Version32, leido.Attachments[0].GetVersion());
+            PdfSignatureCollection firmas = leido.GetFirmas();
+            Assert.Single(firmas);
+            Assert.True(firmas[0].EsValida);
+            Assert.Equal("Emisión", firmas[0].Razon);
+        }
+
+        [Fact]
+        public void HaceElCodigoPdf417DeLaFactura()
+        {
+            string xml = Path.Combine(Datos.Carpeta(), "A0001.xml");
+            Datos.Factura().Guardar(xml, false);
+            Bitmap codigo = Util.CreateBarCodeFromFile(xml);
+            Assert.True(codigo.Width > 100 && codigo.Height > 10);
+            stdole.IPicture imagen = new Util().CreateBarCodeFromStreamCOM(new MemoryStream(File.ReadAllBytes(xml)));
+            Assert.True(imagen.Width > 0);
+        }
+    }
+}
