@@ -126,7 +126,7 @@ namespace GarreTo.XML.Facturae30 {
                 interlocutor.IdentificacionEntidad = this.PartyIdentification;
                 if (this.AdministrativeCentres != null) {
                     for (int i = 0; i < this.AdministrativeCentres.Length; i++) {
-                        this.AdministrativeCentres[i].ParseToCentro();
+                        interlocutor.AddCentros(this.AdministrativeCentres[i].ParseToCentro());
                     }
                 }
             } catch (Exception ex) {
