@@ -7,6 +7,11 @@ Partial Public Class dlgBuscarArticulo
     Public SeleccionMultiple As Boolean
     Dim inicioBusqueda As Boolean
     Public procedeTPV As Boolean
+    Public NSeleccion As Integer
+    Public ArticulosCambiar() As String
+    Dim NFamiliaOrigen As String
+    Dim NSubfamiliaOrigen As String
+    Dim NGrupoOrigen As String
 
     Friend WithEvents chSinRefAsociada As System.Windows.Forms.CheckBox
     Friend WithEvents cbMarcas As System.Windows.Forms.ComboBox

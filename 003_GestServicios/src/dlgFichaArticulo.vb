@@ -407,6 +407,55 @@ Partial Public Class dlgFichaArticulo
         ImprimirFicha()
     End Sub
 
+    ''' <summary>
+    ''' Ficha del artículo local con este código del catálogo, con las opciones de
+    ''' dlgOpcionesImpresion: se envía por correo o se muestra para imprimir.
+    ''' </summary>
+    Private Sub ImprimirFicha()
+        Dim Ds As DataSet
+        Dim Opciones As dlgOpcionesImpresion
+        Dim Ficha As CrystalDecisions.CrystalReports.Engine.ReportDocument
+        Dim TipoPrecio As Integer
+
+        Dim Comando As New SqlClient.SqlCommand("SELECT NArticulo FROM Articulos WHERE CodExterno=@CodExterno", Conexion)
+        Comando.Parameters.AddWithValue("@CodExterno", NArticuloOnline)
+        Ds = New DataSet
+        Dim Adaptador As New SqlClient.SqlDataAdapter(Comando)
+        Adaptador.Fill(Ds)
+        If Ds.Tables(0).Rows.Count = 0 Then
+            MsgBox("El artículo no está dado de alta", MsgBoxStyle.Information)
+            Exit Sub
+        End If
+        Opciones = New dlgOpcionesImpresion
+        Opciones.Owner = Me
+        Opciones.ShowDialog()
+        If Not Opciones.ok Then Exit Sub
+
+        If Opciones.rbPvpRecomendado.Checked Then
+            TipoPrecio = 1
+        ElseIf Opciones.rbPvpManual.Checked Then
+            TipoPrecio = 2
+        End If
+        Ficha = GenerarFichaArticulo(ExtraeCampo(Ds.Tables(0).Rows(0)("NArticulo"), ""), Opciones.chImprimirPrecio.Checked, Opciones.chImprimirCaracteristicas.Checked, TipoPrecio, Opciones.chIvaIncluido.Checked, Opciones.txtPrecio.Text, Opciones.txtCondiciones.Text)
+        If Ficha Is Nothing Then
+            MsgBox("No se pudo generar la ficha del artículo", MsgBoxStyle.Information)
+            Exit Sub
+        End If
+        If Opciones.chEnviarEMail.Checked Then
+            Dim Correo As New dlgCorreo2
+            Correo.Owner = Me
+            Correo.tipoEnvio = "Ficha"
+            Correo.ficha = Ficha
+            Correo.Articulo = ExtraeCampo(Ds.Tables(0).Rows(0)("NArticulo"), "")
+            Correo.ShowDialog()
+        Else
+            Dim Pantalla As New frmImprimir
+            Pantalla.Text = "Vista Previa"
+            Pantalla.Impresora.ReportSource = Ficha
+            Pantalla.ShowDialog()
+        End If
+    End Sub
+
     Private Sub CopiarToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopiarToolStripMenuItem.Click
         If Not imgFicha.Image Is Nothing Then
             Clipboard.SetImage(imgFicha.Image)

@@ -501,6 +501,44 @@ Partial Public Class dlgListadoArticulos
         Imprimir(True)
     End Sub
 
+    ''' <summary>
+    ''' Listado de los artículos marcados en la lista. Con Excel se guarda en el fichero que se
+    ''' elija, una fila por artículo con las columnas separadas por tabuladores; si no, se muestra
+    ''' para imprimir.
+    ''' </summary>
+    Private Sub Imprimir(ByVal Excel As Boolean)
+        Dim Datos As New DatosImp
+        Dim selRow As DataGridViewRow
+
+        For Each selRow In dgArticulos.Rows
+            If CBool(ExtraeCampo(selRow.Cells(cCheck.Name).Value, False)) Then
+                Datos.ListadoArticulos.AddListadoArticulosRow(CStr(selRow.Cells(cReferencia.Name).Value), CStr(selRow.Cells(cConcepto.Name).Value), "", CStr(selRow.Cells(cPrecio.Name).Value), "", CStr(selRow.Cells(cFamilia.Name).Value), CStr(selRow.Cells(cSubfamilia.Name).Value), CStr(selRow.Cells(cGrupo.Name).Value), CStr(selRow.Cells(cMarca.Name).Value), "")
+            End If
+        Next
+        If Datos.ListadoArticulos.Rows.Count = 0 Then
+            MsgBox("No hay artículos seleccionados", MsgBoxStyle.Information)
+            Exit Sub
+        End If
+
+        If Excel Then
+            If guardarExcel.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
+            Using Fichero As New IO.StreamWriter(guardarExcel.FileName, False, System.Text.Encoding.Default)
+                Fichero.WriteLine("Referencia" & vbTab & "Artículo" & vbTab & "Precio" & vbTab & "Familia" & vbTab & "Subfamilia" & vbTab & "Grupo" & vbTab & "Marca")
+                For Each Fila As DatosImp.ListadoArticulosRow In Datos.ListadoArticulos.Rows
+                    Fichero.WriteLine(Fila.Referencia & vbTab & Fila.Nombre & vbTab & Fila.Precio & vbTab & Fila.Familia & vbTab & Fila.Subfamilia & vbTab & Fila.Grupo & vbTab & Fila.Marca)
+                Next
+            End Using
+            MsgBox("Listado exportado correctamente", MsgBoxStyle.Information)
+        Else
+            Dim Listado As New lstArticulos
+            Listado.SetDataSource(Datos)
+            Dim Pantalla As New frmImprimir
+            Pantalla.Text = "Vista Previa"
+            Pantalla.Impresora.ReportSource = Listado
+            Pantalla.ShowDialog()
+        End If
+    End Sub
+
     Private Sub dgArticulos_CellContentClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgArticulos.CellContentClick
 
     End Sub

@@ -1,5 +1,4 @@
 Imports System.Data.SqlClient
-Imports GarreTo
 
 Imports Microsoft.Win32
 Imports System.Net
@@ -408,6 +407,86 @@ Partial Public Class frmArticulos
         End If
     End Function
 
+    ''' <summary>
+    ''' Ficha del artículo cargado con las opciones de dlgOpcionesImpresion: se muestra para
+    ''' imprimir, se envía por correo o se guarda como Ficha.pdf en el cliente o el presupuesto.
+    ''' </summary>
+    Private Sub ImprimirFicha()
+        Dim Opciones As dlgOpcionesImpresion
+        Dim Ficha As CrystalDecisions.CrystalReports.Engine.ReportDocument
+        Dim TipoPrecio As Integer
+
+        If lbCodigo.Text = "" Then
+            MsgBox("Debe seleccionar un artículo", MsgBoxStyle.Information)
+            Exit Sub
+        End If
+        Opciones = New dlgOpcionesImpresion
+        Opciones.Owner = Me
+        Opciones.ShowDialog()
+        If Not Opciones.ok Then Exit Sub
+
+        If Opciones.rbPvpRecomendado.Checked Then
+            TipoPrecio = 1
+        ElseIf Opciones.rbPvpManual.Checked Then
+            TipoPrecio = 2
+        End If
+        Ficha = GenerarFichaArticulo(lbCodigo.Text, Opciones.chImprimirPrecio.Checked, Opciones.chImprimirCaracteristicas.Checked, TipoPrecio, Opciones.chIvaIncluido.Checked, Opciones.txtPrecio.Text, Opciones.txtCondiciones.Text)
+        If Ficha Is Nothing Then
+            MsgBox("No se pudo generar la ficha del artículo", MsgBoxStyle.Information)
+            Exit Sub
+        End If
+
+        If Opciones.chEnviarEMail.Checked Then
+            Dim Correo As New dlgCorreo2
+            Correo.Owner = Me
+            Correo.tipoEnvio = "Ficha"
+            Correo.ficha = Ficha
+            Correo.Articulo = lbCodigo.Text
+            Correo.ShowDialog()
+        ElseIf Opciones.chGuardarDocCliente.Checked Or Opciones.chEnviarPresupuesto.Checked Then
+            If Opciones.chGuardarDocCliente.Checked And CStr(Opciones.lblNombre.Tag) = "" Then
+                MsgBox("Debe seleccionar un cliente", MsgBoxStyle.Information)
+                Exit Sub
+            End If
+            If Opciones.chEnviarPresupuesto.Checked And CStr(Opciones.lblNPresupuesto.Tag) = "" Then
+                MsgBox("Debe seleccionar un presupuesto", MsgBoxStyle.Information)
+                Exit Sub
+            End If
+            Ficha.ExportToDisk(CrystalDecisions.Shared.ExportFormatType.PortableDocFormat, Application.StartupPath & "\" & "ficha" & ".pdf")
+            If Opciones.chGuardarDocCliente.Checked Then
+                GuardarDocCliente(Opciones.lblNombre.Tag, IO.File.ReadAllBytes(Application.StartupPath & "\" & "ficha" & ".pdf"))
+            Else
+                GuardarDocPresupuesto(Opciones.lblNPresupuesto.Tag, IO.File.ReadAllBytes(Application.StartupPath & "\" & "ficha" & ".pdf"))
+            End If
+            MsgBox("Ficha guardada correctamente", MsgBoxStyle.Information)
+        Else
+            Dim Pantalla As New frmImprimir
+            Pantalla.Text = "Vista Previa"
+            Pantalla.Impresora.ReportSource = Ficha
+            Pantalla.ShowDialog()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Listado de los productos relacionados que muestra la lista, con el filtro aplicado.
+    ''' </summary>
+    Private Sub ImprimirRel()
+        Dim Datos As New dsRelacionados
+        If Relacionados.Items.Count = 0 Then
+            MsgBox("No hay productos relacionados que imprimir", MsgBoxStyle.Information)
+            Exit Sub
+        End If
+        For Each Item As ListViewItem In Relacionados.Items
+            Datos.Relacionados.AddRelacionadosRow(Item.SubItems(0).Text, Item.SubItems(1).Text, Item.SubItems(2).Text, False, "", "", "", "", Item.SubItems(3).Text)
+        Next
+        Dim Listado As New lstRelacionados
+        Listado.SetDataSource(Datos)
+        Dim Pantalla As New frmImprimir
+        Pantalla.Text = "Vista Previa"
+        Pantalla.Impresora.ReportSource = Listado
+        Pantalla.ShowDialog()
+    End Sub
+
 #End Region
 
     Private Sub chMostrarPrecios_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chMostrarPrecios.CheckedChanged
@@ -537,6 +616,36 @@ Partial Public Class frmArticulos
 
         dTasas.ShowDialog()
         CargaTasas(lbCodigo.Text)
+    End Sub
+
+    Private Sub btnAñadirAdjunto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAñadirAdjunto.Click
+        Dim Dlg As New dlgBuscador
+        Dim ds As DataSet
+        If habilitado = False Then Exit Sub
+        Dlg.TipoBuscador = 29
+        Dlg.Owner = Me
+        Dlg.ShowDialog()
+        If Dlg.Codigo = "" Then Exit Sub
+        For Each rowd As DataGridViewRow In dgConceptos.Rows
+            If CStr(rowd.Cells(cNombre.Name).Tag) = Dlg.Codigo Then
+                MsgBox("La tasa ya está asignada al artículo", MsgBoxStyle.Information)
+                Exit Sub
+            End If
+        Next
+        Dim Comando As New SqlCommand("SELECT * FROM Tasas WHERE NTasa=@NTasa", Conexion)
+        Comando.Parameters.AddWithValue("@NTasa", Dlg.Codigo)
+        ds = New DataSet
+        Dim Adaptador As New SqlDataAdapter(Comando)
+        Adaptador.Fill(ds)
+        If ds.Tables(0).Rows.Count = 0 Then Exit Sub
+        dgConceptos.Rows.Add()
+        dgConceptos.Rows(dgConceptos.Rows.Count - 1).Cells(cNombre.Name).Tag = ExtraeCampo(ds.Tables(0).Rows(0)("NTasa"), "")
+        dgConceptos.Rows(dgConceptos.Rows.Count - 1).Cells(cNombre.Name).Value = ExtraeCampo(ds.Tables(0).Rows(0)("Nombre"), "")
+        dgConceptos.Rows(dgConceptos.Rows.Count - 1).Cells(cPrecioTasa.Name).Value = ExtraeCampo(ds.Tables(0).Rows(0)("Precio"), 0)
+    End Sub
+
+    Private Sub tmrImg_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrImg.Tick
+        If Not imgWeb.Image Is imagenArt Then imgWeb.Image = imagenArt
     End Sub
 
 

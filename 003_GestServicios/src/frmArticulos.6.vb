@@ -75,6 +75,112 @@ Partial Public Class frmArticulos
         Next
     End Sub
 
+    Private Sub btnFiltrar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFiltrar.Click
+        CargarNumerosSerie(lbCodigo.Text)
+    End Sub
+
+    Private Sub chNumSerie_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chNumSerie.CheckedChanged
+        If chNumSerie.Checked = True Then
+            txtNumSerie.Visible = True
+            txtNumSerie.Focus()
+        Else
+            txtNumSerie.Visible = False
+        End If
+    End Sub
+
+    Private Sub VerAlbaranToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VerAlbaranToolStripMenuItem.Click
+        Dim rs As DataSet
+        Dim f2 As frmDetalleAlbaran
+        If dgNumsSerie.SelectedRows.Count <> 1 Then
+            Exit Sub
+        End If
+        If CStr(dgNumsSerie.SelectedRows(0).Cells(cNAlbaranS.Name).Value) <> "" Then
+            f2 = New frmDetalleAlbaran
+            f2.Text = "Albarán " & CStr(dgNumsSerie.SelectedRows(0).Cells(cNAlbaranS.Name).Value)
+            f2.NAlbaran = CStr(dgNumsSerie.SelectedRows(0).Cells(cNAlbaranS.Name).Value)
+            f2.NArticuloSel = lbCodigo.Text
+            ConsultaSQL("SELECT * FROM Albaranes WHERE NAlbaran='" & Replace(CStr(dgNumsSerie.SelectedRows(0).Cells(cNAlbaranS.Name).Value), "'", "''") & "'", rs)
+            If rs.Tables(0).Rows.Count > 0 Then
+                f2.Archivado = ExtraeCampo(rs.Tables(0).Rows(0)("Archivado"), False)
+                f2.Facturado = IIf(ExtraeCampo(rs.Tables(0).Rows(0)("NFactura"), "") = "", False, True)
+            End If
+            Principal.AbrirForm(f2, "Albarán " & CStr(dgNumsSerie.SelectedRows(0).Cells(cNAlbaranS.Name).Value))
+        End If
+    End Sub
+
+    ' Su texto es "Ver Albaran Entrada".
+    Private Sub VerFacturaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VerFacturaToolStripMenuItem.Click
+        Dim rs As DataSet
+        Dim f2 As frmDetalleAlbaranEntrada
+        If dgNumsSerie.SelectedRows.Count <> 1 Then
+            Exit Sub
+        End If
+        If CStr(dgNumsSerie.SelectedRows(0).Cells(cNAlbaranE.Name).Value) <> "" Then
+            f2 = New frmDetalleAlbaranEntrada
+            f2.Text = "Albarán Ent. " & CStr(dgNumsSerie.SelectedRows(0).Cells(cNAlbaranE.Name).Value)
+            f2.NAlbaran = CStr(dgNumsSerie.SelectedRows(0).Cells(cNAlbaranE.Name).Value)
+            ConsultaSQL("SELECT * FROM AlbaranesEntrada WHERE NAlbaran='" & Replace(CStr(dgNumsSerie.SelectedRows(0).Cells(cNAlbaranE.Name).Value), "'", "''") & "'", rs)
+            If rs.Tables(0).Rows.Count > 0 Then
+                f2.Archivado = ExtraeCampo(rs.Tables(0).Rows(0)("Archivado"), False)
+                f2.Facturado = IIf(ExtraeCampo(rs.Tables(0).Rows(0)("NFactura"), "") = "", False, True)
+            End If
+            Principal.AbrirForm(f2, "Albarán Ent. " & CStr(dgNumsSerie.SelectedRows(0).Cells(cNAlbaranE.Name).Value))
+        End If
+    End Sub
+
+    ' Su texto es "Ver Factura".
+    Private Sub TicketToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TicketToolStripMenuItem.Click
+        Dim rs As DataSet
+        Dim f2 As frmDetalleFactura
+        If dgNumsSerie.SelectedRows.Count <> 1 Then
+            Exit Sub
+        End If
+        If CStr(dgNumsSerie.SelectedRows(0).Cells(cNFacturaS.Name).Value) <> "" Then
+            f2 = New frmDetalleFactura
+            f2.NFactura = CStr(dgNumsSerie.SelectedRows(0).Cells(cNFacturaS.Name).Value)
+            ConsultaSQL("SELECT * FROM Facturas WHERE NFactura='" & Replace(CStr(dgNumsSerie.SelectedRows(0).Cells(cNFacturaS.Name).Value), "'", "''") & "'", rs)
+            If rs.Tables(0).Rows.Count > 0 Then
+                f2.Archivado = ExtraeCampo(rs.Tables(0).Rows(0)("Archivado"), False)
+            End If
+            Principal.AbrirForm(f2, "Factura " & CStr(dgNumsSerie.SelectedRows(0).Cells(cNFacturaS.Name).Value))
+        End If
+    End Sub
+
+    Private Sub VerFacturaEntradaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VerFacturaEntradaToolStripMenuItem.Click
+        Dim rs As DataSet
+        Dim f2 As frmDetalleFacturaProveedor
+        If dgNumsSerie.SelectedRows.Count <> 1 Then
+            Exit Sub
+        End If
+        If CStr(dgNumsSerie.SelectedRows(0).Cells(cNFacturaE.Name).Value) <> "" Then
+            f2 = New frmDetalleFacturaProveedor
+            f2.NFactura = CStr(dgNumsSerie.SelectedRows(0).Cells(cNFacturaE.Name).Value)
+            ConsultaSQL("SELECT * FROM FacturasProveedor WHERE NFactura='" & Replace(CStr(dgNumsSerie.SelectedRows(0).Cells(cNFacturaE.Name).Value), "'", "''") & "'", rs)
+            If rs.Tables(0).Rows.Count > 0 Then
+                f2.Archivado = ExtraeCampo(rs.Tables(0).Rows(0)("Archivado"), False)
+            End If
+            Principal.AbrirForm(f2, "Fact. Ent. " & CStr(dgNumsSerie.SelectedRows(0).Cells(cNFacturaE.Name).Value))
+        End If
+    End Sub
+
+    Private Sub VerTicketToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VerTicketToolStripMenuItem.Click
+        Dim f2 As dlgVerTicket
+        If dgNumsSerie.SelectedRows.Count <> 1 Then
+            Exit Sub
+        End If
+        If CStr(dgNumsSerie.SelectedRows(0).Cells(cTicket.Name).Value) <> "" Then
+            f2 = New dlgVerTicket
+            f2.Owner = Me
+            f2.CodTicket = CStr(dgNumsSerie.SelectedRows(0).Cells(cTicket.Name).Value)
+            If Mid(CStr(dgNumsSerie.SelectedRows(0).Cells(cTicket.Name).Value), 1, 1) = "D" Then
+                f2.Text = "Devolución Nº " & CStr(dgNumsSerie.SelectedRows(0).Cells(cTicket.Name).Value)
+            Else
+                f2.Text = "Ticket Nº " & CStr(dgNumsSerie.SelectedRows(0).Cells(cTicket.Name).Value)
+            End If
+            f2.Show()
+        End If
+    End Sub
+
 #End Region
 
 #Region "Control dgConceptos"

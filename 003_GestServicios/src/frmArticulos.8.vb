@@ -137,6 +137,14 @@ Partial Public Class frmArticulos
     Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Close()
     End Sub
+    Private Sub CargarComboSubcuentas()
+        Dim d As DataSet
+        ConsultaSQL("SELECT 0 AS Codigo, '< Seleccione >' AS Nombre UNION ALL SELECT Codigo, Nombre FROM SubcuentasVentas ORDER BY Codigo", d)
+        cbSubcuentaVentas.DataSource = d.Tables(0)
+        cbSubcuentaVentas.DisplayMember = "Nombre"
+        cbSubcuentaVentas.ValueMember = "Codigo"
+        If cbSubcuentaVentas.Items.Count > 0 Then cbSubcuentaVentas.SelectedIndex = 0
+    End Sub
     Private Sub CargarComboIVA()
         Dim myDS As DataSet
         cbTipoIVA.Items.Clear()
