@@ -31,7 +31,7 @@ CREATE TABLE Albaranes (
     NManual nvarchar(50),
     NOrden nvarchar(50),
     NPedido nvarchar(50),
-    Observaciones nvarchar(max),
+    Observaciones nvarchar(4000),
     OcultarImporte bit,
     PendienteImprimir bit,
     TipoIVA nvarchar(50),
@@ -49,7 +49,7 @@ CREATE TABLE AlbaranesEntrada (
     Fecha datetime,
     NFactura nvarchar(50),
     NProveedor nvarchar(50),
-    Observaciones nvarchar(max)
+    Observaciones nvarchar(4000)
 )
 GO
 CREATE TABLE AlbaranesInternos (
@@ -57,7 +57,7 @@ CREATE TABLE AlbaranesInternos (
     Archivado bit,
     Fecha datetime,
     NOperario nvarchar(50),
-    Observaciones nvarchar(max),
+    Observaciones nvarchar(4000),
     Valorado bit
 )
 GO
@@ -90,7 +90,7 @@ CREATE TABLE Articulos (
     CodigoMarca nvarchar(50),
     CosteConIVA float,
     CosteSinIVA float,
-    Descripcion nvarchar(max),
+    Descripcion nvarchar(4000),
     EnMercado bit,
     FijarMargen bit,
     FinOferta datetime,
@@ -144,7 +144,7 @@ GO
 CREATE TABLE ArticulosInternos (
     NArticulo nvarchar(50),
     AExtinguir bit,
-    Descripcion nvarchar(max),
+    Descripcion nvarchar(4000),
     Nombre nvarchar(50),
     Precio float,
     Referencia nvarchar(50),
@@ -156,14 +156,14 @@ CREATE TABLE Avisos (
     NAviso nvarchar(50),
     Archivado bit,
     Cliente nvarchar(50),
-    Descripcion nvarchar(max),
+    Descripcion nvarchar(4000),
     Estado nvarchar(255),
     FechaFin datetime,
     FechaInicio datetime,
     FechaRecepcion datetime,
     NCliente nvarchar(50),
     NOperario nvarchar(50),
-    Observaciones nvarchar(max),
+    Observaciones nvarchar(4000),
     Validado bit
 )
 GO
@@ -216,13 +216,13 @@ CREATE TABLE CalculoMargenes (
 )
 GO
 CREATE TABLE ClausulasPredefinidas (
-    Clausula nvarchar(max)
+    Clausula nvarchar(4000)
 )
 GO
 CREATE TABLE ClausulasPresupuesto (
     Indice int,
     NPresupuesto nvarchar(50),
-    Clausula nvarchar(max)
+    Clausula nvarchar(4000)
 )
 GO
 CREATE TABLE Clientes (
@@ -254,9 +254,9 @@ CREATE TABLE Clientes (
     Nombre nvarchar(50),
     NomComercial nvarchar(255),
     NRetencion nvarchar(50),
-    Observaciones nvarchar(max),
-    ObservacionesAlb nvarchar(max),
-    ObservacionesFact nvarchar(max),
+    Observaciones nvarchar(4000),
+    ObservacionesAlb nvarchar(4000),
+    ObservacionesFact nvarchar(4000),
     OcultarImporteAlb bit,
     Pais nvarchar(255),
     Poblacion nvarchar(50),
@@ -310,7 +310,7 @@ CREATE TABLE ConfiguracionIva (
 )
 GO
 CREATE TABLE ConfiguracionReparaciones (
-    Clausulas nvarchar(max),
+    Clausulas nvarchar(4000),
     SerieAlbaranes nvarchar(255)
 )
 GO
@@ -365,7 +365,7 @@ CREATE TABLE ContactosProveedor (
     EMail nvarchar(50),
     Fax nvarchar(50),
     Nombre nvarchar(255),
-    Observaciones nvarchar(max),
+    Observaciones nvarchar(4000),
     PorDefecto bit,
     Telefono nvarchar(50)
 )
@@ -409,14 +409,14 @@ CREATE TABLE DatosEmpresa (
     Linea5 nvarchar(255),
     Logo image,
     Nombre nvarchar(255),
-    PieFactura nvarchar(max),
+    PieFactura nvarchar(4000),
     poblacion nvarchar(255),
     Provincia nvarchar(255),
     RazonSocial nvarchar(255),
     RegistroMercantil nvarchar(255),
     Seccion nvarchar(255),
     ServCorreo nvarchar(255),
-    texto nvarchar(max),
+    texto nvarchar(4000),
     Tomo nvarchar(255),
     Usuario nvarchar(255)
 )
@@ -602,7 +602,7 @@ CREATE TABLE DetallePartidaPresupuesto (
     Abono float,
     Cantidad float,
     Concepto nvarchar(255),
-    Descripcion nvarchar(max),
+    Descripcion nvarchar(4000),
     Dto float,
     Importe float,
     ImporteNeto float,
@@ -665,7 +665,7 @@ CREATE TABLE DetallePresupuesto (
     Abono float,
     Cantidad float,
     Concepto nvarchar(255),
-    Descripcion nvarchar(max),
+    Descripcion nvarchar(4000),
     Dto float,
     Importe float,
     ImporteNeto float,
@@ -729,7 +729,7 @@ CREATE TABLE DireccionesEntregaCliente (
     CPostal nvarchar(50),
     Direccion nvarchar(255),
     Nombre nvarchar(255),
-    Observaciones nvarchar(max),
+    Observaciones nvarchar(4000),
     Pais nvarchar(255),
     Poblacion nvarchar(255),
     Provincia nvarchar(255)
@@ -801,7 +801,7 @@ CREATE TABLE Facturas (
     NMantenimiento nvarchar(50),
     NOrden nvarchar(50),
     NRetencion nvarchar(50),
-    Observaciones nvarchar(max),
+    Observaciones nvarchar(4000),
     PorcDto float,
     PorcentajeComercial float,
     TipoIVA nvarchar(50),
@@ -839,7 +839,7 @@ CREATE TABLE FacturasProveedor (
     NProveedor nvarchar(50),
     NRetencion nvarchar(50),
     NumCont nvarchar(50),
-    Observaciones nvarchar(max),
+    Observaciones nvarchar(4000),
     Tipo int,
     Total float
 )
@@ -854,7 +854,7 @@ CREATE TABLE Familias (
     Margen float,
     Nombre nvarchar(255),
     ObligarNumSerie bit,
-    Observaciones nvarchar(max)
+    Observaciones nvarchar(4000)
 )
 GO
 CREATE TABLE FechasImportaciones (
@@ -873,7 +873,7 @@ CREATE TABLE FicherosPrecios (
 GO
 CREATE TABLE FormasPago (
     CPago nvarchar(50),
-    Descripcion nvarchar(max),
+    Descripcion nvarchar(4000),
     Dias nvarchar(255),
     Tipo int
 )
@@ -887,19 +887,19 @@ CREATE TABLE Grupos (
     Margen float,
     Nombre nvarchar(255),
     ObligarNumSerie bit,
-    Observaciones nvarchar(max)
+    Observaciones nvarchar(4000)
 )
 GO
 CREATE TABLE GruposDescuentos (
     NGrupo nvarchar(50),
     Nombre nvarchar(255),
-    Observaciones nvarchar(max)
+    Observaciones nvarchar(4000)
 )
 GO
 CREATE TABLE GruposDescuentosManoObra (
     NGrupo nvarchar(50),
     Nombre nvarchar(50),
-    Observaciones nvarchar(max)
+    Observaciones nvarchar(4000)
 )
 GO
 CREATE TABLE GruposMenu (
@@ -930,7 +930,7 @@ CREATE TABLE GruposOperarios (
     labprecio3 float,
     Nocturnidad float,
     Nombre nvarchar(255),
-    Observaciones nvarchar(max),
+    Observaciones nvarchar(4000),
     Pernocta float,
     PernoctaInter float,
     Sab1 bit,
@@ -942,8 +942,8 @@ GO
 CREATE TABLE GruposPermisos (
     NGrupoPermisos nvarchar(50),
     Nombre nvarchar(255),
-    Permisos nvarchar(max),
-    Subpermisos nvarchar(max)
+    Permisos nvarchar(4000),
+    Subpermisos nvarchar(4000)
 )
 GO
 CREATE TABLE Hileras (
@@ -1015,7 +1015,7 @@ CREATE TABLE LogContabilizaciones (
 )
 GO
 CREATE TABLE lstTerminales (
-    Descripcion nvarchar(max),
+    Descripcion nvarchar(4000),
     NTerminal nvarchar(50)
 )
 GO
@@ -1045,7 +1045,7 @@ CREATE TABLE Marcas (
     Codigo nvarchar(50),
     Marca nvarchar(255),
     Nombre nvarchar(255),
-    Observaciones nvarchar(max)
+    Observaciones nvarchar(4000)
 )
 GO
 CREATE TABLE MensualidadesOperarios (
@@ -1094,7 +1094,7 @@ GO
 CREATE TABLE NumerosSerie (
     NArticulo nvarchar(50),
     NumSerie nvarchar(50),
-    Comentario nvarchar(max),
+    Comentario nvarchar(4000),
     MesesGarantia int,
     NAlbaranEntrada nvarchar(50),
     NAlbaranSalida nvarchar(50),
@@ -1121,7 +1121,7 @@ CREATE TABLE Operarios (
     Nombre nvarchar(255),
     NombreVenta nvarchar(255),
     NUsuario nvarchar(50),
-    Observaciones nvarchar(max),
+    Observaciones nvarchar(4000),
     Pais nvarchar(50),
     PlusMensual float,
     Poblacion nvarchar(50),
@@ -1139,7 +1139,7 @@ CREATE TABLE Ordenes (
     Archivado bit,
     Asunto nvarchar(255),
     Cliente nvarchar(255),
-    Descripcion nvarchar(max),
+    Descripcion nvarchar(4000),
     FechaEmision datetime,
     FechaFin datetime,
     FechaInicio datetime,
@@ -1162,9 +1162,9 @@ GO
 CREATE TABLE PartidasPresupuesto (
     NPartida nvarchar(50),
     NPresupuesto nvarchar(50),
-    Descripcion nvarchar(max),
+    Descripcion nvarchar(4000),
     NOrden nvarchar(50),
-    Observaciones nvarchar(max),
+    Observaciones nvarchar(4000),
     Titulo nvarchar(255),
     Total float
 )
@@ -1186,7 +1186,7 @@ CREATE TABLE Pedidos (
     NCliente nvarchar(50),
     NOrden nvarchar(50),
     NPedidoCliente nvarchar(50),
-    Observaciones nvarchar(max),
+    Observaciones nvarchar(4000),
     OcultarImporte bit,
     TipoIVA nvarchar(50),
     Total float,
@@ -1205,7 +1205,7 @@ CREATE TABLE PedidosEntrada (
     Fecha datetime,
     FechaServicio datetime,
     NProveedor nvarchar(50),
-    Observaciones nvarchar(max),
+    Observaciones nvarchar(4000),
     TipoEnvio int,
     Valorado bit
 )
@@ -1233,7 +1233,7 @@ CREATE TABLE Presupuestos (
     Archivado bit,
     BaseImponible float,
     Cliente nvarchar(50),
-    Descripcion nvarchar(max),
+    Descripcion nvarchar(4000),
     Estado nvarchar(255),
     Fecha datetime,
     FechaRespuesta datetime,
@@ -1244,7 +1244,7 @@ CREATE TABLE Presupuestos (
     IvaIncluido bit,
     NCliente nvarchar(50),
     NOrden nvarchar(50),
-    Observaciones nvarchar(max),
+    Observaciones nvarchar(4000),
     TipoEnvio int,
     TipoIVA nvarchar(50),
     Titulo nvarchar(50),
@@ -1276,9 +1276,9 @@ CREATE TABLE Proveedores (
     NGasto nvarchar(50),
     NIVA nvarchar(50),
     Nombre nvarchar(50),
-    Observaciones nvarchar(max),
-    ObservacionesAlb nvarchar(max),
-    ObservacionesFact nvarchar(max),
+    Observaciones nvarchar(4000),
+    ObservacionesAlb nvarchar(4000),
+    ObservacionesFact nvarchar(4000),
     Pais nvarchar(50),
     Poblacion nvarchar(50),
     Provincia nvarchar(50),
@@ -1311,7 +1311,7 @@ CREATE TABLE ReferenciasProveedores (
 )
 GO
 CREATE TABLE RegistroVersiones (
-    Descripcion nvarchar(max),
+    Descripcion nvarchar(4000),
     Fecha datetime,
     Version nvarchar(255)
 )
@@ -1323,7 +1323,7 @@ CREATE TABLE Reparaciones (
     Cliente nvarchar(50),
     Confirmado bit,
     ContactoST nvarchar(255),
-    Descripcion nvarchar(max),
+    Descripcion nvarchar(4000),
     descripcionST nvarchar(255),
     Estado nvarchar(255),
     FechaEnvioST datetime,
@@ -1338,7 +1338,7 @@ CREATE TABLE Reparaciones (
     NPresupuesto nvarchar(50),
     NProveedorST nvarchar(50),
     NTicket nvarchar(50),
-    Observaciones nvarchar(max),
+    Observaciones nvarchar(4000),
     PedirConfirmacion bit,
     RMA nvarchar(50),
     TelefonoST nvarchar(50),
@@ -1473,7 +1473,7 @@ CREATE TABLE SubcuentasVentas (
     Codigo nvarchar(50),
     Comentario nvarchar(255),
     Nombre nvarchar(255),
-    Observaciones nvarchar(max),
+    Observaciones nvarchar(4000),
     Subcuenta nvarchar(255)
 )
 GO
@@ -1485,14 +1485,14 @@ CREATE TABLE Subfamilias (
     Margen float,
     Nombre nvarchar(50),
     ObligarNumSerie bit,
-    Observaciones nvarchar(max)
+    Observaciones nvarchar(4000)
 )
 GO
 CREATE TABLE Subordenes (
     NSuborden nvarchar(50),
     Archivado bit,
     Asunto nvarchar(255),
-    Descripcion nvarchar(max),
+    Descripcion nvarchar(4000),
     FechaEmision datetime,
     FechaFin datetime,
     FechaInicio datetime,
@@ -1611,7 +1611,7 @@ GO
 CREATE TABLE TiposAusencias (
     Codigo nvarchar(50),
     Nombre nvarchar(255),
-    Observaciones nvarchar(max)
+    Observaciones nvarchar(4000)
 )
 GO
 CREATE TABLE TiposClientes (
@@ -1621,7 +1621,7 @@ CREATE TABLE TiposClientes (
 GO
 CREATE TABLE TiposGastos (
     Codigo nvarchar(50),
-    Comentario nvarchar(max),
+    Comentario nvarchar(4000),
     ComentarioSuplido nvarchar(255),
     Nombre nvarchar(255),
     Subcuenta nvarchar(255)
@@ -1633,7 +1633,7 @@ CREATE TABLE TiposIVA (
     ComentarioSop nvarchar(50),
     Defecto bit,
     Nombre nvarchar(255),
-    Observaciones nvarchar(max),
+    Observaciones nvarchar(4000),
     Predefinido bit,
     Subcuenta nvarchar(50),
     SubCuentaIVASoportado nvarchar(50),
@@ -1648,7 +1648,7 @@ CREATE TABLE TiposRetencion (
     Comentario nvarchar(50),
     ComentarioRecib nvarchar(50),
     Nombre nvarchar(255),
-    Observaciones nvarchar(max),
+    Observaciones nvarchar(4000),
     Predefinido bit,
     Subcuenta nvarchar(50),
     SubcuentaSoportado nvarchar(50),

@@ -33,7 +33,7 @@ CREATE TABLE Albaranes (
     NManual nvarchar(50),
     NOrden nvarchar(50),
     NPedido nvarchar(50),
-    Observaciones nvarchar(max),
+    Observaciones nvarchar(4000),
     OcultarImporte bit,
     PendienteImprimir bit,
     TipoIVA nvarchar(50),
@@ -52,7 +52,7 @@ CREATE TABLE AlbaranesEntrada (
     Fecha datetime,
     NFactura nvarchar(50),
     NProveedor nvarchar(50),
-    Observaciones nvarchar(max)
+    Observaciones nvarchar(4000)
 )
 GO
 IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = 'AlbaranesInternos')
@@ -61,7 +61,7 @@ CREATE TABLE AlbaranesInternos (
     Archivado bit,
     Fecha datetime,
     NOperario nvarchar(50),
-    Observaciones nvarchar(max),
+    Observaciones nvarchar(4000),
     Valorado bit
 )
 GO
@@ -97,7 +97,7 @@ CREATE TABLE Articulos (
     CodigoMarca nvarchar(50),
     CosteConIVA float,
     CosteSinIVA float,
-    Descripcion nvarchar(max),
+    Descripcion nvarchar(4000),
     EnMercado bit,
     FijarMargen bit,
     FinOferta datetime,
@@ -152,7 +152,7 @@ IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = 'Artic
 CREATE TABLE ArticulosInternos (
     NArticulo nvarchar(50),
     AExtinguir bit,
-    Descripcion nvarchar(max),
+    Descripcion nvarchar(4000),
     Nombre nvarchar(50),
     Precio float,
     Referencia nvarchar(50),
@@ -165,14 +165,14 @@ CREATE TABLE Avisos (
     NAviso nvarchar(50),
     Archivado bit,
     Cliente nvarchar(50),
-    Descripcion nvarchar(max),
+    Descripcion nvarchar(4000),
     Estado nvarchar(255),
     FechaFin datetime,
     FechaInicio datetime,
     FechaRecepcion datetime,
     NCliente nvarchar(50),
     NOperario nvarchar(50),
-    Observaciones nvarchar(max),
+    Observaciones nvarchar(4000),
     Validado bit
 )
 GO
@@ -230,14 +230,14 @@ CREATE TABLE CalculoMargenes (
 GO
 IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = 'ClausulasPredefinidas')
 CREATE TABLE ClausulasPredefinidas (
-    Clausula nvarchar(max)
+    Clausula nvarchar(4000)
 )
 GO
 IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = 'ClausulasPresupuesto')
 CREATE TABLE ClausulasPresupuesto (
     Indice int,
     NPresupuesto nvarchar(50),
-    Clausula nvarchar(max)
+    Clausula nvarchar(4000)
 )
 GO
 IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = 'Clientes')
@@ -270,9 +270,9 @@ CREATE TABLE Clientes (
     Nombre nvarchar(50),
     NomComercial nvarchar(255),
     NRetencion nvarchar(50),
-    Observaciones nvarchar(max),
-    ObservacionesAlb nvarchar(max),
-    ObservacionesFact nvarchar(max),
+    Observaciones nvarchar(4000),
+    ObservacionesAlb nvarchar(4000),
+    ObservacionesFact nvarchar(4000),
     OcultarImporteAlb bit,
     Pais nvarchar(255),
     Poblacion nvarchar(50),
@@ -333,7 +333,7 @@ CREATE TABLE ConfiguracionIva (
 GO
 IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = 'ConfiguracionReparaciones')
 CREATE TABLE ConfiguracionReparaciones (
-    Clausulas nvarchar(max),
+    Clausulas nvarchar(4000),
     SerieAlbaranes nvarchar(255)
 )
 GO
@@ -392,7 +392,7 @@ CREATE TABLE ContactosProveedor (
     EMail nvarchar(50),
     Fax nvarchar(50),
     Nombre nvarchar(255),
-    Observaciones nvarchar(max),
+    Observaciones nvarchar(4000),
     PorDefecto bit,
     Telefono nvarchar(50)
 )
@@ -439,14 +439,14 @@ CREATE TABLE DatosEmpresa (
     Linea5 nvarchar(255),
     Logo image,
     Nombre nvarchar(255),
-    PieFactura nvarchar(max),
+    PieFactura nvarchar(4000),
     poblacion nvarchar(255),
     Provincia nvarchar(255),
     RazonSocial nvarchar(255),
     RegistroMercantil nvarchar(255),
     Seccion nvarchar(255),
     ServCorreo nvarchar(255),
-    texto nvarchar(max),
+    texto nvarchar(4000),
     Tomo nvarchar(255),
     Usuario nvarchar(255)
 )
@@ -648,7 +648,7 @@ CREATE TABLE DetallePartidaPresupuesto (
     Abono float,
     Cantidad float,
     Concepto nvarchar(255),
-    Descripcion nvarchar(max),
+    Descripcion nvarchar(4000),
     Dto float,
     Importe float,
     ImporteNeto float,
@@ -715,7 +715,7 @@ CREATE TABLE DetallePresupuesto (
     Abono float,
     Cantidad float,
     Concepto nvarchar(255),
-    Descripcion nvarchar(max),
+    Descripcion nvarchar(4000),
     Dto float,
     Importe float,
     ImporteNeto float,
@@ -784,7 +784,7 @@ CREATE TABLE DireccionesEntregaCliente (
     CPostal nvarchar(50),
     Direccion nvarchar(255),
     Nombre nvarchar(255),
-    Observaciones nvarchar(max),
+    Observaciones nvarchar(4000),
     Pais nvarchar(255),
     Poblacion nvarchar(255),
     Provincia nvarchar(255)
@@ -861,7 +861,7 @@ CREATE TABLE Facturas (
     NMantenimiento nvarchar(50),
     NOrden nvarchar(50),
     NRetencion nvarchar(50),
-    Observaciones nvarchar(max),
+    Observaciones nvarchar(4000),
     PorcDto float,
     PorcentajeComercial float,
     TipoIVA nvarchar(50),
@@ -901,7 +901,7 @@ CREATE TABLE FacturasProveedor (
     NProveedor nvarchar(50),
     NRetencion nvarchar(50),
     NumCont nvarchar(50),
-    Observaciones nvarchar(max),
+    Observaciones nvarchar(4000),
     Tipo int,
     Total float
 )
@@ -917,7 +917,7 @@ CREATE TABLE Familias (
     Margen float,
     Nombre nvarchar(255),
     ObligarNumSerie bit,
-    Observaciones nvarchar(max)
+    Observaciones nvarchar(4000)
 )
 GO
 IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = 'FechasImportaciones')
@@ -939,7 +939,7 @@ GO
 IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = 'FormasPago')
 CREATE TABLE FormasPago (
     CPago nvarchar(50),
-    Descripcion nvarchar(max),
+    Descripcion nvarchar(4000),
     Dias nvarchar(255),
     Tipo int
 )
@@ -954,21 +954,21 @@ CREATE TABLE Grupos (
     Margen float,
     Nombre nvarchar(255),
     ObligarNumSerie bit,
-    Observaciones nvarchar(max)
+    Observaciones nvarchar(4000)
 )
 GO
 IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = 'GruposDescuentos')
 CREATE TABLE GruposDescuentos (
     NGrupo nvarchar(50),
     Nombre nvarchar(255),
-    Observaciones nvarchar(max)
+    Observaciones nvarchar(4000)
 )
 GO
 IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = 'GruposDescuentosManoObra')
 CREATE TABLE GruposDescuentosManoObra (
     NGrupo nvarchar(50),
     Nombre nvarchar(50),
-    Observaciones nvarchar(max)
+    Observaciones nvarchar(4000)
 )
 GO
 IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = 'GruposMenu')
@@ -1001,7 +1001,7 @@ CREATE TABLE GruposOperarios (
     labprecio3 float,
     Nocturnidad float,
     Nombre nvarchar(255),
-    Observaciones nvarchar(max),
+    Observaciones nvarchar(4000),
     Pernocta float,
     PernoctaInter float,
     Sab1 bit,
@@ -1014,8 +1014,8 @@ IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = 'Grupo
 CREATE TABLE GruposPermisos (
     NGrupoPermisos nvarchar(50),
     Nombre nvarchar(255),
-    Permisos nvarchar(max),
-    Subpermisos nvarchar(max)
+    Permisos nvarchar(4000),
+    Subpermisos nvarchar(4000)
 )
 GO
 IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = 'Hileras')
@@ -1097,7 +1097,7 @@ CREATE TABLE LogContabilizaciones (
 GO
 IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = 'lstTerminales')
 CREATE TABLE lstTerminales (
-    Descripcion nvarchar(max),
+    Descripcion nvarchar(4000),
     NTerminal nvarchar(50)
 )
 GO
@@ -1129,7 +1129,7 @@ CREATE TABLE Marcas (
     Codigo nvarchar(50),
     Marca nvarchar(255),
     Nombre nvarchar(255),
-    Observaciones nvarchar(max)
+    Observaciones nvarchar(4000)
 )
 GO
 IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = 'MensualidadesOperarios')
@@ -1183,7 +1183,7 @@ IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = 'Numer
 CREATE TABLE NumerosSerie (
     NArticulo nvarchar(50),
     NumSerie nvarchar(50),
-    Comentario nvarchar(max),
+    Comentario nvarchar(4000),
     MesesGarantia int,
     NAlbaranEntrada nvarchar(50),
     NAlbaranSalida nvarchar(50),
@@ -1211,7 +1211,7 @@ CREATE TABLE Operarios (
     Nombre nvarchar(255),
     NombreVenta nvarchar(255),
     NUsuario nvarchar(50),
-    Observaciones nvarchar(max),
+    Observaciones nvarchar(4000),
     Pais nvarchar(50),
     PlusMensual float,
     Poblacion nvarchar(50),
@@ -1230,7 +1230,7 @@ CREATE TABLE Ordenes (
     Archivado bit,
     Asunto nvarchar(255),
     Cliente nvarchar(255),
-    Descripcion nvarchar(max),
+    Descripcion nvarchar(4000),
     FechaEmision datetime,
     FechaFin datetime,
     FechaInicio datetime,
@@ -1256,9 +1256,9 @@ IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = 'Parti
 CREATE TABLE PartidasPresupuesto (
     NPartida nvarchar(50),
     NPresupuesto nvarchar(50),
-    Descripcion nvarchar(max),
+    Descripcion nvarchar(4000),
     NOrden nvarchar(50),
-    Observaciones nvarchar(max),
+    Observaciones nvarchar(4000),
     Titulo nvarchar(255),
     Total float
 )
@@ -1282,7 +1282,7 @@ CREATE TABLE Pedidos (
     NCliente nvarchar(50),
     NOrden nvarchar(50),
     NPedidoCliente nvarchar(50),
-    Observaciones nvarchar(max),
+    Observaciones nvarchar(4000),
     OcultarImporte bit,
     TipoIVA nvarchar(50),
     Total float,
@@ -1302,7 +1302,7 @@ CREATE TABLE PedidosEntrada (
     Fecha datetime,
     FechaServicio datetime,
     NProveedor nvarchar(50),
-    Observaciones nvarchar(max),
+    Observaciones nvarchar(4000),
     TipoEnvio int,
     Valorado bit
 )
@@ -1334,7 +1334,7 @@ CREATE TABLE Presupuestos (
     Archivado bit,
     BaseImponible float,
     Cliente nvarchar(50),
-    Descripcion nvarchar(max),
+    Descripcion nvarchar(4000),
     Estado nvarchar(255),
     Fecha datetime,
     FechaRespuesta datetime,
@@ -1345,7 +1345,7 @@ CREATE TABLE Presupuestos (
     IvaIncluido bit,
     NCliente nvarchar(50),
     NOrden nvarchar(50),
-    Observaciones nvarchar(max),
+    Observaciones nvarchar(4000),
     TipoEnvio int,
     TipoIVA nvarchar(50),
     Titulo nvarchar(50),
@@ -1378,9 +1378,9 @@ CREATE TABLE Proveedores (
     NGasto nvarchar(50),
     NIVA nvarchar(50),
     Nombre nvarchar(50),
-    Observaciones nvarchar(max),
-    ObservacionesAlb nvarchar(max),
-    ObservacionesFact nvarchar(max),
+    Observaciones nvarchar(4000),
+    ObservacionesAlb nvarchar(4000),
+    ObservacionesFact nvarchar(4000),
     Pais nvarchar(50),
     Poblacion nvarchar(50),
     Provincia nvarchar(50),
@@ -1418,7 +1418,7 @@ CREATE TABLE ReferenciasProveedores (
 GO
 IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = 'RegistroVersiones')
 CREATE TABLE RegistroVersiones (
-    Descripcion nvarchar(max),
+    Descripcion nvarchar(4000),
     Fecha datetime,
     Version nvarchar(255)
 )
@@ -1431,7 +1431,7 @@ CREATE TABLE Reparaciones (
     Cliente nvarchar(50),
     Confirmado bit,
     ContactoST nvarchar(255),
-    Descripcion nvarchar(max),
+    Descripcion nvarchar(4000),
     descripcionST nvarchar(255),
     Estado nvarchar(255),
     FechaEnvioST datetime,
@@ -1446,7 +1446,7 @@ CREATE TABLE Reparaciones (
     NPresupuesto nvarchar(50),
     NProveedorST nvarchar(50),
     NTicket nvarchar(50),
-    Observaciones nvarchar(max),
+    Observaciones nvarchar(4000),
     PedirConfirmacion bit,
     RMA nvarchar(50),
     TelefonoST nvarchar(50),
@@ -1597,7 +1597,7 @@ CREATE TABLE SubcuentasVentas (
     Codigo nvarchar(50),
     Comentario nvarchar(255),
     Nombre nvarchar(255),
-    Observaciones nvarchar(max),
+    Observaciones nvarchar(4000),
     Subcuenta nvarchar(255)
 )
 GO
@@ -1610,7 +1610,7 @@ CREATE TABLE Subfamilias (
     Margen float,
     Nombre nvarchar(50),
     ObligarNumSerie bit,
-    Observaciones nvarchar(max)
+    Observaciones nvarchar(4000)
 )
 GO
 IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = 'Subordenes')
@@ -1618,7 +1618,7 @@ CREATE TABLE Subordenes (
     NSuborden nvarchar(50),
     Archivado bit,
     Asunto nvarchar(255),
-    Descripcion nvarchar(max),
+    Descripcion nvarchar(4000),
     FechaEmision datetime,
     FechaFin datetime,
     FechaInicio datetime,
@@ -1750,7 +1750,7 @@ IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = 'Tipos
 CREATE TABLE TiposAusencias (
     Codigo nvarchar(50),
     Nombre nvarchar(255),
-    Observaciones nvarchar(max)
+    Observaciones nvarchar(4000)
 )
 GO
 IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = 'TiposClientes')
@@ -1762,7 +1762,7 @@ GO
 IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = 'TiposGastos')
 CREATE TABLE TiposGastos (
     Codigo nvarchar(50),
-    Comentario nvarchar(max),
+    Comentario nvarchar(4000),
     ComentarioSuplido nvarchar(255),
     Nombre nvarchar(255),
     Subcuenta nvarchar(255)
@@ -1775,7 +1775,7 @@ CREATE TABLE TiposIVA (
     ComentarioSop nvarchar(50),
     Defecto bit,
     Nombre nvarchar(255),
-    Observaciones nvarchar(max),
+    Observaciones nvarchar(4000),
     Predefinido bit,
     Subcuenta nvarchar(50),
     SubCuentaIVASoportado nvarchar(50),
@@ -1791,7 +1791,7 @@ CREATE TABLE TiposRetencion (
     Comentario nvarchar(50),
     ComentarioRecib nvarchar(50),
     Nombre nvarchar(255),
-    Observaciones nvarchar(max),
+    Observaciones nvarchar(4000),
     Predefinido bit,
     Subcuenta nvarchar(50),
     SubcuentaSoportado nvarchar(50),
