@@ -36,7 +36,7 @@ public sealed class Tipo
     /// <summary>From a declared column type as SQLite keeps it ("nvarchar(50)", "decimal(18,2)", "INTEGER").</summary>
     public static Tipo Desde(string declarado)
     {
-        var m = Regex.Match(declarado ?? "", @"^\s*([a-z0-9_]+)\s*(?:\(\s*(max|\d+)\s*(?:,\s*(\d+)\s*)?\))?", RegexOptions.IgnoreCase);
+        var m = Regex.Match(declarado ?? "", @"^\s*([a-z0-9_]+)\s*(?:\(\s*(max|-1|\d+)\s*(?:,\s*(\d+)\s*)?\))?", RegexOptions.IgnoreCase);
         string n = m.Groups[1].Value.ToLowerInvariant();
         string a1 = m.Groups[2].Value, a2 = m.Groups[3].Value;
         switch (n)
@@ -51,7 +51,7 @@ public sealed class Tipo
             case "image": case "varbinary": case "binary": case "timestamp": case "rowversion": case "blob": return VarBinaryMax;
             case "text": case "ntext": case "xml": return NVarCharMax;
             case "char": case "nchar": case "varchar": case "nvarchar":
-                return a1 == "max" ? NVarCharMax : NVarChar(a1 == "" ? 1 : int.Parse(a1));
+                return a1 == "max" || a1 == "-1" ? NVarCharMax : NVarChar(a1 == "" ? 1 : int.Parse(a1));
             case "sysname": return NVarChar(128);
             case "uniqueidentifier": return NVarChar(36);
             default: return Desconocido;

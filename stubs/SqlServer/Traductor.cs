@@ -255,7 +255,8 @@ public sealed class Traductor
         }
         string decl = Declarado(cd.DataType);
         var t = Tipo.Desde(decl);
-        var sb = new System.Text.StringBuilder(nombre + " " + decl);
+        // SQLite takes only numbers as a type's size: (max) is kept as (-1), as sys.columns shows it.
+        var sb = new System.Text.StringBuilder(nombre + " " + decl.Replace("(max)", "(-1)"));
         if (t.Clase == Clase.Text) sb.Append(" COLLATE " + (cd.Collation?.Value.Contains("_AI", CI) == true ? "CIAI" : "CI"));
         bool noNulo = false;
         foreach (var c in cd.Constraints)

@@ -121,7 +121,7 @@ Public Class ServidorSqlTests
             Ejecutar(con, "CREATE DATABASE [" & nombre & "] ON PRIMARY (NAME = " & nombre & ", FILENAME = 'C:\Datos\" & nombre & ".mdf', SIZE = 3MB, FILEGROWTH = 10%) " &
                      "LOG ON (NAME = " & nombre & "_log, FILENAME = 'C:\Datos\" & nombre & ".ldf', SIZE = 1MB, FILEGROWTH = 10%)")
             con.ChangeDatabase(nombre)
-            Dim crea = "IF NOT EXISTS (SELECT * FROM sysobjects WHERE name = 'Marcas') CREATE TABLE Marcas (NMarca nvarchar(4) NOT NULL PRIMARY KEY, Nombre nvarchar(50))" & vbCrLf
+            Dim crea = "IF NOT EXISTS (SELECT * FROM sysobjects WHERE name = 'Marcas') CREATE TABLE Marcas (NMarca nvarchar(4) NOT NULL PRIMARY KEY, Nombre nvarchar(50), Notas nvarchar(max))" & vbCrLf
             Ejecutar(con, crea & "ALTER TABLE Marcas ADD Activa bit" & vbCrLf & "ALTER TABLE Marcas ADD CONSTRAINT DF_Marcas_Activa DEFAULT ((1)) FOR Activa" & vbCrLf & "INSERT Marcas (NMarca, Nombre) VALUES ('0001','ACME')")
             Ejecutar(con, crea)
             Assert.True(CBool(New SqlCommand("SELECT Activa FROM Marcas WHERE NMarca='0001'", con).ExecuteScalar()))
