@@ -8,6 +8,8 @@ Public Class dlgConfigContabilidad2
     ''' While True, DescargarDatos returns at once without saving.
     ''' </summary>
     Private bloqueo As Boolean
+    ' Dígitos de las subcuentas, puestos por ComprobarDigitos desde txtDigitos.
+    Private DigitosSubCuenta As Integer
 
     ''' <summary>
     ''' Sets DigitosSubCuenta before validating, and an empty box sets it to 0. Accepted lengths run

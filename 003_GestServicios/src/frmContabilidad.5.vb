@@ -109,6 +109,37 @@ Partial Public Class frmContabilidad
     End Sub
 #End Region
 #Region "Opciones de menu"
+    ''' <summary>
+    ''' Generar Ficheros: exporta la pestaña visible al formato elegido en cbTraspaso (0 diario de
+    ''' texto, 1 A3) y vuelve a cargar su lista y el log.
+    ''' </summary>
+    Private Sub btnAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAceptar.Click
+        Dim A3 As Boolean = cbTraspaso.SelectedIndex > 0
+        If TabControl1.SelectedTab Is tpIngresos Then
+            If A3 Then GenerarFicheroA3() Else GenerarFichero()
+            Filtrar()
+        ElseIf TabControl1.SelectedTab Is TabPage1 Then
+            If A3 Then GenerarFichero2A3() Else GenerarFichero2()
+            Filtrar2()
+        ElseIf TabControl1.SelectedTab Is TabPage4 Then
+            If A3 Then GenerarFichero5A3() Else GenerarFichero5()
+            Filtrar5()
+        ElseIf TabControl1.SelectedTab Is TabPage2 Then
+            If A3 Then GenerarFichero3A3() Else GenerarFichero3()
+            Filtrar3()
+        ElseIf TabControl1.SelectedTab Is TabPage3 Then
+            If A3 Then GenerarFichero4A3() Else GenerarFichero4()
+            Filtrar4()
+        ElseIf TabControl1.SelectedTab Is tpTickets Then
+            If A3 Then GenerarFichero6A3() Else GenerarFichero6()
+            GeneraTablaTickets()
+        ElseIf TabControl1.SelectedTab Is tpCierres Then
+            GenerarFichero7()
+            GeneraTablaCierres()
+        End If
+        FiltrarLog()
+    End Sub
+
     Private Sub GenerarFichero6()
         Dim Respuesta As String
         Dim ahora As Date
@@ -204,7 +235,7 @@ Partial Public Class frmContabilidad
         Dim problema As Boolean
 
         If MsgBox("¿Desea generar el fichero de apuntes y marcar los registros seleccionados como contabilizados?", MsgBoxStyle.Information + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-            Respuesta = ContabilizarTickets(Tabla, lblRuta.Text, lblRuta3.Text)
+            Respuesta = ContabilizarTickets(TablaTickets, lblRuta.Text, lblRuta3.Text)
             If Respuesta = "" Then
                 lblFecha.Text = Format(Now, "dd/MM/yyyy HH:mm:ss")
                 GuardarRegistro()
@@ -293,9 +324,8 @@ Partial Public Class frmContabilidad
 
 
                 File.Copy(lblRuta.Text, Strings.Left(lblRuta.Text, lblRuta.Text.Length - 4) & " " & Nombre_Fichero & ".txt")
-                File.Copy(lblRuta3.Text, Strings.Left(lblRuta3.Text, lblRuta3.Text.Length - 4) & " " & Nombre_Fichero & ".txt")
 
-                GeneraLog(1, ahora.ToString, Strings.Left(lblRuta.Text, lblRuta.Text.Length - 4) & " " & Nombre_Fichero & ".txt", Strings.Left(lblRuta3.Text, lblRuta3.Text.Length - 4) & " " & Nombre_Fichero & ".txt")
+                GeneraLog(1, ahora.ToString, Strings.Left(lblRuta.Text, lblRuta.Text.Length - 4) & " " & Nombre_Fichero & ".txt", Strings.Left(lblRuta.Text, lblRuta.Text.Length - 4) & " " & Nombre_Fichero & ".txt")
 
                 MsgBox("El archivo ha sido generado con éxito", MsgBoxStyle.Information)
             Else

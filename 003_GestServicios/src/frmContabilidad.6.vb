@@ -43,11 +43,11 @@ Partial Public Class frmContabilidad
                 ' characters makes the length negative and raises an error. File.Copy does not
                 ' overwrite, so a second export within the same second throws because that copy
                 ' already exists.
-                File.Copy(lblRuta.Text, Left(lblRuta.Text, lblRuta.Text.Length - 4) & " " & nFichero & ".txt")
-                File.Copy(lblRuta3.Text, Left(lblRuta3.Text, lblRuta3.Text.Length - 4) & " " & nFichero & ".txt")
+                File.Copy(lblRuta.Text, Strings.Left(lblRuta.Text, lblRuta.Text.Length - 4) & " " & nFichero & ".txt")
+                File.Copy(lblRuta3.Text, Strings.Left(lblRuta3.Text, lblRuta3.Text.Length - 4) & " " & nFichero & ".txt")
                 ' The first argument is the log type: 3 for supplier invoices, 4 for payments, 5
                 ' for returns. FiltrarLog filters on these same numbers.
-                GeneraLog(3, fActual.ToString, Left(lblRuta.Text, lblRuta.Text.Length - 4) & " " & nFichero & ".txt", Left(lblRuta3.Text, lblRuta3.Text.Length - 4) & " " & nFichero & ".txt")
+                GeneraLog(3, fActual.ToString, Strings.Left(lblRuta.Text, lblRuta.Text.Length - 4) & " " & nFichero & ".txt", Strings.Left(lblRuta3.Text, lblRuta3.Text.Length - 4) & " " & nFichero & ".txt")
                 MsgBox("El archivo ha sido generado con éxito", MsgBoxStyle.Information)
             Else
                 Dim r As Boolean = True
@@ -81,8 +81,8 @@ Partial Public Class frmContabilidad
                 Dim fActual As Date = Now
                 Dim nFichero As String
                 nFichero = Replace(Replace(fActual.ToShortDateString & " " & fActual.ToLongTimeString, ":", "_"), "/", "_")
-                File.Copy(lblRuta.Text, Left(lblRuta.Text, lblRuta.Text.Length - 4) & " " & nFichero & ".txt")
-                GeneraLog(3, fActual.ToString, Left(lblRuta.Text, lblRuta.Text.Length - 4) & " " & nFichero & ".txt", Left(lblRuta.Text, lblRuta.Text.Length - 4) & " " & nFichero & ".txt")
+                File.Copy(lblRuta.Text, Strings.Left(lblRuta.Text, lblRuta.Text.Length - 4) & " " & nFichero & ".txt")
+                GeneraLog(3, fActual.ToString, Strings.Left(lblRuta.Text, lblRuta.Text.Length - 4) & " " & nFichero & ".txt", Strings.Left(lblRuta.Text, lblRuta.Text.Length - 4) & " " & nFichero & ".txt")
                 MsgBox("El archivo ha sido generado con éxito", MsgBoxStyle.Information)
             Else
                 Dim r As Boolean = True
@@ -108,9 +108,9 @@ Partial Public Class frmContabilidad
                 Dim fActual As Date = Now
                 Dim nFichero As String
                 nFichero = Replace(Replace(fActual.ToShortDateString & " " & fActual.ToLongTimeString, ":", "_"), "/", "_")
-                File.Copy(lblRuta.Text, Left(lblRuta.Text, lblRuta.Text.Length - 4) & " " & nFichero & ".txt")
-                File.Copy(lblRuta3.Text, Left(lblRuta3.Text, lblRuta3.Text.Length - 4) & " " & nFichero & ".txt")
-                GeneraLog(5, fActual.ToString, Left(lblRuta.Text, lblRuta.Text.Length - 4) & " " & nFichero & ".txt", Left(lblRuta3.Text, lblRuta3.Text.Length - 4) & " " & nFichero & ".txt")
+                File.Copy(lblRuta.Text, Strings.Left(lblRuta.Text, lblRuta.Text.Length - 4) & " " & nFichero & ".txt")
+                File.Copy(lblRuta3.Text, Strings.Left(lblRuta3.Text, lblRuta3.Text.Length - 4) & " " & nFichero & ".txt")
+                GeneraLog(5, fActual.ToString, Strings.Left(lblRuta.Text, lblRuta.Text.Length - 4) & " " & nFichero & ".txt", Strings.Left(lblRuta3.Text, lblRuta3.Text.Length - 4) & " " & nFichero & ".txt")
                 MsgBox("El archivo ha sido generado con éxito", MsgBoxStyle.Information)
             Else
                 Dim r As Boolean = True
@@ -133,8 +133,8 @@ Partial Public Class frmContabilidad
                 Dim fActual As Date = Now
                 Dim nFichero As String
                 nFichero = Replace(Replace(fActual.ToShortDateString & " " & fActual.ToLongTimeString, ":", "_"), "/", "_")
-                File.Copy(lblRuta.Text, Left(lblRuta.Text, lblRuta.Text.Length - 4) & " " & nFichero & ".txt")
-                GeneraLog(5, fActual.ToString, Left(lblRuta.Text, lblRuta.Text.Length - 4) & " " & nFichero & ".txt", Left(lblRuta.Text, lblRuta.Text.Length - 4) & " " & nFichero & ".txt")
+                File.Copy(lblRuta.Text, Strings.Left(lblRuta.Text, lblRuta.Text.Length - 4) & " " & nFichero & ".txt")
+                GeneraLog(5, fActual.ToString, Strings.Left(lblRuta.Text, lblRuta.Text.Length - 4) & " " & nFichero & ".txt", Strings.Left(lblRuta.Text, lblRuta.Text.Length - 4) & " " & nFichero & ".txt")
                 MsgBox("El archivo ha sido generado con éxito", MsgBoxStyle.Information)
             Else
                 Dim r As Boolean = True
@@ -157,8 +157,8 @@ Partial Public Class frmContabilidad
                 Dim fActual As Date = Now
                 Dim nFichero As String
                 nFichero = Replace(Replace(fActual.ToShortDateString & " " & fActual.ToLongTimeString, ":", "_"), "/", "_")
-                File.Copy(lblRuta.Text, Left(lblRuta.Text, lblRuta.Text.Length - 4) & " " & nFichero & ".txt")
-                GeneraLog(4, fActual.ToString, Left(lblRuta.Text, lblRuta.Text.Length - 4) & " " & nFichero & ".txt", Left(lblRuta.Text, lblRuta.Text.Length - 4) & " " & nFichero & ".txt")
+                File.Copy(lblRuta.Text, Strings.Left(lblRuta.Text, lblRuta.Text.Length - 4) & " " & nFichero & ".txt")
+                GeneraLog(4, fActual.ToString, Strings.Left(lblRuta.Text, lblRuta.Text.Length - 4) & " " & nFichero & ".txt", Strings.Left(lblRuta.Text, lblRuta.Text.Length - 4) & " " & nFichero & ".txt")
                 MsgBox("El archivo ha sido generado con éxito", MsgBoxStyle.Information)
             Else
                 Dim r As Boolean = True
@@ -182,9 +182,9 @@ Partial Public Class frmContabilidad
                 Dim fActual As Date = Now
                 Dim nFichero As String
                 nFichero = Replace(Replace(fActual.ToShortDateString & " " & fActual.ToLongTimeString, ":", "_"), "/", "_")
-                File.Copy(lblRuta.Text, Left(lblRuta.Text, lblRuta.Text.Length - 4) & " " & nFichero & ".txt")
-                File.Copy(lblRuta3.Text, Left(lblRuta3.Text, lblRuta3.Text.Length - 4) & " " & nFichero & ".txt")
-                GeneraLog(4, fActual.ToString, Left(lblRuta.Text, lblRuta.Text.Length - 4) & " " & nFichero & ".txt", Left(lblRuta3.Text, lblRuta3.Text.Length - 4) & " " & nFichero & ".txt")
+                File.Copy(lblRuta.Text, Strings.Left(lblRuta.Text, lblRuta.Text.Length - 4) & " " & nFichero & ".txt")
+                File.Copy(lblRuta3.Text, Strings.Left(lblRuta3.Text, lblRuta3.Text.Length - 4) & " " & nFichero & ".txt")
+                GeneraLog(4, fActual.ToString, Strings.Left(lblRuta.Text, lblRuta.Text.Length - 4) & " " & nFichero & ".txt", Strings.Left(lblRuta3.Text, lblRuta3.Text.Length - 4) & " " & nFichero & ".txt")
                 MsgBox("El archivo ha sido generado con éxito", MsgBoxStyle.Information)
             Else
                 Dim r As Boolean = True
