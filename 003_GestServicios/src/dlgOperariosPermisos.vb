@@ -2,6 +2,24 @@ Partial Class dlgOperariosPermisos
 
     Private Evento As Boolean
 
+    Private Structure Permiso
+        Dim Nombre As String
+    End Structure
+
+    ''' <summary>
+    ''' Los permisos de la aplicación (PermisosAplicacion, cargados al iniciar en DatosPermisos) en
+    ''' orden de Id, desde el índice 1.
+    ''' </summary>
+    Private ReadOnly Property MatrizPermisos() As Permiso()
+        Get
+            Dim Matriz(DatosPermisos.Rows.Count) As Permiso
+            For i As Integer = 1 To DatosPermisos.Rows.Count
+                Matriz(i).Nombre = ExtraeCampo(DatosPermisos.Rows(i - 1).Item("Nombre"), "")
+            Next
+            Return Matriz
+        End Get
+    End Property
+
     Public Sub New()
         MyBase.New()
 

@@ -240,12 +240,12 @@ Partial Public Class frmClientes
     End Sub
 
 
-    Private Sub chProforma_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub chProforma_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chProforma.CheckedChanged
 
         CargarFraEmitida()
     End Sub
 
-    Private Sub txtNombreMant_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtNombreMant_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtNombreMant.TextChanged
         FormatoTextBox(sender, 55)
 
     End Sub
@@ -258,7 +258,7 @@ Partial Public Class frmClientes
     ''' Clearing the selection empties the contract panel instead of leaving the last contract
     ''' shown.
     ''' </summary>
-    Private Sub TablaMantenimientos_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TablaMantenimientos_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TablaMantenimientos.SelectedIndexChanged
         If TablaMantenimientos.SelectedItems.Count <= 0 Then
             LimpiarMantenimiento()
         Else

@@ -97,7 +97,7 @@ Partial Public Class frmClientes
 
     End Sub
 
-    Private Sub btnAñadirOrden_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnAñadirOrden_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAñadirOrden.Click
         Dim FrmBuscador As New dlgBuscadorOrdenes
         FrmBuscador.Owner = Me
         FrmBuscador.Cliente = lbCliente.Text
@@ -114,7 +114,7 @@ Partial Public Class frmClientes
         End If
     End Sub
 
-    Private Sub btnEliminarOrden_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnEliminarOrden_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEliminarOrden.Click
         If dgOrdenes.SelectedRows.Count > 0 Then
             ' Only the first selected row is removed, even when several are selected.
             dgOrdenes.Rows.Remove(dgOrdenes.SelectedRows(0))
@@ -128,7 +128,7 @@ Partial Public Class frmClientes
         ModuloComun.FormatoTextBox(sender, 6)
     End Sub
 
-    Private Sub dgConceptos_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgConceptos_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgConceptos.CellEndEdit
         ' EditingControlShowing adds the handler every time editing starts. Removing it here stops
         ' handlers from stacking, and stops the formatting from following the reused editing
         ' control into other columns.
@@ -137,12 +137,12 @@ Partial Public Class frmClientes
         End If
     End Sub
 
-    Private Sub dgConceptos_DataError(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs)
+    Private Sub dgConceptos_DataError(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs) Handles dgConceptos.DataError
         ' The failed conversion is cancelled instead of raising the grid's default error dialog.
         e.Cancel = True
     End Sub
 
-    Private Sub dgConceptos_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs)
+    Private Sub dgConceptos_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgConceptos.EditingControlShowing
         ' Only the quantity and price columns get numeric formatting. The other columns edit
         ' freely.
         Select Case dgConceptos.Columns(dgConceptos.SelectedCells(0).ColumnIndex).Name
@@ -152,7 +152,7 @@ Partial Public Class frmClientes
         End Select
     End Sub
 
-    Private Sub rbPack_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub rbPack_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbPack.CheckedChanged
         If rbPack.Checked Then
             pPack.Visible = True
         Else
@@ -160,19 +160,19 @@ Partial Public Class frmClientes
         End If
     End Sub
 
-    Private Sub txtHoras_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtHoras_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtHoras.TextChanged
         ModuloComun.FormatoTextBox(sender, 5)
     End Sub
 
-    Private Sub txtPrecioHora_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtPrecioHora_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPrecioHora.TextChanged
         ModuloComun.FormatoTextBox(sender, 5)
     End Sub
 
-    Private Sub txtHorasAcum_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtHorasAcum_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtHorasAcum.TextChanged
         ModuloComun.FormatoTextBox(sender, 6)
     End Sub
 
-    Private Sub btnGuardarDatos_Click_1(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnGuardarDatos_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnGuardarDatos.Click
         ' Index 0 is the empty choice. Because the stored period is SelectedIndex - 1, anything at
         ' or below 0 cannot be saved.
         If cbFacturacion.SelectedIndex <= 0 Then
@@ -195,7 +195,7 @@ Partial Public Class frmClientes
         lbNMantenimiento.Tag = ""
     End Sub
 
-    Private Sub btnCancelarDatos_Click_1(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnCancelarDatos_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCancelarDatos.Click
         HabilitarMantenimiento(False)
         BloquearMant(False)
         TablaMantenimientos.Enabled = True
@@ -248,7 +248,7 @@ Partial Public Class frmClientes
         GeneraTablaArticulos()
     End Sub
 
-    Private Sub TablaArticulos_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs)
+    Private Sub TablaArticulos_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles TablaArticulos.ColumnClick
         OrdenarListView(e.Column, TablaArticulos, OrdenarFilas)
     End Sub
 
@@ -336,7 +336,7 @@ Partial Public Class frmClientes
     End Sub
 
 
-    Private Sub cbFacturacion_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cbFacturacion_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbFacturacion.SelectedIndexChanged
 
         ' Index 5 is stored as period 4. It forces the pack mode, and it turns off compensation,
         ' accumulated hours and the warning.

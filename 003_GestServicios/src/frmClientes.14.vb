@@ -571,7 +571,7 @@ Partial Public Class frmClientes
         CargarReparaciones()
     End Sub
 
-    Private Sub dtFinPedSalida_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub dtFinPedSalida_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtFinPedSalida.ValueChanged
         CargarPedSalida()
     End Sub
 

@@ -100,6 +100,33 @@ Partial Public Class frmClientes
     End Sub
 
     ''' <summary>
+    ''' Listado de los clientes de alta que cumplen el filtro de dlgFiltroClientes, en vista previa.
+    ''' </summary>
+    Private Sub Imprimir()
+        Dim Filtro As New dlgFiltroClientes
+        Dim Clientes As DataSet
+        Dim Datos As New DatosImp2
+        Filtro.Owner = Me
+        Filtro.ShowDialog()
+        If Not Filtro.ok Then Exit Sub
+
+        ConsultaSQL("SELECT * FROM Clientes WHERE (Baja IS NULL OR Baja=0)" & Filtro.filtro & " ORDER BY NCliente", Clientes)
+        For Each Fila As DataRow In Clientes.Tables(0).Rows
+            Datos.ListadoClientes.AddListadoClientesRow(ExtraeCampo(Fila("NCliente"), ""), ExtraeCampo(Fila("Nombre"), ""), ExtraeCampo(Fila("Direccion"), ""), _
+                ExtraeCampo(Fila("CPostal"), ""), ExtraeCampo(Fila("Poblacion"), ""), ExtraeCampo(Fila("Provincia"), ""), ExtraeCampo(Fila("Telefono"), ""), _
+                ExtraeCampo(Fila("Fax"), ""), ExtraeCampo(Fila("EMail"), ""), NombreEmpresa, ExtraeCampo(Fila("NIF"), ""))
+        Next
+        Datos.Condiciones.AddCondicionesRow(Filtro.condiciones, "", "", "", "", "", "")
+
+        Dim Listado As New ListadoClientes
+        Listado.SetDataSource(Datos)
+        Dim Visor As New frmImprimir
+        Visor.Text = "Listado de clientes"
+        Visor.Impresora.ReportSource = Listado
+        Visor.ShowDialog()
+    End Sub
+
+    ''' <summary>
     ''' Each shortcut runs only when its toolbar button is enabled and visible, so the keys follow
     ''' the same state and permissions as the toolbar. Form-level handlers only see keys typed in
     ''' child controls when KeyPreview is True.

@@ -5,6 +5,12 @@ Partial Public Class frmClientes
     Dim dsMant As New dsMantenimientos
     Dim OrdenarFilas As New ListViewColumnSorter
     Dim OrdenDatos As String = ""
+    ' Estado de las pestañas de mantenimientos y de seguimiento mientras se editan.
+    Dim nuevoMant As Boolean
+    Dim ModificarSeguimiento As Boolean
+    Dim TextodgMantenimientos As DataGridViewTextBoxEditingControl
+    ' Código del cliente guardado, que leen los documentos que abren esta ficha para crear uno.
+    Public codigo As String
 
     Public Sub New()
         InitializeComponent()

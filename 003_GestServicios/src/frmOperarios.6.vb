@@ -260,4 +260,23 @@ Partial Public Class frmOperarios
         Imprimir()
     End Sub
 
+    ''' <summary>
+    ''' Listado de los operarios de alta, en vista previa.
+    ''' </summary>
+    Private Sub Imprimir()
+        Dim Operarios As DataSet
+        Dim Datos As New DataSetImp
+        ConsultaSQL("SELECT NOperario, Nombre FROM Operarios WHERE (Baja IS NULL OR Baja=0) ORDER BY NOperario", Operarios)
+        For Each Fila As DataRow In Operarios.Tables(0).Rows
+            Datos.Operarios.AddOperariosRow(ExtraeCampo(Fila("NOperario"), ""), ExtraeCampo(Fila("Nombre"), ""), ExtraeCampo(Fila("NOperario"), ""))
+        Next
+
+        Dim Listado As New ListadoOperarios
+        Listado.SetDataSource(Datos)
+        Dim Visor As New frmImprimir
+        Visor.Text = "Listado de operarios"
+        Visor.Impresora.ReportSource = Listado
+        Visor.ShowDialog()
+    End Sub
+
 End Class
