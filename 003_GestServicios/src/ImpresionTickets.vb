@@ -309,7 +309,7 @@ Module ImpresionTickets
                     ' Vec has 11 slots (0 to 10) and is filled by one query row per distinct rate.
                     ' The print loop below reads at most 10 slots and stops at the first slot
                     ' whose Impuestos is still Nothing.
-                    Dim Vec(10) As Impues
+                    Dim Vec(10) As dlgVerTicket.Impues
                     Dim ii As Integer = 0
                     ' Lines whose article or VAT type has no match come back with a NULL rate.
                     ' ExtraeCampo turns that into 0, so they print as a 0.00 rate group with the

@@ -175,10 +175,10 @@ Module Module1
                     CodContableDev = ExtraeCampo(Rs.Tables(0).Rows(0).Item("CodContableDev"), "")
 
                     ' The file is written as ASCII, so any character outside ASCII comes out as
-                    ' "?". Only Nombre and Poblacion pass through QuitaAcentos.
-                    Nombre = QuitaAcentos(ExtraeCampo(Rs.Tables(0).Rows(0).Item("Nombre"), ""))
+                    ' "?". Only Nombre and Poblacion pass through QuitarAcentos.
+                    Nombre = QuitarAcentos(ExtraeCampo(Rs.Tables(0).Rows(0).Item("Nombre"), ""))
                     NIF = ExtraeCampo(Rs.Tables(0).Rows(0).Item("NIF"), "")
-                    Poblacion = QuitaAcentos(ExtraeCampo(Rs.Tables(0).Rows(0).Item("Poblacion"), ""))
+                    Poblacion = QuitarAcentos(ExtraeCampo(Rs.Tables(0).Rows(0).Item("Poblacion"), ""))
                     Direccion = ExtraeCampo(Rs.Tables(0).Rows(0).Item("Direccion"), "")
                     Provincia = ExtraeCampo(Rs.Tables(0).Rows(0).Item("provincia"), "")
                     CP = ExtraeCampo(Rs.Tables(0).Rows(0).Item("CPostal"), "")
@@ -240,9 +240,9 @@ Module Module1
                     CodContable = ExtraeCampo(Rs.Tables(0).Rows(0).Item("CodContable"), "")
                     CuentaNormaBancaria = ExtraeCampo(Rs.Tables(0).Rows(0).Item("CuentaNormaBancaria"), "")
 
-                    Nombre = QuitaAcentos(ExtraeCampo(Rs.Tables(0).Rows(0).Item("Nombre"), ""))
+                    Nombre = QuitarAcentos(ExtraeCampo(Rs.Tables(0).Rows(0).Item("Nombre"), ""))
                     NIF = ExtraeCampo(Rs.Tables(0).Rows(0).Item("NIF"), "")
-                    Poblacion = QuitaAcentos(ExtraeCampo(Rs.Tables(0).Rows(0).Item("Poblacion"), ""))
+                    Poblacion = QuitarAcentos(ExtraeCampo(Rs.Tables(0).Rows(0).Item("Poblacion"), ""))
                     Direccion = ExtraeCampo(Rs.Tables(0).Rows(0).Item("Direccion"), "")
                     Provincia = ExtraeCampo(Rs.Tables(0).Rows(0).Item("provincia"), "")
                     CP = ExtraeCampo(Rs.Tables(0).Rows(0).Item("CPostal"), "")
@@ -590,7 +590,7 @@ Module Module1
         If Mid(NumeroOrden, 1, 1) = "S" Then
             ConsultaSQL("SELECT Ordenes.*,Presupuestos.NPresupuesto,Presupuestos.ImprimirAlbaranesValorados FROM SubOrdenes INNER JOIN Ordenes ON Ordenes.NOrden=Subordenes.NOrden LEFT OUTER JOIN Presupuestos ON Presupuestos.NORden=Ordenes.NOrden WHERE NSubOrden='" & Replace(NumeroOrden, "'", "''") & "'", RsAuxiliar)
             AlbaranMantenimiento = ExtraeCampo(RsAuxiliar.Tables(0).Rows(0).Item("Mantenimiento"), False)
-            AsuntoOrden = QuitaAcentos(Descripcion)
+            AsuntoOrden = QuitarAcentos(Descripcion)
         ElseIf NumeroOrden <> "" Then
             ConsultaSQL("SELECT Ordenes.*,Presupuestos.NPresupuesto,Presupuestos.ImprimirAlbaranesValorados FROM Ordenes LEFT OUTER JOIN Presupuestos ON Presupuestos.NORden=Ordenes.NOrden WHERE Ordenes.NOrden='" & Replace(NumeroOrden, "'", "''") & "'", RsAuxiliar)
             AsuntoOrden = QuitarAcentos(Descripcion)

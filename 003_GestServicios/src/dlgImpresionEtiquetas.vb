@@ -156,7 +156,7 @@ Public Class dlgImpresionEtiquetas
                     linea = objReader.ReadLine()
                     ' Template lines starting with "V" declare a variable. The two characters
                     ' after the V give its index (0 to 99), and the text after the position
-                    ' BuscaCaracter2 returns for "," names the field: NOMARTICULO, PRECIO or EAN.
+                    ' BuscaCaracter returns for "," names the field: NOMARTICULO, PRECIO or EAN.
                     If Microsoft.VisualBasic.Left(linea, 1) = "V" Then
                         i = Val(Mid(linea, 2, 2))
                         ' Indc stays one above the highest index declared so far, so substitution
@@ -164,7 +164,7 @@ Public Class dlgImpresionEtiquetas
                         If Indc < i + 1 Then
                             Indc = i + 1
                         End If
-                        Select Case UCase(Mid(linea, BuscaCaracter2(linea, ",", 2) + 1))
+                        Select Case UCase(Mid(linea, BuscaCaracter(linea, ",", 2) + 1))
                             Case "NOMARTICULO"
                                 Parametro(i) = nomArticulo
                             Case "PRECIO"

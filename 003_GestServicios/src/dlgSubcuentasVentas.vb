@@ -68,7 +68,7 @@ Public Class dlgSubcuentasVentas
         Dim clsNom As New dlgBuscador
         Dim I As Integer
         clsNom.Owner = Me
-        clsNom.TipoBuscador = BuscadorID.SubcuentasVentas
+        clsNom.TipoBuscador = TipoBuscador.SubcuentasVentas
         clsNom.ShowDialog()
 
         ' An empty code means the search was closed without a choice. Matches compare against the

@@ -59,7 +59,7 @@ Public Class dlgTiposRetencion
         Buscador.Owner = Me
 
         'Titulo
-        Buscador.TipoBuscador = enumDlgBuscador.TiposRetencion
+        Buscador.TipoBuscador = TipoBuscador.TiposRetencion
 
         ' Autorizacion de carga de datos
         Buscador.Cargar = True

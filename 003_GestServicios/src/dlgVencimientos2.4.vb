@@ -47,7 +47,7 @@ Partial Public Class dlgVencimientos2
             sdGuardarFichero.ShowDialog()
 
             ' The file is overwritten, not appended. ASCII encoding turns non-ASCII characters
-            ' into '?', which is why names and addresses pass through QuitaAcentos.
+            ' into '?', which is why names and addresses pass through QuitarAcentos.
             Dim Remesa As New System.IO.StreamWriter(sdGuardarFichero.FileName, False, System.Text.Encoding.ASCII, 10000)
             Dim Datos As DataSet, DatosCliente As DataSet
             Dim Registro5180 As String, Registro5380 As String
@@ -88,7 +88,7 @@ Partial Public Class dlgVencimientos2
 
                 If Datos.Tables(0).Rows.Count > 0 Then
                     CIFEmpresa = ExtraeCampo(Datos.Tables(0).Rows(0)("CIF"), "")
-                    NombreEmpresa = QuitaAcentos(RellenaCaracter(Strings.Left(ExtraeCampo(Datos.Tables(0).Rows(0)("Nombre"), ""), 40), 40, " ").ToUpper)
+                    NombreEmpresa = QuitarAcentos(RellenaCaracter(Strings.Left(ExtraeCampo(Datos.Tables(0).Rows(0)("Nombre"), ""), 40), 40, " ").ToUpper)
                 Else
                     MsgBox("Debe rellenar el apartado Datos de Empresa", 48)
                     ' Every early exit closes the writer so the file handle is released, leaving
@@ -158,7 +158,7 @@ Partial Public Class dlgVencimientos2
                     NFactura = RellenaCaracter(ExtraeCampo(DatosCliente.Tables(0).Rows(0)("NCliente"), ""), 12, " ")
                     ' Left(…, 40) before padding keeps the field exactly 40 wide even for longer
                     ' names.
-                    Cliente = QuitaAcentos(RellenaCaracter(Strings.Left(ExtraeCampo(DatosCliente.Tables(0).Rows(0)("Cliente"), ""), 40), 40, " ").ToUpper)
+                    Cliente = QuitarAcentos(RellenaCaracter(Strings.Left(ExtraeCampo(DatosCliente.Tables(0).Rows(0)("Cliente"), ""), 40), 40, " ").ToUpper)
                     EntidadBancaria = ExtraeCampo(DatosCliente.Tables(0).Rows(0)("Entidad"), "")
 
                     ' The LEFT OUTER JOIN leaves the bank columns empty when the invoice has no
@@ -206,8 +206,8 @@ Partial Public Class dlgVencimientos2
 
                     'Codigo de registro complementario de individual
                     IdRegistro = "5686"
-                    Direccion = QuitaAcentos(RellenaCaracter(Strings.Left(ExtraeCampo(DatosCliente.Tables(0).Rows(0)("Direccion"), ""), 40), 40, " ").ToUpper)
-                    Poblacion = QuitaAcentos(RellenaCaracter(Strings.Left(ExtraeCampo(DatosCliente.Tables(0).Rows(0)("Poblacion"), ""), 35), 35, " ").ToUpper)
+                    Direccion = QuitarAcentos(RellenaCaracter(Strings.Left(ExtraeCampo(DatosCliente.Tables(0).Rows(0)("Direccion"), ""), 40), 40, " ").ToUpper)
+                    Poblacion = QuitarAcentos(RellenaCaracter(Strings.Left(ExtraeCampo(DatosCliente.Tables(0).Rows(0)("Poblacion"), ""), 35), 35, " ").ToUpper)
                     CPostal = RellenaCaracter(Strings.Left(ExtraeCampo(DatosCliente.Tables(0).Rows(0)("CPostal"), ""), 5), 5, " ").ToUpper
 
                     Remesa.Write(IdRegistro & CIFEmpresa & Sufijo & NFactura & Cliente & Direccion & Poblacion & CPostal & Libre(14) & vbNewLine)
@@ -244,7 +244,7 @@ Partial Public Class dlgVencimientos2
 
                 If Datos.Tables(0).Rows.Count > 0 Then
                     CIFEmpresa = ExtraeCampo(Datos.Tables(0).Rows(0)("CIF"), "")
-                    NombreEmpresa = QuitaAcentos(RellenaCaracter(Strings.Left(ExtraeCampo(Datos.Tables(0).Rows(0)("Nombre"), ""), 40), 40, " ").ToUpper)
+                    NombreEmpresa = QuitarAcentos(RellenaCaracter(Strings.Left(ExtraeCampo(Datos.Tables(0).Rows(0)("Nombre"), ""), 40), 40, " ").ToUpper)
                 Else
                     MsgBox("Debe rellenar el apartado Datos de Empresa", 48)
                     Remesa.Close()
@@ -309,7 +309,7 @@ Partial Public Class dlgVencimientos2
                     'Codigo de registro de individual
                     IdRegistro = "5670"
                     NFactura = RellenaCaracter(ExtraeCampo(DatosCliente.Tables(0).Rows(0)("NCliente"), ""), 12, " ")
-                    Cliente = QuitaAcentos(RellenaCaracter(Strings.Left(ExtraeCampo(DatosCliente.Tables(0).Rows(0)("Cliente"), ""), 40), 40, " ").ToUpper)
+                    Cliente = QuitarAcentos(RellenaCaracter(Strings.Left(ExtraeCampo(DatosCliente.Tables(0).Rows(0)("Cliente"), ""), 40), 40, " ").ToUpper)
                     EntidadBancaria = ExtraeCampo(DatosCliente.Tables(0).Rows(0)("Entidad"), "")
 
                     If EntidadBancaria = "" Then
@@ -353,8 +353,8 @@ Partial Public Class dlgVencimientos2
 
                     'Codigo de registro complementario de individual
                     IdRegistro = "5676"
-                    Direccion = QuitaAcentos(RellenaCaracter(Strings.Left(ExtraeCampo(DatosCliente.Tables(0).Rows(0)("Direccion"), ""), 40), 40, " ").ToUpper)
-                    Poblacion = QuitaAcentos(RellenaCaracter(Strings.Left(ExtraeCampo(DatosCliente.Tables(0).Rows(0)("Poblacion"), ""), 35), 35, " ").ToUpper)
+                    Direccion = QuitarAcentos(RellenaCaracter(Strings.Left(ExtraeCampo(DatosCliente.Tables(0).Rows(0)("Direccion"), ""), 40), 40, " ").ToUpper)
+                    Poblacion = QuitarAcentos(RellenaCaracter(Strings.Left(ExtraeCampo(DatosCliente.Tables(0).Rows(0)("Poblacion"), ""), 35), 35, " ").ToUpper)
                     CPostal = RellenaCaracter(Strings.Left(ExtraeCampo(DatosCliente.Tables(0).Rows(0)("CPostal"), ""), 5), 5, " ").ToUpper
 
                     ' Unlike the norm 19 complementary record, this one has no customer name and

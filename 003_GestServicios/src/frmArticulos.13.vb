@@ -150,7 +150,7 @@ Partial Public Class frmArticulos
     ''' <summary>
     ''' Sends a label template file to the label printer line by line, filling in the article's
     ''' data. Template lines starting with "V" declare variable slot nn (characters 2–3, so 00–99 to
-    ''' fit Valores) and name the field after the position BuscaCaracter2 returns. Every line,
+    ''' fit Valores) and name the field after the position BuscaCaracter returns. Every line,
     ''' declaring ones included, then has its ^Vnn placeholders replaced before it is sent.
     ''' </summary>
     Function ImprimirEtiqueta(ByVal RutaEtiqueta As String, ByVal Referencia As String, ByVal nomArticulo As String, ByVal precio As String, ByVal ean As String)
@@ -215,7 +215,7 @@ Partial Public Class frmArticulos
                     End If
                     ' Field names are matched case-insensitively. A slot whose name isn't one of
                     ' these four stays unset.
-                    Select Case UCase(Mid(sValor, BuscaCaracter2(sValor, ",", 2) + 1))
+                    Select Case UCase(Mid(sValor, BuscaCaracter(sValor, ",", 2) + 1))
                         Case "NOMARTICULO"
                             Valores(numV) = nomArticulo
 

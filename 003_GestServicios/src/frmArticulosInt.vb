@@ -318,7 +318,7 @@ Public Class frmArticulosInt
     Private Sub Buscar()
         Dim Ds As DataSet, Dlg As dlgBuscador
         Dlg = New dlgBuscador
-        Dlg.TipoBuscador = TiposBuscador.BuscadorArticulosInt
+        Dlg.TipoBuscador = TipoBuscador.BuscadorArticulosInternos
         Dlg.SeleccionMultiple = False
         Dlg.Owner = Me
         Dlg.ShowDialog()

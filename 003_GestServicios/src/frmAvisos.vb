@@ -43,7 +43,7 @@ Public Class frmAvisos
         Dim ds As DataSet
 
         bd.Owner = Me
-        bd.TipoBuscador = ModuloComun.Buscador.Aviso
+        bd.TipoBuscador = TipoBuscador.Avisos
         bd.Cargar = False
         bd.ShowDialog()
 
@@ -527,7 +527,7 @@ Public Class frmAvisos
         Dim ds2 As DataSet
 
         bd.Owner = Me
-        bd.TipoBuscador = ModuloComun.Buscador.Clientes
+        bd.TipoBuscador = TipoBuscador.Clientes
         bd.Cargar = True
         bd.ShowDialog()
 

@@ -78,7 +78,7 @@ Partial Public Class frmDetalleAlbaran
                         "LEFT OUTER JOIN Presupuestos ON Presupuestos.NORden=Ordenes.NOrden " + _
                         "WHERE NSubOrden='" + Replace(Me.lbNOrden.Text, "'", "''") + "'", Dt)
             SoloMano = ExtraeCampo(Dt.Tables(0).Rows(0).Item("Mantenimiento"), False)
-            R = QuitaAcentos(Me.lbAsuntoOrden.Text)
+            R = QuitarAcentos(Me.lbAsuntoOrden.Text)
             T = ExtraeCampo(Dt.Tables(0).Rows(0).Item("NPresupuesto"), "")
         Else
             ' With no order number, the header prints blanks where the order and subject would go.

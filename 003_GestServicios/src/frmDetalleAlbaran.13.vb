@@ -248,7 +248,7 @@ Partial Public Class frmDetalleAlbaran
     dgTrabajos.EndEdit()
     dlgConsulta.Owner = Me
     dlgConsulta.SeleccionMultiple = True
-    dlgConsulta.TipoBuscador = Buscadores.ManoObra
+    dlgConsulta.TipoBuscador = TipoBuscador.Operarios
     dlgConsulta.ShowDialog()
     Editar = False
 

@@ -10,7 +10,7 @@ Partial Public Class frmDetalleFactura
         Dim dlg As New dlgBuscador
 
         dlg.Owner = Me
-        dlg.TipoBuscador = Buscadores.buscComercial
+        dlg.TipoBuscador = TipoBuscador.Comerciales
         dlg.ShowDialog()
 
         ' An empty code leaves the current agent and commission unchanged.
@@ -47,7 +47,7 @@ Partial Public Class frmDetalleFactura
                 Dim dlg As New dlgBuscador
 
                 dlg.Owner = Me
-                dlg.TipoBuscador = Buscadores.buscComercial
+                dlg.TipoBuscador = TipoBuscador.Comerciales
                 dlg.ShowDialog()
 
                 If dlg.Codigo <> "" Then

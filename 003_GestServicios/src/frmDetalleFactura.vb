@@ -64,7 +64,7 @@ Partial Public Class frmDetalleFactura
     ''' WithEvents binds the Handles clauses to whatever object this field holds, so assigning a new
     ''' grid here moves those handlers to it and detaches them from the old one.
     ''' </summary>
-    Friend WithEvents dgVencimientos2 As BaseDatos.DataGridViewIntro
+    Friend WithEvents dgVencimientos2 As GestServicios.DataGridViewIntro
     Public Referencia As String
 
 #End Region
@@ -72,7 +72,7 @@ Partial Public Class frmDetalleFactura
     Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents DataGridDatePickerColumna1 As GestServicios.DataGridDatePickerColumna
     Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents dgConceptos As BaseDatos.DataGridViewIntro
+    Friend WithEvents dgConceptos As GestServicios.DataGridViewIntro
     Friend WithEvents btnBuscarArticulos1 As System.Windows.Forms.Button
     ''' <summary>
     ''' A class-level Dim is Private and these are not WithEvents, so events on the editing controls

@@ -20,7 +20,7 @@ Public Class frmPresupuestos
         Dim Observaciones As DataSet
         Dim m As Integer
         dlg.Owner = Me
-        dlg.TipoBuscador = modulocomun.TiposBuscadores.BuscadorPresupuestoSimple
+        dlg.TipoBuscador = TipoBuscador.BuscadorPresupuestos
         dlg.Cargar = False
         dlg.ShowDialog()
 
@@ -466,7 +466,7 @@ Public Class frmPresupuestos
         Dim Aux As DataSet
 
         dlg.Owner = Me
-        dlg.TipoBuscador = modulocomun.TiposBuscadores.BuscadorClientesestandar
+        dlg.TipoBuscador = TipoBuscador.Clientes
         dlg.Cargar = True
         dlg.ShowDialog()
 
