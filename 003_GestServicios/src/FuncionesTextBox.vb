@@ -5,6 +5,16 @@
 Module FuncionesTextBox
 
     ''' <summary>
+    ''' Formatos de FormatoTextBox: Codigo sólo dígitos, Numero número con decimales y signo,
+    ''' Texto cualquier texto.
+    ''' </summary>
+    Public Enum TextBoxFormat
+        Codigo = 1
+        Numero = 6
+        Texto = 55
+    End Enum
+
+    ''' <summary>
     ''' Al perder el foco, deja el número con los decimales dados (12,5 con 4 da 12,5000). Un texto
     ''' que no es un número se deja como está.
     ''' </summary>

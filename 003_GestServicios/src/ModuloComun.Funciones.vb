@@ -79,6 +79,7 @@ Partial Module ModuloComun
         TiposRetencion = 22
         Pedidos = 23
         BuscadorArticulosInternos = 24
+        Reparaciones = 26
         Avisos = 27
         ' dlgBuscador no tiene consulta para este tipo: la lista queda vacía.
         SubcuentasVentas = 30
@@ -154,13 +155,14 @@ Partial Module ModuloComun
     End Sub
 
     ''' <summary>
-    ''' El valor como texto numérico, o Defecto si no es un número (vacío, nulo o letras).
+    ''' El valor de un texto o campo numérico, o Defecto si no es un número (vacío, nulo o
+    ''' letras).
     ''' </summary>
-    Public Function TextoNumerico(ByVal Valor As Object, ByVal Defecto As String) As String
+    Public Function TextoNumerico(ByVal Valor As Object, ByVal Defecto As Object) As Double
         If IsNumeric(Valor) Then
-            Return CStr(CDbl(Valor))
+            Return CDbl(Valor)
         End If
-        Return Defecto
+        Return CDbl(Defecto)
     End Function
 
     ''' <summary>

@@ -14,6 +14,13 @@ Module Utilidades
     End Function
 
     ''' <summary>
+    ''' Campo libre de un registro de ancho fijo: Longitud espacios.
+    ''' </summary>
+    Public Function Libre(ByVal Longitud As Integer) As String
+        Return Space(Longitud)
+    End Function
+
+    ''' <summary>
     ''' Código con ceros a la izquierda hasta Longitud ("1" con 2 da "01").
     ''' </summary>
     Public Function Rellena(ByVal Texto As String, ByVal Longitud As Integer) As String

@@ -157,7 +157,7 @@ Public Class dlgAsociarFactura
     End Sub
 
     Private Sub txtCliente_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCliente.TextChanged
-        Call FormatoTextBox(sender, TiposDatos.Alfanumerico)
+        Call FormatoTextBox(sender, TextBoxFormat.Texto)
 
         ' The timer is restarted on every keystroke, so the reload runs 200 ms after the last
         ' change.

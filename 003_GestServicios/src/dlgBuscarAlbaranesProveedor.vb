@@ -86,7 +86,7 @@ Public Class dlgBuscarAlbaranesProveedor
     End Sub
 
     Private Sub txtCodigo_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCodigo.TextChanged
-        FormatoTextBox(sender, TextBoxFormat.MayusculasMinusculas)
+        FormatoTextBox(sender, TextBoxFormat.Texto)
         IniciaTimer()
     End Sub
 

@@ -235,20 +235,20 @@ Public Class dlgMarcas
         FormatoTextBox(sender, 1)
     End Sub
     Private Sub txtNombre_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtNombre.TextChanged
-        FormatoTextBox(sender, Tipo.Descripcion)
+        FormatoTextBox(sender, TextBoxFormat.Texto)
     End Sub
     Private Sub txtCargo_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
-        FormatoTextBox(sender, Tipo.Descripcion)
+        FormatoTextBox(sender, TextBoxFormat.Texto)
     End Sub
     Private Sub txtEMail_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
-        FormatoTextBox(sender, Tipo.Descripcion)
+        FormatoTextBox(sender, TextBoxFormat.Texto)
     End Sub
 
     Private Sub txtTelefono_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         FormatoTextBox(sender, 1)
     End Sub
     Private Sub txtObservaciones_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
-        FormatoTextBox(sender, Tipo.Descripcion)
+        FormatoTextBox(sender, TextBoxFormat.Texto)
     End Sub
 
 
@@ -421,10 +421,10 @@ Public Class dlgMarcas
     End Sub
 
     Private Sub txtObservaciones_TextChanged_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtObservaciones.TextChanged
-        FormatoTextBox(sender, Tipo.Descripcion)
+        FormatoTextBox(sender, TextBoxFormat.Texto)
     End Sub
 
     Private Sub txtCodigo_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCodigo.TextChanged
-        FormatoTextBox(sender, Tipo.Numerico)
+        FormatoTextBox(sender, TextBoxFormat.Codigo)
     End Sub
 End Class

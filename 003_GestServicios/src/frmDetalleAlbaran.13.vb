@@ -374,7 +374,7 @@ Partial Public Class frmDetalleAlbaran
 
   ' Controlar el cambio de número de albaran (manual)
   Private Sub txtNManual_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtNManual.TextChanged
-    FormatoTextBox(sender, Numeros.CodigoArticulo)
+    FormatoTextBox(sender, TextBoxFormat.Codigo)
   End Sub
 
   ' Controlar el cambio de serie del albaran
@@ -397,14 +397,14 @@ Partial Public Class frmDetalleAlbaran
     CambiarValoracion()
   End Sub
   Private Sub txtNCliente_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtNCliente.TextChanged
-    FormatoTextBox(sender, Numeros.Cliente)
+    FormatoTextBox(sender, TextBoxFormat.Codigo)
   End Sub
   Private Sub txtCliente_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCliente.TextChanged
-    FormatoTextBox(sender, Textos.CamposTexto255)
+    FormatoTextBox(sender, TextBoxFormat.Texto)
   End Sub
 
   Private Sub txtObservaciones_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtObservaciones.TextChanged
-    FormatoTextBox(sender, Textos.CamposTexto255)
+    FormatoTextBox(sender, TextBoxFormat.Texto)
   End Sub
 
   Private Sub btnPernoctas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSuplementos.Click

@@ -21,7 +21,7 @@ Partial Public Class frmDetalleAlbaran
             ' Repairs and repair notices do not recalculate chValorado. Its previous value stays.
             Dim dlg As New dlgBuscador
             dlg.Owner = Me
-            dlg.TipoBuscador = TipoDatos.Reparacion
+            dlg.TipoBuscador = TipoBuscador.Reparaciones
             dlg.Cargar = False
             dlg.ShowDialog()
             If dlg.Codigo <> "" Then
@@ -32,7 +32,7 @@ Partial Public Class frmDetalleAlbaran
         ElseIf rbAviso.Checked Then
             Dim dlg As New dlgBuscador
             dlg.Owner = Me
-            dlg.TipoBuscador = TipoDatos.AvisoReparacion
+            dlg.TipoBuscador = TipoBuscador.Avisos
             dlg.Cargar = False
             dlg.ShowDialog()
             If dlg.Codigo <> "" Then

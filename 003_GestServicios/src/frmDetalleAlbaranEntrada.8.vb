@@ -266,7 +266,7 @@ Partial Public Class frmDetalleAlbaranEntrada
                 ' before.
                 Case cBoton.Name 'En el caso de estar en el botón no hacemos nada
                 Case Else
-                    ' Any remaining column is treated as an integer field.
+                    ' Any remaining column is treated as a number field.
                     TextodgConceptos = DirectCast(e.Control, DataGridViewTextBoxEditingControl)
                     TextodgConceptos.AutoCompleteMode = AutoCompleteMode.None
                     AddHandler TextodgConceptos.TextChanged, AddressOf TextodgNumeroConceptos_TextChanged
@@ -276,11 +276,11 @@ Partial Public Class frmDetalleAlbaranEntrada
 
 
     Private Sub TextodgNumeroConceptos_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        FormatoTextBox(sender, TipoNumero.Entero_6)
+        FormatoTextBox(sender, TextBoxFormat.Numero)
     End Sub
 
     Private Sub TextodgTextoConceptos_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        FormatoTextBox(sender, TipoNumero.Texto_55)
+        FormatoTextBox(sender, TextBoxFormat.Texto)
     End Sub
 
     Private Sub dgConceptos_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgConceptos.CellContentClick

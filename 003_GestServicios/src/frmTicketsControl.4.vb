@@ -71,7 +71,7 @@ Partial Public Class frmTicketsControl
     End Sub
 
     Private Sub txtCliente_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCliente.TextChanged
-        FormatoTextBox(sender, TipoForm.Facturas)
+        FormatoTextBox(sender, TextBoxFormat.Texto)
         Filtro = " AND CabTicket.Cliente LIKE '" & Replace(txtCliente.Text, "'", "''") & "%'"
         ' Client codes are looked up only at exactly 5 characters. Any other length blanks the
         ' name.
@@ -83,7 +83,7 @@ Partial Public Class frmTicketsControl
     End Sub
 
     Private Sub txtTicket_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTicket.TextChanged
-        FormatoTextBox(sender, TipoForm.Tickets)
+        FormatoTextBox(sender, TextBoxFormat.Texto)
         Filtro = " AND CabTicket.Nticket LIKE '" & Replace(txtTicket.Text, "'", "''") & "%'"
     End Sub
 
