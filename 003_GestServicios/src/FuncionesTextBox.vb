@@ -2,7 +2,7 @@
 ''' Funciones de los cuadros de texto de fechas e importes y de los campos obligatorios. El formato
 ''' de lo que se escribe (FormatoTextBox) está en ModuloComun.
 ''' </summary>
-Module FuncionesTextBox
+Public Module FuncionesTextBox
 
     ''' <summary>
     ''' Formatos de FormatoTextBox: Codigo sólo dígitos, Numero número con decimales y signo,

@@ -2,7 +2,7 @@
 ''' Utilidades de texto: campos de ancho fijo de los ficheros bancarios y de los tickets, y el
 ''' importe en letra de los recibos.
 ''' </summary>
-Module Utilidades
+Public Module Utilidades
 
     ''' <summary>
     ''' Campo alfanumérico de ancho fijo: el texto alineado a la izquierda y rellenado con Caracter
