@@ -30,7 +30,9 @@ Public Class CeldaFecha
 
     Public Overrides Sub InitializeEditingControl(ByVal rowIndex As Integer, ByVal initialFormattedValue As Object, ByVal dataGridViewCellStyle As DataGridViewCellStyle)
         MyBase.InitializeEditingControl(rowIndex, initialFormattedValue, dataGridViewCellStyle)
-        Dim Calendario As CalendarioCelda = CType(DataGridView.EditingControl, CalendarioCelda)
+        ' Bajo Mono la celda de texto pone siempre su propio cuadro de texto: la fecha se escribe.
+        Dim Calendario As CalendarioCelda = TryCast(DataGridView.EditingControl, CalendarioCelda)
+        If Calendario Is Nothing Then Exit Sub
         If IsDate(Me.Value) Then
             Calendario.Value = CDate(Me.Value)
         Else

@@ -150,6 +150,24 @@ Public Class FuncionesTests
     End Sub
 
     <Fact>
+    Public Sub FechaDeVencimientoEditadaEnLaRejilla()
+        ' The due-date column of the invoice forms keeps the date as dd/MM/yyyy text. Under Mono the
+        ' text cell edits with its own text box, where the date is typed.
+        Using Formulario As New Form, Rejilla As New DataGridView
+            Rejilla.Columns.Add(New DataGridDatePickerColumna)
+            Formulario.Controls.Add(Rejilla)
+            Formulario.Show()
+            Rejilla.Rows.Add("01/02/2024")
+            Rejilla.CurrentCell = Rejilla.Rows(0).Cells(0)
+            Assert.True(Rejilla.BeginEdit(True))
+            Rejilla.EditingControl.Text = "15/03/2024"
+            Rejilla.NotifyCurrentCellDirty(True)
+            Assert.True(Rejilla.EndEdit())
+            Assert.Equal("15/03/2024", Rejilla.Rows(0).Cells(0).Value)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ModulosSegunLosPermisosDelUsuario()
         Dim Permisos As New DataTable
         Permisos.Columns.Add("ID")
