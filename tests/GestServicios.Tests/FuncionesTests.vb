@@ -168,6 +168,18 @@ Public Class FuncionesTests
     End Sub
 
     <Fact>
+    Public Sub TextoEnBrutoALaImpresoraPorSuNombre()
+        ' Tickets and dot-matrix delivery notes: the bytes reach the printer as they are (one byte
+        ' a character, control codes included), here through the winspool stand-in's file.
+        Dim Carpeta As String = IO.Path.Combine(IO.Path.GetTempPath(), "impresoras" & Guid.NewGuid().ToString("N"))
+        Environment.SetEnvironmentVariable("NORNELOR_DISPOSITIVOS", Carpeta)
+        Assert.True(ModuloComun.RawPrinterHelper.SendStringToPrinter("EPSON LX", "Albaran: 1" & vbCrLf))
+        Assert.True(ModuloComun.RawPrinterHelper.SendStringToPrinter("EPSON LX", Chr(27) & "i" & ModuloComun.QuitarAcentos("Cañería")))
+        Assert.Equal(System.Text.Encoding.ASCII.GetBytes("Albaran: 1" & vbCrLf & Chr(27) & "iCaneria"), IO.File.ReadAllBytes(IO.Path.Combine(Carpeta, "EPSON LX.prn")))
+        IO.Directory.Delete(Carpeta, True)
+    End Sub
+
+    <Fact>
     Public Sub ModulosSegunLosPermisosDelUsuario()
         Dim Permisos As New DataTable
         Permisos.Columns.Add("ID")
