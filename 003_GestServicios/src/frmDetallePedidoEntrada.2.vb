@@ -217,7 +217,7 @@ Partial Public Class frmDetallePedidoEntrada
 
 
 
-    Public Sub Enviar()
+    Public Sub Enviar(Optional ByVal SoloImprimir As Boolean = False, Optional ByVal Previsualizar As Boolean = False)
 
         'creamos nuevas instancias de los objetos
         Dim rptPedido As New ReportDocument
@@ -308,7 +308,12 @@ Partial Public Class frmDetallePedidoEntrada
             rptPedidoSinValorar.SetDataSource(Imp)
         End If
 
-        If opFax.Checked Then
+        If Previsualizar Then
+            Dim Visor As New frmImprimir
+            Visor.Text = "Vista Previa - Pedido " & NPedido
+            Visor.Impresora.ReportSource = IIf(Valorado, rptPedido, rptPedidoSinValorar)
+            Visor.ShowDialog()
+        ElseIf opFax.Checked And Not SoloImprimir Then
 
             Dim Encontrada As Boolean = False
             ' The configured fax printer must match an installed printer name exactly.
@@ -328,7 +333,7 @@ Partial Public Class frmDetallePedidoEntrada
                     rptPedidoSinValorar.PrintToPrinter(1, True, 1, 99)
                 End If
             End If
-        ElseIf opEMail.Checked Then
+        ElseIf opEMail.Checked And Not SoloImprimir Then
             Dim dlgCorreo As New dlgCorreo
             ' Archivos has two slots, and only the first is filled.
             Dim Archivos(1) As String
@@ -370,5 +375,31 @@ Partial Public Class frmDetallePedidoEntrada
             End If
         End If
     End Sub
+
+    ''' <summary>
+    ''' Imprime el pedido guardado en la impresora general, o lo enseña en la vista previa.
+    ''' </summary>
+    Private Sub imprimir(ByVal Previsualizar As Boolean)
+        Enviar(True, Previsualizar)
+    End Sub
+
+    ''' <summary>
+    ''' El logo ajustado, sin deformarlo, a un recuadro de Ancho x Alto puntos a la resolución dada,
+    ''' en PNG para la cabecera del informe. Sin imagen, un solo byte a cero.
+    ''' </summary>
+    Private Function AdaptarImagenImpresion(ByVal Imagen As Image, ByVal Ancho As Integer, ByVal Alto As Integer, ByVal ResolucionX As Integer, ByVal ResolucionY As Integer) As Byte()
+        If Imagen Is Nothing Then Return New Byte(0) {}
+        Dim Escala As Double = Math.Min(Ancho / Imagen.Width, Alto / Imagen.Height)
+        Using Ajustada As New Bitmap(Math.Max(1, CInt(Imagen.Width * Escala)), Math.Max(1, CInt(Imagen.Height * Escala)))
+            Ajustada.SetResolution(ResolucionX, ResolucionY)
+            Using Grafico As Graphics = Graphics.FromImage(Ajustada)
+                Grafico.DrawImage(Imagen, 0, 0, Ajustada.Width, Ajustada.Height)
+            End Using
+            Using Salida As New System.IO.MemoryStream
+                Ajustada.Save(Salida, System.Drawing.Imaging.ImageFormat.Png)
+                Return Salida.ToArray()
+            End Using
+        End Using
+    End Function
 
 End Class

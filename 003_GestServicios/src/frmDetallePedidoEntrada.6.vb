@@ -1,11 +1,13 @@
 Partial Public Class frmDetallePedidoEntrada
     Inherits System.Windows.Forms.Form
 
+#If False Then ' repite TextoSQL de frmDetallePedidoEntrada.3.vb
     Private Function TextoSQL(ByVal Valor As Object) As String
         ' Doubles single quotes so the value stays inside a SQL string literal, e.g. a'b becomes
         ' a''b. A Nothing value becomes an empty string.
         Return Replace(CStr(Valor & ""), "'", "''")
     End Function
+#End If
 
     Private Sub dgConceptos_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgConceptos.CellEndEdit
 

@@ -13,6 +13,7 @@ Partial Class frmDetallePedidoEntrada
     Friend WithEvents cDto As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents cImporte As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents tmrEscaner As System.Windows.Forms.Timer
+    Private Shared __ENCList As New List(Of WeakReference)
 
     Public Sub New()
         MyBase.New()

@@ -38,6 +38,10 @@ Public Class frmFacturasProveedor
     ''' ready. The first fill comes from the Activated timer.
     ''' </summary>
     Private bloqueo As Boolean
+    ''' <summary>
+    ''' Las facturas y los pagos de la última carga de la lista, para ImprimirFacturas.
+    ''' </summary>
+    Private FacturasListado, PagosListado As DataSet
 
 #Region " Métodos "
 
@@ -255,6 +259,7 @@ Public Class frmFacturasProveedor
         " FROM FacturasProveedor INNER JOIN Proveedores ON FacturasProveedor.NProveedor = Proveedores.NProveedor  WHERE 1=1 " & Filtro & " ORDER BY NFactura"
         ' ----- Ejecuto la consulta
         ConsultaSQL(SQL, TablaFacturas)
+        FacturasListado = TablaFacturas
         ' Sums only paid due dates per invoice. Proveedores and FacturasProveedor are joined
         ' because Filtro refers to columns from both tables.
         ConsultaSQL("SELECT VencimientosFacturasProveedor.NFactura,SUM(VencimientosFacturasProveedor.Total) as Total FROM VencimientosFacturasProveedor " & _
@@ -262,6 +267,7 @@ Public Class frmFacturasProveedor
                     "INNER JOIN Proveedores ON Proveedores.NProveedor=FacturasProveedor.NProveedor " &
                    "WHERE VencimientosFacturasProveedor.Cobrado=1 " & Filtro & " GROUP BY VencimientosFacturasProveedor.NFactura", TablaVencimientos)
 
+        PagosListado = TablaVencimientos
         ' Rows.Find needs a primary key, and the key is set only when rows exist. The same Count
         ' check guards the Find below.
         If TablaVencimientos.Tables(0).Rows.Count > 0 Then
@@ -801,6 +807,42 @@ Public Class frmFacturasProveedor
 
     Private Sub btnImprimir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImprimir.Click
         ImprimirFacturas()
+    End Sub
+
+    ''' <summary>
+    ''' Listado de las facturas que enseña la lista, con su base, IVA, total, lo pagado y lo
+    ''' pendiente, en la vista previa. Lo pagado se cuenta como en RedibujaTabla.
+    ''' </summary>
+    Private Sub ImprimirFacturas()
+        If FacturasListado Is Nothing Then Exit Sub
+        Dim Ds As New DatosImp
+        Dim Condiciones As String = IIf(Archivado, "Facturas de proveedor archivadas", "Facturas de proveedor") & vbCrLf
+        If chCliente.Checked And txtCliente.Text <> "" Then Condiciones += "Proveedor : " & txtCliente.Text & vbCrLf
+        If chFechaInicio.Checked Then Condiciones += "Fechas entre " & dtDesde.Value.ToShortDateString & " y " & dtHasta.Value.ToShortDateString & vbCrLf
+        If chCodigo.Checked Then Condiciones += "Código : " & txtCodigo.Text & vbCrLf
+        If chFactProveedor.Checked Then Condiciones += "Fact. proveedor : " & txtFactProveedor.Text & vbCrLf
+        If chOrden.Checked Then Condiciones += "Orden : " & lbAsuntoOrden.Text & vbCrLf
+        If chContabilidad.Checked Then Condiciones += IIf(opContabilizadas.Checked, "Contabilizadas", "No contabilizadas") & vbCrLf
+
+        For Each Registro As DataRow In FacturasListado.Tables(0).Rows
+            Dim Total As Double = ExtraeCampo(Registro("Total"), 0)
+            Dim Pagado As Double = 0
+            Dim Pago As DataRow = Nothing
+            If PagosListado.Tables(0).Rows.Count > 0 Then Pago = PagosListado.Tables(0).Rows.Find(ExtraeCampo(Registro("NFactura"), ""))
+            If Pago IsNot Nothing Then
+                Pagado = ExtraeCampo(Pago("Total"), 0)
+            ElseIf ExtraeCampo(Registro("Cobrada"), "") = "Sí" Then
+                Pagado = Total
+            End If
+            Ds.ListadoFacturasClientes.AddListadoFacturasClientesRow(ExtraeCampo(Registro("NFactura"), ""), ExtraeCampo(Registro("Fecha"), Nothing), "", ExtraeCampo(Registro("Proveedor"), ""), ExtraeCampo(Registro("BaseImponible"), 0), "", ExtraeCampo(Registro("ImporteIva"), 0), Total, Condiciones, Pagado, Total - Pagado, "", ExtraeCampo(Registro("FacturaProveedor"), ""), "")
+        Next
+
+        Dim Listado As New CrystalDecisions.CrystalReports.Engine.ReportDocument
+        Listado.SetDataSource(Ds)
+        Dim Visor As New frmImprimir
+        Visor.Text = "Vista Previa - Facturas de proveedor"
+        Visor.Impresora.ReportSource = Listado
+        Visor.ShowDialog()
     End Sub
 
     Private Sub chContabilizadas_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
