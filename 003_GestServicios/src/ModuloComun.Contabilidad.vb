@@ -57,7 +57,8 @@ Partial Module ModuloComun
         Try
             Dim Cfg As DataRow = FilaConfiguracion("SELECT * FROM Subcuentas")
             Dim PorArticulo As Boolean = ExtraeCampo(FilaConfiguracion("SELECT * FROM ConfigContabilidad")("TipoContabVentas"), 0) = 1
-            For Each Elemento As ListViewItem In TablaI.CheckedItems
+            For Each Elemento As ListViewItem In TablaI.Items
+                If Not Elemento.Checked Then Continue For
                 Dim NFactura As String = Elemento.Text
                 Dim Datos As DataTable = ConsultaSQLParametros("SELECT Facturas.*, Clientes.Nombre AS NombreCliente, Clientes.CodContable FROM Facturas INNER JOIN Clientes ON Facturas.NCliente = Clientes.NCliente WHERE Facturas.NFactura=@p0", NFactura)
                 If Datos.Rows.Count = 0 Then Continue For
@@ -74,7 +75,7 @@ Partial Module ModuloComun
                     Dim Concepto As String = ConceptoContable(Iva("Comentario"), NFactura, Cliente)
                     Dim Cuota As Double = ExtraeCampo(Iva("CuotaIva"), 0)
                     Dim CuotaRecargo As Double = ExtraeCampo(Iva("CuotaRecargo"), 0)
-                    If Cuota <> 0 Then AñadirApunte(Impuestos, Asiento, Fecha, ExigirSubcuenta(Iva("Subcuenta"), "el tipo de IVA " & ExtraeCampo(Iva("TipoIva"), "")), -Cuota, Concepto, NFactura, CuentaCliente, ExtraeCampo(Iva("BaseImponible"), 0), ExtraeCampo(Iva("Valor"), 0), ExtraeCampo(Iva("ValorRecargo"), 0))
+                    If Cuota <> 0 Then AñadirApunte(Impuestos, Asiento, Fecha, ExigirSubcuenta(Iva("Subcuenta"), "el tipo de IVA " & ExtraeCampo(Iva("TipoIva"), "")), -Cuota, Concepto, NFactura, CuentaCliente, ExtraeCampo(Iva("BaseImponible"), 0), ExtraeCampo(Iva("Valor"), 0), IIf(CuotaRecargo = 0, 0, ExtraeCampo(Iva("ValorRecargo"), 0)))
                     If CuotaRecargo <> 0 Then AñadirApunte(Impuestos, Asiento, Fecha, ExigirSubcuenta(Iva("SubcuentaRecargo"), "el recargo del tipo de IVA " & ExtraeCampo(Iva("TipoIva"), "")), -CuotaRecargo, Concepto, NFactura, CuentaCliente)
                     Ventas = Ventas - Cuota - CuotaRecargo
                 Next
@@ -154,7 +155,8 @@ Partial Module ModuloComun
         Dim Marcados As New List(Of Object())
         Try
             Dim Cfg As DataRow = FilaConfiguracion("SELECT * FROM Subcuentas")
-            For Each Elemento As ListViewItem In TablaI.CheckedItems
+            For Each Elemento As ListViewItem In TablaI.Items
+                If Not Elemento.Checked Then Continue For
                 Dim Vto As DataRow = FilaConfiguracion("SELECT VencimientosFacturas.*, Clientes.Nombre AS NombreCliente, Clientes.CodContable, Clientes.CuentaNormaBancaria FROM VencimientosFacturas INNER JOIN Facturas ON VencimientosFacturas.NFactura = Facturas.NFactura INNER JOIN Clientes ON Facturas.NCliente = Clientes.NCliente WHERE VencimientosFacturas.NFactura=@p0 AND VencimientosFacturas.Numero=@p1", Elemento.Text, Elemento.SubItems(5).Text)
                 If IsDBNull(Vto("NFactura")) Then Continue For
                 Dim Cliente As String = ExtraeCampo(Vto("NombreCliente"), "")
@@ -210,7 +212,8 @@ Partial Module ModuloComun
         Dim Marcados As New List(Of Object())
         Try
             Dim Cfg As DataRow = FilaConfiguracion("SELECT * FROM Subcuentas")
-            For Each Elemento As ListViewItem In TablaI.CheckedItems
+            For Each Elemento As ListViewItem In TablaI.Items
+                If Not Elemento.Checked Then Continue For
                 Dim NFactura As String = Elemento.Text
                 For Each Dev As DataRow In ConsultaSQLParametros("SELECT DevolucionesVencimientos.*, VencimientosFacturas.Total, Clientes.Nombre AS NombreCliente, Clientes.CodContable, Clientes.CodContableDev FROM DevolucionesVencimientos INNER JOIN VencimientosFacturas ON DevolucionesVencimientos.NFactura = VencimientosFacturas.NFactura AND DevolucionesVencimientos.NVto = VencimientosFacturas.Numero INNER JOIN Facturas ON VencimientosFacturas.NFactura = Facturas.NFactura INNER JOIN Clientes ON Facturas.NCliente = Clientes.NCliente WHERE DevolucionesVencimientos.NFactura=@p0 AND DevolucionesVencimientos.NVto=@p1 AND isnull(DevolucionesVencimientos.Contabilizado,0)=0", NFactura, Elemento.SubItems(4).Text).Rows
                     Dim Cliente As String = ExtraeCampo(Dev("NombreCliente"), "")
@@ -259,7 +262,8 @@ Partial Module ModuloComun
         Dim Marcadas As New List(Of String)
         Try
             Dim Cfg As DataRow = FilaConfiguracion("SELECT * FROM Subcuentas")
-            For Each Elemento As ListViewItem In TablaI.CheckedItems
+            For Each Elemento As ListViewItem In TablaI.Items
+                If Not Elemento.Checked Then Continue For
                 Dim Fac As DataRow = FilaConfiguracion("SELECT FacturasProveedor.*, Proveedores.Nombre AS NombreProveedor, Proveedores.CodContable, Proveedores.NGasto AS GastoProveedor FROM FacturasProveedor INNER JOIN Proveedores ON FacturasProveedor.NProveedor = Proveedores.NProveedor WHERE FacturasProveedor.NFactura=@p0", Elemento.Text)
                 If IsDBNull(Fac("NFactura")) Then Continue For
                 Dim Proveedor As String = ExtraeCampo(Fac("NombreProveedor"), "")
@@ -284,7 +288,7 @@ Partial Module ModuloComun
                     Dim Concepto As String = ConceptoContable(Iva("ComentarioSop"), NFactura, Proveedor)
                     Dim Cuota As Double = ExtraeCampo(Iva("CuotaIva"), 0)
                     Dim CuotaRecargo As Double = ExtraeCampo(Iva("CuotaRecargo"), 0)
-                    If Cuota <> 0 Then AñadirApunte(Impuestos, Asiento, Fecha, ExigirSubcuenta(Iva("SubCuentaIVASoportado"), "el tipo de IVA " & ExtraeCampo(Iva("TipoIva"), "")), Cuota, Concepto, NFactura, CuentaProveedor, ExtraeCampo(Iva("BaseImponible"), 0), ExtraeCampo(Iva("Valor"), 0), ExtraeCampo(Iva("ValorRecargo"), 0))
+                    If Cuota <> 0 Then AñadirApunte(Impuestos, Asiento, Fecha, ExigirSubcuenta(Iva("SubCuentaIVASoportado"), "el tipo de IVA " & ExtraeCampo(Iva("TipoIva"), "")), Cuota, Concepto, NFactura, CuentaProveedor, ExtraeCampo(Iva("BaseImponible"), 0), ExtraeCampo(Iva("Valor"), 0), IIf(CuotaRecargo = 0, 0, ExtraeCampo(Iva("ValorRecargo"), 0)))
                     If CuotaRecargo <> 0 Then AñadirApunte(Impuestos, Asiento, Fecha, ExigirSubcuenta(Iva("SubcuentaRecargo"), "el recargo del tipo de IVA " & ExtraeCampo(Iva("TipoIva"), "")), CuotaRecargo, Concepto, NFactura, CuentaProveedor)
                     Gasto = Gasto - Cuota - CuotaRecargo
                 Next
@@ -354,7 +358,8 @@ Partial Module ModuloComun
         Dim Marcados As New List(Of Object())
         Try
             Dim Cfg As DataRow = FilaConfiguracion("SELECT * FROM Subcuentas")
-            For Each Elemento As ListViewItem In TablaI.CheckedItems
+            For Each Elemento As ListViewItem In TablaI.Items
+                If Not Elemento.Checked Then Continue For
                 Dim Vto As DataRow = FilaConfiguracion("SELECT VencimientosFacturasProveedor.*, FacturasProveedor.NumCont, Proveedores.Nombre AS NombreProveedor, Proveedores.CodContable FROM VencimientosFacturasProveedor INNER JOIN FacturasProveedor ON VencimientosFacturasProveedor.NFactura = FacturasProveedor.NFactura INNER JOIN Proveedores ON FacturasProveedor.NProveedor = Proveedores.NProveedor WHERE VencimientosFacturasProveedor.NFactura=@p0 AND VencimientosFacturasProveedor.Numero=@p1", Elemento.Text, Elemento.SubItems(4).Text)
                 If IsDBNull(Vto("NFactura")) Then Continue For
                 Dim Proveedor As String = ExtraeCampo(Vto("NombreProveedor"), "")
@@ -384,7 +389,8 @@ Partial Module ModuloComun
     ''' </summary>
     Public Function GenerarSubcuentas2(ByVal TablaI As ListView, ByVal Ruta As String) As String
         Dim f As New StreamWriter(Ruta, False, System.Text.Encoding.ASCII, 10000)
-        For Each Elemento As ListViewItem In TablaI.CheckedItems
+        For Each Elemento As ListViewItem In TablaI.Items
+            If Not Elemento.Checked Then Continue For
             Dim Pro As DataRow = FilaConfiguracion("SELECT Proveedores.* FROM FacturasProveedor INNER JOIN Proveedores ON FacturasProveedor.NProveedor = Proveedores.NProveedor WHERE FacturasProveedor.NFactura=@p0", Elemento.Text)
             If Not IsDBNull(Pro("NProveedor")) Then
                 f.WriteLine(CampoFijo(ExtraeCampo(Pro("CodContable"), ""), 12) & CampoFijo(QuitaAcentos(ExtraeCampo(Pro("Nombre"), "")), 40) & CampoFijo(ExtraeCampo(Pro("CIF"), ""), 15) & _
@@ -410,7 +416,8 @@ Partial Module ModuloComun
         Try
             Dim Cfg As DataRow = FilaConfiguracion("SELECT * FROM Subcuentas")
             Dim CuentaVentas As DataRow = FilaConfiguracion("SELECT * FROM SubcuentasVentas WHERE Codigo=@p0", ExtraeCampo(Cfg("NCuentaVentasTPV"), 0).ToString)
-            For Each Elemento As ListViewItem In TablaI.CheckedItems
+            For Each Elemento As ListViewItem In TablaI.Items
+                If Not Elemento.Checked Then Continue For
                 Dim NTicket As String = Elemento.SubItems(1).Text
                 Dim Tic As DataRow = FilaConfiguracion("SELECT CabTicket.*, Clientes.Nombre AS NombreCliente, Clientes.CodContable FROM CabTicket LEFT OUTER JOIN Clientes ON CabTicket.Cliente = Clientes.NCliente WHERE CabTicket.NTicket=@p0", NTicket)
                 If IsDBNull(Tic("NTicket")) Then Continue For
@@ -472,7 +479,8 @@ Partial Module ModuloComun
             Dim CuentaVentas As DataRow = FilaConfiguracion("SELECT * FROM SubcuentasVentas WHERE Codigo=@p0", ExtraeCampo(Cfg("NCuentaVentasTPV"), 0).ToString)
             Dim Tipo As DataRow = FilaConfiguracion("SELECT * FROM TiposIVA WHERE NIVA=@p0", TipoIva.ToString)
             Dim Valor As Double = ExtraeCampo(Tipo("Valor"), 0)
-            For Each Elemento As ListViewItem In TablaI.CheckedItems
+            For Each Elemento As ListViewItem In TablaI.Items
+                If Not Elemento.Checked Then Continue For
                 Dim Movimiento As String = Elemento.SubItems(1).Text
                 Dim Total As Double = TextoNumerico(Elemento.SubItems(7).Text, 0)
                 Dim Base As Double = Math.Round(Total / (1 + Valor / 100), 2)
