@@ -49,7 +49,8 @@ Partial Module ModuloComun
     ''' al haber por la base, el IVA y el recargo de cada tipo de IvaFactura al haber y la
     ''' retención al debe. La subcuenta de ventas es la de la serie (la primera letra del número)
     ''' o, contabilizando por artículo (TipoContabVentas 1), la de cada línea repartiendo la base;
-    ''' si no hay, la de la factura y por último NCuentaVentas.
+    ''' si no hay, la de la factura y por último NCuentaVentas; una cuenta sin subcuenta usa la de
+    ''' ventas de Subcuentas (dlgSubCuentas).
     ''' </summary>
     Private Function ContabilizarEmitidas(ByVal TablaI As ListView, ByVal Ruta As String, ByVal RutaComentarios As String, ByVal A3 As Boolean) As String
         Dim Apuntes As New List(Of ApunteContable)
@@ -104,6 +105,7 @@ Partial Module ModuloComun
                 AñadirApunte(Apuntes, Asiento, Fecha, CuentaCliente, ExtraeCampo(Fac("Total"), 0), ConceptoContable(Cfg("ComCliEmitidas"), NFactura, Cliente), NFactura, ExtraeCampo(CuentaVentas("Subcuenta"), ""))
                 For Each Parte As KeyValuePair(Of String, Double) In Partes
                     CuentaVentas = FilaConfiguracion("SELECT * FROM SubcuentasVentas WHERE Codigo=@p0", Parte.Key)
+                    If ExtraeCampo(CuentaVentas("Subcuenta"), "") = "" Then CuentaVentas("Subcuenta") = Cfg("Ventas")
                     AñadirApunte(Apuntes, Asiento, Fecha, ExigirSubcuenta(CuentaVentas("Subcuenta"), "la cuenta de ventas de la factura " & NFactura), -Parte.Value, ConceptoContable(CuentaVentas("Comentario"), NFactura, Cliente), NFactura, CuentaCliente)
                 Next
                 Apuntes.AddRange(Impuestos)
@@ -147,7 +149,7 @@ Partial Module ModuloComun
 
     ''' <summary>
     ''' Por vencimiento cobrado (factura en la primera columna, número en la sexta): la caja
-    ''' (SubCobros) al debe y el cliente al haber. Un vencimiento de remesa (clase 2) de un cliente
+    ''' (SubCobros, o Cobro) al debe y el cliente al haber. Un vencimiento de remesa (clase 2) de un cliente
     ''' con cuenta de norma bancaria va a esa cuenta, con los comentarios de la norma 19, 58 u otra.
     ''' </summary>
     Private Function ContabilizarCobros(ByVal TablaI As ListView, ByVal Ruta As String, ByVal RutaComentarios As String, ByVal A3 As Boolean) As String
@@ -161,7 +163,7 @@ Partial Module ModuloComun
                 If IsDBNull(Vto("NFactura")) Then Continue For
                 Dim Cliente As String = ExtraeCampo(Vto("NombreCliente"), "")
                 Dim CuentaCliente As String = ExigirSubcuenta(Vto("CodContable"), "el cliente " & Cliente)
-                Dim Cuenta As Object = Cfg("SubCobros")
+                Dim Cuenta As Object = IIf(ExtraeCampo(Cfg("SubCobros"), "") = "", Cfg("Cobro"), Cfg("SubCobros"))
                 Dim Comentario As Object = Cfg("ComCobro")
                 Dim ComentarioCliente As Object = Cfg("ComCliCobros")
                 If ExtraeCampo(Vto("Clase"), 0) = 2 And ExtraeCampo(Vto("CuentaNormaBancaria"), "") <> "" Then

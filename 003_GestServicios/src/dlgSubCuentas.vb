@@ -99,8 +99,9 @@ Partial Public Class dlgSubCuentas
                                         MsgBox("La subcuenta empleada para el cobro en efectivo debe tener " & Me.DigitosSubCuenta & " dígitos", MsgBoxStyle.Exclamation)
                                         Me.txtCobro.Focus()
                                     Else
-                                        ' The dialog closes only after all eight codes have
-                                        ' passed.
+                                        ' The dialog saves and closes only after all eight
+                                        ' codes have passed.
+                                        GuardarDatos()
                                         Me.Close()
                                     End If
 
@@ -115,6 +116,15 @@ Partial Public Class dlgSubCuentas
 
     End Sub
 	
+    ' Guarda las ocho subcuentas en la fila de Subcuentas, creándola si no la hay.
+    Private Sub GuardarDatos()
+        Dim dsDatos As DataSet
+        ConsultaSQL("SELECT Digitos FROM Subcuentas", dsDatos)
+        If dsDatos.Tables(0).Rows.Count = 0 Then EjecutaSQL("INSERT INTO Subcuentas (Digitos) VALUES (NULL)")
+        EjecutaSQLParametros("UPDATE Subcuentas SET Ventas=@p0, DtoVentas=@p1, Compras=@p2, DtoCompras=@p3, SuplidoCompras=@p4, DtoGastos=@p5, SuplidoGastos=@p6, Cobro=@p7", _
+                             txtVentas.Text, txtDto1.Text, txtCompras.Text, txtDto2.Text, txtGastos1.Text, txtDto3.Text, txtGastos2.Text, txtCobro.Text)
+    End Sub
+
 	Private Sub btnCancelar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelar.Click
         ' Closes without validating and without changing Aceptar.
         Me.Close()

@@ -432,7 +432,7 @@ Partial Public Class frmContabilidad
                 'Devoluciones Cobros
                 NFacturas = TablaLog.SelectedItems(0).SubItems(3).Text.Replace("'", "''")
                 For ii = 0 To NFacturas.Split(",").Length - 1
-                    EjecutaSQL("UPDATE DevolucionesVencimientos SET Contabilizado='0' WHERE NFactura='" & NFacturas.Split(",")(ii).Split("/")(0) & "' and Numero='" & NFacturas.Split(",")(ii).Split("/")(1) & "'")
+                    EjecutaSQL("UPDATE DevolucionesVencimientos SET Contabilizado='0' WHERE NFactura='" & NFacturas.Split(",")(ii).Split("/")(0) & "' and NVto='" & NFacturas.Split(",")(ii).Split("/")(1) & "'")
                 Next
                 Filtrar5()
             End If
