@@ -470,7 +470,7 @@ Partial Module ModuloComun
 
     ''' <summary>
     ''' Por cierre de caja (movimiento en la segunda columna, importe en la octava): SubCierres al
-    ''' debe y las ventas del TPV al haber, con el IVA del tipo TipoIva (NIVA) desglosado. Serie,
+    ''' debe y las ventas del TPV al haber, con el IVA del tipo TipoIva (NIVA con dos cifras) desglosado. Serie,
     ''' Cajon y Terminal son los filtros de la lista, que identifican el movimiento.
     ''' </summary>
     Public Function ContabilizarCierres(ByVal TablaI As ListView, ByVal Ruta As String, ByVal RutaComentarios As String, ByVal TipoIva As Integer, ByVal Serie As String, ByVal Cajon As String, ByVal Terminal As String) As String
@@ -479,7 +479,7 @@ Partial Module ModuloComun
         Try
             Dim Cfg As DataRow = FilaConfiguracion("SELECT * FROM Subcuentas")
             Dim CuentaVentas As DataRow = FilaConfiguracion("SELECT * FROM SubcuentasVentas WHERE Codigo=@p0", ExtraeCampo(Cfg("NCuentaVentasTPV"), 0).ToString)
-            Dim Tipo As DataRow = FilaConfiguracion("SELECT * FROM TiposIVA WHERE NIVA=@p0", TipoIva.ToString)
+            Dim Tipo As DataRow = FilaConfiguracion("SELECT * FROM TiposIVA WHERE NIVA=@p0", Format(TipoIva, "00"))
             Dim Valor As Double = ExtraeCampo(Tipo("Valor"), 0)
             For Each Elemento As ListViewItem In TablaI.Items
                 If Not Elemento.Checked Then Continue For
