@@ -544,4 +544,21 @@ Public Class dlgBuscadorNumsSerie
     Private Sub btnImprimir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImprimir.Click
         Call Imprimir()
     End Sub
+
+    ''' <summary>
+    ''' Listado de los números de serie que muestra la tabla, con sus documentos y precios.
+    ''' </summary>
+    Private Sub Imprimir()
+        Dim Datos As New DatosImp
+        For Each fila As DataGridViewRow In dgConceptos.Rows
+            Datos.NumerosSerie.AddNumerosSerieRow("", "", CStr(fila.Cells(cArticulo.Name).Value), CStr(fila.Cells(cNumSerie.Name).Value), CInt(TextoNumerico(fila.Cells(cGarantia.Name).Value, 0)), CStr(fila.Cells(cComentario.Name).Value), CStr(fila.Cells(cNAlbaranS.Name).Value), CStr(fila.Cells(cNAlbaranE.Name).Value), CStr(fila.Cells(cNFacturaS.Name).Value), CStr(fila.Cells(cNFacturaE.Name).Value), CStr(fila.Cells(cTicket.Name).Value), TextoNumerico(fila.Cells(cPrecioCoste.Name).Value, 0), TextoNumerico(fila.Cells(cPrecio.Name).Value, 0))
+        Next
+
+        Dim Listado As New lstNumerosSerie
+        Listado.SetDataSource(Datos)
+        Dim Pantalla As New frmImprimir
+        Pantalla.Text = "Vista Previa"
+        Pantalla.Impresora.ReportSource = Listado
+        Pantalla.ShowDialog()
+    End Sub
 End Class

@@ -47,6 +47,7 @@ Partial Class dlgBuscadorOrdenes
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
         Me.btnCrearOrden = New System.Windows.Forms.Button()
         Me.btnCrearSuborden = New System.Windows.Forms.Button()
+        Me.btnVerOrden = New System.Windows.Forms.Button()
         Me.Tabla1.SuspendLayout()
         Me.Datos.SuspendLayout()
         Me.GroupBox1.SuspendLayout()
@@ -258,11 +259,23 @@ Partial Class dlgBuscadorOrdenes
         Me.btnCrearSuborden.Text = "Crear Suborden"
         Me.btnCrearSuborden.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
+        'btnVerOrden
+        '
+        Me.btnVerOrden.BackColor = System.Drawing.Color.White
+        Me.btnVerOrden.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnVerOrden.Location = New System.Drawing.Point(6, 453)
+        Me.btnVerOrden.Name = "btnVerOrden"
+        Me.btnVerOrden.Size = New System.Drawing.Size(100, 27)
+        Me.btnVerOrden.TabIndex = 153
+        Me.btnVerOrden.Text = "Ver Orden"
+        Me.btnVerOrden.UseVisualStyleBackColor = False
+        '
         'dlgBuscadorOrdenes
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(6, 14)
         Me.ClientSize = New System.Drawing.Size(702, 487)
         Me.ControlBox = False
+        Me.Controls.Add(Me.btnVerOrden)
         Me.Controls.Add(Me.GroupBox1)
         Me.Controls.Add(Me.btnAceptar)
         Me.Controls.Add(Me.btnCancelar)
@@ -296,4 +309,5 @@ Partial Class dlgBuscadorOrdenes
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents btnCrearOrden As System.Windows.Forms.Button
     Friend WithEvents btnCrearSuborden As System.Windows.Forms.Button
+    Friend WithEvents btnVerOrden As System.Windows.Forms.Button
 End Class

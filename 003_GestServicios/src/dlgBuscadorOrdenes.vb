@@ -210,4 +210,28 @@ Public Class dlgBuscadorOrdenes
         Asunto = ""
         Me.Close()
     End Sub
+    ''' <summary>
+    ''' Cierra el buscador y abre en su pestaña la orden (o suborden) elegida, para verla, modificarla
+    ''' o consultar sus resúmenes. El código de una suborden es "S" & NOrden & "/" & dos cifras.
+    ''' </summary>
+    Private Sub btnVerOrden_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnVerOrden.Click
+        If Tabla.SelectedItems.Count = 0 Then
+            MsgBox("Debe elegir una orden", MsgBoxStyle.Information)
+            Exit Sub
+        End If
+        Dim Codigo As String = Trim(Tabla.SelectedItems(0).Text)
+        Ok = False
+        Me.Close()
+        Dim frmDetalle As New frmDetalleOrden
+        If Mid(Codigo, 1, 1) = "S" Then
+            frmDetalle.Suborden = True
+            frmDetalle.NSuborden = Codigo
+            frmDetalle.NOrden = Mid(Codigo, 2, Len(Codigo) - 4)
+        Else
+            frmDetalle.NOrden = Codigo
+        End If
+        frmDetalle.WindowState = FormWindowState.Maximized
+        Principal.AbrirForm(frmDetalle, "Orden " & Codigo)
+    End Sub
+
 End Class

@@ -700,4 +700,67 @@ Public Class dlgResumenOrden
     Private Sub Tabla_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Tabla.CellContentClick
 
     End Sub
+
+    ''' <summary>
+    ''' Imprime las líneas de la tabla con el informe de la valoración elegida: neto, PVP, ambos o
+    ''' sin valorar. Previsualizar las enseña en frmImprimir; si no, van a la impresora que se elija.
+    ''' Con chImprimirAlbaranes cada línea lleva los albaranes de la orden en que aparece.
+    ''' </summary>
+    Private Sub Imprimir(ByVal Previsualizar As Boolean)
+        Dim Datos As New DatosImp
+        Dim Informe As CrystalDecisions.CrystalReports.Engine.ReportDocument
+        Dim Cliente, Asunto, Tipo, Fechas, Albaranes As String
+        Dim i As Integer
+
+        Dim DatosOrden As DataTable = ConsultaSQLParametros("SELECT Cliente, Asunto FROM Ordenes WHERE NOrden=@p0 UNION SELECT Ordenes.Cliente, SubOrdenes.Asunto FROM SubOrdenes INNER JOIN Ordenes ON SubOrdenes.NOrden=Ordenes.NOrden WHERE SubOrdenes.NSubOrden=@p0", NOrden)
+        If DatosOrden.Rows.Count > 0 Then
+            Cliente = ExtraeCampo(DatosOrden.Rows(0)("Cliente"), "")
+            Asunto = ExtraeCampo(DatosOrden.Rows(0)("Asunto"), "")
+        End If
+        If opMateriales.Checked Then
+            Tipo = "Materiales"
+        ElseIf opOperarios.Checked Then
+            Tipo = "Mano de Obra"
+        Else
+            Tipo = "Materiales y Mano de Obra"
+        End If
+        Fechas = ""
+        If chFecha.Checked Then Fechas = "Del " & dtDesde.Value.ToShortDateString & " al " & dtHasta.Value.ToShortDateString
+
+        For i = 0 To Tabla.Rows.Count - 1
+            Albaranes = ""
+            If chImprimirAlbaranes.Checked Then
+                Dim DatosAlbaranes As DataTable = ConsultaSQLParametros("SELECT DISTINCT Albaranes.NAlbaran FROM Albaranes LEFT OUTER JOIN DetalleAlbaran2 ON Albaranes.NAlbaran = DetalleAlbaran2.NAlbaran LEFT OUTER JOIN DetalleAlbaran ON Albaranes.NAlbaran = DetalleAlbaran.NAlbaran " & _
+                    "WHERE Albaranes.NOrden LIKE @p0 AND ((DetalleAlbaran.Referencia=@p1 AND DetalleAlbaran.Concepto=@p2) OR (DetalleAlbaran2.Referencia=@p1 AND DetalleAlbaran2.Operario=@p2)) ORDER BY Albaranes.NAlbaran", _
+                    IIf(chIncluir.Checked, "%" & NOrden & "%", NOrden), CStr(Tabla.Rows(i).Cells(cReferencia.Name).Value), CStr(Tabla.Rows(i).Cells(cConcepto.Name).Value))
+                For Each Albaran As DataRow In DatosAlbaranes.Rows
+                    Albaranes = Albaranes & IIf(Albaranes = "", "", ", ") & ExtraeCampo(Albaran("NAlbaran"), "")
+                Next
+            End If
+            With Tabla.Rows(i)
+                Datos.ResumenOrden.AddResumenOrdenRow(NOrden, CStr(.Cells(cCant.Name).Value), CStr(.Cells(cReferencia.Name).Value), CStr(.Cells(cConcepto.Name).Value), Fechas, TextoNumerico(.Cells(cNeto.Name).Value, 0), TextoNumerico(.Cells(cTotNeto.Name).Value, 0), TextoNumerico(.Cells(cPrecio.Name).Value, 0), TextoNumerico(.Cells(cTotal.Name).Value, 0), TextoNumerico(lbMargenEuros.Text, 0), TextoNumerico(lbMargenPorc.Text, 0), Tipo, Cliente, Asunto, Albaranes)
+            End With
+        Next
+
+        If chValorado.Checked And opNeto.Checked Then
+            Informe = New ResumenOrden
+        ElseIf chValorado.Checked And opPVP.Checked Then
+            Informe = New ResumenOrdenPVP
+        ElseIf chValorado.Checked And opNetoPVP.Checked Then
+            Informe = New ResumenOrdenAmbos
+        Else
+            Informe = New ResumenOrdenSinValorar
+        End If
+        Informe.SetDataSource(Datos)
+
+        If Previsualizar Then
+            Dim Pantalla As New frmImprimir
+            Pantalla.Text = "Vista Previa"
+            Pantalla.Impresora.ReportSource = Informe
+            Pantalla.ShowDialog()
+        ElseIf PrintDialog1.ShowDialog() = DialogResult.OK Then
+            Informe.PrintOptions.PrinterName = PrintDialog1.PrinterSettings.PrinterName
+            Informe.PrintToPrinter(PrintDialog1.PrinterSettings.Copies, False, 0, 0)
+        End If
+    End Sub
 End Class

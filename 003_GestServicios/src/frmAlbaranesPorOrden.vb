@@ -276,4 +276,50 @@ Public Class frmAlbaranesPorOrden
     Private Sub tabla3_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tabla3.DoubleClick
         btnVer.PerformClick()
     End Sub
+
+    ''' <summary>
+    ''' Abre el albarán elegido en la lista que se ve: el resumen (tabla3) o el desglose (tabla4).
+    ''' </summary>
+    Private Sub btnVer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim Lista As ListView = IIf(tabla4.Visible, tabla4, tabla3)
+        If Lista.SelectedItems.Count = 0 Then Exit Sub
+        Dim Elegido As ListViewItem = Lista.SelectedItems(0)
+        Dim f As New frmDetalleAlbaran
+        f.NAlbaran = Elegido.Text
+        f.WindowState = FormWindowState.Maximized
+        f.Archivado = (Elegido.Tag = "SI")
+        ' The invoice number is the last column of both lists.
+        f.Facturado = (Elegido.SubItems(Elegido.SubItems.Count - 1).Text <> "")
+        Principal.AbrirForm(f, "Albarán " & Elegido.Text)
+    End Sub
+
+    ''' <summary>
+    ''' Imprime las líneas de los albaranes de la lista, valoradas a PVP o a neto según la opción
+    ''' elegida, o sin valorar.
+    ''' </summary>
+    Private Sub Imprimir()
+        Dim Datos As New DatosImp
+        Dim Informe As CrystalDecisions.CrystalReports.Engine.ReportDocument
+        Dim Fechas As String = ""
+        If ckFecha2.Checked Then Fechas = "Del " & dtDesde2.Value.ToShortDateString & " al " & dtHasta2.Value.ToShortDateString
+
+        ' tabla4 columns: Albarán, Ref., Concepto, Cant., Precio, Neto, Desc., Dto. N., Imp., Imp. Neto, Factura.
+        For Each Linea As ListViewItem In tabla4.Items
+            Datos.ResumenOrden.AddResumenOrdenRow(nOrden, Linea.SubItems(3).Text, Linea.SubItems(1).Text, Linea.SubItems(2).Text, Fechas, TextoNumerico(Linea.SubItems(5).Text, 0), TextoNumerico(Linea.SubItems(9).Text, 0), TextoNumerico(Linea.SubItems(4).Text, 0), TextoNumerico(Linea.SubItems(8).Text, 0), 0, 0, "Albarán", Cliente, Orden, Linea.Text)
+        Next
+
+        If rbValoradoPVP.Checked Then
+            Informe = New ResumenOrdenPVP
+        ElseIf rbValoradoNeto.Checked Then
+            Informe = New ResumenOrden
+        Else
+            Informe = New lstResumenAlbOrdenesNV
+        End If
+        Informe.SetDataSource(Datos)
+
+        Dim Pantalla As New frmImprimir
+        Pantalla.Text = "Vista Previa"
+        Pantalla.Impresora.ReportSource = Informe
+        Pantalla.ShowDialog()
+    End Sub
 End Class

@@ -431,7 +431,7 @@ Partial Public Class frmCuadranteHoras
         Me.ControlBox = False
     End Sub
 
-    Private Sub btnIntroducirHoras_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnIntroducirHoras_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnIntroducirHoras.Click
         Dim dlg2 As New frmIntroducirHorasCuadrante
         dlg2.Owner = Me
         dlg2.ShowDialog()
@@ -536,5 +536,182 @@ Partial Public Class frmCuadranteHoras
 
     Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Redibuja2()
+    End Sub
+
+    ''' <summary>
+    ''' Listado de la pestaña que se ve: las horas de cada operario entre fechas (Tabla) o las del
+    ''' mes con las trabajadas según HorasXMes y la diferencia (Tabla2).
+    ''' </summary>
+    Private Sub btnImprimir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImprimir.Click
+        Dim Datos As New DatosImp2
+        Dim Fila As ListViewItem
+        If TabControl1.SelectedIndex = 1 Then
+            For Each Fila In Tabla.Items
+                Datos.Horas.AddHorasRow(Fila.Text, Fila.SubItems(1).Text, TextoNumerico(Fila.SubItems(2).Text, 0), TextoNumerico(Fila.SubItems(3).Text, 0), TextoNumerico(Fila.SubItems(4).Text, 0), TextoNumerico(Fila.SubItems(5).Text, 0), TextoNumerico(Fila.SubItems(6).Text, 0), TextoNumerico(Fila.SubItems(7).Text, 0), TextoNumerico(Fila.SubItems(8).Text, 0), 0, 0)
+            Next
+        Else
+            For Each Fila In Tabla2.Items
+                Datos.Horas.AddHorasRow(Fila.Text, Fila.SubItems(1).Text, TextoNumerico(Fila.SubItems(2).Text, 0), TextoNumerico(Fila.SubItems(3).Text, 0), TextoNumerico(Fila.SubItems(4).Text, 0), TextoNumerico(Fila.SubItems(5).Text, 0), TextoNumerico(Fila.SubItems(6).Text, 0), TextoNumerico(Fila.SubItems(7).Text, 0), TextoNumerico(Fila.SubItems(9).Text, 0), TextoNumerico(Fila.SubItems(8).Text, 0), TextoNumerico(Fila.SubItems(10).Text, 0))
+            Next
+        End If
+        VerInforme(New lstHoras, Datos)
+    End Sub
+
+    ''' <summary>
+    ''' Resumen del mes del operario elegido: horas de cada tipo con su precio según su grupo, y los
+    ''' suplementos (pernoctas, guardias, desplazamientos, dietas) con su importe.
+    ''' </summary>
+    Private Sub ImprimirResumenMensual()
+        Dim Datos As New DatosImp2
+        Dim NOp As String = Microsoft.VisualBasic.Right(cbOperario.Text, 4)
+        Dim Precios() As Double = PreciosHoras(NOp)
+        Dim Cantidad(4), Importe(4) As Double
+        SumarHorasMes(NOp)
+        SuplementosMes(NOp, 0, Cantidad, Importe)
+        Datos.ResumenHoras.AddResumenHorasRow(cbOperario.Text, MonthName(udMes.Value) & " " & udAño.Value, SumaNormales, Precios(0), sumaextra1, Precios(1), sumaextra2, Precios(2), sumasabados, Precios(3), sumafestivos, Precios(4), sumanocturnidad, Precios(5), NOp, Cantidad(0), Cantidad(3), Cantidad(2), Cantidad(1), Cantidad(4), Importe(0), Importe(3), Importe(2), Importe(1), Importe(4))
+        VerInforme(New ResumenHoras, Datos)
+    End Sub
+
+    Private Sub ImprimirDesgloseMensual()
+        VerInforme(New DesgloseHoras, DesgloseMes(False))
+    End Sub
+
+    Private Sub ImprimirDesgloseMensualOrdenes()
+        VerInforme(New DesgloseHorasOrdenes, DesgloseMes(True))
+    End Sub
+
+    ''' <summary>
+    ''' Una fila por día del mes del operario elegido, con las horas de cada tipo, sus precios, los
+    ''' suplementos del día, el salario y el plus del mes y, con Ordenes, las órdenes del día.
+    ''' </summary>
+    Private Function DesgloseMes(ByVal Ordenes As Boolean) As DatosImp2
+        Dim Datos As New DatosImp2
+        Dim NOp As String = Microsoft.VisualBasic.Right(cbOperario.Text, 4)
+        Dim Precios() As Double = PreciosHoras(NOp)
+        Dim Cantidad(4), Importe(4), Lab, Ex1, Ex2, Sab, Fes, Noc, Salario, Plus As Double
+        Dim Dia As Integer
+        Dim ListaOrdenes As String
+
+        Dim DatosOperario As DataTable = ConsultaSQLParametros("SELECT Operarios.PlusMensual, MensualidadesOperarios.Mensualidad FROM Operarios LEFT OUTER JOIN MensualidadesOperarios ON MensualidadesOperarios.NOperario=Operarios.NOperario AND MensualidadesOperarios.Mes=@p1 AND MensualidadesOperarios.Año=@p2 WHERE Operarios.NOperario=@p0", NOp, CStr(udMes.Value), CStr(udAño.Value))
+        If DatosOperario.Rows.Count > 0 Then
+            Plus = ExtraeCampo(DatosOperario.Rows(0)("PlusMensual"), 0)
+            Salario = ExtraeCampo(DatosOperario.Rows(0)("Mensualidad"), 0)
+        End If
+        Dim DatosOrdenes As DataTable = ConsultaSQLParametros("SELECT DAY(Fecha) AS Dia, NOrden FROM HorasOperarios WHERE NOperario=@p0 AND MONTH(Fecha)=@p1 AND YEAR(Fecha)=@p2 AND Cantidad<>0 GROUP BY DAY(Fecha), NOrden ORDER BY NOrden", NOp, CInt(udMes.Value), CInt(udAño.Value))
+
+        For Dia = 1 To DateTime.DaysInMonth(udAño.Value, udMes.Value)
+            ' CalculoHoras adds the day to the month sums, so the day's hours are what each sum grows.
+            Lab = SumaNormales : Ex1 = sumaextra1 : Ex2 = sumaextra2 : Sab = sumasabados : Fes = sumafestivos : Noc = sumanocturnidad
+            CalculoHoras(Dia, udMes.Value, udAño.Value, NOp)
+            SuplementosMes(NOp, Dia, Cantidad, Importe)
+            ListaOrdenes = ""
+            If Ordenes Then
+                For Each Orden As DataRow In DatosOrdenes.Select("Dia=" & Dia)
+                    ListaOrdenes = ListaOrdenes & IIf(ListaOrdenes = "", "", ", ") & ExtraeCampo(Orden("NOrden"), "")
+                Next
+            End If
+            Datos.DesgloseHoras.AddDesgloseHorasRow(CStr(Dia), SumaNormales - Lab, sumaextra1 - Ex1, sumaextra2 - Ex2, sumasabados - Sab, sumafestivos - Fes, sumanocturnidad - Noc, cbOperario.Text, MonthName(udMes.Value) & " " & udAño.Value, Precios(0), Precios(1), Precios(2), Precios(3), Precios(4), Precios(5), NOp, Cantidad(0), Cantidad(3), Cantidad(2), Cantidad(4), Cantidad(1), Precios(6), Precios(9), Precios(8), Precios(10), Precios(7), Salario, Plus, ListaOrdenes)
+        Next
+        Return Datos
+    End Function
+
+    ''' <summary>
+    ''' Total del mes de cada operario: horas valoradas con los precios de su grupo más suplementos,
+    ''' el plus y el salario del mes.
+    ''' </summary>
+    Private Sub ImprimirMensualidadesOperarios()
+        Dim Datos As New DatosImp2
+        Dim Operarios As DataSet
+        Dim Cantidad(4), Importe(4), Salario, Plus, TotalDias As Double
+
+        If VerTodosOperariosCuadranteHoras = True Then
+            ConsultaSQL("SELECT * FROM Operarios Where isNUll(Operarios.Baja,'False')='False' ORDER BY NOperario", Operarios)
+        Else
+            ConsultaSQL("SELECT * FROM Operarios WHERE NOperario='" & Format(CInt(NOperarioActual), "0000") & "'", Operarios)
+        End If
+        For Each Operario As DataRow In Operarios.Tables(0).Rows
+            Dim NOp As String = ExtraeCampo(Operario("NOperario"), "")
+            Dim Precios() As Double = PreciosHoras(NOp)
+            SumarHorasMes(NOp)
+            SuplementosMes(NOp, 0, Cantidad, Importe)
+            TotalDias = SumaNormales * Precios(0) + sumaextra1 * Precios(1) + sumaextra2 * Precios(2) + sumasabados * Precios(3) + sumafestivos * Precios(4) + sumanocturnidad * Precios(5) + Importe(0) + Importe(1) + Importe(2) + Importe(3) + Importe(4)
+            Plus = ExtraeCampo(Operario("PlusMensual"), 0)
+            Salario = 0
+            Dim Mensualidad As DataTable = ConsultaSQLParametros("SELECT Mensualidad FROM MensualidadesOperarios WHERE NOperario=@p0 AND Mes=@p1 AND Año=@p2", NOp, CStr(udMes.Value), CStr(udAño.Value))
+            If Mensualidad.Rows.Count > 0 Then Salario = ExtraeCampo(Mensualidad.Rows(0)("Mensualidad"), 0)
+            Datos.HorasOperarios.AddHorasOperariosRow(ExtraeCampo(Operario("Nombre"), ""), Math.Round(TotalDias, 2), 0, Plus, Salario, Math.Round(TotalDias + Plus + Salario, 2))
+        Next
+        VerInforme(New lstMensualidadesOperarios, Datos)
+    End Sub
+
+    ''' <summary>
+    ''' Pone a cero las sumas del formulario y les suma cada día del mes elegido del operario.
+    ''' </summary>
+    Private Sub SumarHorasMes(ByVal NOp As String)
+        SumaNormales = 0
+        sumaextra1 = 0
+        sumaextra2 = 0
+        sumasabados = 0
+        sumafestivos = 0
+        sumanocturnidad = 0
+        For Dia As Integer = 1 To DateTime.DaysInMonth(udAño.Value, udMes.Value)
+            CalculoHoras(Dia, udMes.Value, udAño.Value, NOp)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Precios del grupo del operario: la hora de cada tipo (0 LAB, 1 EX1, 2 EX2, 3 SAB, 4 FES,
+    ''' 5 NOC) y cada suplemento, en el orden de sus tipos más 6 (6 pernocta nacional, 7 kilómetro
+    ''' de desplazamiento, 8 guardia, 9 pernocta internacional, 10 dieta).
+    ''' </summary>
+    Private Function PreciosHoras(ByVal NOp As String) As Double()
+        Dim Precios(10) As Double
+        Dim Grupo As DataTable = ConsultaSQLParametros("SELECT GruposOperarios.* FROM GruposOperarios INNER JOIN Operarios ON GruposOperarios.Codigo = Operarios.NGrupo WHERE NOperario=@p0", NOp)
+        If Grupo.Rows.Count > 0 Then
+            Precios(0) = ExtraeCampo(Grupo.Rows(0)("labprecio1"), 0)
+            Precios(1) = ExtraeCampo(Grupo.Rows(0)("labprecio2"), 0)
+            Precios(2) = ExtraeCampo(Grupo.Rows(0)("labprecio3"), 0)
+            Precios(3) = ExtraeCampo(Grupo.Rows(0)("sabprecio1"), 0)
+            Precios(4) = ExtraeCampo(Grupo.Rows(0)("domprecio1"), 0)
+            Precios(5) = ExtraeCampo(Grupo.Rows(0)("Nocturnidad"), 0)
+            Precios(6) = ExtraeCampo(Grupo.Rows(0)("Pernocta"), 0)
+            Precios(7) = ExtraeCampo(Grupo.Rows(0)("Km"), 0)
+            Precios(8) = ExtraeCampo(Grupo.Rows(0)("Guardia"), 0)
+            Precios(9) = ExtraeCampo(Grupo.Rows(0)("PernoctaInter"), 0)
+            Precios(10) = ExtraeCampo(Grupo.Rows(0)("Dieta"), 0)
+        End If
+        Return Precios
+    End Function
+
+    ''' <summary>
+    ''' Cantidad e importe de los suplementos del operario en el mes elegido (o solo en su día Dia,
+    ''' si no es 0), por tipo: 0 pernocta nacional, 1 desplazamiento, 2 guardia, 3 pernocta
+    ''' internacional, 4 dieta. Con HorasAlbaranes salen de los albaranes, como en el cuadrante.
+    ''' </summary>
+    Private Sub SuplementosMes(ByVal NOp As String, ByVal Dia As Integer, ByVal Cantidad() As Double, ByVal Importe() As Double)
+        Dim Sql As String
+        Array.Clear(Cantidad, 0, Cantidad.Length)
+        Array.Clear(Importe, 0, Importe.Length)
+        If HorasAlbaranes = True Then
+            Sql = "SELECT Tipo, SUM(Cantidad) AS Cantidad, SUM(Cantidad*Precio) AS Importe FROM DetalleAlbaranSuplementos INNER JOIN Albaranes ON DetalleAlbaranSuplementos.NAlbaran = Albaranes.NAlbaran WHERE NOperario=@p0 AND MONTH(Fecha)=@p1 AND YEAR(Fecha)=@p2"
+        Else
+            Sql = "SELECT Tipo, SUM(Cantidad) AS Cantidad, SUM(Cantidad*Precio) AS Importe FROM SuplementosOperarioDia WHERE NOperario=@p0 AND MONTH(Fecha)=@p1 AND YEAR(Fecha)=@p2"
+        End If
+        If Dia > 0 Then Sql = Sql & " AND DAY(Fecha)=@p3"
+        For Each Suplemento As DataRow In ConsultaSQLParametros(Sql & " GROUP BY Tipo", NOp, CInt(udMes.Value), CInt(udAño.Value), Dia).Rows
+            Dim Tipo As Integer = ExtraeCampo(Suplemento("Tipo"), 0)
+            If Tipo >= 0 And Tipo <= 4 Then
+                Cantidad(Tipo) = ExtraeCampo(Suplemento("Cantidad"), 0)
+                Importe(Tipo) = ExtraeCampo(Suplemento("Importe"), 0)
+            End If
+        Next
+    End Sub
+
+    Private Sub VerInforme(ByVal Informe As CrystalDecisions.CrystalReports.Engine.ReportDocument, ByVal Datos As DatosImp2)
+        Informe.SetDataSource(Datos)
+        Dim Pantalla As New frmImprimir
+        Pantalla.Text = "Vista Previa"
+        Pantalla.Impresora.ReportSource = Informe
+        Pantalla.ShowDialog()
     End Sub
 End Class

@@ -280,6 +280,7 @@ Partial Class frmCuadranteHoras
         Me.IncluyendoOrdenesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.TotalOperariosToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.btnImprimir = New System.Windows.Forms.ToolStripButton
+        Me.btnIntroducirHoras = New System.Windows.Forms.ToolStripButton
         Me.tRedibujar = New System.Windows.Forms.Timer(Me.components)
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.ColumnHeader19 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
@@ -3216,7 +3217,7 @@ Partial Class frmCuadranteHoras
         'ToolStrip1
         '
         Me.ToolStrip1.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.btnCerrar, Me.ToolStripSeparator2, Me.btnImprimirResumen, Me.btnImprimirDesglose, Me.btnImprimir})
+        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.btnCerrar, Me.ToolStripSeparator2, Me.btnImprimirResumen, Me.btnImprimirDesglose, Me.btnImprimir, Me.btnIntroducirHoras})
         Me.ToolStrip1.Location = New System.Drawing.Point(0, 0)
         Me.ToolStrip1.Name = "ToolStrip1"
         Me.ToolStrip1.Size = New System.Drawing.Size(859, 36)
@@ -3285,6 +3286,13 @@ Partial Class frmCuadranteHoras
         Me.btnImprimir.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         Me.btnImprimir.ToolTipText = "Imprimir Listado"
         Me.btnImprimir.Visible = False
+        '
+        'btnIntroducirHoras
+        '
+        Me.btnIntroducirHoras.Name = "btnIntroducirHoras"
+        Me.btnIntroducirHoras.Size = New System.Drawing.Size(100, 33)
+        Me.btnIntroducirHoras.Text = "Introducir Horas"
+        Me.btnIntroducirHoras.ToolTipText = "Horas de los operarios en cada orden, por semanas"
         '
         'tRedibujar
         '

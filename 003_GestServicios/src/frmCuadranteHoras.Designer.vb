@@ -16,6 +16,7 @@ Partial Class frmCuadranteHoras
     Friend WithEvents IncluyendoOrdenesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents TotalOperariosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents btnImprimir As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnIntroducirHoras As System.Windows.Forms.ToolStripButton
     Friend WithEvents btnVer As System.Windows.Forms.Button
     Friend WithEvents b23 As System.Windows.Forms.Button
     Friend WithEvents b13 As System.Windows.Forms.Button

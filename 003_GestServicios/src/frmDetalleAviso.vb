@@ -613,4 +613,12 @@ Public Class frmDetalleAviso
         Principal.AbrirForm(Formulario, "Aviso " & lbNAlbaran.Text)
     End Sub
 
+
+    ''' <summary>
+    ''' Un aviso tiene un solo parte: el informe Aviso.
+    ''' </summary>
+    Private Sub Imprimir()
+        ImprimirParte()
+    End Sub
+
 End Class

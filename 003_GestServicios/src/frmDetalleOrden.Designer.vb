@@ -21,6 +21,13 @@ Partial Class frmDetalleOrden
     Friend WithEvents btnCancelar As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents btnImprimir As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnResumen As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents AlbaranesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FacturasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ManoObraToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MaterialesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TotalesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ResumenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents lbCliente As System.Windows.Forms.Label
 
     'Requerido por el Diseñador de Windows Forms
@@ -79,6 +86,13 @@ Partial Class frmDetalleOrden
         Me.btnCancelar = New System.Windows.Forms.ToolStripButton
         Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator
         Me.btnImprimir = New System.Windows.Forms.ToolStripButton
+        Me.btnResumen = New System.Windows.Forms.ToolStripDropDownButton
+        Me.AlbaranesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.FacturasToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ManoObraToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.MaterialesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.TotalesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ResumenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.lbCliente = New System.Windows.Forms.Label
         Me.GroupBox3.SuspendLayout()
         Me.GroupBox1.SuspendLayout()
@@ -248,7 +262,7 @@ Partial Class frmDetalleOrden
         Me.txtFoco.Size = New System.Drawing.Size(21, 21)
         Me.txtFoco.TabIndex = 157
         Me.ToolStrip1.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.btnCerrar, Me.ToolStripSeparator1, Me.btnNuevo, Me.btnModificar, Me.btnGuardar, Me.btnCancelar, Me.ToolStripSeparator2, Me.btnImprimir})
+        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.btnCerrar, Me.ToolStripSeparator1, Me.btnNuevo, Me.btnModificar, Me.btnGuardar, Me.btnCancelar, Me.ToolStripSeparator2, Me.btnImprimir, Me.btnResumen})
         Me.ToolStrip1.Location = New System.Drawing.Point(0, 0)
         Me.ToolStrip1.Name = "ToolStrip1"
         Me.ToolStrip1.Size = New System.Drawing.Size(992, 36)
@@ -305,6 +319,50 @@ Partial Class frmDetalleOrden
         Me.btnImprimir.Text = "Imprimir"
         Me.btnImprimir.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         Me.btnImprimir.ToolTipText = "Imprimir (F7)"
+        '
+        'btnResumen
+        '
+        Me.btnResumen.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AlbaranesToolStripMenuItem, Me.FacturasToolStripMenuItem, Me.ManoObraToolStripMenuItem, Me.MaterialesToolStripMenuItem, Me.TotalesToolStripMenuItem, Me.ResumenToolStripMenuItem})
+        Me.btnResumen.Name = "btnResumen"
+        Me.btnResumen.Size = New System.Drawing.Size(70, 33)
+        Me.btnResumen.Text = "Resumen"
+        Me.btnResumen.ToolTipText = "Documentos y totales de la orden"
+        '
+        'AlbaranesToolStripMenuItem
+        '
+        Me.AlbaranesToolStripMenuItem.Name = "AlbaranesToolStripMenuItem"
+        Me.AlbaranesToolStripMenuItem.Size = New System.Drawing.Size(177, 22)
+        Me.AlbaranesToolStripMenuItem.Text = "Albaranes"
+        '
+        'FacturasToolStripMenuItem
+        '
+        Me.FacturasToolStripMenuItem.Name = "FacturasToolStripMenuItem"
+        Me.FacturasToolStripMenuItem.Size = New System.Drawing.Size(177, 22)
+        Me.FacturasToolStripMenuItem.Text = "Facturas"
+        '
+        'ManoObraToolStripMenuItem
+        '
+        Me.ManoObraToolStripMenuItem.Name = "ManoObraToolStripMenuItem"
+        Me.ManoObraToolStripMenuItem.Size = New System.Drawing.Size(177, 22)
+        Me.ManoObraToolStripMenuItem.Text = "Mano de Obra"
+        '
+        'MaterialesToolStripMenuItem
+        '
+        Me.MaterialesToolStripMenuItem.Name = "MaterialesToolStripMenuItem"
+        Me.MaterialesToolStripMenuItem.Size = New System.Drawing.Size(177, 22)
+        Me.MaterialesToolStripMenuItem.Text = "Materiales"
+        '
+        'TotalesToolStripMenuItem
+        '
+        Me.TotalesToolStripMenuItem.Name = "TotalesToolStripMenuItem"
+        Me.TotalesToolStripMenuItem.Size = New System.Drawing.Size(177, 22)
+        Me.TotalesToolStripMenuItem.Text = "Totales"
+        '
+        'ResumenToolStripMenuItem
+        '
+        Me.ResumenToolStripMenuItem.Name = "ResumenToolStripMenuItem"
+        Me.ResumenToolStripMenuItem.Size = New System.Drawing.Size(177, 22)
+        Me.ResumenToolStripMenuItem.Text = "Resumen de la Orden"
         Me.lbCliente.BackColor = System.Drawing.SystemColors.Info
         Me.lbCliente.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.lbCliente.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))

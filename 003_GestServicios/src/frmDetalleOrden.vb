@@ -454,4 +454,74 @@ Partial Public Class frmDetalleOrden
     End Sub
 
 
+    ''' <summary>
+    ''' Imprime la orden que se ve, con la dirección y el teléfono de su cliente, en el informe Orden.
+    ''' </summary>
+    Private Sub Imprimir()
+        Dim Datos As New DatosImp
+        Dim Direccion, Poblacion, Provincia, Telefono As String
+        Dim DatosCliente As DataTable = ConsultaSQLParametros("SELECT Direccion, Poblacion, Provincia, Telefono FROM Clientes WHERE NCliente=@p0", txtNCliente.Text)
+        If DatosCliente.Rows.Count > 0 Then
+            Direccion = ExtraeCampo(DatosCliente.Rows(0)("Direccion"), "")
+            Poblacion = ExtraeCampo(DatosCliente.Rows(0)("Poblacion"), "")
+            Provincia = ExtraeCampo(DatosCliente.Rows(0)("Provincia"), "")
+            Telefono = ExtraeCampo(DatosCliente.Rows(0)("Telefono"), "")
+        End If
+        Datos.Ordenes.AddOrdenesRow(lbNOrden.Text, lbCliente.Text, Direccion, Poblacion, Provincia, Telefono, txtAsunto.Text, txtDescripcion.Text, dtFechaEmision.Value.ToShortDateString, dtFechaInicio.Value.ToShortDateString, IIf(dtFechaFin.Checked, dtFechaFin.Value.ToShortDateString, ""), "", "", "", "", "")
+
+        Dim Informe As New Orden
+        Informe.SetDataSource(Datos)
+        Dim Pantalla As New frmImprimir
+        Pantalla.Text = "Vista Previa"
+        Pantalla.Impresora.ReportSource = Informe
+        Pantalla.ShowDialog()
+    End Sub
+
+    ' Resumen: each summary screen of the order (or sub-order) shown opens in its own tab.
+    Private Sub AlbaranesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AlbaranesToolStripMenuItem.Click
+        Dim f As New frmAlbaranesPorOrden
+        f.nOrden = lbNOrden.Text
+        f.Orden = lbNOrden.Text & " - " & txtAsunto.Text
+        f.Cliente = lbCliente.Text
+        Principal.AbrirForm(f, "Albaranes de la Orden " & lbNOrden.Text)
+    End Sub
+
+    Private Sub FacturasToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FacturasToolStripMenuItem.Click
+        Dim f As New frmFacturasPorOrden
+        f.nOrden = lbNOrden.Text
+        f.Orden = lbNOrden.Text & " - " & txtAsunto.Text
+        f.Cliente = lbCliente.Text
+        Principal.AbrirForm(f, "Facturas de la Orden " & lbNOrden.Text)
+    End Sub
+
+    Private Sub ManoObraToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ManoObraToolStripMenuItem.Click
+        Dim f As New frmManoObraPorOrden
+        f.nOrden = lbNOrden.Text
+        f.orden = lbNOrden.Text & " - " & txtAsunto.Text
+        f.cliente = lbCliente.Text
+        Principal.AbrirForm(f, "Mano de Obra de la Orden " & lbNOrden.Text)
+    End Sub
+
+    Private Sub MaterialesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MaterialesToolStripMenuItem.Click
+        Dim f As New frmMaterialesPorOrden
+        f.nOrden = lbNOrden.Text
+        f.orden = lbNOrden.Text & " - " & txtAsunto.Text
+        f.cliente = lbCliente.Text
+        Principal.AbrirForm(f, "Materiales de la Orden " & lbNOrden.Text)
+    End Sub
+
+    Private Sub TotalesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TotalesToolStripMenuItem.Click
+        Dim f As New frmTotalesPorOrden
+        f.nOrden = lbNOrden.Text
+        f.Orden = lbNOrden.Text & " - " & txtAsunto.Text
+        Principal.AbrirForm(f, "Totales de la Orden " & lbNOrden.Text)
+    End Sub
+
+    Private Sub ResumenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResumenToolStripMenuItem.Click
+        Dim dlg As New dlgResumenOrden
+        dlg.NOrden = lbNOrden.Text
+        dlg.Owner = Me
+        dlg.ShowDialog()
+    End Sub
+
 End Class

@@ -469,4 +469,70 @@ Partial Public Class frmDetalleReparacion
         Imprimir()
     End Sub
 
+
+    ''' <summary>
+    ''' Parte de la reparación para el cliente: sus datos, la avería, el servicio técnico y las
+    ''' cláusulas de la configuración de reparaciones.
+    ''' </summary>
+    Private Sub ImprimirParte()
+        Dim DatosImp As New DatosImp2
+        CargarDatosReparacion(DatosImp)
+        VerParte(New Reparacion, DatosImp, "Parte")
+    End Sub
+
+    ''' <summary>
+    ''' Parte final: el parte con los materiales y los trabajos hechos, con precios si la
+    ''' reparación es valorada.
+    ''' </summary>
+    Private Sub Imprimir()
+        Dim DatosImp As New DatosImp2
+        Dim fila As DataGridViewRow
+        CargarDatosReparacion(DatosImp)
+        For Each fila In dgMateriales.Rows
+            If Not fila.IsNewRow Then
+                DatosImp.DetalleAlbaran.AddDetalleAlbaranRow(0, TextoNumerico(fila.Cells(cCantidadMaterial.Name).Value, 0), CStr(fila.Cells(cConceptoMaterial.Name).Value), IIf(chValorado.Checked, TextoNumerico(fila.Cells(cDtoMaterial.Name).Value, 0), 0), IIf(chValorado.Checked, TextoNumerico(fila.Cells(cPrecioMaterial.Name).Value, 0), 0), IIf(chValorado.Checked, TextoNumerico(fila.Cells(cImporteMaterial.Name).Value, 0), 0), CStr(fila.Cells(cReferenciaMaterial.Name).Value), 0, 0, 0, 0, "", "")
+            End If
+        Next
+        For Each fila In dgTrabajos.Rows
+            If Not fila.IsNewRow Then
+                DatosImp.DetalleAlbaran.AddDetalleAlbaranRow(0, TextoNumerico(fila.Cells(cCantidadTrabajo.Name).Value, 0), CStr(fila.Cells(cConceptoTrabajo.Name).Value), IIf(chValorado.Checked, TextoNumerico(fila.Cells(cDtoTrabajo.Name).Value, 0), 0), IIf(chValorado.Checked, TextoNumerico(fila.Cells(cPrecioTrabajo.Name).Value, 0), 0), IIf(chValorado.Checked, TextoNumerico(fila.Cells(cImporteTrabajo.Name).Value, 0), 0), CStr(fila.Cells(cRefTrabajo.Name).Value), 0, 0, 0, 0, "", CStr(fila.Cells(cConceptoTrabajo.Name).Value))
+            End If
+        Next
+        VerParte(New ReparacionFinal, DatosImp, "Parte Final")
+    End Sub
+
+    ''' <summary>
+    ''' La cabecera de la empresa y la fila de la reparación que se ve, con los datos de su cliente.
+    ''' </summary>
+    Private Sub CargarDatosReparacion(ByVal DatosImp As DatosImp2)
+        Dim NIF, Direccion, CPostal, Poblacion, Provincia, Pais, Telefono, Clausulas As String
+        Dim Ds As DataSet
+
+        CargarDatosEmpresa(DatosImp)
+
+        Dim DatosCliente As DataTable = ConsultaSQLParametros("SELECT NIF, Direccion, CPostal, Poblacion, Provincia, Pais, Telefono FROM Clientes WHERE NCliente=@p0", txtNCliente.Text)
+        If DatosCliente.Rows.Count > 0 Then
+            NIF = ExtraeCampo(DatosCliente.Rows(0)("NIF"), "")
+            Direccion = ExtraeCampo(DatosCliente.Rows(0)("Direccion"), "")
+            CPostal = ExtraeCampo(DatosCliente.Rows(0)("CPostal"), "")
+            Poblacion = ExtraeCampo(DatosCliente.Rows(0)("Poblacion"), "")
+            Provincia = ExtraeCampo(DatosCliente.Rows(0)("Provincia"), "")
+            Pais = ExtraeCampo(DatosCliente.Rows(0)("Pais"), "")
+            Telefono = ExtraeCampo(DatosCliente.Rows(0)("Telefono"), "")
+        End If
+        ConsultaSQL("Select Clausulas from ConfiguracionReparaciones", Ds)
+        If Ds.Tables(0).Rows.Count > 0 Then Clausulas = ExtraeCampo(Ds.Tables(0).Rows(0)("Clausulas"), "")
+
+        DatosImp.Reparacion.AddReparacionRow(cbSerie.Text & lbNAlbaran.Text, txtNCliente.Text, txtCliente.Text, NIF, Direccion, CPostal, Poblacion, Provincia, Pais, btnEstado.Text, dpFecha.Value.ToShortDateString, IIf(dtFechaFin.Checked, dtFechaFin.Value.ToShortDateString, ""), txtDescripcion.Text, IIf(chObservaciones.Checked, txtObservaciones.Text, ""), lblNombre.Text, txtDescripcionST.Text, txtNombreC.Text, txtTelefono.Text, txtRMA.Text, IIf(dtFechaEnvio.Checked, dtFechaEnvio.Value.ToShortDateString, ""), IIf(dtFechaRecepcion.Checked, dtFechaRecepcion.Value.ToShortDateString, ""), Clausulas, IIf(chPedirConfirmacion.Checked, "Sí", "No"), IIf(chPedirConfirmacion.Checked, cbConfirmado.Text, ""), lbNPresupuesto.Text, lbPresupuesto.Text, Telefono)
+    End Sub
+
+    Private Sub VerParte(ByVal Informe As CrystalDecisions.CrystalReports.Engine.ReportDocument, ByVal DatosImp As DatosImp2, ByVal Titulo As String)
+        Informe.SetDataSource(DatosImp)
+        Dim Formulario As New frmImprimir
+        Formulario.Text = "Vista Previa"
+        Formulario.WindowState = FormWindowState.Maximized
+        Formulario.Impresora.ReportSource = Informe
+        Formulario.Owner = Me
+        Principal.AbrirForm(Formulario, "Reparación " & cbSerie.Text & lbNAlbaran.Text & " - " & Titulo)
+    End Sub
 End Class

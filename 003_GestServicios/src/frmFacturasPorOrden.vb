@@ -612,4 +612,42 @@ Public Class frmFacturasPorOrden
     Private Sub tabla4_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tabla4.DoubleClick
         btnVer.PerformClick()
     End Sub
+
+    ''' <summary>
+    ''' Imprime las facturas recibidas de la orden (pestaña 0), valoradas o no.
+    ''' </summary>
+    Private Sub Imprimir()
+        ImprimirFacturas(tabla, rbValorado.Checked)
+    End Sub
+
+    ''' <summary>
+    ''' Imprime las facturas emitidas de la orden (pestaña 1), valoradas o no.
+    ''' </summary>
+    Private Sub Imprimir2()
+        ImprimirFacturas(tabla3, rbValoradoPvp2.Checked)
+    End Sub
+
+    ''' <summary>
+    ''' Una fila del listado por factura de la lista dada (Nº, Fecha, Nombre, Base, Total).
+    ''' </summary>
+    Private Sub ImprimirFacturas(ByVal Lista As ListView, ByVal Valorado As Boolean)
+        Dim Datos As New DatosImp2
+        Dim Informe As CrystalDecisions.CrystalReports.Engine.ReportDocument
+
+        For Each Factura As ListViewItem In Lista.Items
+            Datos.ListadoFacturasClientes.AddListadoFacturasClientesRow(Factura.Text, CDate(Factura.SubItems(1).Text), "", Factura.SubItems(2).Text, TextoNumerico(Factura.SubItems(3).Text, 0), "", 0, TextoNumerico(Factura.SubItems(4).Text, 0), Orden, 0, 0, "", "", "")
+        Next
+
+        If Valorado Then
+            Informe = New lstResumenFactOrdenes
+        Else
+            Informe = New lstResumenFactOrdenesNV
+        End If
+        Informe.SetDataSource(Datos)
+
+        Dim Pantalla As New frmImprimir
+        Pantalla.Text = "Vista Previa"
+        Pantalla.Impresora.ReportSource = Informe
+        Pantalla.ShowDialog()
+    End Sub
 End Class

@@ -403,4 +403,16 @@ Public Class frmIntroducirHorasCuadrante
         End If
 
     End Sub
+    ''' <summary>
+    ''' Abre la pantalla de operarios y, al volver, carga de nuevo las listas de operarios, por si
+    ''' se ha dado de alta alguno.
+    ''' </summary>
+    Private Sub btnOperarios_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim f As New frmOperarios
+        f.Owner = Me
+        f.ShowDialog()
+        CargarComboOperarios()
+        CargarOperarios()
+    End Sub
+
 End Class

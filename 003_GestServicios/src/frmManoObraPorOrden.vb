@@ -213,4 +213,32 @@ Public Class frmManoObraPorOrden
     Private Sub btnImprimir_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnImprimir.Click
         Imprimir()
     End Sub
+
+    ''' <summary>
+    ''' Imprime las horas de cada operario en la orden, valoradas a PVP o a neto según la opción
+    ''' elegida, o sin valorar.
+    ''' </summary>
+    Private Sub Imprimir()
+        Dim Datos As New DatosImp
+        Dim Informe As CrystalDecisions.CrystalReports.Engine.ReportDocument
+
+        ' tabla5 columns: Operario, Horas ("7,5 horas"), Precio/Hora, Neto/Hora, Total, Total Neto (with " €").
+        For Each Linea As ListViewItem In tabla5.Items
+            Datos.ResumenOrden.AddResumenOrdenRow(nOrden, Replace(Linea.SubItems(1).Text, " horas", ""), "", Linea.Text, "", TextoNumerico(Replace(Linea.SubItems(3).Text, " €", ""), 0), TextoNumerico(Replace(Linea.SubItems(5).Text, " €", ""), 0), TextoNumerico(Replace(Linea.SubItems(2).Text, " €", ""), 0), TextoNumerico(Replace(Linea.SubItems(4).Text, " €", ""), 0), 0, 0, "Mano de Obra", cliente, orden, "")
+        Next
+
+        If rbValoradoPVP.Checked Then
+            Informe = New ResumenOrdenPVP
+        ElseIf rbValoradoNeto.Checked Then
+            Informe = New ResumenOrden
+        Else
+            Informe = New ResumenOrdenSinValorar
+        End If
+        Informe.SetDataSource(Datos)
+
+        Dim Pantalla As New frmImprimir
+        Pantalla.Text = "Vista Previa"
+        Pantalla.Impresora.ReportSource = Informe
+        Pantalla.ShowDialog()
+    End Sub
 End Class

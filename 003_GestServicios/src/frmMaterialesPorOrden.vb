@@ -3,7 +3,7 @@ Partial Public Class frmMaterialesPorOrden
     Dim Filtro, Filtro2 As String
     Public nOrden As String
 
-    Private Sub tabla_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs)
+    Private Sub tabla_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles tabla.ColumnClick
         ModuloComun.OrdenarListView(e.Column, tabla, OrdenarFilas)
     End Sub
 
@@ -180,4 +180,48 @@ Partial Public Class frmMaterialesPorOrden
 
     Private OrdenarFilas As New ListViewColumnSorter
     Public orden, cliente As String
+
+    ''' <summary>
+    ''' Abre el albarán de la línea elegida.
+    ''' </summary>
+    Private Sub btnVer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnVer.Click
+        If tabla.SelectedItems.Count = 0 Then Exit Sub
+        Dim Elegido As ListViewItem = tabla.SelectedItems(0)
+        Dim f As New frmDetalleAlbaran
+        f.NAlbaran = Elegido.Text
+        f.WindowState = FormWindowState.Maximized
+        f.Archivado = (Elegido.Tag = "SI")
+        f.Facturado = (Elegido.SubItems(10).Text <> "")
+        Principal.AbrirForm(f, "Albarán " & Elegido.Text)
+    End Sub
+
+    ''' <summary>
+    ''' Imprime los materiales de la orden, valorados a PVP o a neto según la opción elegida, o sin
+    ''' valorar.
+    ''' </summary>
+    Private Sub Imprimir()
+        Dim Datos As New DatosImp
+        Dim Informe As CrystalDecisions.CrystalReports.Engine.ReportDocument
+        Dim Fechas As String = ""
+        If ckFecha2.Checked Then Fechas = "Del " & dtDesde2.Value.ToShortDateString & " al " & dtHasta2.Value.ToShortDateString
+
+        ' tabla columns: Albarán, Ref., Concepto, Cant., Precio, Neto, Desc., Dto. N., Imp., Imp. Neto, Factura.
+        For Each Linea As ListViewItem In tabla.Items
+            Datos.ResumenOrden.AddResumenOrdenRow(nOrden, Linea.SubItems(3).Text, Linea.SubItems(1).Text, Linea.SubItems(2).Text, Fechas, TextoNumerico(Linea.SubItems(5).Text, 0), TextoNumerico(Linea.SubItems(9).Text, 0), TextoNumerico(Linea.SubItems(4).Text, 0), TextoNumerico(Linea.SubItems(8).Text, 0), 0, 0, "Materiales", cliente, orden, Linea.Text)
+        Next
+
+        If rbValoradoPVP.Checked Then
+            Informe = New ResumenOrdenPVP
+        ElseIf rbValoradoNeto.Checked Then
+            Informe = New ResumenOrden
+        Else
+            Informe = New ResumenOrdenSinValorar
+        End If
+        Informe.SetDataSource(Datos)
+
+        Dim Pantalla As New frmImprimir
+        Pantalla.Text = "Vista Previa"
+        Pantalla.Impresora.ReportSource = Informe
+        Pantalla.ShowDialog()
+    End Sub
 End Class

@@ -346,18 +346,15 @@ Public Class frmStock
                 If dlgStock.ok Then
                     If dlgStock.incremento Then
                         For Each newRow In TablaArticulos.SelectedRows
-                            ' Cells are addressed by their position in the designer's column list,
-                            ' not by name. Adding or moving a column in the designer changes which
-                            ' cells these lines write. With incremento the amounts are added to
-                            ' the current values (10.00 plus 5 gives "15.00"); otherwise the
-                            ' dialog values replace them.
-                            newRow.Cells(10).Value = Format(CDbl(newRow.Cells(8).Value) + dlgStock.incStock, "0.00")
-                            newRow.Cells(11).Value = Format(CDbl(newRow.Cells(9).Value) + dlgStock.incStockMin, "0.00")
+                            ' With incremento the amounts are added to the current values (10.00
+                            ' plus 5 gives "15.00"); otherwise the dialog values replace them.
+                            newRow.Cells(cNStockAct.Name).Value = Format(CDbl(newRow.Cells(cStock.Name).Value) + dlgStock.incStock, "0.00")
+                            newRow.Cells(cNStockMin.Name).Value = Format(CDbl(newRow.Cells(cStockMin.Name).Value) + dlgStock.incStockMin, "0.00")
                         Next
                     Else
                         For Each newRow In TablaArticulos.SelectedRows
-                            newRow.Cells(10).Value = Format(dlgStock.Stock, "0.00")
-                            newRow.Cells(11).Value = Format(dlgStock.StockMin, "0.00")
+                            newRow.Cells(cNStockAct.Name).Value = Format(dlgStock.Stock, "0.00")
+                            newRow.Cells(cNStockMin.Name).Value = Format(dlgStock.StockMin, "0.00")
                         Next
                     End If
 
@@ -751,5 +748,31 @@ Public Class frmStock
 
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' Listado del stock de los artículos que muestra la tabla, con el filtro aplicado. Valorado
+    ''' añade el importe del stock a precio de coste.
+    ''' </summary>
+    Private Sub Imprimir()
+        Dim Datos As New DataSetImp
+        Dim fila As DataGridViewRow
+        Dim Listado As CrystalDecisions.CrystalReports.Engine.ReportDocument
+
+        For Each fila In TablaArticulos.Rows
+            Datos.Stock.AddStockRow(CStr(fila.Cells(cNArticulo.Name).Value), CStr(fila.Cells(cReferencia.Name).Value), CStr(fila.Cells(cArticulo.Name).Value), "", "", "", CStr(fila.Cells(cStock.Name).Value), CStr(fila.Cells(cStockMin.Name).Value), CStr(fila.Cells(cNStockAct.Name).Value), CStr(fila.Cells(cNStockMin.Name).Value), CStr(fila.Cells(cPrecio.Name).Value), CStr(fila.Cells(cNPrecioC.Name).Value), Math.Round(CDbl(fila.Cells(cStock.Name).Value) * CDbl(fila.Cells(cPrecio.Name).Value), 2), "", CStr(fila.Cells(cRefProv.Name).Value))
+        Next
+
+        If MsgBox("¿Desea imprimir el listado valorado?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+            Listado = New StockArticulosValorado
+        Else
+            Listado = New StockArticulos
+        End If
+        Listado.SetDataSource(Datos)
+
+        Dim Pantalla As New frmImprimir
+        Pantalla.Text = "Vista Previa"
+        Pantalla.Impresora.ReportSource = Listado
+        Pantalla.ShowDialog()
     End Sub
 End Class

@@ -230,4 +230,19 @@ Public Class frmTotalesPorOrden
         End If
     End Sub
 
+    ''' <summary>
+    ''' Imprime los totales que se ven: costes, ingresos, beneficio y presupuesto de la orden.
+    ''' </summary>
+    Private Sub btnImprimir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim Datos As New DatosImp
+        Datos.TotalesOrden.AddTotalesOrdenRow(Orden, IIf(chIncluirSubordenes.Checked, "Incluye subórdenes", ""), CDbl(lbTotalFacturasRecibidas.Text), CDbl(lbTotalCostesManoObra.Text), CDbl(lbTotalCostesMateriales.Text), CDbl(lbTotalCostes.Text), CDbl(lbFacturasEmitidas.Text), CDbl(lbIngresosManoObra.Text), CDbl(lbIngresosMateriales.Text), CDbl(lbTotalIngresos.Text), CDbl(lbBeneficio.Text), CDbl(lbPorcBeneficio.Text), lbTitulo.Text, CDbl(lbTotalPresupuesto.Text))
+
+        Dim Informe As New TotalesOrden
+        Informe.SetDataSource(Datos)
+        Dim Pantalla As New frmImprimir
+        Pantalla.Text = "Vista Previa"
+        Pantalla.Impresora.ReportSource = Informe
+        Pantalla.ShowDialog()
+    End Sub
+
 End Class
