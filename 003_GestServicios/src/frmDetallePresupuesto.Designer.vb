@@ -66,4 +66,67 @@ Partial Class frmDetallePresupuesto
     Friend WithEvents Label24 As System.Windows.Forms.Label
     Friend WithEvents lbMargenMaterial2 As System.Windows.Forms.Label
     Friend WithEvents dgTrabajos As System.Windows.Forms.DataGridView
+    Private components As System.ComponentModel.IContainer
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents txtTitulo As System.Windows.Forms.TextBox
+    Friend WithEvents dtFechaRespuesta As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents btnEliminarLinea2 As System.Windows.Forms.Button
+    Friend WithEvents btnAñadirLinea2 As System.Windows.Forms.Button
+    Friend WithEvents btnBuscarArticulos2 As System.Windows.Forms.Button
+    Friend WithEvents btnEliminarLinea1 As System.Windows.Forms.Button
+    Friend WithEvents btnAñadirLinea1 As System.Windows.Forms.Button
+    Friend WithEvents btnBuscarArticulos1 As System.Windows.Forms.Button
+    Friend WithEvents btnAbrir As System.Windows.Forms.Button
+    Friend WithEvents btnGuardarArchivo As System.Windows.Forms.Button
+    Friend WithEvents btnEliminar As System.Windows.Forms.Button
+    Friend WithEvents btnAñadir As System.Windows.Forms.Button
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents gbResumen As System.Windows.Forms.GroupBox
+    Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Panel7 As System.Windows.Forms.Panel
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Panel9 As System.Windows.Forms.Panel
+    Friend WithEvents Panel10 As System.Windows.Forms.Panel
+    Friend WithEvents Panel8 As System.Windows.Forms.Panel
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
+    Friend WithEvents Panel12 As System.Windows.Forms.Panel
+    Friend WithEvents Panel19 As System.Windows.Forms.Panel
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents lbMargenMaterial1P As System.Windows.Forms.Label
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents lbTotalMaterialesP As System.Windows.Forms.Label
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents lbTotalNetoMaterialesP As System.Windows.Forms.Label
+    Friend WithEvents pPartidas As System.Windows.Forms.Panel
+    Friend WithEvents dgDocumentos As System.Windows.Forms.DataGridView
+    Friend WithEvents Panel11 As System.Windows.Forms.Panel
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents opEMail As System.Windows.Forms.RadioButton
+    Friend WithEvents opCopia As System.Windows.Forms.RadioButton
+    Friend WithEvents opFax As System.Windows.Forms.RadioButton
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents lbTotal As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents lbImporteIVA As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents cbTipoIVA As System.Windows.Forms.ComboBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents AbrirDoc As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents GuardarDoc As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents cConcepto As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cNombre As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cIndice As System.Windows.Forms.DataGridViewTextBoxColumn
 End Class

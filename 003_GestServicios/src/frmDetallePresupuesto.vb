@@ -48,6 +48,19 @@ Partial Public Class frmDetallePresupuesto
     Friend WithEvents txtFormaPago As System.Windows.Forms.TextBox
     Friend WithEvents chIvaIncluido As System.Windows.Forms.CheckBox
 
+    Public NPresupuesto As String
+    Public Archivado As Boolean
+    Public Facturado As Boolean
+    Public VentasContado As Boolean, VtasCto As Boolean
+    Private NuevoAlbaran As Boolean
+    Private Bloqueo As Boolean
+    Private Bloq As Boolean
+    Private Lock As Boolean
+    Private ValoracionPresupuestoNeto As Boolean = True
+    Private DatosAlbaran As DataSet
+    Private DatosAlbaran2 As DataSet
+    Private TextodgMateriales As DataGridViewTextBoxEditingControl
+
     Public Sub New()
         ' These run before InitializeComponent, so the flags already hold True while the designer
         ' code sets control values. Setting those values can raise events on the WithEvents
