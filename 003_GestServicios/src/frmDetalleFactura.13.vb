@@ -1,6 +1,11 @@
 Partial Public Class frmDetalleFactura
     Inherits System.Windows.Forms.Form
 
+    ' Tipos de documento de dlgNumerosSerie y dlgTasasFactura.
+    Private Enum TiposDocumentos
+        Factura_Venta = 3
+    End Enum
+
     ''' <summary>
     ''' Doubles single quotes so the value can sit inside a quoted SQL literal. Nothing and DBNull
     ''' give an empty string.

@@ -299,7 +299,7 @@ Partial Public Class frmDetallePresupuesto
     End Sub
 
 
-    Private Sub lbBaseImponible_TextChanged1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lbBaseImponible_TextChanged1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbBaseImponible.TextChanged
       CalcularTotal()
       CalculaResumen()
     End Sub

@@ -42,7 +42,7 @@ Partial Public Class frmDetallePresupuesto
 
 #End Region
 
-    Private Sub cbTipoIVA_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub cbTipoIVA_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cbTipoIVA.SelectedIndexChanged
         CalcularTotal()
     End Sub
 
@@ -230,14 +230,14 @@ Partial Public Class frmDetallePresupuesto
 
     End Sub
 
-    Private Sub dgMateriales_DataError(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs)
+    Private Sub dgMateriales_DataError(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs) Handles dgMateriales.DataError
         ' Handling DataError stops the grid from showing its default error dialog for values that
         ' fail conversion.
         e.Cancel = True
 
     End Sub
 
-    Private Sub dgTrabajos_DataError(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs)
+    Private Sub dgTrabajos_DataError(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs) Handles dgTrabajos.DataError
         e.Cancel = True
 
     End Sub
@@ -250,7 +250,7 @@ Partial Public Class frmDetallePresupuesto
     ''' Fills a material row from the article catalogue when its reference or name is edited, then
     ''' recomputes the amounts.
     ''' </summary>
-    Private Sub dgMateriales_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgMateriales_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgMateriales.CellEndEdit
         Dim rstArticulo As DataSet
         Dim strNomArt As String = ""
         Dim strRefArt As String = ""
@@ -393,7 +393,7 @@ Partial Public Class frmDetallePresupuesto
     ''' Reference and concept editors get suggest-style autocomplete, reloaded from Articulos every
     ''' time the editor opens. All other columns get the numeric TextChanged handler.
     ''' </summary>
-    Private Sub dgMateriales_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs)
+    Private Sub dgMateriales_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgMateriales.EditingControlShowing
         Dim rstArticulos As DataSet
         Dim objFila As DataRow
 
@@ -464,7 +464,7 @@ Partial Public Class frmDetallePresupuesto
     ''' <summary>
     ''' Adds the articles chosen in the multi-select search dialog as material rows.
     ''' </summary>
-    Private Sub btnBuscarArticulos1_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnBuscarArticulos1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnBuscarArticulos1.Click
         Dim frm As New dlgBuscarArticulo
         Dim rst As New Data.DataSet
         Dim i As Integer

@@ -18,7 +18,7 @@ Partial Public Class frmDetallePresupuesto
     Friend WithEvents lbBaseImponible As System.Windows.Forms.Label
     Friend WithEvents TablaResumen As System.Windows.Forms.ListView
 
-    Private Sub btnAñadirLinea1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnAñadirLinea1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAñadirLinea1.Click
         Dim i As Integer
         i = dgMateriales.Rows.Add
         If dgMateriales.SelectedRows.Count = 1 Then
@@ -30,7 +30,7 @@ Partial Public Class frmDetallePresupuesto
         End If
     End Sub
 
-    Private Sub btnEliminarLinea1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnEliminarLinea1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnEliminarLinea1.Click
         If dgMateriales.SelectedRows.Count = 0 Then
             MsgBox("Seleccione una o mas filas para eliminarlas", MsgBoxStyle.Information)
             Exit Sub
