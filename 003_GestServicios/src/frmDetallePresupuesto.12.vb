@@ -214,6 +214,100 @@ Partial Public Class frmDetallePresupuesto
         NPresupuestoImp = ""
     End Sub
 
+    ''' <summary>
+    ''' La cabecera de la empresa y los datos del presupuesto guardado, comunes a todas sus
+    ''' impresiones. Lo que se imprime es lo guardado, no lo que hay en pantalla.
+    ''' </summary>
+    Private Function DatosImpresion(ByVal NPres As String) As Datos
+        Dim Imp As New Datos
+        Dim Cabecera As Object() = CabeceraEmpresaInforme()
+        Imp.Cabecera.AddCabeceraRow(Cabecera(0), Cabecera(1), Cabecera(2), "")
+        CargarTablaInforme(Imp.Presupuesto, ConsultaSQLParametros("SELECT Presupuestos.*, Presupuestos.NPresupuesto AS Codigo, TiposIVA.Nombre AS TipoIva, " & _
+            "Clientes.Direccion, Clientes.Poblacion, Clientes.Provincia, Clientes.Telefono FROM Presupuestos LEFT OUTER JOIN Clientes ON Clientes.NCliente=Presupuestos.NCliente " & _
+            "LEFT OUTER JOIN TiposIVA ON TiposIVA.NIVA=Presupuestos.TipoIVA WHERE Presupuestos.NPresupuesto=@p0", NPres))
+        Return Imp
+    End Function
+
+    Private Sub ImprimirPortada(ByVal NPres As String, ByVal Directo As Boolean)
+        Dim Imp As Datos = DatosImpresion(NPres)
+        CargarTablaInforme(Imp.Clausulas, ConsultaSQLParametros("SELECT Clausula FROM ClausulasPresupuesto WHERE NPresupuesto=@p0 ORDER BY Indice", NPres))
+        Dim Informe As New clausulasPresupuesto
+        Informe.SetDataSource(Imp)
+        MostrarInforme(Informe, "Presupuesto " & NPres, Directo, Impresora.PrinterSettings.PrinterName)
+    End Sub
+
+    ''' <summary>
+    ''' Una línea por partida con sus totales de materiales y de mano de obra; la partida principal
+    ''' son las líneas del propio presupuesto.
+    ''' </summary>
+    Private Sub ImprimirResumen(ByVal NPres As String, ByVal Directo As Boolean)
+        Dim Imp As Datos = DatosImpresion(NPres)
+        Dim Materiales As DataTable = ConsultaSQLParametros("SELECT SUM(Importe) FROM DetallePresupuesto WHERE NPresupuesto=@p0", NPres)
+        Dim Trabajos As DataTable = ConsultaSQLParametros("SELECT SUM(Importe) FROM DetallePresupuesto2 WHERE NPresupuesto=@p0", NPres)
+        Imp.Resumen.AddResumenRow("Partida Principal", ExtraeCampo(Trabajos.Rows(0)(0), 0), ExtraeCampo(Materiales.Rows(0)(0), 0))
+        For Each Partida As DataRow In ConsultaSQLParametros("SELECT NPartida, Titulo FROM PartidasPresupuesto WHERE NPresupuesto=@p0 ORDER BY NPartida", NPres).Rows
+            Materiales = ConsultaSQLParametros("SELECT SUM(Importe) FROM DetallePartidaPresupuesto WHERE NPresupuesto=@p0 AND NPartida=@p1", NPres, Partida("NPartida"))
+            Trabajos = ConsultaSQLParametros("SELECT SUM(Importe) FROM DetallePartidaPresupuesto2 WHERE NPresupuesto=@p0 AND NPartida=@p1", NPres, Partida("NPartida"))
+            Imp.Resumen.AddResumenRow(ExtraeCampo(Partida("Titulo"), ""), ExtraeCampo(Trabajos.Rows(0)(0), 0), ExtraeCampo(Materiales.Rows(0)(0), 0))
+        Next
+        Dim Informe As New resumenPresupuesto
+        Informe.SetDataSource(Imp)
+        MostrarInforme(Informe, "Presupuesto " & NPres, Directo, Impresora.PrinterSettings.PrinterName)
+    End Sub
+
+    Private Sub ImprimirPartidaPrincipal(ByVal NPres As String, ByVal Directo As Boolean)
+        Dim Imp As Datos = DatosImpresion(NPres)
+        CargarTablaInforme(Imp.Materiales, ConsultaSQLParametros("SELECT * FROM DetallePresupuesto WHERE NPresupuesto=@p0 ORDER BY NConcepto", NPres))
+        Dim Informe As New materialesPresupuesto
+        Informe.SetDataSource(Imp)
+        MostrarInforme(Informe, "Presupuesto " & NPres, Directo, Impresora.PrinterSettings.PrinterName)
+
+        Imp = DatosImpresion(NPres)
+        CargarTablaInforme(Imp.Trabajadores, ConsultaSQLParametros("SELECT * FROM DetallePresupuesto2 WHERE NPresupuesto=@p0 ORDER BY NConcepto", NPres))
+        Dim Informe2 As New trabajosPresupuesto
+        Informe2.SetDataSource(Imp)
+        MostrarInforme(Informe2, "Presupuesto " & NPres, Directo, Impresora.PrinterSettings.PrinterName)
+    End Sub
+
+    Private Sub ImprimirPartidas(ByVal NPres As String, ByVal Directo As Boolean)
+        Dim Imp As Datos = DatosImpresion(NPres)
+        CargarTablaInforme(Imp.Partidas, ConsultaSQLParametros("SELECT * FROM PartidasPresupuesto WHERE NPresupuesto=@p0 ORDER BY NPartida", NPres))
+        CargarTablaInforme(Imp.MaterialesPartida, ConsultaSQLParametros("SELECT * FROM DetallePartidaPresupuesto WHERE NPresupuesto=@p0 ORDER BY NPartida, NConcepto", NPres))
+        Dim Informe As New materialesPartidas
+        Informe.SetDataSource(Imp)
+        MostrarInforme(Informe, "Presupuesto " & NPres, Directo, Impresora.PrinterSettings.PrinterName)
+
+        Imp = DatosImpresion(NPres)
+        CargarTablaInforme(Imp.Partidas, ConsultaSQLParametros("SELECT * FROM PartidasPresupuesto WHERE NPresupuesto=@p0 ORDER BY NPartida", NPres))
+        CargarTablaInforme(Imp.TrabajadoresPartida, ConsultaSQLParametros("SELECT * FROM DetallePartidaPresupuesto2 WHERE NPresupuesto=@p0 ORDER BY NPartida, NConcepto", NPres))
+        Dim Informe2 As New trabajosPartidas
+        Informe2.SetDataSource(Imp)
+        MostrarInforme(Informe2, "Presupuesto " & NPres, Directo, Impresora.PrinterSettings.PrinterName)
+    End Sub
+
+    ''' <summary>
+    ''' Una ficha por cada artículo de las líneas del presupuesto en pantalla.
+    ''' </summary>
+    Private Sub ImprimirFichas(ByVal Directo As Boolean)
+        Dim Imp As New Datos
+        Dim Vacia() As Byte = New Byte(0) {}
+        For Each Fila As DataGridViewRow In dgMateriales.Rows
+            If Fila.IsNewRow OrElse CStr(ExtraeCampo(Fila.Cells(cNArticulo.Name).Value, "")) = "" Then Continue For
+            If Imp.DatosGenerales.Select("NArticulo='" & Replace(CStr(Fila.Cells(cNArticulo.Name).Value), "'", "''") & "'").Length > 0 Then Continue For
+            Dim Articulo As DataTable = ConsultaSQLParametros("SELECT Articulos.Nombre, Articulos.Descripcion, Articulos.PvpRecomendado, Marcas.Nombre AS Marca FROM Articulos LEFT OUTER JOIN Marcas ON Marcas.NMarca=Articulos.NMarca WHERE NArticulo=@p0", Fila.Cells(cNArticulo.Name).Value)
+            If Articulo.Rows.Count = 0 Then Continue For
+            Imp.DatosGenerales.AddDatosGeneralesRow(Vacia, Vacia, ExtraeCampo(Articulo.Rows(0)("Marca"), ""), ExtraeCampo(Articulo.Rows(0)("Descripcion"), ""), _
+                Format(ExtraeCampo(Articulo.Rows(0)("PvpRecomendado"), 0), "#,##0.00"), "", ExtraeCampo(Articulo.Rows(0)("Nombre"), ""), False, chValorado.Checked, "", Fila.Cells(cNArticulo.Name).Value)
+        Next
+        If Imp.DatosGenerales.Rows.Count = 0 Then
+            If Not Directo Then MsgBox("El presupuesto no tiene artículos de los que imprimir la ficha.", MsgBoxStyle.Information)
+            Exit Sub
+        End If
+        Dim Informe As New Fichas
+        Informe.SetDataSource(Imp)
+        MostrarInforme(Informe, "Fichas de artículos", Directo, Impresora.PrinterSettings.PrinterName)
+    End Sub
+
 #End Region
 
 End Class
