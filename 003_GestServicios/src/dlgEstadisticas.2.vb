@@ -132,6 +132,74 @@ Partial Public Class dlgEstadisticas
         Close()
     End Sub
 
+    Private Sub ImprimirFacturacion()
+        ImprimirLista(TablaArt, "Facturación de Artículos")
+    End Sub
+
+    Private Sub ImprimirConsumosArticulos()
+        ImprimirLista(lstConsumos, "Consumos Artículos")
+    End Sub
+
+    Private Sub ImprimirFacturacionMensual()
+        ImprimirLista(Tabla2, "Ventas Artículos Mensuales")
+    End Sub
+
+    Private Sub ImprimirFacturacionMensualCli()
+        ImprimirLista(Tabla3, "Ventas Mensuales Clientes")
+    End Sub
+
+    ''' <summary>
+    ''' La lista tal como se ve: la primera fila de Listado lleva los títulos de las columnas y las
+    ''' demás una fila de la lista cada una (Campo1 la primera columna, Campo2 la segunda...).
+    ''' </summary>
+    Private Sub ImprimirLista(ByVal Lista As ListView, ByVal Titulo As String)
+        Dim Imp As New DataSetImp
+        Dim Campos(14) As Object
+        For i As Integer = 0 To 13
+            Campos(i) = IIf(i < Lista.Columns.Count, Lista.Columns(Math.Min(i, Lista.Columns.Count - 1)).Text, "")
+        Next
+        Campos(14) = True
+        Imp.Listado.Rows.Add(Campos)
+        For Each Item As ListViewItem In Lista.Items
+            For i As Integer = 0 To 13
+                Campos(i) = IIf(i < Item.SubItems.Count, Item.SubItems(Math.Min(i, Item.SubItems.Count - 1)).Text, "")
+            Next
+            Campos(14) = False
+            Imp.Listado.Rows.Add(Campos)
+        Next
+        Imp.CondicionesListado.AddCondicionesListadoRow(Titulo, "", "", "", "", "", "", "")
+        Dim Informe As New CrystalDecisions.CrystalReports.Engine.ReportDocument
+        Informe.SetDataSource(Imp)
+        MostrarInforme(Informe, Titulo, False)
+    End Sub
+
+    ''' <summary>
+    ''' El resumen por meses de la pestaña (lstResumenMeses: mes, cantidad, importe; TablaResumen2:
+    ''' mes, base, IVA, importe).
+    ''' </summary>
+    Private Sub ImprimirResumenMensual(ByVal Lista As ListView, ByVal Titulo As String)
+        Dim Imp As New DataSetImp
+        For Each Item As ListViewItem In Lista.Items
+            If Lista Is lstResumenMeses Then
+                Imp.ResumenMensual.AddResumenMensualRow(Item.Text, TextoNumerico(Item.SubItems(1).Text, "0"), TextoNumerico(Item.SubItems(2).Text, "0"), 0, 0)
+            Else
+                Imp.ResumenMensual.AddResumenMensualRow(Item.Text, 0, TextoNumerico(Item.SubItems(3).Text, "0"), TextoNumerico(Item.SubItems(1).Text, "0"), TextoNumerico(Item.SubItems(2).Text, "0"))
+            End If
+        Next
+        Imp.CondicionesListado.AddCondicionesListadoRow(Titulo, "", "", "", "", "", "", "")
+        Dim Informe As New CrystalDecisions.CrystalReports.Engine.ReportDocument
+        Informe.SetDataSource(Imp)
+        MostrarInforme(Informe, Titulo, False)
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        ImprimirResumenMensual(lstResumenMeses, "Resumen Ventas Artículos Mensuales")
+    End Sub
+
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        ImprimirResumenMensual(TablaResumen2, "Resumen Ventas Mensuales Clientes")
+    End Sub
+
     Private Sub ImprimirPedidos()
 
 

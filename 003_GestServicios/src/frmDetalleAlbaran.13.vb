@@ -447,6 +447,47 @@ Partial Public Class frmDetalleAlbaran
 
 #End Region
 
+  ''' <summary>
+  ''' El albarán guardado: cabecera de la empresa (Linea1 a Linea5 de DatosEmpresa), cliente,
+  ''' materiales y mano de obra, en frmImprimir. Sin valorar, los importes van a cero.
+  ''' </summary>
+  Private Sub Imprimir()
+    Dim Numero As String = cbSerie.Text & lbNAlbaran.Text
+    Dim Imp As New DatosImp2
+    Dim Cabecera As Object() = CabeceraEmpresaInforme()
+    Imp.CabeceraEmpresa.AddCabeceraEmpresaRow(Cabecera(0), Cabecera(1), Cabecera(2))
+
+    Dim Albaran As DataTable = ConsultaSQLParametros("SELECT Albaranes.NAlbaran, Albaranes.Fecha, Albaranes.NCliente AS Cliente, Albaranes.Cliente AS NomCli, Albaranes.Valorado, " & _
+        "Albaranes.Total, Albaranes.BaseImponible, Albaranes.ImporteIVA, TiposIVA.Nombre AS ValorIVA, CASE WHEN Albaranes.ImprimirObservaciones=1 THEN Albaranes.Observaciones ELSE '' END AS Observaciones, " & _
+        "Clientes.Direccion, Clientes.CPostal AS CP, Clientes.Poblacion, Clientes.Provincia, Clientes.Pais, Clientes.Telefono, Clientes.Fax " & _
+        "FROM Albaranes LEFT OUTER JOIN Clientes ON Clientes.NCliente=Albaranes.NCliente LEFT OUTER JOIN TiposIVA ON TiposIVA.NIVA=Albaranes.TipoIVA " & _
+        "WHERE Albaranes.NAlbaran=@p0", Numero)
+    CargarTablaInforme(Imp.Albaran, Albaran)
+    Dim Lineas As DataSet
+    ConsultaSQL("SELECT Linea1, Linea2, Linea3, Linea4, Linea5 FROM DatosEmpresa", Lineas)
+    For Each Fila As DataRow In Imp.Albaran.Rows
+      For Each Linea As DataRow In Lineas.Tables(0).Rows
+        For i As Integer = 1 To 5
+          Fila("Linea" & i) = ExtraeCampo(Linea("Linea" & i), "")
+        Next
+      Next
+    Next
+    Dim Valorado As Boolean = Albaran.Rows.Count > 0 AndAlso ExtraeCampo(Albaran.Rows(0)("Valorado"), False)
+
+    CargarTablaInforme(Imp.DetalleAlbaran, ConsultaSQLParametros("SELECT Abono, Cantidad, Concepto AS Descripcion, Dto AS Descuento, Precio, Importe, Referencia, '' AS NOperario FROM DetalleAlbaran WHERE NAlbaran=@p0 ORDER BY NConcepto", Numero))
+    CargarTablaInforme(Imp.DetalleAlbaran, ConsultaSQLParametros("SELECT 0 AS Abono, Cantidad, Operario AS Descripcion, Dto AS Descuento, Precio, Importe, Referencia, Referencia AS NOperario FROM DetalleAlbaran2 WHERE NAlbaran=@p0 ORDER BY NConcepto", Numero))
+    If Not Valorado Then
+      For Each Fila As DataRow In Imp.DetalleAlbaran.Rows
+        Fila("Precio") = 0
+        Fila("Importe") = 0
+      Next
+    End If
+
+    Dim Informe As New CrystalDecisions.CrystalReports.Engine.ReportDocument
+    Informe.SetDataSource(Imp)
+    MostrarInforme(Informe, "Albarán " & Numero, False)
+  End Sub
+
   ' Generales:
   Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) ' Cerrar
     Me.Close()

@@ -238,6 +238,92 @@ Partial Public Class frmDetalleFactura
         PrecioNeto = PrecioNeto - (PrecioNeto * DtoNeto / 100)
         dgConceptos.Rows(Fila).Cells(cImporteNeto.Name).Value = Format(PrecioNeto, "0.00")
     End Sub
+    ''' <summary>
+    ''' La factura guardada con el diseño de factura de la empresa (Informes\[Empresa\]Factura.rpt,
+    ''' el que edita el diseñador de informes), en frmImprimir.
+    ''' </summary>
+    Private Sub Imprimir()
+        Dim NumFactura As String = cbSerie.Text & lbNFactura.Text
+        Dim Imp As DatosImp2 = DatosImpresionFactura(NumFactura)
+        CargarTablaInforme(Imp.DetalleFactura, ConsultaSQLParametros("SELECT NConcepto AS Indice, Cantidad, Concepto, Precio, Dto AS Descuento, Importe AS Total, Referencia, TipoIva AS IVA " & _
+            "FROM DetalleFactura WHERE NFactura=@p0 ORDER BY NConcepto", NumFactura))
+        CargarTablaInforme(Imp.Vencimientos, ConsultaSQLParametros("SELECT Numero, Fecha, Total, Clase FROM VencimientosFacturas WHERE NFactura=@p0 ORDER BY Numero", NumFactura))
+        MostrarFactura(Imp, NumFactura)
+    End Sub
+
+    ''' <summary>
+    ''' La factura sin sus líneas: cabecera, resumen de IVA y los albaranes que factura, en el
+    ''' informe lstResumenFactOrdenes.
+    ''' </summary>
+    Private Sub ImprimirResumen()
+        Dim NumFactura As String = cbSerie.Text & lbNFactura.Text
+        Dim Imp As DatosImp2 = DatosImpresionFactura(NumFactura)
+        CargarTablaInforme(Imp.Albaran, ConsultaSQLParametros("SELECT NAlbaran, Fecha, NCliente AS Cliente, Cliente AS NomCli, Total, BaseImponible, ImporteIVA FROM Albaranes WHERE NFactura=@p0 ORDER BY NAlbaran", NumFactura))
+        Dim Informe As New lstResumenFactOrdenes
+        Informe.SetDataSource(Imp)
+        MostrarInforme(Informe, "Factura " & NumFactura, False)
+    End Sub
+
+    ''' <summary>
+    ''' En una simulación la factura no se guarda: se imprime lo que hay en pantalla.
+    ''' </summary>
+    Private Sub ImprimirPantalla()
+        Dim Imp As New DatosImp2
+        Dim Cabecera As Object() = CabeceraEmpresaInforme()
+        Imp.CabeceraEmpresa.AddCabeceraEmpresaRow(Cabecera(0), Cabecera(1), Cabecera(2))
+        Dim Factura As DatosImp2.FacturaRow = Imp.Factura.NewFacturaRow()
+        Factura.Codigo = cbSerie.Text & lbNFactura.Text
+        Factura.Cliente = txtNCliente.Text
+        Factura.NomCli = lblNombre.Text
+        Factura.Fecha = dpFecha.Value.Date
+        Factura.BaseImponible = TextoNumerico(Replace(lbBase.Text, ".", ""), "0")
+        Factura.Cuotaiva = TextoNumerico(Replace(lbImporteIVA.Text, ".", ""), "0")
+        Factura.Total = TextoNumerico(Replace(lbTotal.Text, ".", ""), "0")
+        Factura.DPago = cbFormaPago.Text
+        Factura.Observaciones = IIf(chObservaciones.Checked, txtObservaciones.Text, "")
+        Imp.Factura.AddFacturaRow(Factura)
+        For Each Fila As DataGridViewRow In dgConceptos.Rows
+            If Fila.IsNewRow Then Continue For
+            Imp.DetalleFactura.AddDetalleFacturaRow(Fila.Index, ExtraeCampo(Fila.Cells(cCantidad.Name).Value, ""), ExtraeCampo(Fila.Cells(cConcepto.Name).Value, ""), _
+                ExtraeCampo(Fila.Cells(cPrecio.Name).Value, ""), TextoNumerico(Fila.Cells(cDto.Name).Value, "0"), ExtraeCampo(Fila.Cells(cImporte.Name).Value, ""), _
+                ExtraeCampo(Fila.Cells(cReferencia.Name).Value, ""), "", "", "", ExtraeCampo(Fila.Cells(cTipoIva.Name).Value, ""), "")
+        Next
+        For Each Iva As ListViewItem In lstIva.Items
+            Imp.ResumenIVA.AddResumenIVARow(TextoNumerico(Iva.SubItems(1).Text, "0"), Iva.SubItems(2).Text, TextoNumerico(Iva.SubItems(3).Text, "0"), TextoNumerico(Iva.SubItems(4).Text, "0"), TextoNumerico(Iva.SubItems(5).Text, "0"))
+        Next
+        MostrarFactura(Imp, cbSerie.Text & lbNFactura.Text)
+    End Sub
+
+    ''' <summary>
+    ''' Cabecera de la empresa, datos de la factura guardada con su cliente y forma de pago, y el
+    ''' resumen de IVA.
+    ''' </summary>
+    Private Function DatosImpresionFactura(ByVal NumFactura As String) As DatosImp2
+        Dim Imp As New DatosImp2
+        Dim Cabecera As Object() = CabeceraEmpresaInforme()
+        Imp.CabeceraEmpresa.AddCabeceraEmpresaRow(Cabecera(0), Cabecera(1), Cabecera(2))
+        CargarTablaInforme(Imp.Factura, ConsultaSQLParametros("SELECT Facturas.NFactura AS Codigo, Facturas.NCliente AS Cliente, Clientes.Nombre AS NomCli, Clientes.CIF, Clientes.Direccion, " & _
+            "Clientes.CPostal AS CP, Clientes.Poblacion, Clientes.Provincia, Clientes.Pais, Clientes.Telefono, Clientes.Fax, Facturas.Fecha, Facturas.BaseImponible, Facturas.ImporteIVA AS Cuotaiva, " & _
+            "Facturas.Total, Facturas.FPago AS Fpago, Facturas.CPago, FormasPago.Descripcion AS DPago, CuentasBancarias.Entidad, CuentasBancarias.Oficina, CuentasBancarias.DC, CuentasBancarias.Cuenta, " & _
+            "CASE WHEN Facturas.ImprimirObservaciones=1 THEN Facturas.Observaciones ELSE '' END AS Observaciones, Facturas.ImporteRetencion AS CuotaRetencion " & _
+            "FROM Facturas INNER JOIN Clientes ON Facturas.NCliente=Clientes.NCliente LEFT OUTER JOIN FormasPago ON Facturas.CPago=FormasPago.CPago " & _
+            "LEFT OUTER JOIN CuentasBancarias ON Facturas.NCliente=CuentasBancarias.NCliente AND Facturas.NCuenta=CuentasBancarias.NCuenta WHERE Facturas.NFactura=@p0", NumFactura))
+        CargarTablaInforme(Imp.ResumenIVA, ConsultaSQLParametros("SELECT BaseImponible AS BaseImp, TipoIva AS Iva, CuotaIva, CuotaRecargo AS CuotaRec, Total FROM IvaFactura WHERE NFactura=@p0", NumFactura))
+        Return Imp
+    End Function
+
+    Private Sub MostrarFactura(ByVal Imp As DatosImp2, ByVal NumFactura As String)
+        Dim Informe As New CrystalDecisions.CrystalReports.Engine.ReportDocument
+        Try
+            Informe.Load(Application.StartupPath & "\Informes\" & IIf(Empresa = "00", "", Empresa & "\") & "Factura.rpt", CrystalDecisions.Shared.OpenReportMethod.OpenReportByTempCopy)
+        Catch ex As Exception
+            MsgBox("No se encuentra el diseño de la factura:" & vbCrLf & ex.Message, MsgBoxStyle.Exclamation)
+            Exit Sub
+        End Try
+        Informe.SetDataSource(Imp)
+        MostrarInforme(Informe, "Factura " & NumFactura, False)
+    End Sub
+
     Private Sub btnImprimir2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImprimirResumen.Click
         Call ImprimirResumen()
     End Sub

@@ -7,6 +7,36 @@ Partial Public Class frmDetallePedido
     Inherits System.Windows.Forms.Form
 
 
+    ''' <summary>
+    ''' El pedido guardado en el informe PedidoCli, o PedidoCliSinValorar si no es valorado: en
+    ''' frmImprimir con Previsualizar, si no en la impresora general.
+    ''' </summary>
+    Private Sub Imprimir(ByVal Previsualizar As Boolean)
+        Dim NumPedido As String = cbSerie.Text & lbNPedido.Text
+        Dim Imp As New DatosImp
+        Dim Cabecera As Object() = CabeceraEmpresaInforme()
+        Imp.Cabecera.AddCabeceraRow(Cabecera(0), Cabecera(1), Cabecera(2))
+
+        Dim Pedido As DataTable = ConsultaSQLParametros("SELECT Pedidos.NPedido, Pedidos.Fecha, Pedidos.Cliente AS Proveedor, Pedidos.Valorado, " & _
+            "CASE WHEN Pedidos.ImprimirObservaciones=1 THEN Pedidos.Observaciones ELSE '' END AS Observaciones, " & _
+            "Clientes.Direccion AS Domicilio, Clientes.Telefono, Clientes.Fax, Clientes.EMail FROM Pedidos LEFT OUTER JOIN Clientes ON Clientes.NCliente=Pedidos.NCliente WHERE Pedidos.NPedido=@p0", NumPedido)
+        CargarTablaInforme(Imp.Pedido, Pedido)
+        For Each Fila As DataRow In Imp.Pedido.Rows
+            Fila("Operario") = OperarioActual
+        Next
+        CargarTablaInforme(Imp.DetallePedido, ConsultaSQLParametros("SELECT Cantidad AS Pedida, CantidadServida AS Recibida, Referencia, Concepto AS Descripcion, Dto AS Descuento, Precio, Importe, NConcepto AS Linea " & _
+            "FROM DetallePedido WHERE NPedido=@p0 ORDER BY NConcepto", NumPedido))
+
+        Dim Informe As ReportDocument
+        If Pedido.Rows.Count > 0 AndAlso ExtraeCampo(Pedido.Rows(0)("Valorado"), False) Then
+            Informe = New PedidoCli
+        Else
+            Informe = New PedidoCliSinValorar
+        End If
+        Informe.SetDataSource(Imp)
+        MostrarInforme(Informe, "Pedido " & NumPedido, Not Previsualizar)
+    End Sub
+
     ''''''''''''''''''''''''''''''''''Imprimir asegurando la compatibilidad con impresora láser o matricial''''''''''''''''''''''''''''
 
     Private Sub ImprimirMatricial()

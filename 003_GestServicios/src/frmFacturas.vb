@@ -866,6 +866,21 @@ Partial Public Class frmFacturas
         CambioNFactura()
     End Sub
 
+    ''' <summary>
+    ''' La lista de facturas tal como se ve (columnas: contabilizada, número, fecha, cliente, base,
+    ''' total, cobrado y pendiente), en frmImprimir.
+    ''' </summary>
+    Private Sub ImprimirFacturas()
+        Dim Imp As New DatosImp
+        For Each Item As ListViewItem In Tabla.Items
+            Imp.ListadoFacturasClientes.AddListadoFacturasClientesRow(Item.SubItems(1).Text, CDate(Item.SubItems(2).Text), "", Item.SubItems(3).Text, CDbl(Item.SubItems(4).Text), "", _
+                CDbl(Item.SubItems(5).Text) - CDbl(Item.SubItems(4).Text), CDbl(Item.SubItems(5).Text), "", CDbl(Item.SubItems(6).Text), CDbl(Item.SubItems(7).Text), "", "", "")
+        Next
+        Dim Informe As New CrystalDecisions.CrystalReports.Engine.ReportDocument
+        Informe.SetDataSource(Imp)
+        MostrarInforme(Informe, "Listado de facturas", False)
+    End Sub
+
     Private Sub btnImprimir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImprimir.Click
         ImprimirFacturas()
     End Sub
