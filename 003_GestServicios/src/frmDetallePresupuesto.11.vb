@@ -72,6 +72,86 @@ Partial Public Class frmDetallePresupuesto
       dgMateriales2.Rows(Fila).Cells(cImporteNetoMaterial2.Name).Value = Format(importe, "0.00")
     End Sub
 
+    Private Sub cbPartidas_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbPartidas.SelectedIndexChanged
+      ' Combo items read "Titulo - NPartida"; "<NINGUNA>" matches no lines and leaves the grids empty.
+      MuestraDatosPartida(Microsoft.VisualBasic.Right(cbPartidas.Text, 2))
+    End Sub
+
+    Private Sub btnAgregarPartida_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAgregarPartida.Click
+      Dim dAdd As dlgAgregarPartida
+      Dim ds2 As DataSet
+      ConsultaSQL("Select Nombre from Clientes Where Nombre='" & Replace(txtCliente.Text, "'", "''") & "'", ds2)
+      If ds2.Tables(0).Rows.Count <= 0 Then
+        MsgBox("Debe indicar un cliente para poder continuar.")
+        Exit Sub
+      End If
+      dAdd = New dlgAgregarPartida
+      dAdd.Owner = Me
+      dAdd.CLiente = txtCliente.Text
+      ' The code is two characters, as the combo text is read back by its last two.
+      dAdd.NPartida = Format(dsPartidas.Partidas.Rows.Count + 1, "00")
+      dAdd.ShowDialog()
+      If dAdd.ok Then
+        If New DataView(dsPartidas.Partidas, "NPartida='" & Replace(dAdd.NPartida, "'", "''") & "'", "", DataViewRowState.CurrentRows).Count > 0 Then
+          MsgBox("El codigo de partida indicado ya existe elija otro.", MsgBoxStyle.Information)
+        Else
+          dsPartidas.Partidas.AddPartidasRow(dAdd.NPartida, dAdd.Titulo, dAdd.Descripcion, dAdd.Observaciones, dAdd.NOrden)
+          CargaComboPartidas(lbCodigo.Text)
+          cbPartidas.Text = dAdd.Titulo & " - " & dAdd.NPartida
+        End If
+      End If
+    End Sub
+
+    Private Sub btnEliminarPartida_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEliminarPartida.Click
+      ' "<NINGUNA>" cannot be removed.
+      If cbPartidas.SelectedIndex <= 0 Then Exit Sub
+      If MsgBox("¿Desea eliminar la partida " & cbPartidas.Text & " con sus materiales y mano de obra?", MsgBoxStyle.YesNo + MsgBoxStyle.Question) = MsgBoxResult.No Then Exit Sub
+      Dim NPar As String = Microsoft.VisualBasic.Right(cbPartidas.Text, 2)
+      For Each Tabla As DataTable In New DataTable() {dsPartidas.Partidas, dsPartidas.MaterialesPartida, dsPartidas.TrabajadoresPartida}
+        For Each Fila As DataRow In Tabla.Select("NPartida='" & NPar & "'")
+          Tabla.Rows.Remove(Fila)
+        Next
+      Next
+      CargaComboPartidas(lbCodigo.Text)
+    End Sub
+
+    Private Sub btnModificarDatos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnModificarDatos.Click
+      If cbPartidas.SelectedIndex <= 0 Then Exit Sub
+      HabilitarDatosPartida(True)
+    End Sub
+
+    ''' <summary>
+    ''' The edited lines replace the partida's lines in dsPartidas; the quote's Guardar writes them to
+    ''' the database.
+    ''' </summary>
+    Private Sub btnGuardarDatos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGuardarDatos.Click
+      Dim NPar As String = Microsoft.VisualBasic.Right(cbPartidas.Text, 2)
+      dgMateriales2.EndEdit()
+      dgTrabajos2.EndEdit()
+      For Each Fila As DataRow In dsPartidas.MaterialesPartida.Select("NPartida='" & NPar & "'")
+        dsPartidas.MaterialesPartida.Rows.Remove(Fila)
+      Next
+      For Each Fila As DataRow In dsPartidas.TrabajadoresPartida.Select("NPartida='" & NPar & "'")
+        dsPartidas.TrabajadoresPartida.Rows.Remove(Fila)
+      Next
+      For Each Fila As DataGridViewRow In dgMateriales2.Rows
+        If Fila.IsNewRow Then Continue For
+        dsPartidas.MaterialesPartida.AddMaterialesPartidaRow(NPar, TextoNumerico(Fila.Cells(cCantidadMaterial2.Name).Value, "0"), TextoNumerico(Fila.Cells(cAbonoMaterial2.Name).Value, "0"), _
+            ExtraeCampo(Fila.Cells(cReferenciaMaterial2.Name).Value, ""), ExtraeCampo(Fila.Cells(cConceptoMaterial2.Name).Value, ""), TextoNumerico(Fila.Cells(cDtoMaterial2.Name).Value, "0"), _
+            TextoNumerico(Fila.Cells(cPrecioMaterial2.Name).Value, "0"), TextoNumerico(Fila.Cells(cImporteMaterial2.Name).Value, "0"), TextoNumerico(Fila.Cells(cPrecioNetoMaterial2.Name).Value, "0"), _
+            TextoNumerico(Fila.Cells(cImporteNetoMaterial2.Name).Value, "0"), ExtraeCampo(Fila.Cells(cNArticulo2.Name).Value, ""), ExtraeCampo(Fila.Cells(cDescripcionMaterial2.Name).Value, ""))
+      Next
+      For Each Fila As DataGridViewRow In dgTrabajos2.Rows
+        If Fila.IsNewRow Then Continue For
+        dsPartidas.TrabajadoresPartida.AddTrabajadoresPartidaRow(NPar, TextoNumerico(Fila.Cells(cCantidadTrabajo2.Name).Value, "0"), ExtraeCampo(Fila.Cells(CRefTrabajo2.Name).Value, ""), _
+            ExtraeCampo(Fila.Cells(cConceptoTrabajo2.Name).Value, ""), TextoNumerico(Fila.Cells(cPrecioTrabajo2.Name).Value, "0"), TextoNumerico(Fila.Cells(cImporteTrabajo2.Name).Value, "0"), _
+            TextoNumerico(Fila.Cells(cPrecioNetoTrabajo2.Name).Value, "0"), TextoNumerico(Fila.Cells(cImpNetoTrabajo2.Name).Value, "0"))
+      Next
+      HabilitarDatosPartida(False)
+      MuestraDatosPartida(NPar)
+      CalculaResumen()
+    End Sub
+
     Private Sub btnCancelarDatos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelarDatos.Click
       HabilitarDatosPartida(False)
       ' Combo items read "Titulo - NPartida" (see the end of btnModificarPartida_Click), so the
