@@ -8,13 +8,6 @@ Imports CrystalDecisions.CrystalReports.Engine
 Partial Public Module ModuloComun
 
     ''' <summary>
-    ''' Consulta sobre la empresa activa con parámetros @p0, @p1... que toman los valores dados.
-    ''' </summary>
-    Public Function ConsultaSQLParametros(ByVal Sql As String, ByVal ParamArray Valores() As Object) As DataTable
-        Return ConsultaParametros(Sql, Conexion, Valores)
-    End Function
-
-    ''' <summary>
     ''' Añade a Destino una fila por cada fila de Origen, con las columnas que se llaman igual. Las
     ''' columnas sin valor quedan nulas.
     ''' </summary>

@@ -11,17 +11,8 @@ Public Class dlgTasasFactura
     Public ok As Boolean
 
     Private Sub dlgTasasFactura_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim Tabla As New DataTable
-        Dim Comando As New SqlClient.SqlCommand("SELECT Tasas.NTasa, Tasas.Nombre, TasasArticulos.Precio FROM Tasas LEFT OUTER JOIN TasasArticulos ON TasasArticulos.NTasa=Tasas.NTasa AND TasasArticulos.NArticulo=@NArticulo ORDER BY Tasas.NTasa", Conexion)
-        Comando.Parameters.AddWithValue("@NArticulo", ExtraeCampo(NArticulo, ""))
-        Try
-            Dim Adaptador As New SqlClient.SqlDataAdapter(Comando)
-            Adaptador.Fill(Tabla)
-        Catch ex As Exception
-            MsgBox("Error en la consulta a la base de datos:" & vbCrLf & ex.Message, MsgBoxStyle.Critical)
-        Finally
-            Conexion.Close()
-        End Try
+        Dim Tabla As DataTable = ConsultaSQLParametros("SELECT Tasas.NTasa, Tasas.Nombre, TasasArticulos.Precio FROM Tasas LEFT OUTER JOIN TasasArticulos " & _
+            "ON TasasArticulos.NTasa=Tasas.NTasa AND TasasArticulos.NArticulo=@p0 ORDER BY Tasas.NTasa", ExtraeCampo(NArticulo, ""))
 
         lbCodigo.Text = codigo
         lbReferencia.Text = Referencia
