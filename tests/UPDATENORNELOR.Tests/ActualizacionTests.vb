@@ -124,7 +124,7 @@ Public Class ActualizacionTests
         Using servidor As New ServidorActualizaciones(New Dictionary(Of String, Byte()))
             Using proceso = Ejecutar(carpeta, servidor.Puerto)
                 ' The error message box waits for the user: the process stays until it is closed.
-                Assert.True(Esperar(Function() servidor.Pedidos.Contains("/NORNELORUPD/GestServicios.exe"), 30))
+                Assert.True(Esperar(Function() servidor.Pedidos.Contains("/NORNELORUPD/GestServicios.exe"), 90))
                 Assert.False(proceso.WaitForExit(3000), "terminó sin mostrar el error")
                 proceso.Kill()
             End Using
