@@ -40,7 +40,8 @@ Partial Public Module ModuloComun
     Public ContraseñaBaselec As String
     ' Último código leído por el escáner del puerto serie.
     Public DatosEscaner As String
-    ' Pestañas de la ventana principal.
+    ' La ventana principal (frmPrincipal) y sus pestañas.
+    Public Principal As Object
     Public EliminandoMDIChild As Boolean
     Public UltimoMDIChildActivo As Integer
     Public ActualMDIChildActivo As Integer
@@ -61,15 +62,18 @@ Partial Public Module ModuloComun
     ''' </summary>
     Public Sub ConsultaSQL(ByVal Sql As String, ByRef Datos As DataSet, ByVal Con As SqlConnection, ByVal Cerrar As Boolean)
         Datos = New DataSet
-        Try
-            If Con.State <> ConnectionState.Open Then Con.Open()
-            Dim Adaptador As New SqlDataAdapter(Sql, Con)
-            Adaptador.Fill(Datos)
-        Catch ex As Exception
-            MsgBox("Error en la consulta a la base de datos:" & vbCrLf & ex.Message & vbCrLf & Sql, MsgBoxStyle.Critical)
-        Finally
-            If Cerrar Then Con.Close()
-        End Try
+        ' Los hilos en segundo plano usan la misma conexión: una consulta cada vez.
+        SyncLock Con
+            Try
+                If Con.State <> ConnectionState.Open Then Con.Open()
+                Dim Adaptador As New SqlDataAdapter(Sql, Con)
+                Adaptador.Fill(Datos)
+            Catch ex As Exception
+                MsgBox("Error en la consulta a la base de datos:" & vbCrLf & ex.Message & vbCrLf & Sql, MsgBoxStyle.Critical)
+            Finally
+                If Cerrar Then Con.Close()
+            End Try
+        End SyncLock
         If Datos.Tables.Count = 0 Then Datos.Tables.Add()
     End Sub
 
@@ -87,15 +91,17 @@ Partial Public Module ModuloComun
     End Sub
 
     Public Sub EjecutaSQL(ByVal Sql As String, ByVal Con As SqlConnection, ByVal Abrir As Boolean, ByVal Cerrar As Boolean)
-        Try
-            If Abrir And Con.State <> ConnectionState.Open Then Con.Open()
-            Dim Comando As New SqlCommand(Sql, Con)
-            Comando.ExecuteNonQuery()
-        Catch ex As Exception
-            MsgBox("Error al actualizar la base de datos:" & vbCrLf & ex.Message & vbCrLf & Sql, MsgBoxStyle.Critical)
-        Finally
-            If Cerrar Then Con.Close()
-        End Try
+        SyncLock Con
+            Try
+                If Abrir And Con.State <> ConnectionState.Open Then Con.Open()
+                Dim Comando As New SqlCommand(Sql, Con)
+                Comando.ExecuteNonQuery()
+            Catch ex As Exception
+                MsgBox("Error al actualizar la base de datos:" & vbCrLf & ex.Message & vbCrLf & Sql, MsgBoxStyle.Critical)
+            Finally
+                If Cerrar Then Con.Close()
+            End Try
+        End SyncLock
     End Sub
 
     Public Sub ConsultaSQLPrincipal(ByVal Sql As String, ByRef Datos As DataSet)
@@ -224,6 +230,43 @@ Partial Public Module ModuloComun
     End Sub
 
     ''' <summary>
+    ''' Comprueba el usuario y la contraseña en UsuariosSistema. Si son correctos deja el usuario como
+    ''' el actual y marca en DatosPermisos lo que conceden sus grupos (UsuariosPermisos y
+    ''' GruposPermisos: listas de permisos y de subpermisos separados por "#"). Con Permiso, además
+    ''' el usuario debe tener ese permiso.
+    ''' </summary>
+    Public Function Validar(ByVal Usuario As String, ByVal Password As String, ByVal Permiso As String) As Boolean
+        Dim Usuarios As DataTable = ConsultaParametros("SELECT * FROM UsuariosSistema WHERE Usuario=@p0 AND Password=@p1", conexionPrincipal, Usuario, Password)
+        If Usuarios.Rows.Count = 0 Then Return False
+
+        NUsuarioActual = ExtraeCampo(Usuarios.Rows(0).Item("NOperario"), "")
+        NOperarioActual = NUsuarioActual
+        OperarioActual = ExtraeCampo(Usuarios.Rows(0).Item("Nombre"), "")
+
+        Dim Concedidos As String = "#"
+        Dim Grupos As DataTable = ConsultaParametros("SELECT NGrupo FROM UsuariosPermisos WHERE NOperario=@p0", conexionPrincipal, NUsuarioActual)
+        Dim Permisos As DataTable = ConsultaParametros("SELECT * FROM GruposPermisos", conexionPrincipal)
+        For Each Grupo As DataRow In Grupos.Rows
+            For Each GrupoPermisos As DataRow In Permisos.Rows
+                ' Los códigos de grupo se comparan como números: '1' es el grupo '001'.
+                If Val(ExtraeCampo(GrupoPermisos.Item("NGrupoPermisos"), "")) = Val(ExtraeCampo(Grupo.Item("NGrupo"), "")) Then
+                    Concedidos = Concedidos & ExtraeCampo(GrupoPermisos.Item("Permisos"), "")
+                    If Permisos.Columns.Count > 3 Then Concedidos = Concedidos & "#S" & Replace(ExtraeCampo(GrupoPermisos.Item(3), ""), "#", "#S")
+                End If
+            Next
+        Next
+        For Each Fila As DataRow In DatosPermisos.Rows
+            Fila("Valor") = InStr(Concedidos, "#" & Fila("ID") & "#") > 0 Or InStr(Concedidos, "#" & Fila("Nombre") & "#") > 0
+        Next
+        For Each Fila As DataRow In DatosSubpermisos.Rows
+            Fila("Valor") = InStr(Concedidos, "#S" & Fila("ID") & "#") > 0
+        Next
+
+        If Permiso <> "" Then Return ValidarPermiso(Permiso, "", False)
+        Return True
+    End Function
+
+    ''' <summary>
     ''' Dice si el usuario actual tiene el permiso (por su nombre en PermisosAplicacion) o, con
     ''' Subpermiso, ese subpermiso del permiso (p. ej. "SOLO LECTURA", "ELIMINAR").
     ''' </summary>
@@ -247,6 +290,20 @@ Partial Public Module ModuloComun
         End If
         Return Concedido
     End Function
+#End Region
+
+#Region "Licencia"
+    ''' <summary>
+    ''' Vuelve a comprobar la licencia de la versión con la librería de licencias; si ya no es
+    ''' válida el programa se cierra.
+    ''' </summary>
+    Public Sub CompruebaValidezLicencia(ByVal VersionProducto As String)
+        Dim licencia As New Controld.Office
+        If Not licencia.BusAcPro(VersionProducto) Then
+            MsgBox("La licencia de este producto no es válida. El programa se cerrará.", MsgBoxStyle.Critical)
+            End
+        End If
+    End Sub
 #End Region
 
 #Region "Estado de los controles"

@@ -264,6 +264,12 @@ Partial Public Class frmPrincipal
 
         ElseIf Formulario <> "" Then
 
+            ' A form named in the Menu table that this build does not hold shows a message instead.
+            If System.Type.GetType(System.Reflection.Assembly.GetExecutingAssembly.GetName().Name + "." + Formulario) Is Nothing Then
+                MsgBox("La ventana " & Formulario & " no está disponible en esta versión del programa.", MsgBoxStyle.Information)
+                Exit Sub
+            End If
+
             If Dialogo Then
                 Dim Frm As Form
                 If Formulario = "dlgEmpresas" Then
