@@ -150,6 +150,36 @@ Public Class FuncionesTests
     End Sub
 
     <Fact>
+    Public Sub FechaDeVencimientoEditadaEnLaRejilla()
+        ' The due-date column of the invoice forms keeps the date as dd/MM/yyyy text. Under Mono the
+        ' text cell edits with its own text box, where the date is typed.
+        Using Formulario As New Form, Rejilla As New DataGridView
+            Rejilla.Columns.Add(New DataGridDatePickerColumna)
+            Formulario.Controls.Add(Rejilla)
+            Formulario.Show()
+            Rejilla.Rows.Add("01/02/2024")
+            Rejilla.CurrentCell = Rejilla.Rows(0).Cells(0)
+            Assert.True(Rejilla.BeginEdit(True))
+            Rejilla.EditingControl.Text = "15/03/2024"
+            Rejilla.NotifyCurrentCellDirty(True)
+            Assert.True(Rejilla.EndEdit())
+            Assert.Equal("15/03/2024", Rejilla.Rows(0).Cells(0).Value)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TextoEnBrutoALaImpresoraPorSuNombre()
+        ' Tickets and dot-matrix delivery notes: the bytes reach the printer as they are (one byte
+        ' a character, control codes included), here through the winspool stand-in's file.
+        Dim Carpeta As String = IO.Path.Combine(IO.Path.GetTempPath(), "impresoras" & Guid.NewGuid().ToString("N"))
+        Environment.SetEnvironmentVariable("NORNELOR_DISPOSITIVOS", Carpeta)
+        Assert.True(ModuloComun.RawPrinterHelper.SendStringToPrinter("EPSON LX", "Albaran: 1" & vbCrLf))
+        Assert.True(ModuloComun.RawPrinterHelper.SendStringToPrinter("EPSON LX", Chr(27) & "i" & ModuloComun.QuitarAcentos("Cañería")))
+        Assert.Equal(System.Text.Encoding.ASCII.GetBytes("Albaran: 1" & vbCrLf & Chr(27) & "iCaneria"), IO.File.ReadAllBytes(IO.Path.Combine(Carpeta, "EPSON LX.prn")))
+        IO.Directory.Delete(Carpeta, True)
+    End Sub
+
+    <Fact>
     Public Sub ModulosSegunLosPermisosDelUsuario()
         Dim Permisos As New DataTable
         Permisos.Columns.Add("ID")
