@@ -21,10 +21,18 @@ Partial Public Module ModuloComun
     Public DataBaseTPV As String
     Public sincroTPV As Boolean
 
+    ' Base de datos MySQL de la tienda online.
+    Public MSConexion As MySql.Data.MySqlClient.MySqlConnection
+
     ' Configuración que se guarda en los XML junto al ejecutable.
     Public dsConex As dsConexion
     Public dsTPV As dsConfigTPV
     Public dsLector As dsEscaner
+    Public dsTiendaOnline As dsTienda
+
+    ' Referencias y nombres de los artículos para autocompletar las líneas de los documentos.
+    Public dtReferencias As DataSet
+    Public dtArticulos As DataSet
 #End Region
 
 #Region "Empresa y versión"
@@ -154,6 +162,19 @@ Partial Public Module ModuloComun
     Public Function SqlStr(ByVal Texto As Object) As String
         Return Replace("" & Texto, "'", "''")
     End Function
+
+    ''' <summary>
+    ''' Carga dtReferencias y dtArticulos. Los documentos la lanzan en un hilo cada vez que se activan,
+    ''' por eso usa una conexión propia.
+    ''' </summary>
+    Public Sub CargaDatosBusquedas()
+        Dim Con As New SqlConnection(CadenaConexion)
+        Dim Datos As DataSet
+        ConsultaSQL("SELECT Referencia FROM Articulos ORDER BY Referencia", Datos, Con, True)
+        dtReferencias = Datos
+        ConsultaSQL("SELECT Nombre FROM Articulos ORDER BY Nombre", Datos, Con, True)
+        dtArticulos = Datos
+    End Sub
 
     Public Function obtenerfechaservidor() As Date
         Dim Datos As DataSet
