@@ -50,7 +50,7 @@ Partial Module ModuloComun
     ''' retención al debe. La subcuenta de ventas es la de la serie (la primera letra del número)
     ''' o, contabilizando por artículo (TipoContabVentas 1), la de cada línea repartiendo la base;
     ''' si no hay, la de la factura y por último NCuentaVentas; una cuenta sin subcuenta usa la de
-    ''' ventas de Subcuentas (dlgSubCuentas).
+    ''' ventas de Subcuentas (dlgSubCuentas) o la de facturas emitidas.
     ''' </summary>
     Private Function ContabilizarEmitidas(ByVal TablaI As ListView, ByVal Ruta As String, ByVal RutaComentarios As String, ByVal A3 As Boolean) As String
         Dim Apuntes As New List(Of ApunteContable)
@@ -101,11 +101,10 @@ Partial Module ModuloComun
                 End If
                 If Partes.Count = 0 Then Partes.Add(New KeyValuePair(Of String, Double)(CuentaFactura, Ventas))
 
-                Dim CuentaVentas As DataRow = FilaConfiguracion("SELECT * FROM SubcuentasVentas WHERE Codigo=@p0", Partes(0).Key)
+                Dim CuentaVentas As DataRow = SubcuentaVentas(Partes(0).Key, Cfg)
                 AñadirApunte(Apuntes, Asiento, Fecha, CuentaCliente, ExtraeCampo(Fac("Total"), 0), ConceptoContable(Cfg("ComCliEmitidas"), NFactura, Cliente), NFactura, ExtraeCampo(CuentaVentas("Subcuenta"), ""))
                 For Each Parte As KeyValuePair(Of String, Double) In Partes
-                    CuentaVentas = FilaConfiguracion("SELECT * FROM SubcuentasVentas WHERE Codigo=@p0", Parte.Key)
-                    If ExtraeCampo(CuentaVentas("Subcuenta"), "") = "" Then CuentaVentas("Subcuenta") = Cfg("Ventas")
+                    CuentaVentas = SubcuentaVentas(Parte.Key, Cfg)
                     AñadirApunte(Apuntes, Asiento, Fecha, ExigirSubcuenta(CuentaVentas("Subcuenta"), "la cuenta de ventas de la factura " & NFactura), -Parte.Value, ConceptoContable(CuentaVentas("Comentario"), NFactura, Cliente), NFactura, CuentaCliente)
                 Next
                 Apuntes.AddRange(Impuestos)
@@ -136,6 +135,16 @@ Partial Module ModuloComun
         Dim Cuenta As String = ExtraeCampo(FilaConfiguracion("SELECT NCuenta FROM SubcuentasSeries WHERE Serie=@p0", Left(NFactura, 1))("NCuenta"), "")
         If Cuenta = "" Then Cuenta = CuentaFactura
         If Cuenta = "" Then Cuenta = ExtraeCampo(Cfg("NCuentaVentas"), "")
+        Return Cuenta
+    End Function
+
+    ''' <summary>
+    ''' La fila de SubcuentasVentas del código dado; sin subcuenta, con la de ventas de Subcuentas
+    ''' (dlgSubCuentas) o, si tampoco la hay, la de facturas emitidas.
+    ''' </summary>
+    Private Function SubcuentaVentas(ByVal Codigo As String, ByVal Cfg As DataRow) As DataRow
+        Dim Cuenta As DataRow = FilaConfiguracion("SELECT * FROM SubcuentasVentas WHERE Codigo=@p0", Codigo)
+        If ExtraeCampo(Cuenta("Subcuenta"), "") = "" Then Cuenta("Subcuenta") = IIf(ExtraeCampo(Cfg("Ventas"), "") = "", Cfg("SubEmitidas"), Cfg("Ventas"))
         Return Cuenta
     End Function
 
@@ -181,8 +190,8 @@ Partial Module ModuloComun
                 Dim Fecha As Date = ExtraeCampo(Vto("FechaCobro"), ExtraeCampo(Vto("Fecha"), Now))
                 Dim NFactura As String = Elemento.Text
                 Dim CuentaCobro As String = ExigirSubcuenta(Cuenta, "los cobros")
-                AñadirApunte(Apuntes, Asiento, Fecha, CuentaCobro, ExtraeCampo(Vto("Total"), 0), ConceptoContable(Comentario, NFactura, Cliente), NFactura, CuentaCliente)
-                AñadirApunte(Apuntes, Asiento, Fecha, CuentaCliente, -ExtraeCampo(Vto("Total"), 0), ConceptoContable(ComentarioCliente, NFactura, Cliente), NFactura, CuentaCobro)
+                AñadirApunte(Apuntes, Asiento, Fecha, CuentaCobro, ExtraeCampo(Vto("Total"), 0), ConceptoContable(Comentario, NFactura, Cliente, Vto), NFactura, CuentaCliente)
+                AñadirApunte(Apuntes, Asiento, Fecha, CuentaCliente, -ExtraeCampo(Vto("Total"), 0), ConceptoContable(ComentarioCliente, NFactura, Cliente, Vto), NFactura, CuentaCobro)
                 Marcados.Add(New Object() {NFactura, Elemento.SubItems(5).Text})
             Next
 
@@ -370,8 +379,8 @@ Partial Module ModuloComun
                 Dim NFactura As String = IIf(NumeroFactura = 1, ExtraeCampo(Vto("NumCont"), ""), Elemento.Text)
                 Dim Asiento As Integer = SiguienteAsiento(Apuntes)
                 Dim Fecha As Date = ExtraeCampo(Vto("FechaCobro"), ExtraeCampo(Vto("Fecha"), Now))
-                AñadirApunte(Apuntes, Asiento, Fecha, CuentaProveedor, ExtraeCampo(Vto("Total"), 0), ConceptoContable(Cfg("ComProPagos"), NFactura, Proveedor), NFactura, CuentaPago)
-                AñadirApunte(Apuntes, Asiento, Fecha, CuentaPago, -ExtraeCampo(Vto("Total"), 0), ConceptoContable(Cfg("ComPago"), NFactura, Proveedor), NFactura, CuentaProveedor)
+                AñadirApunte(Apuntes, Asiento, Fecha, CuentaProveedor, ExtraeCampo(Vto("Total"), 0), ConceptoContable(Cfg("ComProPagos"), NFactura, Proveedor, Vto), NFactura, CuentaPago)
+                AñadirApunte(Apuntes, Asiento, Fecha, CuentaPago, -ExtraeCampo(Vto("Total"), 0), ConceptoContable(Cfg("ComPago"), NFactura, Proveedor, Vto), NFactura, CuentaProveedor)
                 Marcados.Add(New Object() {Elemento.Text, Elemento.SubItems(4).Text})
             Next
 
@@ -578,13 +587,19 @@ Partial Module ModuloComun
     End Function
 
     ''' <summary>
-    ''' El concepto de la plantilla dada (o "Fra.&amp;F &amp;C" si está vacía) con &amp;F el número
-    ''' de factura y &amp;C el nombre.
+    ''' El concepto de la plantilla dada (o "Fra.&amp;F &amp;C" si está vacía) con las marcas que
+    ''' explica dlgConfigContabilidad2: &amp;F y &amp;FP el número de factura, &amp;C y &amp;P el
+    ''' nombre del cliente o proveedor, &amp;TC el tipo de cobro y &amp;R el número de remesa.
     ''' </summary>
-    Private Function ConceptoContable(ByVal Plantilla As Object, ByVal NFactura As String, ByVal Nombre As String) As String
+    Private Function ConceptoContable(ByVal Plantilla As Object, ByVal NFactura As String, ByVal Nombre As String, Optional ByVal Vencimiento As DataRow = Nothing) As String
         Dim Texto As String = ExtraeCampo(Plantilla, "")
         If Texto = "" Then Texto = "Fra.&F &C"
-        Return Trim(Replace(Replace(Texto, "&F", NFactura), "&C", Nombre))
+        Texto = Replace(Replace(Replace(Replace(Texto, "&FP", NFactura), "&F", NFactura), "&C", Nombre), "&P", Nombre)
+        If Vencimiento IsNot Nothing Then
+            Texto = Replace(Texto, "&TC", Choose(ExtraeCampo(Vencimiento("Clase"), 3) + 1, "Talón", "Pagaré", "Remesa", "Contado", "Transferencia", "Tarjeta"))
+            If Vencimiento.Table.Columns.Contains("NRemesa") Then Texto = Replace(Texto, "&R", ExtraeCampo(Vencimiento("NRemesa"), ""))
+        End If
+        Return Trim(Texto)
     End Function
 
     ' La subcuenta, o un error que dice de quién falta.

@@ -110,7 +110,7 @@ Partial Class dlgAñadirPubliVisor
         Me.AutoScaleBaseSize = New System.Drawing.Size(6, 14)
         Me.AcceptButton = Me.btnAceptar
         Me.CancelButton = Me.btnCancelar
-        Me.ClientSize = New System.Drawing.Size(348, 131)
+        Me.ClientSize = New System.Drawing.Size(348, 155)
         Me.ControlBox = False
         Me.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
