@@ -10,11 +10,6 @@ Public Class dlgAsociarFactura
 
     Private OrdenarFilas As New ListViewColumnSorter
 
-    ' Formatos de FormatoTextBox.
-    Private Enum TiposDatos
-        Alfanumerico = 55
-    End Enum
-
 
     Private Sub dlgAsociarFactura_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         txtCliente.Text = Cliente

@@ -4,11 +4,6 @@ Public Class dlgMarcas
     Public Ok As Boolean
     Dim Modificado As Boolean
     Public Origen As Boolean
-    ' Formatos de FormatoTextBox de los cuadros de texto.
-    Private Enum Tipo
-        Numerico = 1
-        Descripcion = 55
-    End Enum
 
     Public Sub New()
         MyBase.New()

@@ -5,20 +5,6 @@ Partial Public Class frmDetalleAlbaran
 
   ' Variables para guardar los datos
 
-  ' Formatos de FormatoTextBox.
-  Private Enum Numeros
-    Cliente = 1
-    CodigoArticulo = 1
-  End Enum
-  Private Enum Textos
-    CamposTexto255 = 55
-  End Enum
-  ' Tipos de dlgBuscador.
-  Private Enum TipoDatos
-    Reparacion = 26
-    AvisoReparacion = 27
-  End Enum
-
 #End Region
 
 #Region "Funciones Auxiliares CTRL DG trabajos"
