@@ -71,6 +71,7 @@ Partial Module ModuloComun
         Clientes = 1
         Proveedores = 2
         BuscadorProveedores = 2
+        Grupos = 5
         FormasPago = 8
         Operarios = 10
         BuscadorOperarios = 10

@@ -38,7 +38,7 @@ Public Class dlgGrupos
         Buscador.Owner = Me
         Buscador.NFamilia = NFamilia
         Buscador.NSubfamilia = NSubfamilia
-        Buscador.TipoBuscador = dlgBuscador.Buscador.Subfamilias
+        Buscador.TipoBuscador = TipoBuscador.Grupos
         Buscador.ShowDialog()
         If Buscador.Codigo <> "" Then
             ' MultiSelect is off, so selecting a match replaces the previous selection. Selecting
