@@ -140,6 +140,10 @@ Public Class ArranqueTests
         botones.Items(grupos.IndexOf("Informes")).PerformClick()
         Assert.Equal({"Estadísticas"}, arbol.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToArray())
 
+        ' The group's sub-permissions ('5#6#'): it may delete delivery notes and is not read-only.
+        Assert.True(ValidarPermiso("ALBARANES CLIENTES", "ELIMINAR", False))
+        Assert.False(ValidarPermiso("ALBARANES CLIENTES", "SOLO LECTURA", False))
+
         ' Leaving (job 13): the program asks, then writes its settings beside itself.
         principal.Close()
         Assert.Contains("¿Desea cerrar el programa?", Mensajes)
