@@ -123,7 +123,7 @@ Partial Public Class frmPrincipal
         ' the UI.
         Do While True 'Siempre se estará ejecutando hasta que todo el sistema sea eliminado.
             CargaDatosMantenimientos()
-            If ValidarPermiso("MATENIMIENTOS", "", False) Then
+            If ValidarPermiso("MANTENIMIENTOS", "", False) Then
                 MuestraAvisos()
             End If
             ' 1,800,000 ms = 30 min.
