@@ -29,6 +29,8 @@ Module ComunTPV
     Public CajaActual As String = "T"
     Public Var_Aux1 As String
     Public DecimCompra As String = "0.00"
+    ' Clave del registro (en HKEY_CURRENT_USER) con la configuración del TPV, como la impresora de tickets.
+    Public Const RegKeyTPV As String = "SOFTWARE\\Quavoria Technology\\GestServicios"
     Public DecimVentaDigitos As Integer = 2
     Public DecimCompraDigitos As Integer = 2
     Public Structure Com

@@ -832,4 +832,29 @@ Module ImpresionTickets
 
     End Sub
 
+    ''' <summary>
+    ''' Cierre de caja en folio A4 (el informe dado, FichaCierre o FichaCierre2) en la vista previa. En
+    ''' CondicionesListado va la cabecera; en Listado una fila por cifra del cierre (nombre e importe) y
+    ''' una por tipo de IVA de TablaIva (base, IVA y recargo, cuota, total) con Control a True.
+    ''' </summary>
+    Public Sub ImprimirFichaCierre(ByVal Informe As CrystalDecisions.CrystalReports.Engine.ReportClass, ByVal NumCierre As String, ByVal Caja As String, ByVal Serie As String, ByVal Vendedor As String, ByVal Fecha As Date, ByVal Cifras() As String, ByVal TablaIva As ListView)
+        Dim Nombres() As String = {"ULTIMO CIERRE", "SALDO ULTIMO", "Nº TICKETS COBR.", "TOT. TICKETS COBR.", "TICKETS EFECTIVO", "TICKETS TARJETA", "Nº DEVOLUCIONES", "TOTAL DEVOLUCIONES", "DEVOLUC. EFECTIVO", "DEVOLUC. TARJETA", "SALIDAS", "ENTRADAS", "SALDO ACTUAL", "BASE IMPONIBLE", "TOTAL RECAUDADO"}
+        Dim Ds As New DataSetImp
+        Dim i As Integer
+
+        Ds.CondicionesListado.AddCondicionesListadoRow("CIERRE DE CAJA Nº: " & NumCierre, "CAJA: " & Caja & "   SERIE: " & Serie, "Fecha / Hora: " & Format(Fecha, "dd/MM/yy HH:mm"), IIf(Vendedor <> "", "Cierre realizado por: " & Vendedor, ""), "", "", "", "")
+        For i = 0 To UBound(Nombres)
+            Ds.Listado.AddListadoRow(Nombres(i), Cifras(i), "", "", "", "", "", "", "", "", "", "", "", "", False)
+        Next
+        For Each Item As ListViewItem In TablaIva.Items
+            Ds.Listado.AddListadoRow(Item.SubItems(1).Text, Item.SubItems(2).Text & IIf(TextoNumerico(Item.SubItems(3).Text, "0") <> 0, "+" & Item.SubItems(3).Text, ""), Item.SubItems(4).Text, Item.SubItems(5).Text, "", "", "", "", "", "", "", "", "", "", True)
+        Next
+
+        Informe.SetDataSource(Ds)
+        Dim Pantalla As New frmImprimir
+        Pantalla.Text = "Vista Previa"
+        Pantalla.Impresora.ReportSource = Informe
+        Pantalla.ShowDialog()
+    End Sub
+
 End Module

@@ -325,6 +325,13 @@ Public Class dlgControlCaja
         ImprimirCierre()
     End Sub
 
+    'IMPRIMIR CIERRE EN FOLIO A4
+    Private Sub ImprimirCierre()
+        ImprimirFichaCierre(New FichaCierre, lblNumCierre.Text, cmbCajones.Text, cmbSerie.Text, "", FechaCierre, _
+                            New String() {lbUltimo.Text, lbSalUltimo.Text, lbCountTickets.Text, lbSumTickets.Text, lbCobradoEfectivo.Text, lbCobradoTarjeta.Text, lbCountDevoluciones.Text, lbSumDevoluciones.Text, _
+                                          lbDevolucionEfectivo.Text, lbDevolucionTajeta.Text, lbSalidas.Text, lbEntradas.Text, lbSalActual.Text, lblBase.Text, lblTotal.Text}, lstIVA)
+    End Sub
+
     Private Sub ImpTicket()
         Dim TicketFinal As String
         ' Starts with two blank lines, then the seven header lines from Ticket.

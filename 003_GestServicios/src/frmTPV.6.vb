@@ -467,6 +467,16 @@ Partial Public Class frmTPV
 
     End Sub
 
+    'IMPRIMIR CIERRE EN FOLIO A4
+    Private Sub ImprimirCierre2()
+        With Cierre1
+            ImprimirFichaCierre(New FichaCierre2, .NumCierre, CodigoCajon, CajaActual, Mid(btnVendedor.Text, 18), Now, _
+                                New String() {.Ultimo, .SalUltimo, .CountTickets, .SumTickets, .SumTicketsEfectivo, .SumTicketsTarjeta, .CountDevoluciones, .SumDevoluciones, _
+                                              .SumDevolucionesEfectivo, .SumDevolucionesTarjeta, .Salidas, .Entradas, .SalActual, .TotalBase, .TotalRecaudado}, .TablaIva)
+        End With
+        SetFocus2(txtBuscarCodigo)
+    End Sub
+
     Private Sub lbPrecio_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbPrecio.TextChanged
         FormatoTextBox(sender, 5)
     End Sub

@@ -322,6 +322,41 @@ Partial Public Class frmTicketsControl
         End If
     End Sub
 
+    Private Sub ImprimirTickets()
+        ImprimirLista(Tabla, New ListaTickets, "LISTADO DE TICKETS", dpDesde.Value, dpHasta.Value)
+    End Sub
+
+    Private Sub ImprimirCierres()
+        ImprimirLista(lstCierres, New ListaCierres, "LISTADO DE CIERRES DE CAJA", dpDesdeCierres.Value, dpHastaCierres.Value)
+    End Sub
+
+    Private Sub ImprimirEntSal()
+        ImprimirLista(lstEntSal, New ListaMovimientos, "LISTADO DE ENTRADAS Y SALIDAS DE CAJA", dpDesdeEntSal.Value, dpHastaEntSal.Value)
+    End Sub
+
+    ''' <summary>
+    ''' Lleva las filas de la lista tal como se ven (filtro y orden) al informe: cada columna a un
+    ''' campo de Listado (Campo1, Campo2...) y el título y las fechas a CondicionesListado.
+    ''' </summary>
+    Private Sub ImprimirLista(ByVal Lista As ListView, ByVal Informe As CrystalDecisions.CrystalReports.Engine.ReportClass, ByVal Titulo As String, ByVal Desde As Date, ByVal Hasta As Date)
+        Dim Ds As New DataSetImp
+        Dim Campos(13) As String
+
+        Ds.CondicionesListado.AddCondicionesListadoRow(Titulo, "Desde el " & Format(Desde, "dd/MM/yy") & " hasta el " & Format(Hasta, "dd/MM/yy"), "", "", "", "", "", "")
+        For Each Item As ListViewItem In Lista.Items
+            For i As Integer = 0 To 13
+                Campos(i) = IIf(i < Item.SubItems.Count, Item.SubItems(i).Text, "")
+            Next
+            Ds.Listado.AddListadoRow(Campos(0), Campos(1), Campos(2), Campos(3), Campos(4), Campos(5), Campos(6), Campos(7), Campos(8), Campos(9), Campos(10), Campos(11), Campos(12), Campos(13), False)
+        Next
+
+        Informe.SetDataSource(Ds)
+        Dim Pantalla As New frmImprimir
+        Pantalla.Text = "Vista Previa"
+        Pantalla.Impresora.ReportSource = Informe
+        Pantalla.ShowDialog()
+    End Sub
+
     Private Sub calculaTotales()
         Dim TEntrada As Double
         Dim TSalida As Double
