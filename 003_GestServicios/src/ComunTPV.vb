@@ -1,6 +1,6 @@
 Imports MySql.Data.MySqlClient
 
-Module ComunTPV
+Public Module ComunTPV
     Public Const LectorPDA As Boolean = False
     Public VersionTPV As Short = 1
     Public TipoVersionTPV As Short = 1

@@ -40,6 +40,7 @@ Partial Public Class frmTicketsControl
                 dialogo.cmbTerminales.Enabled = False
                 dialogo.cmbSerie.Enabled = False
                 dialogo.cmbCajones.Enabled = False
+                dialogo.lblNumCierre.Text = lstCierres.SelectedItems(0).SubItems(cNumCierre.Index).Text
                 dialogo.ShowDialog()
             End If
         End If

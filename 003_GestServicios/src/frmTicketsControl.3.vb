@@ -23,7 +23,7 @@ Partial Public Class frmTicketsControl
         Dim DatosTicket As DataRow
         Dim Fecha, Fecha2 As DateTime
 
-        If Evento = True Then Exit Sub
+        If Evento = False Then Exit Sub
 
         If TabControl1.SelectedIndex = 0 Then
 

@@ -345,7 +345,7 @@ Partial Public Class frmTicketsControl
         Ds.CondicionesListado.AddCondicionesListadoRow(Titulo, "Desde el " & Format(Desde, "dd/MM/yy") & " hasta el " & Format(Hasta, "dd/MM/yy"), "", "", "", "", "", "")
         For Each Item As ListViewItem In Lista.Items
             For i As Integer = 0 To 13
-                Campos(i) = IIf(i < Item.SubItems.Count, Item.SubItems(i).Text, "")
+                If i < Item.SubItems.Count Then Campos(i) = Item.SubItems(i).Text Else Campos(i) = ""
             Next
             Ds.Listado.AddListadoRow(Campos(0), Campos(1), Campos(2), Campos(3), Campos(4), Campos(5), Campos(6), Campos(7), Campos(8), Campos(9), Campos(10), Campos(11), Campos(12), Campos(13), False)
         Next
