@@ -10,6 +10,11 @@ Public Class dlgAsociarFactura
 
     Private OrdenarFilas As New ListViewColumnSorter
 
+    ' Formatos de FormatoTextBox.
+    Private Enum TiposDatos
+        Alfanumerico = 55
+    End Enum
+
 
     Private Sub dlgAsociarFactura_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         txtCliente.Text = Cliente
@@ -157,7 +162,7 @@ Public Class dlgAsociarFactura
     End Sub
 
     Private Sub txtCliente_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCliente.TextChanged
-        Call FormatoTextBox(sender, TiposDatos.Alfanumerico)
+        Call FormatoTextBox(sender, TextBoxFormat.Texto)
 
         ' The timer is restarted on every keystroke, so the reload runs 200 ms after the last
         ' change.
