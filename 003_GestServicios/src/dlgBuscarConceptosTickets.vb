@@ -1,5 +1,3 @@
-Imports System.Data.SqlClient
-
 ''' <summary>
 ''' Busca los tickets de venta con alguna línea cuyo concepto contiene lo escrito. Con OK el que lo
 ''' abre toma el ticket elegido de Tabla.SelectedItems(0).Text.
@@ -11,22 +9,11 @@ Public Class dlgBuscarConceptosTickets
     End Sub
 
     Private Sub btnBuscar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscar.Click
-        Dim Ds As New DataSet
-        Dim Comando As New SqlCommand("SELECT Tickets.NTicket,CabTicket.Fecha_Hora,Tickets.Cantidad,Tickets.Concepto,Tickets.PVPDescuento " &
-                                      "FROM Tickets INNER JOIN CabTicket ON Tickets.NTicket=CabTicket.NTicket " &
-                                      "WHERE LEFT(Tickets.NTicket,1)<>'D' AND Tickets.Concepto LIKE @Concepto ORDER BY CabTicket.Fecha_Hora DESC", Conexion)
-        Comando.Parameters.AddWithValue("@Concepto", "%" & txtConcepto.Text & "%")
-        Try
-            Dim Adaptador As New SqlDataAdapter(Comando)
-            Adaptador.Fill(Ds)
-        Catch ex As Exception
-            MsgBox("Error en la consulta a la base de datos:" & vbCrLf & ex.Message, MsgBoxStyle.Critical)
-            Exit Sub
-        Finally
-            Conexion.Close()
-        End Try
+        Dim Lineas As DataTable = ConsultaSQLParametros("SELECT Tickets.NTicket,CabTicket.Fecha_Hora,Tickets.Cantidad,Tickets.Concepto,Tickets.PVPDescuento " &
+                                                        "FROM Tickets INNER JOIN CabTicket ON Tickets.NTicket=CabTicket.NTicket " &
+                                                        "WHERE LEFT(Tickets.NTicket,1)<>'D' AND Tickets.Concepto LIKE @p0 ORDER BY CabTicket.Fecha_Hora DESC", "%" & txtConcepto.Text & "%")
         Tabla.Items.Clear()
-        For Each Dr As DataRow In Ds.Tables(0).Rows
+        For Each Dr As DataRow In Lineas.Rows
             Dim Item As ListViewItem = Tabla.Items.Add(ExtraeCampo(Dr("NTicket"), ""))
             Item.SubItems.Add(ExtraeCampo2(Dr("Fecha_Hora"), ""))
             Item.SubItems.Add(ExtraeCampo(Dr("Cantidad"), 0))
