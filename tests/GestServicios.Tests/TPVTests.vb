@@ -1,0 +1,443 @@
+Imports System.Data.SqlClient
+Imports System.IO
+Imports System.Windows.Forms
+Imports Xunit
+Imports GestServicios
+
+' The tests open forms and share the program's globals: one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>Point of sale (jobs 98-104): frmTPV and its dialogs, in the demo edition, on a database made by
+''' ActuBD.sql in the SQL Server stand-in; tickets go to the raw printer stand-in (a file per printer).</summary>
+Public Class TPVTests
+    Implements IDisposable
+
+    Private Const Servidor As String = "data source=(local)\DISCOM;user id=sa;pwd=x;"
+    Private Const Base As String = "TPVPruebas"
+    Private Shared ReadOnly Dispositivos As String = Path.Combine(Path.GetTempPath(), "tpv-dispositivos")
+    Private Shared Creada As Boolean
+
+    ''' <summary>Modal windows the test expects, answered in order from a timer of the UI thread; any other message box
+    ''' is closed and its text kept in Mensajes.</summary>
+    Private ReadOnly Respuestas As New Queue(Of KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form)))
+    Private ReadOnly Mensajes As New List(Of String)
+    Private ReadOnly Vistas As New HashSet(Of Form)
+    Private Fallo As Exception
+    Private WithEvents Reloj As New Timer With {.Interval = 50}
+
+    Public Sub New()
+        Environment.SetEnvironmentVariable("NORNELOR_DISPOSITIVOS", Dispositivos)
+        Directory.CreateDirectory(Dispositivos)
+        If Not Creada Then CrearBase() : Creada = True
+        Ejecuta("DELETE FROM CabTicket; DELETE FROM Tickets; DELETE FROM Movimientos; DELETE FROM CabTicketAparc; DELETE FROM TicketsAparc; UPDATE Articulos SET Stock=10")
+        File.Delete(Path.Combine(Dispositivos, "TICKETS.prn"))
+
+        ModuloComun.Conexion = New SqlConnection(Servidor & "initial catalog=" & Base & ";")
+        ModuloComun.dsTPV = New dsConfigTPV
+        ModuloComun.VersionDemostrativa = True
+        GetType(frmTPV).Assembly.GetType("GestServicios.Module1").GetField("NOperarioActual").SetValue(Nothing, "0001")
+        ComunTPV.CodigoTerminal = "01"
+        ComunTPV.CodigoCajon = "01"
+        ComunTPV.CajaActual = "T"
+        ComunTPV.ImpresorasDef.Tickets = "TICKETS"
+        ComunTPV.Ticket.CabLin1 = "FERRETERIA PRUEBA"
+        ComunTPV.Ticket.Ticket = True
+        AddHandler Application.ThreadException, AddressOf ErrorDeVentana
+        Reloj.Start()
+    End Sub
+
+    ''' <summary>An exception in a window's event (Mono would show it in a dialog) fails the test.</summary>
+    Private Sub ErrorDeVentana(ByVal sender As Object, ByVal e As Threading.ThreadExceptionEventArgs)
+        If Fallo Is Nothing Then Fallo = e.Exception
+    End Sub
+
+    ''' <summary>The dialogs the program leaves undisposed are disposed here: Mono's finalizer of an owned form
+    ''' lays out its owner with fonts already finalized and ends the process.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Reloj.Stop()
+        RemoveHandler Application.ThreadException, AddressOf ErrorDeVentana
+        For Each f In Vistas
+            If Not f.IsDisposed Then f.Dispose()
+        Next
+        If Fallo IsNot Nothing Then Throw New Exception("Al responder a una ventana", Fallo)
+    End Sub
+
+    Private Shared Sub Ejecuta(ByVal sql As String, Optional ByVal baseDatos As String = Base)
+        Using cn As New SqlConnection(Servidor & "initial catalog=" & baseDatos & ";"), cmd As New SqlCommand(sql, cn)
+            cn.Open()
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    Private Shared Function Consulta(ByVal sql As String) As DataTable
+        Dim tabla As New DataTable
+        Using da As New SqlDataAdapter(sql, Servidor & "initial catalog=" & Base & ";")
+            da.Fill(tabla)
+        End Using
+        Return tabla
+    End Function
+
+    Private Shared Function Valor(ByVal sql As String) As Double
+        Return CDbl(Consulta(sql).Rows(0)(0))
+    End Function
+
+    ''' <summary>A new database with the tables of ActuBD.sql (split on GO as frmSplash.ActualizarBD does), the terminal,
+    ''' a seller, a tax type, two articles and a customer.</summary>
+    Private Shared Sub CrearBase()
+        Ejecuta("IF EXISTS (SELECT name FROM master.dbo.sysdatabases WHERE name = '" & Base & "') DROP DATABASE " & Base, "master")
+        Ejecuta("CREATE DATABASE " & Base, "master")
+        Dim Guion As String = File.ReadAllText(Path.Combine(Path.GetDirectoryName(GetType(frmTPV).Assembly.Location), "ActuBD.sql"))
+        For Each Sentencia In Guion.Replace("GO" & vbCrLf, ";").Split(";"c)
+            If Sentencia.Trim <> "" Then Ejecuta(Sentencia)
+        Next
+        Ejecuta("INSERT INTO Terminal (Codigo, Descripcion) VALUES ('01', 'CAJA')")
+        Ejecuta("INSERT INTO Operarios (NOperario, Nombre, Baja) VALUES ('0001', 'ANA', 0)")
+        Ejecuta("INSERT INTO TiposIVA (NIVA, Nombre, Valor, ValorRecargo, Predefinido) VALUES ('01', 'IVA 21%', 21, 0, 1)")
+        Ejecuta("INSERT INTO Articulos (NArticulo, Nombre, Referencia, Precio, NIVA, TipoIVAVenta, Stock) VALUES (1, 'MARTILLO', 'MAR', 10, '01', '01', 10)")
+        Ejecuta("INSERT INTO Articulos (NArticulo, Nombre, Referencia, Precio, NIVA, TipoIVAVenta, Stock) VALUES (2, 'TENAZAS', 'TEN', 5, '01', '01', 10)")
+        Ejecuta("INSERT INTO Clientes (NCliente, Nombre) VALUES ('000001', 'BAR PEPE')")
+        Ejecuta("INSERT INTO ConfPuntosPorCantidad (cantidad, puntos, minticket) VALUES (10, 1, 0)")
+    End Sub
+
+    Private Sub Reloj_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Reloj.Tick
+        For Each f As Form In Application.OpenForms
+            Vistas.Add(f)
+            If Not f.Visible OrElse Not f.Modal Then Continue For
+            If Respuestas.Count > 0 AndAlso Respuestas.Peek.Key(f) Then
+                ' Posted, not run here: Mono's timer does not tick again inside its own Tick, and the
+                ' answer may open the next modal window.
+                Dim Accion = Respuestas.Dequeue().Value
+                f.BeginInvoke(Sub()
+                                  Try
+                                      Accion(f)
+                                  Catch ex As Exception
+                                      ' A failed check closes the window, so the test goes on to its end and fails there.
+                                      If Fallo Is Nothing Then Fallo = ex
+                                      f.Close()
+                                  End Try
+                              End Sub)
+                Exit For
+            ElseIf EsMensaje(f) AndAlso (Respuestas.Count = 0 OrElse Not Respuestas.Peek.Key(f)) Then
+                Mensajes.Add(Texto(f))
+                f.DialogResult = DialogResult.OK
+                Exit For
+            End If
+        Next
+    End Sub
+
+    Private Sub Responder(Of T As Form)(ByVal Accion As Action(Of T))
+        Respuestas.Enqueue(New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))(Function(f) TypeOf f Is T, Sub(f) Accion(DirectCast(f, T))))
+    End Sub
+
+    ''' <summary>The next message box of the program is answered with the given button.</summary>
+    Private Sub Contestar(ByVal Respuesta As DialogResult)
+        Respuestas.Enqueue(New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))(AddressOf EsMensaje, Sub(f)
+                                                                                                               Mensajes.Add(Texto(f))
+                                                                                                               f.DialogResult = Respuesta
+                                                                                                           End Sub))
+    End Sub
+
+    Private Shared Function EsMensaje(ByVal f As Form) As Boolean
+        Return f.GetType.Name = "MessageBoxForm"
+    End Function
+
+    Private Shared Function Texto(ByVal f As Form) As String
+        Dim Campo = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Return If(Campo Is Nothing, f.Text, CStr(Campo.GetValue(f)))
+    End Function
+
+    Private Shared Function Ctl(Of T As Control)(ByVal f As Control, ByVal Nombre As String) As T
+        Return DirectCast(f.Controls.Find(Nombre, True)(0), T)
+    End Function
+
+    Private Shared Sub Pulsar(ByVal f As Control, ByVal Boton As String)
+        Ctl(Of Button)(f, Boton).PerformClick()
+    End Sub
+
+    ''' <summary>A private routine of a form (a toolbar's action, say), called as its handler does.</summary>
+    Private Shared Sub Llamar(ByVal f As Form, ByVal Metodo As String)
+        f.GetType.GetMethod(Metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, Nothing)
+    End Sub
+
+    Private Shared Sub Escanear(ByVal tpv As frmTPV, ByVal Codigo As String)
+        Ctl(Of TextBox)(tpv, "txtBuscarCodigo").Text = Codigo
+        Pulsar(tpv, "btnAñadir")
+    End Sub
+
+    Private Function Impreso() As String
+        Dim Fichero = Path.Combine(Dispositivos, "TICKETS.prn")
+        Return If(File.Exists(Fichero), File.ReadAllText(Fichero, Text.Encoding.GetEncoding(1252)), "")
+    End Function
+
+    Private Shared Function Lineas(ByVal tpv As frmTPV) As Integer
+        Return Ctl(Of DataGridView)(tpv, "lstTicket1").Rows.Count - 1
+    End Function
+
+    ''' <summary>A sale of the given articles, paid in cash in frmVenta.</summary>
+    Private Sub Vender(ByVal tpv As frmTPV, ByVal ParamArray Codigos() As String)
+        For Each Codigo In Codigos
+            Escanear(tpv, Codigo)
+        Next
+        Responder(Of frmVenta)(Sub(v) Pulsar(v, "btnAceptar"))
+        Pulsar(tpv, "btnVenta")
+    End Sub
+
+    ''' <summary>Job 98: two articles scanned, the second with its quantity asked (Cantidad, dlgModCantidad), and paid in
+    ''' cash: the ticket, its lines, the cash movement and the stock are written and the ticket is printed.</summary>
+    <Fact>
+    Public Sub VentaDeDosArticulosEnEfectivoConTicket()
+        Using tpv As New frmTPV
+            tpv.Show()
+            Escanear(tpv, "MAR")
+            Pulsar(tpv, "btnCantidad")
+            Responder(Of dlgModCantidad)(Sub(d)
+                                             Ctl(Of TextBox)(d, "txtCantidad").Text = "2"
+                                             Pulsar(d, "btnAceptar")
+                                         End Sub)
+            Vender(tpv, "TEN")
+            Assert.Equal(0, Lineas(tpv))
+        End Using
+        Assert.Empty(Mensajes)
+        Dim cab = Consulta("SELECT NTicket, Total, Estado, Vendedor FROM CabTicket")
+        Assert.Equal(1, cab.Rows.Count)
+        Assert.Equal(24.2, CDbl(cab.Rows(0)("Total")), 2)
+        Assert.Equal("C", cab.Rows(0)("Estado"))
+        Assert.Equal("0001", cab.Rows(0)("Vendedor"))
+        Assert.Equal(2, Consulta("SELECT * FROM Tickets").Rows.Count)
+        Assert.Equal(24.2, Valor("SELECT SUM(Saldo) FROM Movimientos WHERE Operacion=4"), 2)
+        Assert.Equal(9.0, Valor("SELECT Stock FROM Articulos WHERE NArticulo=1"))
+        Assert.Equal(8.0, Valor("SELECT Stock FROM Articulos WHERE NArticulo=2"))
+        Dim Papel = Impreso()
+        Assert.Contains(CStr(cab.Rows(0)("NTicket")), Papel)
+        Assert.Contains("MARTILLO              12,10   12,10", Papel)
+        Assert.Contains("TENAZAS                6,05   12,10", Papel)
+    End Sub
+
+    ''' <summary>Job 99: a ticket parked and recovered in dlgAparcados comes back with its lines.</summary>
+    <Fact>
+    Public Sub TicketAparcadoYRecuperado()
+        Using tpv As New frmTPV
+            tpv.Show()
+            Escanear(tpv, "MAR")
+            Pulsar(tpv, "btnAparcar")
+            Assert.Equal(0, Lineas(tpv))
+            Assert.Equal(1, Consulta("SELECT * FROM TicketsAparc").Rows.Count)
+
+            Responder(Of dlgAparcados)(Sub(d)
+                                           Ctl(Of ListView)(d, "Tabla").Items(0).Selected = True
+                                           Pulsar(d, "btnDesaparcar")
+                                       End Sub)
+            Pulsar(tpv, "btnDesAparcar")
+            Assert.Equal(1, Lineas(tpv))
+            Assert.Equal("MARTILLO", Ctl(Of DataGridView)(tpv, "lstTicket1").Rows(0).Cells("cConcepto1").Value)
+            Assert.Equal(0, Consulta("SELECT * FROM CabTicketAparc").Rows.Count)
+        End Using
+    End Sub
+
+    ''' <summary>Job 100: the sold ticket found by its concept (dlgBuscarConceptosTickets), given a 10 % discount
+    ''' (dlgModificarDto), returned whole and refunded in cash (dlgGenerarDevolucion): a negative "D" ticket at the
+    ''' discounted price, the refund movement, the stock back and the voucher printed.</summary>
+    <Fact>
+    Public Sub DevolucionDeUnTicketEnEfectivo()
+        Using tpv As New frmTPV
+            tpv.Show()
+            Vender(tpv, "MAR")
+            File.Delete(Path.Combine(Dispositivos, "TICKETS.prn"))
+            Responder(Of frmDevolucion)(Sub(d)
+                                            Responder(Of dlgBuscarConceptosTickets)(Sub(b)
+                                                                                        Ctl(Of TextBox)(b, "txtConcepto").Text = "MART"
+                                                                                        Pulsar(b, "btnBuscar")
+                                                                                        Pulsar(b, "btnAceptar")
+                                                                                    End Sub)
+                                            Pulsar(d, "btnBuscarTicket")
+                                            Responder(Of dlgModificarDto)(Sub(m)
+                                                                              Ctl(Of TextBox)(m, "txtDescuento").Text = "10"
+                                                                              Pulsar(m, "btnAceptar")
+                                                                          End Sub)
+                                            Pulsar(d, "btnModificarDto")
+                                            Pulsar(d, "btnPasaTodo")
+                                            Ctl(Of RadioButton)(d, "opDevolucion").Checked = True
+                                            Contestar(DialogResult.Yes)
+                                            Responder(Of dlgGenerarDevolucion)(Sub(g) Pulsar(g, "btnAceptar"))
+                                            Pulsar(d, "btnAceptar")
+                                        End Sub)
+            Pulsar(tpv, "btnDevolucion")
+        End Using
+        Assert.Equal(10.89, Valor("SELECT Total FROM CabTicket WHERE NTicket LIKE 'T%'"), 2)
+        Dim dev = Consulta("SELECT Total, Estado, NTicketOriginal FROM CabTicket WHERE NTicket LIKE 'D%'")
+        Assert.Equal(1, dev.Rows.Count)
+        Assert.Equal(-10.89, CDbl(dev.Rows(0)("Total")), 2)
+        Assert.Equal("C", dev.Rows(0)("Estado"))
+        Assert.Equal(10.89, Valor("SELECT Saldo FROM Movimientos WHERE Operacion=5"), 2)
+        Assert.Equal(10.0, Valor("SELECT Stock FROM Articulos WHERE NArticulo=1"))
+        Assert.Contains("MARTILLO", Impreso())
+    End Sub
+
+    ''' <summary>Job 101: a sale to a customer left pending (nothing paid), then collected from dlgCredito with
+    ''' dlgCobrarTickets: the ticket is closed, the payment recorded and its ticket printed.</summary>
+    <Fact>
+    Public Sub TicketACreditoCobradoDespues()
+        Using tpv As New frmTPV
+            tpv.Show()
+            Escanear(tpv, "MAR")
+            Responder(Of frmVenta)(Sub(v)
+                                       Ctl(Of TextBox)(v, "txtNCliente").Text = "000001"
+                                       Ctl(Of TextBox)(v, "txtEfectivo").Text = "0"
+                                       Contestar(DialogResult.Yes)
+                                       Pulsar(v, "btnAceptar")
+                                   End Sub)
+            Pulsar(tpv, "btnVenta")
+            Dim cab = Consulta("SELECT NTicket, Estado, Pendiente, Cliente FROM CabTicket")
+            Assert.Equal("P", cab.Rows(0)("Estado"))
+            Assert.Equal(12.1, CDbl(cab.Rows(0)("Pendiente")), 2)
+            Assert.Equal("000001", cab.Rows(0)("Cliente"))
+
+            File.Delete(Path.Combine(Dispositivos, "TICKETS.prn"))
+            Responder(Of dlgCredito)(Sub(c)
+                                         Ctl(Of ListView)(c, "lstPendientes").Items(0).Selected = True
+                                         Responder(Of dlgCobrarTickets)(Sub(d) Pulsar(d, "btnAceptar"))
+                                         Llamar(c, "CobrarTicket")
+                                         Assert.Equal(0, Ctl(Of ListView)(c, "lstPendientes").Items.Count)
+                                         c.Close()
+                                     End Sub)
+            Pulsar(tpv, "btnCredito")
+            cab = Consulta("SELECT Estado, Pendiente FROM CabTicket")
+            Assert.Equal("C", cab.Rows(0)("Estado"))
+            Assert.Equal(0.0, CDbl(cab.Rows(0)("Pendiente")))
+            Assert.Equal(12.1, Valor("SELECT Saldo FROM Movimientos WHERE Operacion=4"), 2)
+        End Using
+        Dim Papel = Impreso()
+        Assert.Contains("TICKETS PENDIENTES COBRADOS", Papel)
+        Assert.Contains(CStr(Consulta("SELECT NTicket FROM CabTicket").Rows(0)(0)), Papel)
+    End Sub
+
+    ''' <summary>Job 103: a cash entry (frmMovimientos) and the day's closing (frmCierre, dlgCambioEnCaja) printed on the
+    ''' ticket printer (dlgImpCierre): the closing counts the sale and the entry, and the drawer is emptied.</summary>
+    <Fact>
+    Public Sub EntradaDeCajaYCierreDelDia()
+        ComunTPV.Ticket.CajaACeroCierre = True
+        ComunTPV.Ticket.PantallaCambioCierre = True
+        ComunTPV.Ticket.CambioCierre = 50
+        Using tpv As New frmTPV
+            tpv.Show()
+            Vender(tpv, "MAR")
+            Responder(Of frmMovimientos)(Sub(m)
+                                             Ctl(Of TextBox)(m, "txtMovimiento").Text = "CAMBIO INICIAL"
+                                             Ctl(Of TextBox)(m, "txtImporte").Text = "100"
+                                             Ctl(Of RadioButton)(m, "opEntrada").Checked = True
+                                             Pulsar(m, "Button1")
+                                             m.Close()
+                                         End Sub)
+            Pulsar(tpv, "btnMovimientos")
+            Assert.Equal(100.0, Valor("SELECT Saldo FROM Movimientos WHERE Operacion=2"))
+
+            File.Delete(Path.Combine(Dispositivos, "TICKETS.prn"))
+            Responder(Of frmCierre)(Sub(c)
+                                        Assert.Equal("12.10", Ctl(Of Label)(c, "lbSumTickets").Text.Replace(",", "."))
+                                        Contestar(DialogResult.Yes)
+                                        Responder(Of dlgCambioEnCaja)(Sub(d) Pulsar(d, "btnAceptar"))
+                                        Contestar(DialogResult.Yes)
+                                        Responder(Of dlgImpCierre)(Sub(d) Pulsar(d, "btnTicket"))
+                                        Pulsar(c, "btnAceptar")
+                                    End Sub)
+            Pulsar(tpv, "btnCierre")
+        End Using
+        Assert.Equal(112.1, Valor("SELECT Saldo FROM Movimientos WHERE Operacion=3"), 2)
+        Assert.Equal(112.1, Valor("SELECT Saldo FROM Movimientos WHERE Operacion=1"), 2)
+        Assert.Equal(50.0, Valor("SELECT Saldo FROM Movimientos WHERE Operacion=2 AND Concepto='CAMBIO EN CAJA'"))
+        Dim Papel = Impreso()
+        Assert.Contains("TICKET DE CIERRE", Papel)
+        Assert.Contains("ENTRADAS:                    100,00", Papel)
+    End Sub
+
+    ''' <summary>A toolbar button of a form (ToolStripButton), clicked.</summary>
+    Private Shared Sub PulsarHerramienta(ByVal f As Control, ByVal Barra As String, ByVal Boton As String)
+        Ctl(Of ToolStrip)(f, Barra).Items(Boton).PerformClick()
+    End Sub
+
+    ''' <summary>The report preview (frmImprimir) is checked for the given texts and closed.</summary>
+    Private Sub VistaPrevia(ByVal ParamArray Textos() As String)
+        Responder(Of frmImprimir)(Sub(v)
+                                      Dim Visor = Ctl(Of Control)(v, "Impresora").Text
+                                      For Each t In Textos
+                                          Assert.Contains(t, Visor)
+                                      Next
+                                      v.Close()
+                                  End Sub)
+    End Sub
+
+    ''' <summary>Job 102: the day's tickets (dlgTickets): the ticket is reprinted, and voiding it deletes it with its
+    ''' lines and movements and puts the stock back.</summary>
+    <Fact>
+    Public Sub TicketsDelDiaReimpresionYAnulacion()
+        Using tpv As New frmTPV
+            tpv.Show()
+            Vender(tpv, "MAR", "TEN")
+            Dim NTicket = CStr(Consulta("SELECT NTicket FROM CabTicket").Rows(0)(0))
+            File.Delete(Path.Combine(Dispositivos, "TICKETS.prn"))
+            Responder(Of dlgTickets)(Sub(t)
+                                         Ctl(Of ListView)(t, "Tabla").Items(0).Selected = True
+                                         Pulsar(t, "btnImprimir")
+                                         Contestar(DialogResult.Yes)
+                                         Pulsar(t, "btnAnular")
+                                         t.Close()
+                                     End Sub)
+            Pulsar(tpv, "btnTickets")
+            Assert.Contains(NTicket, Impreso())
+        End Using
+        Assert.Equal(0, Consulta("SELECT * FROM CabTicket").Rows.Count)
+        Assert.Equal(0, Consulta("SELECT * FROM Tickets").Rows.Count)
+        Assert.Equal(0, Consulta("SELECT * FROM Movimientos").Rows.Count)
+        Assert.Equal(10.0, Valor("SELECT Stock FROM Articulos WHERE NArticulo=1"))
+    End Sub
+
+    ''' <summary>Job 104: the back office (frmTicketsControl) lists the day's ticket and prints the list, shows the
+    ''' closing in dlgControlCaja and prints it on A4 (FichaCierre), and deletes the ticket, stock back.</summary>
+    <Fact>
+    Public Sub ControlDeTicketsYCierres()
+        Using tpv As New frmTPV
+            tpv.Show()
+            Vender(tpv, "MAR", "TEN")
+        End Using
+        Dim NTicket = CStr(Consulta("SELECT NTicket FROM CabTicket").Rows(0)(0))
+        ComunTPV.Movimientos(Now, "3", "260001", "CIERRE DE CAJA", "0001", 18.15, "C")
+        ModuloComun.CadenaConexion = ModuloComun.Conexion.ConnectionString
+
+        Using f As New frmTicketsControl
+            f.Show()
+            Dim Tabla = Ctl(Of ListView)(f, "Tabla")
+            Assert.Equal(NTicket, Tabla.Items(0).SubItems(1).Text)
+            VistaPrevia("ListaTickets", NTicket)
+            PulsarHerramienta(f, "ToolStrip1", "btnImprimir")
+
+            Ctl(Of TabControl)(f, "TabControl1").SelectedIndex = 1
+            Ctl(Of ListView)(f, "lstCierres").Items(0).Selected = True
+            Responder(Of dlgControlCaja)(Sub(c)
+                                             VistaPrevia("FichaCierre", "CIERRE DE CAJA Nº: 260001", "TOT. TICKETS COBR. | 18,15")
+                                             PulsarHerramienta(c, "ToolStrip1", "ToolStripButton2")
+                                             c.Close()
+                                         End Sub)
+            PulsarHerramienta(f, "ToolStrip1", "btnVer")
+
+            Ctl(Of TabControl)(f, "TabControl1").SelectedIndex = 0
+            Tabla.Items(0).Selected = True
+            Contestar(DialogResult.Yes)
+            PulsarHerramienta(f, "ToolStrip1", "btnEliminar")
+            Assert.Equal(0, Tabla.Items.Count)
+        End Using
+        Assert.Equal(0, Consulta("SELECT * FROM CabTicket").Rows.Count)
+        Assert.Equal(10.0, Valor("SELECT Stock FROM Articulos WHERE NArticulo=2"))
+    End Sub
+
+    ''' <summary>A sale with no lines is refused with a message and nothing is written.</summary>
+    <Fact>
+    Public Sub VentaSinLineasRechazada()
+        Using tpv As New frmTPV
+            tpv.Show()
+            Pulsar(tpv, "btnVenta")
+        End Using
+        Assert.Equal({"No hay conceptos o artículos."}, Mensajes)
+        Assert.Equal(0, Consulta("SELECT * FROM CabTicket").Rows.Count)
+    End Sub
+
+End Class
