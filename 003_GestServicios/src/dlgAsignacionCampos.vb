@@ -61,4 +61,20 @@ Public Class dlgAsignacionCampos
             f.ShowDialog()
         End If
     End Sub
+
+    Private Sub btnCerrar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCerrar.Click
+        Me.Close()
+    End Sub
+
+    Private Sub MySQLToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MySQLToolStripMenuItem.Click
+        Dim f As New dlgConfigMySQL
+        f.Owner = Me
+        If dsTiendaOnline.ConexionMySQL.Rows.Count > 0 Then
+            f.txtServidor.Text = ExtraeCampo(dsTiendaOnline.ConexionMySQL.Rows(0).Item("Servidor"), "(local)")
+            f.txtBaseDatos.Text = ExtraeCampo(dsTiendaOnline.ConexionMySQL.Rows(0).Item("Base"), "tienda")
+            f.txtUsuario.Text = ExtraeCampo(dsTiendaOnline.ConexionMySQL.Rows(0).Item("Usuario"), "root")
+            f.txtContraseña.Text = ExtraeCampo(dsTiendaOnline.ConexionMySQL.Rows(0).Item("Contraseña"), "")
+        End If
+        f.ShowDialog()
+    End Sub
 End Class

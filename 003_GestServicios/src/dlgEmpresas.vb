@@ -585,6 +585,18 @@ Public Class dlgEmpresas
     End Function
 
     ''' <summary>
+    ''' Brings the selected company's database up to date with ActuBD.sql beside the program, as
+    ''' CrearBBDD does for a new one. Without the file nothing is done.
+    ''' </summary>
+    Private Sub ActualizarBD()
+        If Not File.Exists(Application.StartupPath & "\ActuBD.sql") Then Exit Sub
+        For Each query As String In GetTableGenerationSQL()
+            If query.Trim <> "" Then EjecutaSQL(query)
+            Application.DoEvents()
+        Next
+    End Sub
+
+    ''' <summary>
     ''' Reads the whole file at the given path as text. FileMode.Open throws if the file is missing,
     ''' so the caller checks that it exists first.
     ''' </summary>

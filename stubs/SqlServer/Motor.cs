@@ -253,8 +253,8 @@ public static class Motor
                     foreach (var n in dd.Databases) BorrarBase(s, n.Value, dd.IsIfExists);
                     r.Hecho(0, 0, false);
                     return;
-                case BackupDatabaseStatement bk: Copiar(s, bk); r.Hecho(0, 0, false); return;
-                case RestoreStatement rs: Restaurar(s, rs); r.Hecho(0, 0, false); return;
+                case BackupDatabaseStatement bk: Copiar(s, bk, pars); r.Hecho(0, 0, false); return;
+                case RestoreStatement rs: Restaurar(s, rs, pars); r.Hecho(0, 0, false); return;
                 case BeginTransactionStatement: Comenzar(s, r); r.Hecho(0, 0, false); return;
                 case CommitTransactionStatement: Confirmar(s, r); r.Hecho(0, 0, false); return;
                 case RollbackTransactionStatement: Deshacer(s, r); r.Hecho(0, 0, false); return;
@@ -374,11 +374,17 @@ public static class Motor
         finally { Soltar(b, s, tomada); }
     }
 
-    static string RutaDisco(IList<DeviceInfo> dispositivos)
+    static string RutaDisco(IList<DeviceInfo> dispositivos, Dictionary<string, Parametro> pars)
     {
-        if (dispositivos.Count != 1 || dispositivos[0].DeviceType != DeviceType.Disk || dispositivos[0].PhysicalDevice is not StringLiteral l)
-            throw new ErrorSql(3201, "Only one DISK = 'file' device is supported by this stand-in.");
-        string ruta = l.Value.Replace('\\', '/');
+        string valor = null;
+        if (dispositivos.Count == 1 && dispositivos[0].DeviceType == DeviceType.Disk)
+        {
+            if (dispositivos[0].PhysicalDevice is StringLiteral l) valor = l.Value;
+            else if (dispositivos[0].PhysicalDevice is VariableReference v && pars != null && pars.TryGetValue(v.Name, out var p)) valor = Convert.ToString(p.Valor);
+        }
+        if (valor == null)
+            throw new ErrorSql(3201, "Only one DISK = 'file' or DISK = @parameter device is supported by this stand-in.");
+        string ruta = valor.Replace('\\', '/');
         if (Regex.IsMatch(ruta, "^[A-Za-z]:/")) ruta = ruta.Substring(2);
         return ruta;
     }
@@ -386,11 +392,11 @@ public static class Motor
     static string NombreBase(IdentifierOrValueExpression n) => n.Identifier?.Value ?? (n.ValueExpression as StringLiteral)?.Value;
 
     /// <summary>BACKUP DATABASE x TO DISK = 'file': a copy of the SQLite file.</summary>
-    static void Copiar(SesionTds s, BackupDatabaseStatement bk)
+    static void Copiar(SesionTds s, BackupDatabaseStatement bk, Dictionary<string, Parametro> pars)
     {
         string nombre = NombreBase(bk.DatabaseName);
         var b = BuscarBase(nombre) ?? throw new ErrorSql(911, $"Database '{nombre}' does not exist. Make sure that the name is entered correctly.");
-        string ruta = RutaDisco(bk.Devices);
+        string ruta = RutaDisco(bk.Devices, pars);
         bool tomada = Tomar(b, s);
         try
         {
@@ -407,11 +413,11 @@ public static class Motor
     }
 
     /// <summary>RESTORE DATABASE x FROM DISK = 'file': the file becomes the database (created or replaced).</summary>
-    static void Restaurar(SesionTds s, RestoreStatement rs)
+    static void Restaurar(SesionTds s, RestoreStatement rs, Dictionary<string, Parametro> pars)
     {
         if (rs.Kind != RestoreStatementKind.Database) throw new ErrorSql(3013, $"RESTORE {rs.Kind} is not supported by this stand-in.");
         string nombre = NombreBase(rs.DatabaseName);
-        string ruta = RutaDisco(rs.Devices);
+        string ruta = RutaDisco(rs.Devices, pars);
         if (!File.Exists(ruta)) throw new ErrorSql(3201, $"Cannot open backup device '{ruta}'. Operating system error 2(The system cannot find the file specified.).");
         var b = BuscarBase(nombre);
         if (b != null && s.BaseActual == b) throw new ErrorSql(3101, "Exclusive access could not be obtained because the database is in use.");
