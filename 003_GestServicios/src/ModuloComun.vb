@@ -49,7 +49,7 @@ Partial Public Module ModuloComun
     ' Último código leído por el escáner del puerto serie.
     Public DatosEscaner As String
     ' La ventana principal (frmPrincipal) y sus pestañas.
-    Public Principal As Object
+    Public Principal As frmPrincipal
     Public EliminandoMDIChild As Boolean
     Public UltimoMDIChildActivo As Integer
     Public ActualMDIChildActivo As Integer
