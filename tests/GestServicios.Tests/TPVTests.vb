@@ -4,35 +4,22 @@ Imports System.Windows.Forms
 Imports Xunit
 Imports GestServicios
 
-' The tests open forms and share the program's globals: one at a time.
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
 ''' <summary>Point of sale (jobs 98-104): frmTPV and its dialogs, in the demo edition, on a database made by
 ''' ActuBD.sql in the SQL Server stand-in; tickets go to the raw printer stand-in (a file per printer).</summary>
 Public Class TPVTests
-    Implements IDisposable
+    Inherits PruebaDeVentanas
 
-    Private Const Servidor As String = "data source=(local)\DISCOM;user id=sa;pwd=x;"
-    Private Const Base As String = "TPVPruebas"
     Private Shared ReadOnly Dispositivos As String = Path.Combine(Path.GetTempPath(), "tpv-dispositivos")
-    Private Shared Creada As Boolean
-
-    ''' <summary>Modal windows the test expects, answered in order from a timer of the UI thread; any other message box
-    ''' is closed and its text kept in Mensajes.</summary>
-    Private ReadOnly Respuestas As New Queue(Of KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form)))
-    Private ReadOnly Mensajes As New List(Of String)
-    Private ReadOnly Vistas As New HashSet(Of Form)
-    Private Fallo As Exception
-    Private WithEvents Reloj As New Timer With {.Interval = 50}
+    Private Shared Sembrada As Boolean
 
     Public Sub New()
+        MyBase.New("TPVPruebas")
         Environment.SetEnvironmentVariable("NORNELOR_DISPOSITIVOS", Dispositivos)
         Directory.CreateDirectory(Dispositivos)
-        If Not Creada Then CrearBase() : Creada = True
+        If Not Sembrada Then Sembrar() : Sembrada = True
         Ejecuta("DELETE FROM CabTicket; DELETE FROM Tickets; DELETE FROM Movimientos; DELETE FROM CabTicketAparc; DELETE FROM TicketsAparc; UPDATE Articulos SET Stock=10")
         File.Delete(Path.Combine(Dispositivos, "TICKETS.prn"))
 
-        ModuloComun.Conexion = New SqlConnection(Servidor & "initial catalog=" & Base & ";")
         ModuloComun.dsTPV = New dsConfigTPV
         ModuloComun.VersionDemostrativa = True
         GetType(frmTPV).Assembly.GetType("GestServicios.Module1").GetField("NOperarioActual").SetValue(Nothing, "0001")
@@ -42,54 +29,10 @@ Public Class TPVTests
         ComunTPV.ImpresorasDef.Tickets = "TICKETS"
         ComunTPV.Ticket.CabLin1 = "FERRETERIA PRUEBA"
         ComunTPV.Ticket.Ticket = True
-        AddHandler Application.ThreadException, AddressOf ErrorDeVentana
-        Reloj.Start()
     End Sub
 
-    ''' <summary>An exception in a window's event (Mono would show it in a dialog) fails the test.</summary>
-    Private Sub ErrorDeVentana(ByVal sender As Object, ByVal e As Threading.ThreadExceptionEventArgs)
-        If Fallo Is Nothing Then Fallo = e.Exception
-    End Sub
-
-    ''' <summary>The dialogs the program leaves undisposed are disposed here: Mono's finalizer of an owned form
-    ''' lays out its owner with fonts already finalized and ends the process.</summary>
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Reloj.Stop()
-        RemoveHandler Application.ThreadException, AddressOf ErrorDeVentana
-        For Each f In Vistas
-            If Not f.IsDisposed Then f.Dispose()
-        Next
-        If Fallo IsNot Nothing Then Throw New Exception("Al responder a una ventana", Fallo)
-    End Sub
-
-    Private Shared Sub Ejecuta(ByVal sql As String, Optional ByVal baseDatos As String = Base)
-        Using cn As New SqlConnection(Servidor & "initial catalog=" & baseDatos & ";"), cmd As New SqlCommand(sql, cn)
-            cn.Open()
-            cmd.ExecuteNonQuery()
-        End Using
-    End Sub
-
-    Private Shared Function Consulta(ByVal sql As String) As DataTable
-        Dim tabla As New DataTable
-        Using da As New SqlDataAdapter(sql, Servidor & "initial catalog=" & Base & ";")
-            da.Fill(tabla)
-        End Using
-        Return tabla
-    End Function
-
-    Private Shared Function Valor(ByVal sql As String) As Double
-        Return CDbl(Consulta(sql).Rows(0)(0))
-    End Function
-
-    ''' <summary>A new database with the tables of ActuBD.sql (split on GO as frmSplash.ActualizarBD does), the terminal,
-    ''' a seller, a tax type, two articles and a customer.</summary>
-    Private Shared Sub CrearBase()
-        Ejecuta("IF EXISTS (SELECT name FROM master.dbo.sysdatabases WHERE name = '" & Base & "') DROP DATABASE " & Base, "master")
-        Ejecuta("CREATE DATABASE " & Base, "master")
-        Dim Guion As String = File.ReadAllText(Path.Combine(Path.GetDirectoryName(GetType(frmTPV).Assembly.Location), "ActuBD.sql"))
-        For Each Sentencia In Guion.Replace("GO" & vbCrLf, ";").Split(";"c)
-            If Sentencia.Trim <> "" Then Ejecuta(Sentencia)
-        Next
+    ''' <summary>The terminal, a seller, a tax type, two articles and a customer.</summary>
+    Private Sub Sembrar()
         Ejecuta("INSERT INTO Terminal (Codigo, Descripcion) VALUES ('01', 'CAJA')")
         Ejecuta("INSERT INTO Operarios (NOperario, Nombre, Baja) VALUES ('0001', 'ANA', 0)")
         Ejecuta("INSERT INTO TiposIVA (NIVA, Nombre, Valor, ValorRecargo, Predefinido) VALUES ('01', 'IVA 21%', 21, 0, 1)")
@@ -97,66 +40,6 @@ Public Class TPVTests
         Ejecuta("INSERT INTO Articulos (NArticulo, Nombre, Referencia, Precio, NIVA, TipoIVAVenta, Stock) VALUES (2, 'TENAZAS', 'TEN', 5, '01', '01', 10)")
         Ejecuta("INSERT INTO Clientes (NCliente, Nombre) VALUES ('000001', 'BAR PEPE')")
         Ejecuta("INSERT INTO ConfPuntosPorCantidad (cantidad, puntos, minticket) VALUES (10, 1, 0)")
-    End Sub
-
-    Private Sub Reloj_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Reloj.Tick
-        For Each f As Form In Application.OpenForms
-            Vistas.Add(f)
-            If Not f.Visible OrElse Not f.Modal Then Continue For
-            If Respuestas.Count > 0 AndAlso Respuestas.Peek.Key(f) Then
-                ' Posted, not run here: Mono's timer does not tick again inside its own Tick, and the
-                ' answer may open the next modal window.
-                Dim Accion = Respuestas.Dequeue().Value
-                f.BeginInvoke(Sub()
-                                  Try
-                                      Accion(f)
-                                  Catch ex As Exception
-                                      ' A failed check closes the window, so the test goes on to its end and fails there.
-                                      If Fallo Is Nothing Then Fallo = ex
-                                      f.Close()
-                                  End Try
-                              End Sub)
-                Exit For
-            ElseIf EsMensaje(f) AndAlso (Respuestas.Count = 0 OrElse Not Respuestas.Peek.Key(f)) Then
-                Mensajes.Add(Texto(f))
-                f.DialogResult = DialogResult.OK
-                Exit For
-            End If
-        Next
-    End Sub
-
-    Private Sub Responder(Of T As Form)(ByVal Accion As Action(Of T))
-        Respuestas.Enqueue(New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))(Function(f) TypeOf f Is T, Sub(f) Accion(DirectCast(f, T))))
-    End Sub
-
-    ''' <summary>The next message box of the program is answered with the given button.</summary>
-    Private Sub Contestar(ByVal Respuesta As DialogResult)
-        Respuestas.Enqueue(New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))(AddressOf EsMensaje, Sub(f)
-                                                                                                               Mensajes.Add(Texto(f))
-                                                                                                               f.DialogResult = Respuesta
-                                                                                                           End Sub))
-    End Sub
-
-    Private Shared Function EsMensaje(ByVal f As Form) As Boolean
-        Return f.GetType.Name = "MessageBoxForm"
-    End Function
-
-    Private Shared Function Texto(ByVal f As Form) As String
-        Dim Campo = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-        Return If(Campo Is Nothing, f.Text, CStr(Campo.GetValue(f)))
-    End Function
-
-    Private Shared Function Ctl(Of T As Control)(ByVal f As Control, ByVal Nombre As String) As T
-        Return DirectCast(f.Controls.Find(Nombre, True)(0), T)
-    End Function
-
-    Private Shared Sub Pulsar(ByVal f As Control, ByVal Boton As String)
-        Ctl(Of Button)(f, Boton).PerformClick()
-    End Sub
-
-    ''' <summary>A private routine of a form (a toolbar's action, say), called as its handler does.</summary>
-    Private Shared Sub Llamar(ByVal f As Form, ByVal Metodo As String)
-        f.GetType.GetMethod(Metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, Nothing)
     End Sub
 
     Private Shared Sub Escanear(ByVal tpv As frmTPV, ByVal Codigo As String)

@@ -1,0 +1,142 @@
+Imports System.Data.SqlClient
+Imports System.IO
+Imports System.Windows.Forms
+Imports GestServicios
+
+' The tests open forms and share the program's globals: one at a time.
+<Assembly: Xunit.CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>What the tests of 003's windows share: a database of the SQL Server stand-in made by ActuBD.sql, and
+''' the modal windows that a job opens, answered in order from a timer of the UI thread (any other message box is
+''' closed and its text kept in Mensajes).</summary>
+Public MustInherit Class PruebaDeVentanas
+    Implements IDisposable
+
+    Protected Const Servidor As String = "data source=(local)\DISCOM;user id=sa;pwd=x;"
+    Private Shared ReadOnly Creadas As New HashSet(Of String)
+    Protected ReadOnly Base As String
+    Protected ReadOnly Mensajes As New List(Of String)
+    Private ReadOnly Respuestas As New Queue(Of KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form)))
+    Private ReadOnly Vistas As New HashSet(Of Form)
+    Private Fallo As Exception
+    Private WithEvents Reloj As New Timer With {.Interval = 50}
+
+    ''' <summary>The database Base, made the first time with the tables of ActuBD.sql, becomes the program's
+    ''' connection.</summary>
+    Protected Sub New(ByVal Base As String)
+        Me.Base = Base
+        If Creadas.Add(Base) Then
+            Ejecuta("IF EXISTS (SELECT name FROM master.dbo.sysdatabases WHERE name = '" & Base & "') DROP DATABASE " & Base, "master")
+            Ejecuta("CREATE DATABASE " & Base, "master")
+            ' Split as frmSplash.ActualizarBD splits it.
+            Dim Guion As String = File.ReadAllText(Path.Combine(Path.GetDirectoryName(GetType(ModuloComun).Assembly.Location), "ActuBD.sql"))
+            For Each Sentencia In Guion.Replace("GO" & vbCrLf, ";").Split(";"c)
+                If Sentencia.Trim <> "" Then Ejecuta(Sentencia)
+            Next
+        End If
+        ModuloComun.Conexion = New SqlConnection(Servidor & "initial catalog=" & Base & ";")
+        AddHandler Application.ThreadException, AddressOf ErrorDeVentana
+        Reloj.Start()
+    End Sub
+
+    ''' <summary>An exception in a window's event (Mono would show it in a dialog) fails the test.</summary>
+    Private Sub ErrorDeVentana(ByVal sender As Object, ByVal e As Threading.ThreadExceptionEventArgs)
+        If Fallo Is Nothing Then Fallo = e.Exception
+    End Sub
+
+    ''' <summary>The windows the program leaves undisposed are disposed here: Mono's finalizer of an owned form lays
+    ''' out its owner with fonts already finalized and ends the process.</summary>
+    Public Overridable Sub Dispose() Implements IDisposable.Dispose
+        Reloj.Stop()
+        RemoveHandler Application.ThreadException, AddressOf ErrorDeVentana
+        For Each f As Form In Application.OpenForms
+            Vistas.Add(f)
+        Next
+        For Each f In Vistas
+            If Not f.IsDisposed Then f.Dispose()
+        Next
+        If Fallo IsNot Nothing Then Throw New Exception("Al responder a una ventana", Fallo)
+    End Sub
+
+    Protected Sub Ejecuta(ByVal sql As String, Optional ByVal EnBase As String = Nothing)
+        Using cn As New SqlConnection(Servidor & "initial catalog=" & If(EnBase, Base) & ";"), cmd As New SqlCommand(sql, cn)
+            cn.Open()
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    Protected Function Consulta(ByVal sql As String) As DataTable
+        Dim tabla As New DataTable
+        Using da As New SqlDataAdapter(sql, Servidor & "initial catalog=" & Base & ";")
+            da.Fill(tabla)
+        End Using
+        Return tabla
+    End Function
+
+    Protected Function Valor(ByVal sql As String) As Double
+        Return CDbl(Consulta(sql).Rows(0)(0))
+    End Function
+
+    Private Sub Reloj_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Reloj.Tick
+        For Each f As Form In Application.OpenForms
+            Vistas.Add(f)
+            If Not f.Visible OrElse Not f.Modal Then Continue For
+            If Respuestas.Count > 0 AndAlso Respuestas.Peek.Key(f) Then
+                ' Posted, not run here: Mono's timer does not tick again inside its own Tick, and the answer may
+                ' open the next modal window.
+                Dim Accion = Respuestas.Dequeue().Value
+                f.BeginInvoke(Sub()
+                                  Try
+                                      Accion(f)
+                                  Catch ex As Exception
+                                      ' A failed check closes the window, so the test goes on to its end and fails there.
+                                      If Fallo Is Nothing Then Fallo = ex
+                                      f.Close()
+                                  End Try
+                              End Sub)
+                Exit For
+            ElseIf EsMensaje(f) Then
+                Mensajes.Add(Texto(f))
+                f.DialogResult = DialogResult.OK
+                Exit For
+            End If
+        Next
+    End Sub
+
+    ''' <summary>The next modal window of type T gets this action.</summary>
+    Protected Sub Responder(Of T As Form)(ByVal Accion As Action(Of T))
+        Respuestas.Enqueue(New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))(Function(f) TypeOf f Is T, Sub(f) Accion(DirectCast(f, T))))
+    End Sub
+
+    ''' <summary>The next message box of the program is answered with the given button.</summary>
+    Protected Sub Contestar(ByVal Respuesta As DialogResult)
+        Respuestas.Enqueue(New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))(AddressOf EsMensaje, Sub(f)
+                                                                                                               Mensajes.Add(Texto(f))
+                                                                                                               f.DialogResult = Respuesta
+                                                                                                           End Sub))
+    End Sub
+
+    Private Shared Function EsMensaje(ByVal f As Form) As Boolean
+        Return f.GetType.Name = "MessageBoxForm"
+    End Function
+
+    Private Shared Function Texto(ByVal f As Form) As String
+        Dim Campo = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Return If(Campo Is Nothing, f.Text, CStr(Campo.GetValue(f)))
+    End Function
+
+    ''' <summary>The form's control of that name (the designer's fields are Friend).</summary>
+    Protected Shared Function Ctl(Of T As Control)(ByVal f As Control, ByVal Nombre As String) As T
+        Return DirectCast(f.Controls.Find(Nombre, True)(0), T)
+    End Function
+
+    Protected Shared Sub Pulsar(ByVal f As Control, ByVal Boton As String)
+        Ctl(Of Button)(f, Boton).PerformClick()
+    End Sub
+
+    ''' <summary>A private routine of a form (a toolbar's action, say), called as its handler does.</summary>
+    Protected Shared Sub Llamar(ByVal f As Object, ByVal Metodo As String, ByVal ParamArray Argumentos() As Object)
+        f.GetType.GetMethod(Metodo, Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, If(Argumentos.Length = 0, Nothing, Argumentos))
+    End Sub
+
+End Class
