@@ -42,8 +42,9 @@ Partial Public Class frmCuadranteHoras
 
         RedibujaCalendario = True
 
-        udMes.Text = Month(Now())
-        udAño.Text = Year(Now())
+        ' Value, not Text: a text not yet validated leaves Value (and so Mes and Año) at 0.
+        udMes.Value = Month(Now())
+        udAño.Value = Year(Now())
 
         CargarOperarios()
 

@@ -74,9 +74,9 @@ Partial Public Class frmDetalleReparacion
             Dim NFamilia, NSubfamilia, NGrupo As String
             Dim Precio As Double
 
-            NFamilia = ExtraeCampo(DsArticulos.Tables(0).Rows(0)("NFamilia"), DsArticulos)
-            NSubfamilia = ExtraeCampo(DsArticulos.Tables(0).Rows(0)("NSubfamilia"), DsArticulos)
-            NGrupo = ExtraeCampo(DsArticulos.Tables(0).Rows(0)("NGrupo"), DsArticulos)
+            NFamilia = ExtraeCampo(DsArticulos.Tables(0).Rows(0)("NFamilia"), "")
+            NSubfamilia = ExtraeCampo(DsArticulos.Tables(0).Rows(0)("NSubfamilia"), "")
+            NGrupo = ExtraeCampo(DsArticulos.Tables(0).Rows(0)("NGrupo"), "")
             Precio = ExtraeCampo(DsArticulos.Tables(0).Rows(0)("Precio"), 0)
 
             Return Precio
@@ -104,9 +104,9 @@ Partial Public Class frmDetalleReparacion
         Dim NFamilia, NSubfamilia, NGrupo As String
         Dim Precio As Double
 
-        NFamilia = ExtraeCampo(DsArticulos.Tables(0).Rows(0)("NFamilia"), DsArticulos)
-        NSubfamilia = ExtraeCampo(DsArticulos.Tables(0).Rows(0)("NSubfamilia"), DsArticulos)
-        NGrupo = ExtraeCampo(DsArticulos.Tables(0).Rows(0)("NGrupo"), DsArticulos)
+        NFamilia = ExtraeCampo(DsArticulos.Tables(0).Rows(0)("NFamilia"), "")
+        NSubfamilia = ExtraeCampo(DsArticulos.Tables(0).Rows(0)("NSubfamilia"), "")
+        NGrupo = ExtraeCampo(DsArticulos.Tables(0).Rows(0)("NGrupo"), "")
 
 
     End Function
@@ -181,9 +181,9 @@ Partial Public Class frmDetalleReparacion
         ' The article is found by Referencia here, not by NArticulo.
         ConsultaSQL("SELECT * FROM Articulos WHERE Referencia='" & Replace(Referencia, "'", "''") & "'", DsArticulos)
         If DsArticulos.Tables(0).Rows.Count > 0 Then
-            NFamilia = ExtraeCampo(DsArticulos.Tables(0).Rows(0)("NFamilia"), DsArticulos)
-            NSubfamilia = ExtraeCampo(DsArticulos.Tables(0).Rows(0)("NSubfamilia"), DsArticulos)
-            NGrupo = ExtraeCampo(DsArticulos.Tables(0).Rows(0)("NGrupo"), DsArticulos)
+            NFamilia = ExtraeCampo(DsArticulos.Tables(0).Rows(0)("NFamilia"), "")
+            NSubfamilia = ExtraeCampo(DsArticulos.Tables(0).Rows(0)("NSubfamilia"), "")
+            NGrupo = ExtraeCampo(DsArticulos.Tables(0).Rows(0)("NGrupo"), "")
             NArticulo = ExtraeCampo(DsArticulos.Tables(0).Rows(0)("NArticulo"), 0)
         End If
 

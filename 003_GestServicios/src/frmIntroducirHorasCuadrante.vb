@@ -211,6 +211,10 @@ Public Class frmIntroducirHorasCuadrante
         Panel2.Enabled = activo
 
         Tabla.ReadOnly = Not activo
+        ' The designer gave each column the grid's read-only state; they follow the grid.
+        For Each Columna As DataGridViewColumn In Tabla.Columns
+            Columna.ReadOnly = Not activo
+        Next
         ' The week, year and worker can't change while editing, because any of them would reload
         ' the grid and drop the edits.
         Panel1.Enabled = Not activo
@@ -321,8 +325,9 @@ Public Class frmIntroducirHorasCuadrante
 
     Private Sub Tabla_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Tabla.CellClick
         Dim dlg As dlgBuscadorOrdenes
-        ' Column 2 is the button column that opens the order search.
-        If Tabla.SelectedCells(0).ColumnIndex = 2 Then 'el botón de buscar ordenes
+        ' Column 2 is the button column that opens the order search. The clicked cell is e's: the
+        ' selection may not have moved to it yet when CellClick is raised.
+        If e.ColumnIndex = 2 Then 'el botón de buscar ordenes
             dlg = New dlgBuscadorOrdenes
             dlg.Owner = Me
             dlg.ShowDialog()

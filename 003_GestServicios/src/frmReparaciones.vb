@@ -647,7 +647,7 @@ Public Class frmReparaciones
         Else
 
             ' The current state is recovered from the row colour set in RedibujaTabla. A colour
-            ' not listed leaves frm.Estado as the dialog sets it.
+            ' not listed leaves frm.Estado as the dialog sets it. Column 3 is Fecha Fin.
             Select Case Tabla.SelectedItems(0).SubItems(1).BackColor.ToArgb
                 Case System.Drawing.Color.LightPink.ToArgb 'Pendiente
                     frm.Estado = "PENDIENTE"
@@ -655,10 +655,10 @@ Public Class frmReparaciones
                     frm.Estado = "EN CURSO"
                 Case System.Drawing.Color.LightGreen.ToArgb  'Reparado
                     frm.Estado = "REPARADO"
-                    frm.fechaFin = CDate(Tabla.SelectedItems(0).SubItems(2).Text)
+                    frm.fechaFin = CDate(Tabla.SelectedItems(0).SubItems(3).Text)
                 Case System.Drawing.Color.LightSalmon.ToArgb  'No reparacion
                     frm.Estado = "NO REPARACION"
-                    frm.fechaFin = CDate(Tabla.SelectedItems(0).SubItems(2).Text)
+                    frm.fechaFin = CDate(Tabla.SelectedItems(0).SubItems(3).Text)
             End Select
         End If
 

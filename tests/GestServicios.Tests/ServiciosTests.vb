@@ -1,0 +1,297 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports Xunit
+Imports GestServicios
+
+''' <summary>Stock, serial numbers, work orders, service calls, repairs and staff hours (jobs 87-97), in the demo
+''' edition, on a database made by ActuBD.sql in the SQL Server stand-in.</summary>
+Public Class ServiciosTests
+    Inherits PruebaDeVentanas
+
+    Private Shared Sembrada As Boolean
+
+    Public Sub New()
+        MyBase.New("ServiciosPruebas")
+        If Not Sembrada Then Sembrar() : Sembrada = True
+        Ejecuta("DELETE FROM Ordenes; DELETE FROM SubOrdenes; DELETE FROM Avisos; DELETE FROM Reparaciones; DELETE FROM DetalleReparacion; DELETE FROM DetalleReparacion2; DELETE FROM HorasOperarios; DELETE FROM UltimaRegularizacionStock")
+        Ejecuta("UPDATE Articulos SET Stock=5, StockMinimo=2")
+        ModuloComun.VersionDemostrativa = True
+        ' The demo user's permissions, as the login leaves them.
+        DatosPermisos = New DataTable
+        DatosPermisos.Columns.Add("ID") : DatosPermisos.Columns.Add("Nombre") : DatosPermisos.Columns.Add("Valor", GetType(Boolean))
+        For Each Permiso In {"ALMACENES", "ORDENES", "CUADRANTE TODOS OPERARIOS"}
+            DatosPermisos.Rows.Add(DatosPermisos.Rows.Count + 1, Permiso, True)
+        Next
+        DatosSubpermisos = DatosPermisos.Clone
+        DatosSubpermisos.Columns.Add("IdPermiso")
+    End Sub
+
+    ''' <summary>A customer, an operator, two articles and two serial numbers.</summary>
+    Private Sub Sembrar()
+        Ejecuta("INSERT INTO Clientes (NCliente, Nombre) VALUES ('000001', 'BAR PEPE')")
+        Ejecuta("INSERT INTO Operarios (NOperario, Nombre, NombreVenta, Baja, PVPVenta, PrecioNeto) VALUES ('0001', 'ANA', 'MANO DE OBRA', 0, 30, 18)")
+        Ejecuta("INSERT INTO TiposIVA (NIVA, Nombre, Valor, ValorRecargo, Predefinido) VALUES ('01', 'IVA 21%', 21, 0, 1)")
+        Ejecuta("INSERT INTO Articulos (NArticulo, Nombre, Referencia, Precio, CosteSinIva, NIVA, NFamilia, NSubfamilia, NGrupo) VALUES (1, 'MARTILLO', 'MAR', 10, 6, '01', '01', '01', '01')")
+        Ejecuta("INSERT INTO Articulos (NArticulo, Nombre, Referencia, Precio, CosteSinIva, NIVA) VALUES (2, 'TENAZAS', 'TEN', 5, 3, '01')")
+        Ejecuta("INSERT INTO NumerosSerie (NArticulo, NumSerie, MesesGarantia) VALUES ('1', 'MAR-0001', 24)")
+        Ejecuta("INSERT INTO NumerosSerie (NArticulo, NumSerie, MesesGarantia, NAlbaranSalida) VALUES ('2', 'TEN-7788', 12, 'A1')")
+    End Sub
+
+    ''' <summary>A toolbar item (or menu item) of a form.</summary>
+    Private Shared Function Elemento(ByVal f As Form, ByVal Nombre As String) As ToolStripItem
+        Return CType(f.GetType.GetProperty(Nombre, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), ToolStripItem)
+    End Function
+
+    Private Shared Sub Herramienta(ByVal f As Form, ByVal Nombre As String)
+        Elemento(f, Nombre).PerformClick()
+    End Sub
+
+    ''' <summary>The next report preview (frmImprimir) is checked for the given texts and closed.</summary>
+    Private Sub VistaPrevia(ByVal ParamArray Textos() As String)
+        Responder(Of frmImprimir)(Sub(v)
+                                      For Each t In Textos
+                                          Assert.Contains(t, Ctl(Of Control)(v, "Impresora").Text)
+                                      Next
+                                      v.Close()
+                                  End Sub)
+    End Sub
+
+    ''' <summary>Lets the windows' timers run until the condition holds.</summary>
+    Private Shared Sub Esperar(ByVal Condicion As Func(Of Boolean))
+        Dim Fin = Now.AddSeconds(10)
+        Do Until Condicion() OrElse Now > Fin
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+    End Sub
+
+    ''' <summary>The main window, unshown, for the windows that open in its tabs.</summary>
+    Private Shared Sub ConVentanaPrincipal()
+        GenerarDatasetEstadoControles()
+        ModuloComun.Principal = New frmPrincipal
+    End Sub
+
+    Public Overrides Sub Dispose()
+        Try
+            If ModuloComun.Principal IsNot Nothing Then ModuloComun.Principal.Dispose()
+            ModuloComun.Principal = Nothing
+        Finally
+            MyBase.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>The open window of type T (one opened in a tab of the main window).</summary>
+    Private Shared Function Abierta(Of T As Form)() As T
+        Return ModuloComun.Principal.MdiChildren.OfType(Of T).Single
+    End Function
+
+    ''' <summary>A value typed in a cell of a grid, ended as the grid ends an edit.</summary>
+    Private Shared Sub Teclear(ByVal f As Form, ByVal Rejilla As DataGridView, ByVal Fila As Integer, ByVal Columna As String, ByVal Texto As String)
+        Rejilla.CurrentCell = Nothing
+        Rejilla.Rows(Fila).Cells(Columna).Value = Texto
+        Llamar(f, Rejilla.Name & "_CellEndEdit", Rejilla, New DataGridViewCellEventArgs(Rejilla.Columns(Columna).Index, Fila))
+    End Sub
+
+    ''' <summary>Job 87: the stock of two articles seen, raised by 3 (minimum by 1) with dlgIncrementarStock, written
+    ''' with Regularizar Stock, and the list printed.</summary>
+    <Fact>
+    Public Sub StockIncrementadoRegularizadoEImpreso()
+        Using Padre As New Form With {.IsMdiContainer = True}, f As New frmStock
+            Padre.Show()
+            f.MdiParent = Padre
+            f.Show()
+            Pulsar(f, "btnFiltrar")
+            Dim Tabla = Ctl(Of DataGridView)(f, "TablaArticulos")
+            Assert.Equal(2, Tabla.Rows.Count)
+            Tabla.Rows(0).Selected = True
+            Tabla.Rows(1).Selected = True
+            Responder(Of dlgIncrementarStock)(Sub(d)
+                                                  Ctl(Of NumericUpDown)(d, "udStock").Value = 3
+                                                  Ctl(Of NumericUpDown)(d, "udStockMin").Value = 1
+                                                  Pulsar(d, "btnAceptar")
+                                              End Sub)
+            Herramienta(f, "btnIncrementar")
+            Esperar(Function() Elemento(f, "btnRegularizar").Enabled)
+            Contestar(DialogResult.Yes)
+            Herramienta(f, "btnRegularizar")
+            Assert.Equal(8.0, Valor("SELECT Stock FROM Articulos WHERE NArticulo=2"))
+            Assert.Equal(3.0, Valor("SELECT StockMinimo FROM Articulos WHERE NArticulo=1"))
+            Assert.Equal(1, Consulta("SELECT * FROM UltimaRegularizacionStock").Rows.Count)
+
+            Contestar(DialogResult.No)
+            VistaPrevia("StockArticulos", "MARTILLO", "8,00")
+            Herramienta(f, "btnImprimir")
+        End Using
+    End Sub
+
+    ''' <summary>Job 88: a serial number found by part of it, its list printed, and deleted.</summary>
+    <Fact>
+    Public Sub NumeroDeSerieEncontradoImpresoYEliminado()
+        Using f As New dlgBuscadorNumsSerie
+            f.Show()
+            Ctl(Of CheckBox)(f, "chNumSerie").Checked = True
+            Ctl(Of TextBox)(f, "txtNumSerie").Text = "7788"
+            Pulsar(f, "btnFiltrar")
+            Dim Tabla = Ctl(Of DataGridView)(f, "dgConceptos")
+            Assert.Equal(1, Tabla.Rows.Count)
+            Assert.Equal("TENAZAS", Tabla.Rows(0).Cells("cArticulo").Value)
+            VistaPrevia("lstNumerosSerie", "TEN-7788", "A1")
+            Herramienta(f, "btnImprimir")
+            Tabla.Rows(0).Selected = True
+            Contestar(DialogResult.Yes)
+            Herramienta(f, "btnEliminar")
+            Assert.Equal(0, Tabla.Rows.Count)
+        End Using
+        Assert.Equal(0, Consulta("SELECT * FROM NumerosSerie WHERE NumSerie='TEN-7788'").Rows.Count)
+        Ejecuta("INSERT INTO NumerosSerie (NArticulo, NumSerie, MesesGarantia, NAlbaranSalida) VALUES ('2', 'TEN-7788', 12, 'A1')")
+    End Sub
+
+    ''' <summary>Job 90: from the order finder, an order created in frmDetalleOrden (saving it first without a subject
+    ''' is refused), then a sub-order of it.</summary>
+    <Fact>
+    Public Sub OrdenYSubordenCreadas()
+        Using f As New dlgBuscadorOrdenes
+            f.Cliente = "BAR PEPE"
+            f.NCliente = "000001"
+            f.Show()
+            Responder(Of frmDetalleOrden)(Sub(d)
+                                              Herramienta(d, "btnGuardar")
+                                              Ctl(Of TextBox)(d, "txtAsunto").Text = "REFORMA"
+                                              Herramienta(d, "btnGuardar")
+                                              d.Close()
+                                          End Sub)
+            Pulsar(f, "btnCrearOrden")
+            Dim Tabla = Ctl(Of ListView)(f, "Tabla")
+            Assert.Equal(1, Tabla.Items.Count)
+            Tabla.Items(0).Selected = True
+            Responder(Of frmDetalleOrden)(Sub(d)
+                                              Ctl(Of TextBox)(d, "txtAsunto").Text = "PLANTA BAJA"
+                                              Herramienta(d, "btnGuardar")
+                                              d.Close()
+                                          End Sub)
+            Pulsar(f, "btnCrearSuborden")
+            Assert.Equal(2, Tabla.Items.Count)
+        End Using
+        Assert.Equal({"Debe especificar un asunto"}, Mensajes)
+        Dim Orden = CStr(Consulta("SELECT NOrden FROM Ordenes WHERE Asunto='REFORMA' AND NCliente='000001'").Rows(0)(0))
+        Assert.Equal("S" & Orden & "/01", Consulta("SELECT NSubOrden FROM SubOrdenes WHERE NOrden='" & Orden & "'").Rows(0)(0))
+    End Sub
+
+    ''' <summary>Job 93: a repair moved PENDIENTE → EN CURSO → REPARADO with dlgCambioEstado; opening the dialog again
+    ''' shows and keeps its end date, not its start date.</summary>
+    <Fact>
+    Public Sub ReparacionPorSusEstados()
+        Ejecuta("INSERT INTO Reparaciones (NReparacion, FechaInicio, Estado, NCliente, Cliente) VALUES ('A260001', '01/12/2026', 'PENDIENTE', '000001', 'BAR PEPE')")
+        Using f As New frmReparaciones
+            f.Show()
+            Esperar(Function() Ctl(Of ListView)(f, "Tabla").Items.Count = 1)
+            Dim Cambiar = Sub(Accion As Action(Of dlgCambioEstado))
+                              Ctl(Of ListView)(f, "Tabla").Items(0).Selected = True
+                              Responder(Of dlgCambioEstado)(Sub(d)
+                                                                Accion(d)
+                                                                Pulsar(d, "btnAceptar")
+                                                            End Sub)
+                              Herramienta(f, "btnCambioEstado")
+                          End Sub
+            Cambiar(Sub(d) Ctl(Of RadioButton)(d, "rbEnCurso").Checked = True)
+            Assert.Equal("EN CURSO", Consulta("SELECT Estado FROM Reparaciones").Rows(0)(0))
+            Cambiar(Sub(d)
+                        Ctl(Of RadioButton)(d, "rbReparado").Checked = True
+                        Ctl(Of DateTimePicker)(d, "dtFechaFin").Value = #12/20/2026#
+                    End Sub)
+            Cambiar(Sub(d) Assert.Equal(#12/20/2026#, Ctl(Of DateTimePicker)(d, "dtFechaFin").Value.Date))
+        End Using
+        Dim Reparacion = Consulta("SELECT Estado, FechaFin FROM Reparaciones").Rows(0)
+        Assert.Equal("REPARADO", Reparacion("Estado"))
+        Assert.Equal(#12/20/2026#, CDate(Reparacion("FechaFin")).Date)
+    End Sub
+
+    ''' <summary>Job 94: a new repair (Nuevo of frmReparaciones) with a material line and a labour line, filled in
+    ''' from the article and the operator, saved, and its final report (Parte Final) shown.</summary>
+    <Fact>
+    Public Sub ReparacionConMaterialYManoDeObra()
+        ConVentanaPrincipal()
+        Using f As New frmReparaciones
+            f.Show()
+            Herramienta(f, "btnNuevo")
+        End Using
+        Dim r = Abierta(Of frmDetalleReparacion)()
+        Ctl(Of TextBox)(r, "txtNCliente").Text = "000001"
+        Llamar(r, "CargarDatosCliente")
+        Ctl(Of TextBox)(r, "txtDescripcion").Text = "NO IMPRIME"
+        Dim Materiales = Ctl(Of DataGridView)(r, "dgMateriales"), Trabajos = Ctl(Of DataGridView)(r, "dgTrabajos")
+        Materiales.Rows.Add()
+        Teclear(r, Materiales, 0, "cCantidadMaterial", "1")
+        Teclear(r, Materiales, 0, "cReferenciaMaterial", "MAR")
+        Assert.Equal("MARTILLO", Materiales.Rows(0).Cells("cConceptoMaterial").Value)
+        Trabajos.Rows.Add()
+        Teclear(r, Trabajos, 0, "cCantidadTrabajo", "2")
+        Teclear(r, Trabajos, 0, "cRefTrabajo", "1")
+        Herramienta(r, "btnGuardar")
+        Assert.Empty(Mensajes)
+        Dim Numero = CStr(Consulta("SELECT NReparacion FROM Reparaciones WHERE NCliente='000001' AND Descripcion='NO IMPRIME'").Rows(0)(0))
+        Assert.Equal("MAR", Consulta("SELECT Referencia FROM DetalleReparacion WHERE NReparacion='" & Numero & "'").Rows(0)(0))
+        Dim Trabajo = Consulta("SELECT Cantidad, Referencia, Operario FROM DetalleReparacion2 WHERE NReparacion='" & Numero & "'").Rows(0)
+        Assert.Equal({"2", "0001", "MANO DE OBRA"}, {CStr(CDbl(Trabajo(0))), Trabajo(1), Trabajo(2)})
+
+        Herramienta(r, "ImprimirParteFinalToolStripMenuItem")
+        Dim Parte = Ctl(Of Control)(Abierta(Of frmImprimir)(), "Impresora").Text
+        Assert.Contains("ReparacionFinal", Parte)
+        Assert.Contains(Numero, Parte)
+        Assert.Contains("MARTILLO", Parte)
+    End Sub
+
+    ''' <summary>Job 95: the repair settings (series of the delivery notes, clauses) saved on closing.</summary>
+    <Fact>
+    Public Sub ConfiguracionDeReparacionesGuardada()
+        Ejecuta("DELETE FROM SeriesAlbaranes; INSERT INTO SeriesAlbaranes (Serie) VALUES ('A'); INSERT INTO SeriesAlbaranes (Serie) VALUES ('R')")
+        Using f As New dlgConfigReparaciones
+            f.Show()
+            Ctl(Of ComboBox)(f, "cmbSerie").SelectedIndex = 1
+            Ctl(Of TextBox)(f, "txtObservaciones").Text = "GARANTIA DE 3 MESES"
+            Pulsar(f, "btnCancelar")
+        End Using
+        Dim Config = Consulta("SELECT SerieAlbaranes, Clausulas FROM ConfiguracionReparaciones")
+        Assert.Equal(1, Config.Rows.Count)
+        Assert.Equal("R", Config.Rows(0)("SerieAlbaranes"))
+        Assert.Equal("GARANTIA DE 3 MESES", Config.Rows(0)("Clausulas"))
+    End Sub
+
+    ''' <summary>Jobs 97 and 96: in the hours grid, Introducir Horas opens frmIntroducirHorasCuadrante, where 8 hours
+    ''' of this Monday go to an order chosen with its button cell; the month's grid then shows them and its summary is
+    ''' printed.</summary>
+    <Fact>
+    Public Sub HorasIntroducidasEnElCuadranteEImpresas()
+        Ejecuta("INSERT INTO Ordenes (NOrden, NCliente, Cliente, Asunto, FechaEmision) VALUES ('26000001', '000001', 'BAR PEPE', 'REFORMA', '01/12/2026')")
+        Dim Lunes = Today.AddDays(-((Today.DayOfWeek + 6) Mod 7))
+        Using f As New frmCuadranteHoras
+            f.Show()
+            Responder(Of frmIntroducirHorasCuadrante)(Sub(d)
+                                                          Herramienta(d, "btnModificar")
+                                                          Dim Tabla = Ctl(Of DataGridView)(d, "Tabla")
+                                                          Tabla.Rows.Add()
+                                                          Tabla.CurrentCell = Nothing
+                                                          Assert.False(Tabla.Rows(0).Cells(3).ReadOnly)
+                                                          Tabla.Rows(0).Cells(0).Value = "ANA - 0001"
+                                                          Tabla.Rows(0).Cells(3).Value = "8"
+                                                          Responder(Of dlgBuscadorOrdenes)(Sub(b)
+                                                                                               Ctl(Of ListView)(b, "Tabla").Items(0).Selected = True
+                                                                                               Pulsar(b, "btnAceptar")
+                                                                                           End Sub)
+                                                          Llamar(d, "Tabla_CellClick", Tabla, New DataGridViewCellEventArgs(2, 0))
+                                                          Herramienta(d, "btnGuardar")
+                                                          d.Close()
+                                                      End Sub)
+            Herramienta(f, "btnIntroducirHoras")
+            Assert.Empty(Mensajes)
+            Assert.Equal(8.0, Valor("SELECT SUM(Cantidad) FROM HorasOperarios WHERE NOperario='0001' AND NOrden='26000001'"))
+            Assert.Equal(8.0, Valor("SELECT Cantidad FROM HorasOperarios WHERE Fecha='" & Lunes.ToShortDateString & "'"))
+
+            Pulsar(f, "btnVer")
+            If Lunes.Month = Today.Month Then Assert.Contains("LAB: 8 h.", Ctl(Of Label)(f, "lbResumen").Text)
+            VistaPrevia("ResumenHoras", "ANA - 0001", MonthName(Today.Month))
+            Herramienta(f, "btnImprimirResumen")
+        End Using
+    End Sub
+
+End Class
