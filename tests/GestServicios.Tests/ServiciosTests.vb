@@ -26,10 +26,11 @@ Public Class ServiciosTests
         DatosSubpermisos.Columns.Add("IdPermiso")
     End Sub
 
-    ''' <summary>A customer, an operator, two articles and two serial numbers.</summary>
+    ''' <summary>A customer, an operator, a series of repairs, two articles and two serial numbers.</summary>
     Private Sub Sembrar()
         Ejecuta("INSERT INTO Clientes (NCliente, Nombre) VALUES ('000001', 'BAR PEPE')")
         Ejecuta("INSERT INTO Operarios (NOperario, Nombre, NombreVenta, Baja, PVPVenta, PrecioNeto) VALUES ('0001', 'ANA', 'MANO DE OBRA', 0, 30, 18)")
+        Ejecuta("INSERT INTO SeriesReparaciones (Serie) VALUES ('A')")
         Ejecuta("INSERT INTO TiposIVA (NIVA, Nombre, Valor, ValorRecargo, Predefinido) VALUES ('01', 'IVA 21%', 21, 0, 1)")
         Ejecuta("INSERT INTO Articulos (NArticulo, Nombre, Referencia, Precio, CosteSinIva, NIVA, NFamilia, NSubfamilia, NGrupo) VALUES (1, 'MARTILLO', 'MAR', 10, 6, '01', '01', '01', '01')")
         Ejecuta("INSERT INTO Articulos (NArticulo, Nombre, Referencia, Precio, CosteSinIva, NIVA) VALUES (2, 'TENAZAS', 'TEN', 5, 3, '01')")
@@ -65,15 +66,26 @@ Public Class ServiciosTests
         Loop
     End Sub
 
-    ''' <summary>The main window, unshown, for the windows that open in its tabs.</summary>
-    Private Shared Sub ConVentanaPrincipal()
+    ''' <summary>The main window, for the windows that open in its tabs (its menu from the same database).</summary>
+    Private Sub ConVentanaPrincipal()
         GenerarDatasetEstadoControles()
+        dsLector = New dsEscaner
+        conexionPrincipal = Conexion
+        CadenaConexion = Conexion.ConnectionString
         ModuloComun.Principal = New frmPrincipal
+        ModuloComun.Principal.Show()
+        Mensajes.Clear()
     End Sub
 
     Public Overrides Sub Dispose()
         Try
-            If ModuloComun.Principal IsNot Nothing Then ModuloComun.Principal.Dispose()
+            If ModuloComun.Principal IsNot Nothing Then
+                ' The last opened first: a preview is owned by the window that opened it.
+                For Each Hija In ModuloComun.Principal.MdiChildren.Reverse
+                    Hija.Dispose()
+                Next
+                ModuloComun.Principal.Dispose()
+            End If
             ModuloComun.Principal = Nothing
         Finally
             MyBase.Dispose()
@@ -124,6 +136,32 @@ Public Class ServiciosTests
         End Using
     End Sub
 
+    ''' <summary>Establecer nuevo stock replaces the stock and minimum of the chosen row only; regularizing writes just
+    ''' the new values given and leaves prices and the other rows as they were.</summary>
+    <Fact>
+    Public Sub StockEstablecidoSoloEnLaFilaElegida()
+        Using Padre As New Form With {.IsMdiContainer = True}, f As New frmStock
+            Padre.Show()
+            f.MdiParent = Padre
+            f.Show()
+            Pulsar(f, "btnFiltrar")
+            Ctl(Of DataGridView)(f, "TablaArticulos").Rows(0).Selected = True
+            Responder(Of dlgIncrementarStock)(Sub(d)
+                                                  Ctl(Of RadioButton)(d, "rbEstablecer").Checked = True
+                                                  Ctl(Of NumericUpDown)(d, "udStock").Value = 20
+                                                  Ctl(Of NumericUpDown)(d, "udStockMin").Value = 4
+                                                  Pulsar(d, "btnAceptar")
+                                              End Sub)
+            Herramienta(f, "btnIncrementar")
+            Esperar(Function() Elemento(f, "btnRegularizar").Enabled)
+            Contestar(DialogResult.Yes)
+            Herramienta(f, "btnRegularizar")
+        End Using
+        Dim Articulos = Consulta("SELECT Stock, StockMinimo, Precio, CosteSinIva FROM Articulos ORDER BY NArticulo")
+        Assert.Equal({20.0, 4.0, 10.0, 6.0}, Articulos.Rows(0).ItemArray.Select(Function(v) CDbl(v)))
+        Assert.Equal({5.0, 2.0, 5.0, 3.0}, Articulos.Rows(1).ItemArray.Select(Function(v) CDbl(v)))
+    End Sub
+
     ''' <summary>Job 88: a serial number found by part of it, its list printed, and deleted.</summary>
     <Fact>
     Public Sub NumeroDeSerieEncontradoImpresoYEliminado()
@@ -144,6 +182,31 @@ Public Class ServiciosTests
         End Using
         Assert.Equal(0, Consulta("SELECT * FROM NumerosSerie WHERE NumSerie='TEN-7788'").Rows.Count)
         Ejecuta("INSERT INTO NumerosSerie (NArticulo, NumSerie, MesesGarantia, NAlbaranSalida) VALUES ('2', 'TEN-7788', 12, 'A1')")
+    End Sub
+
+    ''' <summary>Job 89: the serial numbers of a ticket line (dlgNumerosSerie as the S/N cell of frmTPV opens it): one
+    ''' picked from the article's stock in dlgBuscadorNumsSerie and accepted.</summary>
+    <Fact>
+    Public Sub NumeroDeSerieDelStockElegidoParaUnaLinea()
+        Dim Numeros As New DataTable
+        For Each Columna In {"NArticulo", "NumSerie", "NAlbaranEntrada", "NAlbaranSalida", "NTicket", "NFacturaEntrada", "NFacturaSalida", "MesesGarantia", "Comentario"}
+            Numeros.Columns.Add(Columna)
+        Next
+        Using d As New dlgNumerosSerie With {.numerosSerie = Numeros, .tipoDocumento = 4, .codigo = "T260001", .NArticulo = "1", .Referencia = "MAR", .Nombre = "MARTILLO"}
+            d.Show()
+            Responder(Of dlgBuscadorNumsSerie)(Sub(b)
+                                                   Dim Stock = Ctl(Of DataGridView)(b, "dgConceptos")
+                                                   Assert.Equal(1, Stock.Rows.Count)
+                                                   Stock.Rows(0).Selected = True
+                                                   Herramienta(b, "btnSeleccionar")
+                                               End Sub)
+            Pulsar(d, "btnBuscarArticulos1")
+            Dim Linea = Ctl(Of DataGridView)(d, "dgConceptos").Rows
+            Assert.Equal(1, Linea.Count)
+            Assert.Equal({"MAR-0001", "24"}, {CStr(Linea(0).Cells("cNumSerie").Value), CStr(Linea(0).Cells("cGarantia").Value)})
+            Pulsar(d, "Button1")
+            Assert.True(d.ok)
+        End Using
     End Sub
 
     ''' <summary>Job 90: from the order finder, an order created in frmDetalleOrden (saving it first without a subject
@@ -175,6 +238,79 @@ Public Class ServiciosTests
         Assert.Equal({"Debe especificar un asunto"}, Mensajes)
         Dim Orden = CStr(Consulta("SELECT NOrden FROM Ordenes WHERE Asunto='REFORMA' AND NCliente='000001'").Rows(0)(0))
         Assert.Equal("S" & Orden & "/01", Consulta("SELECT NSubOrden FROM SubOrdenes WHERE NOrden='" & Orden & "'").Rows(0)(0))
+    End Sub
+
+    ''' <summary>Job 91: an order with a delivery note (a part and labour) and hours booked on it, opened from the order
+    ''' finder (Ver Orden) and printed; its Resumen menu lists the parts and the labour, and the order summary is printed
+    ''' valued at cost and sale price.</summary>
+    <Fact>
+    Public Sub OrdenConSusMaterialesManoDeObraYResumen()
+        Ejecuta("INSERT INTO Ordenes (NOrden, NCliente, Cliente, Asunto, FechaEmision, FechaInicio) VALUES ('26000001', '000001', 'BAR PEPE', 'REFORMA', '01/12/2026', '01/12/2026')")
+        Ejecuta("DELETE FROM Albaranes; INSERT INTO Albaranes (NAlbaran, Fecha, NCliente, Cliente, NOrden) VALUES ('A1', '02/12/2026', '000001', 'BAR PEPE', '26000001')")
+        Ejecuta("DELETE FROM DetalleAlbaran; INSERT INTO DetalleAlbaran (NAlbaran, NConcepto, Referencia, Concepto, Cantidad, Abono, Precio, Importe, Neto, ImporteNeto) VALUES ('A1', 0, 'MAR', 'MARTILLO', 2, 0, 10, 20, 6, 12)")
+        Ejecuta("DELETE FROM DetalleAlbaran2; INSERT INTO DetalleAlbaran2 (NAlbaran, NConcepto, Referencia, Operario, Cantidad, Precio, Importe, Neto, ImporteNeto) VALUES ('A1', 0, '0001', 'MANO DE OBRA', 3, 30, 90, 18, 54)")
+        Ejecuta("INSERT INTO HorasOperarios (NOperario, NOrden, Fecha, Cantidad, TipoHora) VALUES ('0001', '26000001', '02/12/2026', 3, 0)")
+        ConVentanaPrincipal()
+        Using f As New dlgBuscadorOrdenes
+            f.Show()
+            Ctl(Of ListView)(f, "Tabla").Items(0).Selected = True
+            Pulsar(f, "btnVerOrden")
+        End Using
+        Dim Orden = Abierta(Of frmDetalleOrden)()
+        VistaPrevia("Orden", "26000001", "REFORMA")
+        Herramienta(Orden, "btnImprimir")
+
+        Herramienta(Orden, "MaterialesToolStripMenuItem")
+        Dim Material = Ctl(Of ListView)(Abierta(Of frmMaterialesPorOrden)(), "tabla").Items(0)
+        Assert.Equal({"A1", "MAR", "2"}, {Material.Text, Material.SubItems(1).Text, Material.SubItems(3).Text})
+        Herramienta(Orden, "ManoObraToolStripMenuItem")
+        Dim Horas = Ctl(Of ListView)(Abierta(Of frmManoObraPorOrden)(), "tabla5").Items(0)
+        Assert.Equal({"ANA", "3 horas"}, {Horas.Text, Horas.SubItems(1).Text})
+
+        Responder(Of dlgResumenOrden)(Sub(d)
+                                          Ctl(Of CheckBox)(d, "chValorado").Checked = True
+                                          Ctl(Of RadioButton)(d, "opNetoPVP").Checked = True
+                                          Ctl(Of RadioButton)(d, "opAmbosListado").Checked = True
+                                          Assert.Equal(2, Ctl(Of DataGridView)(d, "Tabla").Rows.Count)
+                                          VistaPrevia("ResumenOrdenAmbos", "MARTILLO", "MANO DE OBRA", "Materiales y Mano de Obra")
+                                          Herramienta(d, "btnPrevisualizar")
+                                          d.Close()
+                                      End Sub)
+        Herramienta(Orden, "ResumenToolStripMenuItem")
+    End Sub
+
+    ''' <summary>Job 92: a service call entered (Nuevo of frmAvisos, frmDetalleAviso) for a customer and an operator,
+    ''' its report printed, then set EN CURSO with Cambio Estado (dlgCambioEstadoAviso).</summary>
+    <Fact>
+    Public Sub AvisoRegistradoImpresoYEnCurso()
+        ConVentanaPrincipal()
+        Using f As New frmAvisos
+            f.Show()
+            Responder(Of frmDetalleAviso)(Sub(d)
+                                              Ctl(Of TextBox)(d, "txtNCliente").Text = "000001"
+                                              Llamar(d, "CargarDatosCliente")
+                                              Ctl(Of TextBox)(d, "txtDescripcion").Text = "CALDERA NO ENCIENDE"
+                                              Ctl(Of ComboBox)(d, "cbOperario").SelectedIndex = 1
+                                              Herramienta(d, "btnGuardar")
+                                              Herramienta(d, "btnImprimir")
+                                              d.Close()
+                                          End Sub)
+            Herramienta(f, "btnNuevo")
+            Dim Tabla = Ctl(Of ListView)(f, "Tabla")
+            Esperar(Function() Tabla.Items.Count = 1)
+            Tabla.Items(0).Selected = True
+            Responder(Of dlgCambioEstadoAviso)(Sub(d)
+                                                   Ctl(Of RadioButton)(d, "rbEnCurso").Checked = True
+                                                   Pulsar(d, "btnAceptar")
+                                               End Sub)
+            Herramienta(f, "btnCambioEstado")
+        End Using
+        Dim Aviso = Consulta("SELECT NAviso, Cliente, NOperario, Estado, FechaInicio FROM Avisos").Rows(0)
+        Assert.Equal({"BAR PEPE", "0001", "EN CURSO", Today.ToShortDateString}, {Aviso("Cliente"), Aviso("NOperario"), Aviso("Estado"), CDate(Aviso("FechaInicio")).ToShortDateString})
+        Dim Parte = Ctl(Of Control)(Abierta(Of frmImprimir)(), "Impresora").Text
+        Assert.Contains("Aviso", Parte)
+        Assert.Contains(CStr(Aviso("NAviso")) & " | 000001 | BAR PEPE", Parte)
+        Assert.Contains("CALDERA NO ENCIENDE", Parte)
     End Sub
 
     ''' <summary>Job 93: a repair moved PENDIENTE → EN CURSO → REPARADO with dlgCambioEstado; opening the dialog again
