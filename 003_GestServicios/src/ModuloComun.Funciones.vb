@@ -157,11 +157,12 @@ Partial Module ModuloComun
 
     ''' <summary>
     ''' El valor de un texto o campo numérico, o Defecto si no es un número (vacío, nulo o
-    ''' letras).
+    ''' letras). La coma y el punto valen los dos como separador decimal: los textos llegan sin
+    ''' separador de miles, y algunos ya con la coma cambiada por un punto para el SQL.
     ''' </summary>
     Public Function TextoNumerico(ByVal Valor As Object, ByVal Defecto As Object) As Double
         If IsNumeric(Valor) Then
-            Return CDbl(Valor)
+            Return Val(Replace(CStr(Valor), ",", "."))
         End If
         Return CDbl(Defecto)
     End Function

@@ -42,6 +42,7 @@ Public Class FuncionesTests
     <Fact>
     Public Sub NumerosDeTextosYCampos()
         Assert.Equal(1234.56, ModuloComun.TextoNumerico("1234,56", "0"))
+        Assert.Equal(10.5, ModuloComun.TextoNumerico("10.5", "0"))
         Assert.Equal(-3.0, ModuloComun.TextoNumerico(-3D, "0"))
         Assert.Equal(0.0, ModuloComun.TextoNumerico("", "0"))
         Assert.Equal(0.0, ModuloComun.TextoNumerico("abc", "0"))
