@@ -49,6 +49,9 @@ Public Class dlgConfigTerminal
         EjecutaSQL("INSERT INTO Terminal (Codigo,Descripcion) VALUES ('" & Replace(txtCodigo.Text, "'", "''") & "','" & Replace(txtDescripcion.Text, "'", "''") & "')")
 
         GuardarRegistro()
+        ' The start takes the drawer from ConfigTpv.xml (dsTPV.Cajon), which is written on leaving.
+        dsTPV.Cajon.Rows.Clear()
+        dsTPV.Cajon.AddCajonRow(txtCodCajon.Text)
         CodigoCajon = txtCodCajon.Text
 
         CodigoTerminal = txtCodigo.Text

@@ -1,7 +1,5 @@
-Imports System.Data.SqlClient
-Imports System.Globalization
 Imports System.IO
-Imports System.Threading
+Imports System.Windows.Forms
 Imports GestServicios
 Imports Xunit
 
@@ -10,95 +8,22 @@ Imports Xunit
 ''' controls on a database of the SQL Server stand-in made by ActuBD.sql.
 ''' </summary>
 Public Class ContabilidadTests
-    Implements IDisposable
+    Inherits PruebaDeVentanas
 
-    Private Const Servidor As String = "data source=(local)\DISCOM;user id=sa;pwd=x;"
-    Private Const Base As String = "GestServiciosContab"
-    Private Shared BaseCreada As Boolean
-    Private ReadOnly CulturaAnterior As CultureInfo = Thread.CurrentThread.CurrentCulture
     Private ReadOnly Carpeta As String = Path.Combine(Path.GetTempPath(), "contab" & Guid.NewGuid.ToString("N"))
 
     Public Sub New()
-        Thread.CurrentThread.CurrentCulture = New CultureInfo("es-ES")
+        MyBase.New("GestServiciosContab")
         Directory.CreateDirectory(Carpeta)
-        If Not BaseCreada Then
-            Using cn As New SqlConnection(Servidor & "initial catalog=master;"), cmd As New SqlCommand("IF EXISTS (SELECT name FROM master.dbo.sysdatabases WHERE name='" & Base & "') DROP DATABASE " & Base, cn)
-                cn.Open()
-                cmd.ExecuteNonQuery()
-                cmd.CommandText = "CREATE DATABASE " & Base
-                cmd.ExecuteNonQuery()
-            End Using
-            ' Split as frmSplash.ActualizarBD splits it.
-            Dim script = File.ReadAllText(Path.Combine(Path.GetDirectoryName(GetType(ModuloComun).Assembly.Location), "ActuBD.sql"))
-            For Each query As String In script.Replace("GO" + vbCrLf, ";").Split(";")
-                If query.Trim <> "" Then Ejecuta(query)
-            Next
-            BaseCreada = True
-        End If
-        ModuloComun.Conexion = New SqlConnection(Servidor & "initial catalog=" & Base & ";")
     End Sub
 
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Thread.CurrentThread.CurrentCulture = CulturaAnterior
+    Public Overrides Sub Dispose()
         Directory.Delete(Carpeta, True)
+        MyBase.Dispose()
     End Sub
-
-    ''' <summary>The form's control of that name (the designer's fields are Friend).</summary>
-    Private Shared Function Ctl(Of T As Control)(ByVal Formulario As Form, ByVal Nombre As String) As T
-        Return CType(Formulario.Controls.Find(Nombre, True)(0), T)
-    End Function
-
-    Private Shared Sub Ejecuta(ByVal sql As String)
-        Using cn As New SqlConnection(Servidor & "initial catalog=" & Base & ";"), cmd As New SqlCommand(sql, cn)
-            cn.Open()
-            cmd.ExecuteNonQuery()
-        End Using
-    End Sub
-
-    Private Shared Function Consulta(ByVal sql As String) As DataTable
-        Dim tabla As New DataTable
-        Using da As New SqlDataAdapter(sql, Servidor & "initial catalog=" & Base & ";")
-            da.Fill(tabla)
-        End Using
-        Return tabla
-    End Function
-
-    ''' <summary>
-    ''' Answers the message boxes and modal dialogs the code opens: a message box with Respuesta (its text is kept in
-    ''' Textos), a dialog with the action given for its type.
-    ''' </summary>
-    Private Class Ventanas
-        Implements IDisposable
-        Public ReadOnly Textos As New List(Of String)
-        Public ReadOnly Acciones As New Dictionary(Of Type, Action(Of Form))
-        Private WithEvents Reloj As New System.Windows.Forms.Timer With {.Interval = 50}
-        Private ReadOnly Respuesta As DialogResult
-
-        Public Sub New(ByVal Respuesta As DialogResult)
-            Me.Respuesta = Respuesta
-            Reloj.Start()
-        End Sub
-
-        Private Sub Reloj_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Reloj.Tick
-            For Each f As Form In Application.OpenForms
-                If Not f.Visible OrElse Not f.Modal Then Continue For
-                If f.GetType.Name = "MessageBoxForm" Then
-                    Textos.Add(CStr(f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
-                    f.DialogResult = Respuesta
-                ElseIf Acciones.ContainsKey(f.GetType) Then
-                    Acciones(f.GetType)(f)
-                End If
-                Exit For
-            Next
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            Reloj.Dispose()
-        End Sub
-    End Class
 
     ''' <summary>Two customers' invoices of series A, their VAT, and the subaccounts they are posted to.</summary>
-    Private Shared Sub DatosFacturas()
+    Private Sub DatosFacturas()
         For Each t In {"Clientes", "Facturas", "IvaFactura", "DetalleFactura", "SeriesFacturas", "TiposIVA", "TiposRetencion", "SubcuentasVentas",
                        "SubcuentasSeries", "Subcuentas", "ConfigContabilidad", "LogContabilizaciones", "VencimientosFacturas", "DatosEmpresa"}
             Ejecuta("DELETE FROM " & t)
@@ -122,13 +47,14 @@ Public Class ContabilidadTests
     Public Sub TraspasoDeFacturasAlDiarioYAA3ConSuLog()
         DatosFacturas()
         Dim diario = Path.Combine(Carpeta, "xDiario.txt"), cuentas = Path.Combine(Carpeta, "Cuentas.txt"), comentarios = Path.Combine(Carpeta, "Coment.txt")
-        Using f As New frmContabilidad, v As New Ventanas(DialogResult.Yes)
+        Using f As New frmContabilidad
             f.Show()
             Assert.Equal(2, Ctl(Of ListView)(f, "Tabla").Items.Count)
             Ctl(Of Label)(f, "lblRuta").Text = diario : Ctl(Of Label)(f, "lblRuta2").Text = cuentas : Ctl(Of Label)(f, "lblRuta3").Text = comentarios
-            Ctl(Of Button)(f, "btnAceptar").PerformClick()
+            Contestar(DialogResult.Yes)
+            Pulsar(f, "btnAceptar")
 
-            Assert.Equal("El archivo ha sido generado con éxito", v.Textos.Last)
+            Assert.Equal("El archivo ha sido generado con éxito", Mensajes.Last)
             Dim apuntes = File.ReadAllLines(diario)
             Assert.Equal(7, apuntes.Length)
             ' Asiento, fecha, subcuenta, contrapartida, debe, concepto, haber, factura, base, IVA, recargo, documento.
@@ -145,7 +71,8 @@ Public Class ContabilidadTests
             ' Deshacer the export, on the log's tab: both invoices are listed again.
             Ctl(Of TabControl)(f, "TabControl1").SelectedTab = Ctl(Of TabPage)(f, "TabPage5")
             Ctl(Of ListView)(f, "TablaLog").Items(0).Selected = True
-            Ctl(Of Button)(f, "btnDeshacer").PerformClick()
+            Contestar(DialogResult.Yes)
+            Pulsar(f, "btnDeshacer")
             Assert.Equal(2, Ctl(Of ListView)(f, "Tabla").Items.Count)
 
             ' A3: one SUENLACE.DAT.
@@ -153,7 +80,8 @@ Public Class ContabilidadTests
             Dim a3 = Path.Combine(Carpeta, "SUENLACE.DAT")
             Ctl(Of ComboBox)(f, "cbTraspaso").SelectedIndex = 1
             Ctl(Of Label)(f, "lblRuta").Text = a3
-            Ctl(Of Button)(f, "btnAceptar").PerformClick()
+            Contestar(DialogResult.Yes)
+            Pulsar(f, "btnAceptar")
             Dim registros = File.ReadAllLines(a3)
             Assert.Equal(7, registros.Length)
             Assert.All(registros, Sub(r) Assert.Equal(254, r.Length))
@@ -163,7 +91,8 @@ Public Class ContabilidadTests
             ' Rehacer the first export: its journal is copied back over the current one.
             Ctl(Of TabControl)(f, "TabControl1").SelectedTab = Ctl(Of TabPage)(f, "TabPage5")
             Ctl(Of ListView)(f, "TablaLog").Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(4).Text.Contains("xDiario ")).Selected = True
-            Ctl(Of Button)(f, "btnRehacer").PerformClick()
+            Contestar(DialogResult.Yes)
+            Pulsar(f, "btnRehacer")
             Assert.Equal(apuntes, File.ReadAllLines(a3))
         End Using
     End Sub
@@ -173,13 +102,14 @@ Public Class ContabilidadTests
     Public Sub TraspasoDeCobros()
         DatosFacturas()
         Dim diario = Path.Combine(Carpeta, "xDiario.txt")
-        Using f As New frmContabilidad, v As New Ventanas(DialogResult.Yes)
+        Using f As New frmContabilidad
             f.Show()
             Ctl(Of TabControl)(f, "TabControl1").SelectedTab = Ctl(Of TabPage)(f, "TabPage1")
             Ctl(Of ComboBox)(f, "cbTraspaso").SelectedIndex = 0
             Ctl(Of Label)(f, "lblRuta").Text = diario : Ctl(Of Label)(f, "lblRuta2").Text = Path.Combine(Carpeta, "Cuentas.txt") : Ctl(Of Label)(f, "lblRuta3").Text = Path.Combine(Carpeta, "Coment.txt")
             Assert.Equal(1, Ctl(Of ListView)(f, "Tabla2").Items.Count)
-            Ctl(Of Button)(f, "btnAceptar").PerformClick()
+            Contestar(DialogResult.Yes)
+            Pulsar(f, "btnAceptar")
         End Using
         Dim apuntes = File.ReadAllLines(diario)
         Assert.Equal(2, apuntes.Length)
@@ -205,11 +135,11 @@ Public Class ContabilidadTests
     <Fact>
     Public Sub ConfiguracionDeContabilidad()
         DatosFacturas()
-        Using d As New dlgConfigContabilidad2, v As New Ventanas(DialogResult.OK)
+        Using d As New dlgConfigContabilidad2
             d.Show()
             Ctl(Of TextBox)(d, "txtDigitos").Text = "5"
-            Ctl(Of Button)(d, "btnAceptar").PerformClick()
-            Assert.Equal("El número de dígitos debe estar comprendido entre 7 y 12", v.Textos.Last)
+            Pulsar(d, "btnAceptar")
+            Assert.Equal("El número de dígitos debe estar comprendido entre 7 y 12", Mensajes.Last)
             Assert.True(d.Visible)
             Assert.Equal("7", Consulta("SELECT Digitos FROM Subcuentas").Rows(0)(0))
 
@@ -218,7 +148,7 @@ Public Class ContabilidadTests
             Ctl(Of TextBox)(d, "txtCobro").Text = "57000000"
             Ctl(Of ComboBox)(d, "cbTraspaso").SelectedIndex = 1
             Ctl(Of TextBox)(d, "txtIdEmpresaA3").Text = "00012"
-            Ctl(Of Button)(d, "btnAceptar").PerformClick()
+            Pulsar(d, "btnAceptar")
             Assert.False(d.Visible)
         End Using
         Dim subcuentas = Consulta("SELECT Digitos, SubCobros, TipoContabilidad FROM Subcuentas")
@@ -239,12 +169,12 @@ Public Class ContabilidadTests
             Ejecuta("DELETE FROM " & t)
         Next
         ModuloComun.dsTPV = New dsConfigTPV
-        Using f As New frmConfiguracion, v As New Ventanas(DialogResult.OK)
-            v.Acciones(GetType(dlgAñadirPubliVisor)) = Sub(d)
-                                                            Ctl(Of TextBox)(d, "txtLinea1").Text = "OFERTAS"
-                                                            Ctl(Of TextBox)(d, "txtLinea2").Text = "HOY"
-                                                            Ctl(Of Button)(d, "btnAceptar").PerformClick()
-                                                        End Sub
+        Using f As New frmConfiguracion
+            Responder(Of dlgAñadirPubliVisor)(Sub(d)
+                                                  Ctl(Of TextBox)(d, "txtLinea1").Text = "OFERTAS"
+                                                  Ctl(Of TextBox)(d, "txtLinea2").Text = "HOY"
+                                                  Pulsar(d, "btnAceptar")
+                                              End Sub)
             f.Show()
             ' The device codes, which the program's start takes from ConfigTpv.xml.
             For Each Codigo In Enumerable.Range(1, 10).Select(Function(i) "txtCajon" & i).Concat(Enumerable.Range(1, 4).Select(Function(i) "txtCortar" & i)) _
@@ -256,8 +186,8 @@ Public Class ContabilidadTests
             Ctl(Of TextBox)(f, "txtPuntos1").Text = "2"
             Ctl(Of TextBox)(f, "txtCantidad1").Text = "10"
             Ctl(Of TabControl)(f, "TabControl1").SelectedTab = Ctl(Of TabPage)(f, "tbVisor")
-            Ctl(Of Button)(f, "btnAñadir").PerformClick()
-            Ctl(Of Button)(f, "btnAceptar").PerformClick()
+            Pulsar(f, "btnAñadir")
+            Pulsar(f, "btnAceptar")
         End Using
         Assert.Equal({"1", "OFERTAS", "HOY"}, Consulta("SELECT Indice, Linea1, Linea2 FROM PubliVisor").Rows(0).ItemArray)
         Assert.Equal(True, Consulta("SELECT IAE FROM configuracionTPV").Rows(0)(0))
@@ -275,20 +205,22 @@ Public Class ContabilidadTests
     <Fact>
     Public Sub IdentificacionDelTerminal()
         Ejecuta("DELETE FROM Terminal")
-        Using d As New dlgConfigTerminal, v As New Ventanas(DialogResult.OK)
+        ModuloComun.dsTPV = New dsConfigTPV
+        Using d As New dlgConfigTerminal
             d.Show()
             Ctl(Of TextBox)(d, "txtCodigo").Focus()
             Ctl(Of TextBox)(d, "txtCodigo").Text = "7"
             Ctl(Of TextBox)(d, "txtDescripcion").Focus()
             Ctl(Of TextBox)(d, "txtDescripcion").Text = "Caja principal"
             Ctl(Of TextBox)(d, "txtCodCajon").Text = "1"
-            Ctl(Of Button)(d, "btnAceptar").PerformClick()
-            Assert.Equal("El campo Codigo Cajón debe tener una longitud de dos caracteres", v.Textos.Last)
+            Pulsar(d, "btnAceptar")
+            Assert.Equal("El campo Codigo Cajón debe tener una longitud de dos caracteres", Mensajes.Last)
             Assert.Equal(0, Consulta("SELECT * FROM Terminal").Rows.Count)
             Ctl(Of TextBox)(d, "txtCodCajon").Text = "02"
-            Ctl(Of Button)(d, "btnAceptar").PerformClick()
+            Pulsar(d, "btnAceptar")
         End Using
         Assert.Equal({"07", "Caja principal"}, Consulta("SELECT Codigo, Descripcion FROM Terminal").Rows(0).ItemArray)
+        Assert.Equal("02", dsTPV.Cajon.Rows(0)("CodCajon"))
         Using d As New dlgConfigTerminal
             d.Show()
             Assert.Equal("07", Ctl(Of TextBox)(d, "txtCodigo").Text)
@@ -303,7 +235,7 @@ Public Class ContabilidadTests
             d.Show()
             Ctl(Of ComboBox)(d, "cbImpresora").Items.Add("Oficina")
             Ctl(Of ComboBox)(d, "cbImpresora").SelectedIndex = 0
-            Ctl(Of Button)(d, "Button1").PerformClick()
+            Pulsar(d, "Button1")
         End Using
         Assert.Equal("Oficina", ImpresoraGeneral)
 
@@ -311,7 +243,7 @@ Public Class ContabilidadTests
         Using d As New dlgConfiguracionEscaner
             d.Show()
             Ctl(Of MaskedTextBox)(d, "txtVelocidad").Text = "4800"
-            Ctl(Of Button)(d, "btnAceptar").PerformClick()
+            Pulsar(d, "btnAceptar")
         End Using
         Assert.Equal("4800", dsLector.Escaner.Rows(0)("Velocidad"))
         Assert.Equal("Par", dsLector.Escaner.Rows(0)("Paridad"))
@@ -319,7 +251,7 @@ Public Class ContabilidadTests
         Using d As New dlgConfigRutaPresupuestos
             d.Show()
             Ctl(Of Label)(d, "lbRuta").Text = Carpeta
-            Ctl(Of Button)(d, "Button1").PerformClick()
+            Pulsar(d, "Button1")
         End Using
         Assert.Equal(Carpeta, RutaPresupuestos)
 
@@ -327,13 +259,38 @@ Public Class ContabilidadTests
         Using d As New dlgConfiguracionIvaGastoXLinea
             d.Show()
             Ctl(Of CheckBox)(d, "chIvaVentas").Checked = True
-            Ctl(Of Button)(d, "btnCancelar").PerformClick()
+            Pulsar(d, "btnCancelar")
         End Using
         Assert.Equal({True, False, False}, Consulta("SELECT IvaXLineaVentas, IvaXLineaCompras, GastoXLinea FROM ConfiguracionIva").Rows(0).ItemArray)
         Using d As New dlgConfiguracionIvaGastoXLinea
             d.Show()
             Assert.True(Ctl(Of CheckBox)(d, "chIvaVentas").Checked)
         End Using
+    End Sub
+
+    ''' <summary>Job 110: the invoice layout opens in the report designer, and an edited layout is saved over
+    ''' Informes\Factura.rpt beside the program when the designer is closed.</summary>
+    <Fact>
+    Public Sub DisenadorDelInformeDeFactura()
+        Dim Informes = Path.Combine(Application.StartupPath, "Informes"), Creada = Not Directory.Exists(Informes)
+        Dim Factura = Path.Combine(Informes, "Factura.rpt")
+        Dim Diseño = File.ReadAllBytes(Path.Combine(Path.GetDirectoryName(GetType(ModuloComun).Assembly.Location), "Informes", "Factura.rpt"))
+        Directory.CreateDirectory(Informes)
+        File.WriteAllBytes(Factura, Diseño)
+        Try
+            Using f As New frmDiseñadorInfomes
+                f.Show()
+                Assert.EndsWith("Informes\Factura.rpt", Ctl(Of Control)(f, "Diseñador").Text)
+                File.WriteAllText(Factura, "")
+                Llamar(f, "Diseñador_Changed", f, EventArgs.Empty)
+                Contestar(DialogResult.Yes)
+                Llamar(f, "btnCerrar_Click", f, EventArgs.Empty)
+            End Using
+            Assert.Equal("Se ha modificado el informe. ¿Desea guardar los cambios?", Mensajes.Last)
+            Assert.Equal(Diseño, File.ReadAllBytes(Factura))
+        Finally
+            If Creada Then Directory.Delete(Informes, True) Else File.Delete(Factura)
+        End Try
     End Sub
 
     ''' <summary>Job 111: the company's data saved and read back, by the dialog and by an e-invoice (its seller).</summary>
@@ -346,16 +303,14 @@ Public Class ContabilidadTests
             Ctl(Of TextBox)(d, "txtRazonSocial").Text = "Talleres Sur S.L."
             Ctl(Of TextBox)(d, "txtCif").Text = "B87654321"
             Ctl(Of TextBox)(d, "txtPoblacion").Text = "Sevilla"
-            Ctl(Of Button)(d, "btnAceptar").PerformClick()
+            Pulsar(d, "btnAceptar")
         End Using
         Using d As New dlgDatosEmpresa
             d.Show()
             Assert.Equal("B87654321", Ctl(Of TextBox)(d, "txtCif").Text)
             Assert.Equal("Sevilla", Ctl(Of TextBox)(d, "txtPoblacion").Text)
         End Using
-        Using v As New Ventanas(DialogResult.OK)
-            Dim factura As New FacturaE("A0001", True, Carpeta)
-        End Using
+        Dim factura As New FacturaE("A0001", True, Carpeta)
         Dim xml = File.ReadAllText(Directory.GetFiles(Carpeta, "A0001*.xml")(0))
         Assert.Contains("B87654321", xml)
         Assert.Contains("Talleres Sur S.L.", xml)
