@@ -35,7 +35,7 @@ Partial Public Class frmDetalleAlbaranEntrada
   End Sub
 
   Private Sub CargarAlbaran()
-    Dim DatosAlbaran As New DataSet
+    DatosAlbaran = New DataSet
     ConsultaSQL("SELECT DetalleAlbaranEntrada.*,Articulos.ObligarNumSerie,Articulos.AExtinguir as AExtinguir,Articulos.Nombre as NombreArt,Articulos.NArticulo as NArticuloArt,Articulos.StockMinimo,Articulos.Stock,Articulos.CosteSinIva" & _
                     " FROM DetalleAlbaranEntrada" & _
                     " LEFT OUTER JOIN Articulos ON DetalleAlbaranEntrada.NArticulo=Articulos.NArticulo WHERE DetalleAlbaranEntrada.NAlbaran='" & NAlbaran & "' ORDER BY DetalleAlbaranEntrada.Linea", DatosAlbaran)
