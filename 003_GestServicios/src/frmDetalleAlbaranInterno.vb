@@ -335,6 +335,7 @@ Public Class frmDetalleAlbaranInterno
         For Each fila As DataRow In DatosAlbaran.Tables(0).Rows
             nuevaFila = dgConceptos.Rows.Add()
             dgConceptos.Rows(nuevaFila).Cells(cReferencia.Name).Value = ExtraeCampo(fila("Referencia"), "")
+            dgConceptos.Rows(nuevaFila).Cells(cNArticulo.Name).Value = ExtraeCampo(fila("NArticulo"), "")
             dgConceptos.Rows(nuevaFila).Cells(cConcepto.Name).Value = ExtraeCampo(fila("Concepto"), "")
             dgConceptos.Rows(nuevaFila).Cells(cCantidad.Name).Value = ExtraeCampo(fila("Cantidad"), "")
             dgConceptos.Rows(nuevaFila).Cells(cAbono.Name).Value = ExtraeCampo(fila("Abono"), "")
@@ -446,6 +447,7 @@ Public Class frmDetalleAlbaranInterno
                     Fila = dgConceptos.SelectedRows(0).Index - 1
                 End If
                 dgConceptos.Rows(Fila).Cells(cReferencia.Name).Value = ExtraeCampo(Datos.Tables(0).Rows(0)("Referencia"), "")
+                dgConceptos.Rows(Fila).Cells(cNArticulo.Name).Value = ExtraeCampo(Datos.Tables(0).Rows(0)("NArticulo"), "")
                 dgConceptos.Rows(Fila).Cells(cConcepto.Name).Value = ExtraeCampo(Datos.Tables(0).Rows(0)("Nombre"), "")
                 dgConceptos.Rows(Fila).Cells(cCantidad.Name).Value = ""
                 dgConceptos.Rows(Fila).Cells(cPrecio.Name).Value = Format(ExtraeCampo(Datos.Tables(0).Rows(0)("Precio"), 0), "0.0000")
@@ -552,6 +554,7 @@ Public Class frmDetalleAlbaranInterno
                     ' AExtinguir in red and builds the stock tooltip.
                     ConsultaSQL("SELECT * FROM ArticulosInternos WHERE Referencia='" & Replace(Convert.ToString(dgConceptos.Item(e.ColumnIndex, e.RowIndex).Value), "'", "''") & "'", dtDatos)
                     If dtDatos.Tables(0).Rows.Count > 0 Then
+                        dgConceptos.Item(cNArticulo.Name, e.RowIndex).Value = ExtraeCampo(dtDatos.Tables(0).Rows(0)("NArticulo"), "")
                         dgConceptos.Item(cConcepto.Name, e.RowIndex).Value = ExtraeCampo(dtDatos.Tables(0).Rows(0)("Nombre"), "")
                         dgConceptos.Item(cPrecio.Name, e.RowIndex).Value = Format(ExtraeCampo(dtDatos.Tables(0).Rows(0)("Precio"), 0), "0.0000")
                         If ExtraeCampo(dtDatos.Tables(0).Rows(0)("AExtinguir"), False) Then
@@ -583,6 +586,7 @@ Public Class frmDetalleAlbaranInterno
                     ' first matching article wins.
                     ConsultaSQL("SELECT * FROM ArticulosInternos WHERE Nombre like '" & Replace(Convert.ToString(dgConceptos.Item(e.ColumnIndex, e.RowIndex).Value), "'", "''") & "'", dtDatos)
                     If dtDatos.Tables(0).Rows.Count > 0 Then
+                        dgConceptos.Item(cNArticulo.Name, e.RowIndex).Value = ExtraeCampo(dtDatos.Tables(0).Rows(0)("NArticulo"), "")
                         dgConceptos.Item(cReferencia.Name, e.RowIndex).Value = ExtraeCampo(dtDatos.Tables(0).Rows(0)("Referencia"), "")
                         dgConceptos.Item(cConcepto.Name, e.RowIndex).Value = ExtraeCampo(dtDatos.Tables(0).Rows(0)("Nombre"), "")
                         dgConceptos.Item(cPrecio.Name, e.RowIndex).Value = Format(ExtraeCampo(dtDatos.Tables(0).Rows(0)("Precio"), 0), "0.0000")

@@ -309,10 +309,7 @@ Partial Public Class frmDetallePedidoEntrada
         End If
 
         If Previsualizar Then
-            Dim Visor As New frmImprimir
-            Visor.Text = "Vista Previa - Pedido " & NPedido
-            Visor.Impresora.ReportSource = IIf(Valorado, rptPedido, rptPedidoSinValorar)
-            Visor.ShowDialog()
+            MostrarInforme(IIf(Valorado, rptPedido, rptPedidoSinValorar), "Pedido " & NPedido, False)
         ElseIf opFax.Checked And Not SoloImprimir Then
 
             Dim Encontrada As Boolean = False

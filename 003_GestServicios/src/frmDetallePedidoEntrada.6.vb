@@ -359,11 +359,11 @@ Partial Public Class frmDetallePedidoEntrada
 
     ''' <summary>
     ''' Deleting rows changes the order total, so it is worked out again and CambioEstado is called.
-    ''' Reloading the lines (read-only grid) clears it too; the stored state stays then.
+    ''' Clearing the grid (a new order, or the lines reloaded) leaves no line: the state stays then.
     ''' </summary>
     Private Sub dgConceptos_RowsRemoved(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowsRemovedEventArgs) Handles dgConceptos.RowsRemoved
         CalcularTotalMateriales()
-        If Not dgConceptos.ReadOnly Then CambioEstado()
+        If dgConceptos.Rows.Count > 0 AndAlso Not dgConceptos.Rows(0).IsNewRow Then CambioEstado()
 
     End Sub
 End Class

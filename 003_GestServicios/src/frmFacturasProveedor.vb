@@ -839,10 +839,7 @@ Public Class frmFacturasProveedor
 
         Dim Listado As New CrystalDecisions.CrystalReports.Engine.ReportDocument
         Listado.SetDataSource(Ds)
-        Dim Visor As New frmImprimir
-        Visor.Text = "Vista Previa - Facturas de proveedor"
-        Visor.Impresora.ReportSource = Listado
-        Visor.ShowDialog()
+        MostrarInforme(Listado, "Facturas de proveedor", False)
     End Sub
 
     Private Sub chContabilizadas_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)

@@ -174,7 +174,7 @@ Public Class frmPedidosEntrada
 
     Private Sub Tabla2_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Tabla.KeyDown
         If e.KeyCode = Keys.Enter AndAlso Tabla.SelectedItems.Count > 0 Then
-            Dim VentanaDetalle As New frmDetallePedido
+            Dim VentanaDetalle As New frmDetallePedidoEntrada
             VentanaDetalle.NPedido = Tabla.SelectedItems(0).Text
             VentanaDetalle.Owner = Me.ParentForm
             VentanaDetalle.MdiParent = Me.ParentForm

@@ -29,7 +29,7 @@ Public Class ComprasTests
         ModuloComun.Principal.Show()
     End Sub
 
-    ''' <summary>A supplier, a tax type, the series and two articles.</summary>
+    ''' <summary>A supplier, a tax type, the series, two articles, a worker and an internal article.</summary>
     Private Sub Sembrar()
         Ejecuta("INSERT INTO Proveedores (NProveedor, Nombre, Fax, EMail) VALUES ('000001', 'FERRETERIA LOPEZ', '912345678', 'lopez@ejemplo.es')")
         Ejecuta("INSERT INTO TiposIVA (NIVA, Nombre, Valor, ValorRecargo, Predefinido) VALUES ('01', 'IVA 21%', 21, 0, 1)")
@@ -37,6 +37,8 @@ Public Class ComprasTests
         Ejecuta("INSERT INTO SeriesFacturasRecibidas (Serie) VALUES ('R')")
         Ejecuta("INSERT INTO Articulos (NArticulo, Nombre, Referencia, CosteSinIVA, Precio, NIVA, TipoIVACompra, Stock) VALUES (1, 'MARTILLO', 'MAR', 4, 10, '01', '01', 5)")
         Ejecuta("INSERT INTO Articulos (NArticulo, Nombre, Referencia, CosteSinIVA, Precio, NIVA, TipoIVACompra, Stock) VALUES (2, 'TENAZAS', 'TEN', 2.5, 5, '01', '01', 5)")
+        Ejecuta("INSERT INTO Operarios (NOperario, Nombre, Baja) VALUES ('0001', 'JUAN', 0)")
+        Ejecuta("INSERT INTO ArticulosInternos (NArticulo, Nombre, Referencia, Precio, Stock) VALUES ('1', 'GUANTES', 'GUA', 3, 20)")
     End Sub
 
     ''' <summary>A toolbar button of a form, clicked.</summary>
@@ -63,9 +65,8 @@ Public Class ComprasTests
         Dim Pedido = Abierta(Of frmDetallePedidoEntrada)()
         Ctl(Of TextBox)(Pedido, "txtNProveedor").Text = "1"
         Llamar(Pedido, "txtNProveedor_KeyDown", Nothing, New KeyEventArgs(Keys.Enter))
-        For Each Linea In {"MAR", "TEN"}
-            Pulsar(Pedido, "btnAñadirLinea")
-        Next
+        Pulsar(Pedido, "btnAñadirLinea")
+        Pulsar(Pedido, "btnAñadirLinea")
         Escribir(Pedido, 0, "cReferencia", "MAR")
         Escribir(Pedido, 0, "cCantidad", "10")
         Escribir(Pedido, 1, "cReferencia", "TEN")
@@ -75,7 +76,7 @@ Public Class ComprasTests
     End Function
 
     ''' <summary>Jobs 77-78: a purchase order of two lines made from the list is stored with its supplier, lines and
-    ''' amounts, NO SERVIDO, and the list shows it.</summary>
+    ''' amounts, NO SERVIDO, and the list opens it again.</summary>
     <Fact>
     Public Sub PedidoDeDosLineasDesdeLaLista()
         Using Lista As New frmPedidosEntrada
@@ -93,8 +94,12 @@ Public Class ComprasTests
             Assert.Equal(40.0, CDbl(Lineas.Rows(0)("Importe")))
             Assert.Equal(10.0, CDbl(Lineas.Rows(1)("Importe")))
             Assert.Equal("NO SERVIDO", Ctl(Of Button)(Pedido, "btnEstado").Text)
-            Llamar(Lista, "Filtrar")
-            Assert.Equal(1, Ctl(Of ListView)(Lista, "Tabla").Items.Count)
+            ' Enter on the list opens the order again.
+            Seleccionar(Lista)
+            Llamar(Lista, "Tabla2_KeyDown", Nothing, New KeyEventArgs(Keys.Enter))
+            Dim Visto = Application.OpenForms.OfType(Of frmDetallePedidoEntrada).Last
+            Assert.NotSame(Pedido, Visto)
+            Assert.Equal("FERRETERIA LOPEZ", Ctl(Of Label)(Visto, "lblNombre").Text)
         End Using
     End Sub
 
@@ -180,7 +185,7 @@ Public Class ComprasTests
     End Sub
 
     ''' <summary>Job 84: the invoice's due date paid from the invoice list (Vencimientos, Cobrado): the whole amount
-    ''' on today's date.</summary>
+    ''' on today's date; then the list of due dates printed.</summary>
     <Fact>
     Public Sub VencimientoDeLaFacturaPagado()
         Facturar()
@@ -203,6 +208,199 @@ Public Class ComprasTests
         Assert.Equal(Today, CDate(Pago.Rows(0)("FechaCobro")))
         Assert.Equal(60.5, CDbl(Pago.Rows(0)("CantidadCobrada")))
         Assert.Equal("60,50", Ctl(Of ListView)(Vencimientos, "Tabla").Items(0).SubItems(8).Text)
+        ' The list of due dates (ListaVencimientosRec) in the preview.
+        Responder(Of frmImprimir)(Sub(v)
+                                      Assert.Contains("F-77", Ctl(Of Control)(v, "Impresora").Text)
+                                      v.Close()
+                                  End Sub)
+        Llamar(Vencimientos, "Barra_ButtonClick", Barra, New ToolBarButtonClickEventArgs(Barra.Buttons(5)))
+        Assert.Empty(Mensajes)
+    End Sub
+
+    ''' <summary>Jobs 78-79: the saved order previewed (the Pedido report with its lines) and sent by e-mail: the order
+    ''' goes as a PDF named after it, to the supplier's address, through dlgCorreo.</summary>
+    <Fact>
+    Public Sub PedidoVistoYEnviadoPorCorreo()
+        Using Lista As New frmPedidosEntrada
+            Lista.Show()
+            Dim Pedido = PedidoDeDosLineas(Lista)
+            Responder(Of frmImprimir)(Sub(v)
+                                          Assert.Contains("TENAZAS", Ctl(Of Control)(v, "Impresora").Text)
+                                          v.Close()
+                                      End Sub)
+            Herramienta(Pedido, "btnPrevisualizar")
+            Dim Adjunto = Application.StartupPath & "\Pedido A" & Now.ToString("yy") & "0001.pdf"
+            IO.File.Delete(Adjunto)
+            Ctl(Of RadioButton)(Pedido, "opEMail").Checked = True
+            Responder(Of dlgCorreo)(Sub(d)
+                                        Assert.Equal("lopez@ejemplo.es", Ctl(Of TextBox)(d, "txtPara").Text)
+                                        Assert.Equal(Adjunto, Ctl(Of ListBox)(d, "lstArchivos").Items(0))
+                                        Pulsar(d, "btnCancelar")
+                                    End Sub)
+            Herramienta(Pedido, "btnEnviar")
+            Assert.Equal("%PDF", IO.File.ReadAllText(Adjunto).Substring(0, 4))
+        End Using
+        Assert.Empty(Mensajes)
+    End Sub
+
+    ''' <summary>Jobs 77, 81: part of an order received (Albaranar, Lineas: 6 of the 10 hammers): the stock goes up by
+    ''' 6, the order is INCOMPLETO and only what is missing is offered the next time.</summary>
+    <Fact>
+    Public Sub PedidoRecibidoEnParte()
+        Using Lista As New frmPedidosEntrada
+            Lista.Show()
+            PedidoDeDosLineas(Lista)
+            Seleccionar(Lista)
+            Responder(Of dlgAlbaranarLineasPedidos)(Sub(d)
+                                                        Ctl(Of DataGridView)(d, "dgConceptos").Rows(0).Cells("cRecibido").Value = "6"
+                                                        Pulsar(d, "btnAceptar")
+                                                    End Sub)
+            Herramienta(Lista, "LineasToolStripMenuItem")
+            Dim Albaran = Abierta(Of frmDetalleAlbaranEntrada)()
+            Ctl(Of TextBox)(Albaran, "txtAlbaranProveedor").Text = "AP-2"
+            Herramienta(Albaran, "btnGuardar")
+            Assert.Equal(11.0, Valor("SELECT Stock FROM Articulos WHERE NArticulo=1"))
+            Assert.Equal(5.0, Valor("SELECT Stock FROM Articulos WHERE NArticulo=2"))
+            Assert.Equal(1.0, Valor("SELECT Estado FROM PedidosEntrada"))
+            Seleccionar(Lista)
+            Responder(Of dlgAlbaranarLineasPedidos)(Sub(d)
+                                                        Dim Pendiente = Ctl(Of DataGridView)(d, "dgConceptos")
+                                                        Assert.Equal({4.0, 4.0}, {CDbl(Pendiente.Rows(0).Cells("cCantidad").Value), CDbl(Pendiente.Rows(1).Cells("cCantidad").Value)})
+                                                        Pulsar(d, "btnCancelar")
+                                                    End Sub)
+            Herramienta(Lista, "LineasToolStripMenuItem")
+        End Using
+        Assert.Empty(Mensajes)
+    End Sub
+
+    ''' <summary>Job 82: from the invoice list, the selected invoice's dates changed (dlgCambioFechasFactProveedor), its
+    ''' accounting number renumbered (dlgRenumeracionNumCont) and the list printed (preview).</summary>
+    <Fact>
+    Public Sub FacturaConFechasYNumeroContableCambiadosEImpresa()
+        Facturar()
+        Using Facturas As New frmFacturasProveedor
+            Facturas.Show()
+            Seleccionar(Facturas)
+            Responder(Of dlgCambioFechasFactProveedor)(Sub(d)
+                                                           Ctl(Of CheckBox)(d, "chFechaFactura").Checked = True
+                                                           Ctl(Of DateTimePicker)(d, "dtFechaFactura").Value = #3/2/2026#
+                                                           Pulsar(d, "btnAceptar")
+                                                       End Sub)
+            Contestar(DialogResult.Yes)
+            Herramienta(Facturas, "btnCambioFecha")
+            Assert.Equal(#3/2/2026#, CDate(Consulta("SELECT FechaFactura FROM FacturasProveedor").Rows(0)(0)))
+            Seleccionar(Facturas)
+            Responder(Of dlgRenumeracionNumCont)(Sub(d)
+                                                     Ctl(Of NumericUpDown)(d, "numCont").Value = 100
+                                                     Pulsar(d, "btnAceptar")
+                                                 End Sub)
+            Contestar(DialogResult.Yes)
+            Herramienta(Facturas, "btnRenumerar")
+            Assert.Equal(100.0, Valor("SELECT NumCont FROM FacturasProveedor"))
+            Responder(Of frmImprimir)(Sub(v)
+                                          Assert.Contains("F-77", Ctl(Of Control)(v, "Impresora").Text)
+                                          v.Close()
+                                      End Sub)
+            Herramienta(Facturas, "btnImprimir")
+        End Using
+        Assert.Equal(2, Mensajes.Count)
+    End Sub
+
+    ''' <summary>Job 85: a supplier's Facturae file received (Recibir E-Factura) is read by GarreTo; a file that is not
+    ''' one is refused with a message.</summary>
+    <Fact>
+    Public Sub FacturaElectronicaRecibida()
+        Dim Fichero = IO.Path.Combine(IO.Path.GetTempPath(), "recibida.xml")
+        Dim Recibida As New GarreTo.Facturae
+        For Each Parte In {"B12345678 FERRETERIA LOPEZ", "A87654321 TALLER"}
+            Dim Interlocutor As New GarreTo.InterlocutorJuridico With {.IdentificacionFiscal = Parte.Split(" "c)(0), .RazonSocial = Parte.Split(" "c)(1),
+                .TipoResidencia = GarreTo.ResidenceTypeCodeType.Residente, .Direccion = New GarreTo.Direccion With {.DireccionLugar = "Mayor 1", .CodPostal = "46001", .Poblacion = "Valencia", .Provincia = "Valencia", .Pais = GarreTo.CountryType.ES}}
+            If Recibida.Vendedor Is Nothing Then Recibida.Vendedor = Interlocutor Else Recibida.Comprador = Interlocutor
+        Next
+        Dim Linea As New GarreTo.LineaFactura With {.DescripcionArticulo = "MARTILLO", .Cantidad = 10, .PrecioUnitarioSinImpuesto = 4}
+        Linea.AddImpuestoRepercutido(New GarreTo.ImpuestoRepercutido With {.TipoTasa = GarreTo.TaxTypeCodeType.IVA, .Porcentaje = 21})
+        Dim Factura As New GarreTo.Factura With {.NumeroFactura = "F-77", .FechaExpedicion = Today, .LenguajeFactura = GarreTo.LanguageCodeType.Spanish, .TipoMoneda = GarreTo.CurrencyCodeType.EUR,
+            .TipoFactura = GarreTo.InvoiceDocumentTypeType.Factura, .ClaseFactura = GarreTo.InvoiceClassType.Original}
+        Factura.AddLinea(Linea)
+        Recibida.AddFactura(Factura)
+        Recibida.Guardar(Fichero, False, GarreTo.SchemaVersionType.V_3_2)
+        Using Facturas As New frmFacturasProveedor
+            Facturas.Show()
+            Dim Abrir = CType(Facturas.GetType.GetProperty("abrirFact", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Facturas), OpenFileDialog)
+            For Each Leido In {Fichero, Reflection.Assembly.GetExecutingAssembly.Location}
+                Abrir.FileName = Leido
+                ' The file dialog opens on the file named: the user presses Open.
+                Responder(Of Form)(Sub(d) d.Controls.OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick())
+                Herramienta(Facturas, "ToolStripButton3")
+            Next
+        End Using
+        Assert.Equal({"Error cargando la factura seleccionada."}, Mensajes)
+    End Sub
+
+    ''' <summary>Job 86: an internal delivery note for a worker from its list, one line by reference: saved with its
+    ''' amount, and the internal article's stock goes down.</summary>
+    <Fact>
+    Public Sub AlbaranInternoDeUnOperario()
+        Ejecuta("DELETE FROM AlbaranesInternos; DELETE FROM DetalleAlbaranInterno; UPDATE ArticulosInternos SET Stock=20")
+        Using Lista As New frmAlbaranesInternos
+            Lista.Show()
+            Herramienta(Lista, "btnNuevo")
+            Dim Albaran = Abierta(Of frmDetalleAlbaranInterno)()
+            Ctl(Of TextBox)(Albaran, "txtNProveedor").Text = "0001"
+            Pulsar(Albaran, "btnAñadirLinea1")
+            Escribir(Albaran, 0, "cReferencia", "GUA")
+            Escribir(Albaran, 0, "cCantidad", "2")
+            Herramienta(Albaran, "btnGuardar")
+            Seleccionar(Lista)
+        End Using
+        Assert.Empty(Mensajes)
+        Assert.Equal("0001", Consulta("SELECT NOperario FROM AlbaranesInternos").Rows(0)(0))
+        Assert.Equal(6.0, Valor("SELECT Importe FROM DetalleAlbaranInterno"))
+        Assert.Equal(18.0, Valor("SELECT Stock FROM ArticulosInternos"))
+    End Sub
+
+    ''' <summary>Mistakes the purchasing windows check for: a goods-received note without the supplier's note number
+    ''' is not saved and the stock stays; orders of two suppliers are not received together.</summary>
+    <Fact>
+    Public Sub ErroresQueSeAvisan()
+        Ejecuta("INSERT INTO Proveedores (NProveedor, Nombre) VALUES ('000002', 'TORNILLOS SL')")
+        Ejecuta("INSERT INTO PedidosEntrada (NPedido, NProveedor, Fecha, Estado) VALUES ('A990001', '000002', '01/01/2099', 0)")
+        Using Lista As New frmPedidosEntrada
+            Lista.Show()
+            PedidoDeDosLineas(Lista)
+            Llamar(Lista, "Filtrar")
+            Dim Tabla = Ctl(Of ListView)(Lista, "Tabla")
+            Tabla.Items(0).Selected = True
+            Herramienta(Lista, "TodoToolStripMenuItem")
+            Herramienta(Abierta(Of frmDetalleAlbaranEntrada)(), "btnGuardar")
+            Tabla.Items(1).Selected = True
+            Herramienta(Lista, "TodoToolStripMenuItem")
+        End Using
+        Assert.Equal({"Debe introducir el número del albarán de entrada", "No se pueden albaranar pedidos de distintos proveedores."}, Mensajes)
+        Assert.Equal(0, Consulta("SELECT * FROM AlbaranesEntrada").Rows.Count)
+        Assert.Equal(5.0, Valor("SELECT Stock FROM Articulos WHERE NArticulo=1"))
+        Ejecuta("DELETE FROM Proveedores WHERE NProveedor='000002'")
+    End Sub
+
+    ''' <summary>Job 80: a received note deleted from its list gives back what it brought: the stock, the order's
+    ''' received quantities and its state.</summary>
+    <Fact>
+    Public Sub AlbaranBorradoDevuelveElStock()
+        Using Lista As New frmPedidosEntrada
+            Lista.Show()
+            PedidoDeDosLineas(Lista)
+            Recibir(Lista)
+        End Using
+        Using Albaranes As New frmAlbaranesEntrada
+            Albaranes.Show()
+            Seleccionar(Albaranes)
+            Contestar(DialogResult.Yes)
+            Herramienta(Albaranes, "btnEliminar")
+        End Using
+        Assert.Equal(0, Consulta("SELECT * FROM AlbaranesEntrada").Rows.Count)
+        Assert.Equal(5.0, Valor("SELECT Stock FROM Articulos WHERE NArticulo=1"))
+        Assert.Equal(0.0, Valor("SELECT SUM(Recibido) FROM DetallePedidoEntrada"))
+        Assert.Equal(0.0, Valor("SELECT Estado FROM PedidosEntrada"))
     End Sub
 
 End Class
