@@ -403,4 +403,34 @@ Public Class ComprasTests
         Assert.Equal(0.0, Valor("SELECT Estado FROM PedidosEntrada"))
     End Sub
 
+    ''' <summary>Job 83: a new supplier invoice from the invoice list, its supplier typed, the supplier's pending
+    ''' goods-received notes brought in (dlgBuscarAlbaranesProveedor): the invoice takes their lines and marks them
+    ''' invoiced.</summary>
+    <Fact>
+    Public Sub FacturaNuevaConLosAlbaranesDelProveedor()
+        Using Lista As New frmPedidosEntrada
+            Lista.Show()
+            PedidoDeDosLineas(Lista)
+            Recibir(Lista)
+        End Using
+        Using Facturas As New frmFacturasProveedor
+            Facturas.Show()
+            Herramienta(Facturas, "btnNuevo")
+        End Using
+        Dim Factura = Abierta(Of frmDetalleFacturaProveedor)()
+        Ctl(Of TextBox)(Factura, "txtNCliente").Text = "000001"
+        Llamar(Factura, "txtNCliente_KeyDown", Nothing, New KeyEventArgs(Keys.Enter))
+        Responder(Of dlgBuscarAlbaranesProveedor)(Sub(d)
+                                                      Assert.Equal("AP-1", Ctl(Of ListView)(d, "Tabla").Items(0).SubItems(1).Text)
+                                                      Pulsar(d, "btnAñadir")
+                                                  End Sub)
+        Pulsar(Factura, "btnAlbaranes")
+        Ctl(Of TextBox)(Factura, "txtNFactura").Text = "F-78"
+        Herramienta(Factura, "btnGuardar")
+        Assert.Empty(Mensajes)
+        Assert.Equal(60.5, Valor("SELECT Total FROM FacturasProveedor WHERE FacturaProveedor='F-78'"))
+        Assert.Equal(2, Consulta("SELECT * FROM DetalleFacturaProveedor WHERE NArticulo<>''").Rows.Count)
+        Assert.Equal(Consulta("SELECT NFactura FROM FacturasProveedor").Rows(0)(0), Consulta("SELECT NFactura FROM AlbaranesEntrada").Rows(0)(0))
+    End Sub
+
 End Class
