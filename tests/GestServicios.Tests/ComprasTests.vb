@@ -239,6 +239,7 @@ Public Class ComprasTests
                                     End Sub)
             Herramienta(Pedido, "btnEnviar")
             Assert.Equal("%PDF", IO.File.ReadAllText(Adjunto).Substring(0, 4))
+            IO.File.Delete(Adjunto)
         End Using
         Assert.Empty(Mensajes)
     End Sub
@@ -334,6 +335,7 @@ Public Class ComprasTests
                 Herramienta(Facturas, "ToolStripButton3")
             Next
         End Using
+        IO.File.Delete(Fichero)
         Assert.Equal({"Error cargando la factura seleccionada."}, Mensajes)
     End Sub
 
