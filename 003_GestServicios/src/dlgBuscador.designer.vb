@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class dlgBuscador
 #Region " Código generado por el Diseñador de Windows Forms "
 

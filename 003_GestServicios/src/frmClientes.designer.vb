@@ -1616,6 +1616,7 @@ Partial Class frmClientes
         '
         Me.cbFormaPago.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cbFormaPago.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cbFormaPago.Items.AddRange(New Object() {"Contado", "Forma de Pago"})
         Me.cbFormaPago.Location = New System.Drawing.Point(116, 20)
         Me.cbFormaPago.Name = "cbFormaPago"
         Me.cbFormaPago.Size = New System.Drawing.Size(144, 21)
@@ -1742,6 +1743,7 @@ Partial Class frmClientes
         '
         Me.cbMesNoPago.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cbMesNoPago.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cbMesNoPago.Items.AddRange(New Object() {"<NINGUNO>", "Enero", "Febrero", "Marzo", "Abril", "Mayo", "Junio", "Julio", "Agosto", "Septiembre", "Octubre", "Noviembre", "Diciembre"})
         Me.cbMesNoPago.Location = New System.Drawing.Point(434, 48)
         Me.cbMesNoPago.Name = "cbMesNoPago"
         Me.cbMesNoPago.Size = New System.Drawing.Size(128, 21)
