@@ -56,11 +56,28 @@ Public Class MaestrosTests
         Return f
     End Function
 
-    ''' <summary>In a finder (dlgBuscador and the like) the row Codigo is taken with Aceptar, or Cancelar if "".</summary>
-    Private Shared Sub Elegir(ByVal f As Form, ByVal Codigo As String)
+    ''' <summary>In a finder (dlgBuscador and the like) the row Codigo is taken with Aceptar (the toolbar's button
+    ''' Aceptar of a table's dialog, or a double click if ""), or Cancelar if Codigo is "".</summary>
+    Private Shared Sub Elegir(ByVal f As Form, ByVal Codigo As String, Optional ByVal Aceptar As String = "btnAceptar")
         If Codigo = "" Then Pulsar(f, "btnCancelar") : Return
         Ctl(Of ListView)(f, "Tabla").Items.Cast(Of ListViewItem).First(Function(i) i.Text = Codigo).Selected = True
-        Pulsar(f, "btnAceptar")
+        If Aceptar = "" Then
+            GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Ctl(Of ListView)(f, "Tabla"), {EventArgs.Empty})
+        ElseIf Aceptar = "btnAceptar" Then
+            Pulsar(f, Aceptar)
+        Else
+            Herramienta(f, Aceptar)
+        End If
+    End Sub
+
+    ''' <summary>A button on a tab of the form, clicked after showing its tab as the user does.</summary>
+    Private Shared Sub Boton(ByVal f As Control, ByVal Nombre As String)
+        Dim c = Ctl(Of Control)(f, Nombre)
+        Do While c IsNot Nothing
+            If TypeOf c Is TabPage Then DirectCast(c.Parent, TabControl).SelectedTab = c
+            c = c.Parent
+        Loop
+        Pulsar(f, Nombre)
     End Sub
 
     Private Function Filas(ByVal sql As String) As String()
@@ -300,6 +317,236 @@ Public Class MaestrosTests
         Assert.Contains("FERRETERIA LOPEZ", Vista)
         Assert.Contains("TALLERES SUR", Vista)
         Assert.DoesNotContain("BAR PEPE", Vista)
+    End Sub
+
+    ''' <summary>Job 28: the customer's repairs are listed in their tab, each column from the field its Tag names, and
+    ''' Ver opens the one chosen in the main window.</summary>
+    <Fact>
+    Public Sub HistorialDeReparacionesDelCliente()
+        Ejecuta("DELETE FROM Clientes; DELETE FROM Reparaciones; DELETE FROM Proveedores")
+        Ejecuta("INSERT INTO Clientes (NCliente, Nombre, NIF) VALUES ('000010', 'OBRAS NORTE', '')")
+        Ejecuta("INSERT INTO Proveedores (NProveedor, Nombre) VALUES ('000003', 'SAT LEVANTE')")
+        Ejecuta("INSERT INTO Reparaciones (NReparacion, NCliente, FechaInicio, Estado, Validado, NProveedorST) VALUES ('R0001', '000010', '" & Format(Today, "dd/MM/yyyy") & "', 'PENDIENTE', 0, '000003')")
+        Ejecuta("INSERT INTO Reparaciones (NReparacion, NCliente, FechaInicio, Estado, Validado, NFactura) VALUES ('R0002', '000010', '" & Format(Today, "dd/MM/yyyy") & "', 'REPARADO', 1, 'F0009')")
+        GenerarDatasetEstadoControles()
+        Using Ventana As New frmPrincipal, f = AbrirClientes("000010")
+            ModuloComun.Principal = Ventana
+            Pestaña(f, "Reparaciones")
+            Dim Lista = Ctl(Of ListView)(f, "TablaRep")
+            Assert.Equal({"No|R0001|SAT LEVANTE|", "Si|R0002||F0009"}, Lista.Items.Cast(Of ListViewItem).Select(Function(i) String.Join("|", {i.Text, i.SubItems(1).Text, i.SubItems(4).Text, i.SubItems(5).Text})).ToArray())
+            Lista.Items(1).Selected = True
+            Pulsar(f, "Button9")
+            Assert.Equal("Reparación R0002", Ventana.MdiChildren.Single.Text)
+        End Using
+    End Sub
+
+    ''' <summary>Job 29: the customers read from the sheet (the Jet OLE DB provider that reads it is not to be had here,
+    ''' so the rows stand in the source list as the loader leaves them) are transferred with their contact; a code
+    ''' already there is kept.</summary>
+    <Fact>
+    Public Sub ImportacionDeClientes()
+        Ejecuta("DELETE FROM Clientes; DELETE FROM ContactosCliente")
+        Ejecuta("INSERT INTO Clientes (NCliente, Nombre, NIF) VALUES ('000002', 'YA ESTABA', '')")
+        Using f = AbrirClientes(), d As New dlgImportacionClientes With {.tipo = 0}
+            Responder(Of dlgImportacionClientes)(Sub(i)
+                                                     Dim Origen = Ctl(Of ListView)(i, "TablaOrigen")
+                                                     For Each Fila In {"000001|PINTURAS ROJO|B12345674|C/ MAYOR 1|Barbastro|Huesca/Uesca|22300|974000000||||JUAN||", "000002|OTRO NOMBRE||||||||||||"}
+                                                         Origen.Items.Add(New ListViewItem(Fila.Split("|"c)))
+                                                     Next
+                                                     Ctl(Of CheckBox)(i, "chTodos").Checked = True
+                                                     Ctl(Of CheckBox)(i, "chEliminar").Checked = False
+                                                     Contestar(DialogResult.Yes)
+                                                     Pulsar(i, "btnTraspasar")
+                                                     i.Close()
+                                                 End Sub)
+            Herramienta(f, "btnImportar")
+        End Using
+        Assert.Contains("Importación realizada correctamente", Mensajes)
+        Assert.Equal({"000001|PINTURAS ROJO|BARBASTRO|HUESCA|ESPAÑA", "000002|YA ESTABA|||"}, Filas("SELECT NCliente, Nombre, Poblacion, Provincia, Pais FROM Clientes ORDER BY NCliente"))
+        Assert.Equal({"000001|01|JUAN"}, Filas("SELECT NCliente, NContacto, Nombre FROM ContactosCliente"))
+    End Sub
+
+    ''' <summary>Job 32: a new supplier with a payment method made in dlgFpago (one without its days refused first),
+    ''' a bank made in dlgEntidadesBancarias, an expense type made in dlgTiposGastos and two contacts.</summary>
+    <Fact>
+    Public Sub ProveedorNuevoConFormaDePagoBancoYGasto()
+        Ejecuta("DELETE FROM Proveedores; DELETE FROM ContactosProveedor; DELETE FROM FormasPago; DELETE FROM Entidades; DELETE FROM TiposGastos")
+        Using f As New frmProveedores
+            Responder(Of dlgBuscador)(Sub(b) Elegir(b, ""))
+            f.Show()
+            Herramienta(f, "btnNuevo")
+            Escribir(f, "txtNombre", "HIERROS DEL NORTE", "txtNIF", "B12345674")
+            Ctl(Of ComboBox)(f, "cbFormaPago").SelectedIndex = 1
+            Responder(Of dlgFpago)(Sub(d)
+                                       Herramienta(d, "btnNuevo")
+                                       Escribir(d, "txtDescripcion", "30 DIAS")
+                                       Ctl(Of ComboBox)(d, "cbTipo").SelectedIndex = 2
+                                       Ctl(Of ComboBox)(d, "cbClase").SelectedIndex = 4
+                                       Herramienta(d, "btnGuardar")
+                                       Escribir(d, "txtDias", "30")
+                                       Herramienta(d, "btnGuardar")
+                                       Elegir(d, "01", "btnValidar")
+                                   End Sub)
+            Boton(f, "btnFPago")
+            Responder(Of dlgEntidadesBancarias)(Sub(d)
+                                                    Herramienta(d, "btnNuevo")
+                                                    Escribir(d, "txtNombre", "CAJA RURAL", "txtEntidad", "3191", "txtOficina", "0001", "txtDC", "12", "txtCuenta", "1234567890")
+                                                    Herramienta(d, "btnGuardar")
+                                                    Elegir(d, "01", "btnValidar")
+                                                End Sub)
+            Boton(f, "btnCuentas")
+            Responder(Of dlgTiposGastos)(Sub(d)
+                                             Herramienta(d, "btnNuevo")
+                                             Escribir(d, "txtNombre", "MATERIALES", "txtSubcuenta", "60000000")
+                                             Herramienta(d, "btnGuardar")
+                                             Elegir(d, "01", "btnValidar")
+                                         End Sub)
+            Boton(f, "btnTiposGastos")
+            For Each Contacto In {"ROSA", "PEDRO"}
+                Responder(Of dlgAñadirContacto)(Sub(d)
+                                                    Escribir(d, "txtNombre", Contacto)
+                                                    Pulsar(d, "btnAceptar")
+                                                End Sub)
+                Boton(f, "btnAñadirContacto")
+            Next
+            Herramienta(f, "btnGuardar")
+        End Using
+        Assert.Contains("Debe introducir los días de los vencimientos separados por comas", Mensajes)
+        Assert.Equal({"01|30 DIAS|2|30|4"}, Filas("SELECT CPago, Descripcion, Tipo, Dias, Clase FROM FormasPago"))
+        Assert.Equal({"000001|HIERROS DEL NORTE|B12345674|1|01|01|01"}, Filas("SELECT NProveedor, Nombre, CIF, FPago, CPago, CuentaBancaria, NGasto FROM Proveedores"))
+        Assert.Equal({"01|ROSA", "02|PEDRO"}, Filas("SELECT NContacto, Nombre FROM ContactosProveedor WHERE NProveedor='000001' ORDER BY NContacto"))
+    End Sub
+
+    ''' <summary>Job 33: two contacts of a supplier made in dlgContactosProveedor as a document opens it (one refused first
+    ''' for its empty name); the second is taken back.</summary>
+    <Fact>
+    Public Sub ContactosDelProveedorDesdeUnDocumento()
+        Ejecuta("DELETE FROM ContactosProveedor")
+        Using d As New dlgContactosProveedor With {.NProveedor = "000005"}
+            d.Show()
+            For Each Nombre In {"", "MARTA", "JORGE"}
+                If Nombre <> "MARTA" Then Herramienta(d, "btnNuevo")
+                Escribir(d, "txtNombre", Nombre, "txtEmail", Nombre.ToLower & "@example.com")
+                Herramienta(d, "btnGuardar")
+            Next
+            Elegir(d, "02", "btnValidar")
+            Assert.True(d.Ok)
+            Assert.Equal("JORGE", d.Nombre)
+        End Using
+        Assert.Contains("Debe introducir el nombre del contacto", Mensajes)
+        Assert.Equal({"01|MARTA|marta@example.com", "02|JORGE|jorge@example.com"}, Filas("SELECT NContacto, Nombre, EMail FROM ContactosProveedor WHERE NProveedor='000005' ORDER BY NContacto"))
+    End Sub
+
+    ''' <summary>Job 34: a new operator (refused first without its sales name), with two holidays (one by hours refused
+    ''' first without them), a sick leave and a mail account, is saved with them in its group; then the list is printed.</summary>
+    <Fact>
+    Public Sub OperarioNuevoConFestivosBajaYCuentaDeCorreo()
+        Ejecuta("DELETE FROM Operarios; DELETE FROM DetalleFestivosOperario; DELETE FROM DetalleBajasOperario; DELETE FROM CuentasCorreo; DELETE FROM GruposOperarios; DELETE FROM TiposAusencias")
+        Ejecuta("INSERT INTO GruposOperarios (Codigo, Nombre) VALUES ('01', 'OFICIALES'); INSERT INTO TiposAusencias (Codigo, Nombre) VALUES ('01', 'ENFERMEDAD')")
+        Dim Vista As String = Nothing
+        Using f As New frmOperarios
+            f.Show()
+            Herramienta(f, "btnNuevo")
+            Escribir(f, "txtCodigo", "0007", "txtNombre", "LUIS GIL", "txtNIF", "12345678Z")
+            Responder(Of dlgIntervaloFestivos)(Sub(d) Pulsar(d, "btnAceptar"))
+            Boton(f, "btnAgregarLinea")
+            Responder(Of dlgIntervaloFestivos)(Sub(d)
+                                                   Ctl(Of RadioButton)(d, "opHoras").Checked = True
+                                                   Pulsar(d, "btnAceptar")
+                                                   Escribir(d, "txtHoras", "4")
+                                                   Pulsar(d, "btnAceptar")
+                                               End Sub)
+            Boton(f, "btnAgregarLinea")
+            Responder(Of dlgIntervaloEnfermedad)(Sub(d) Pulsar(d, "btnAceptar"))
+            Boton(f, "btnAñadirEnfermedad")
+            Responder(Of dlgAñadirCuentaCorreo)(Sub(d)
+                                                    Escribir(d, "txtNombre", "luis@example.com", "txtServidor", "127.0.0.1")
+                                                    Ctl(Of CheckBox)(d, "chPredefinido").Checked = True
+                                                    Pulsar(d, "btnAceptar")
+                                                End Sub)
+            Boton(f, "btnAñadirCuenta")
+            Herramienta(f, "btnGuardar")
+            Escribir(f, "txtNombreVenta", "OFICIAL LUIS")
+            Herramienta(f, "btnGuardar")
+            Responder(Of frmImprimir)(Sub(v)
+                                          Vista = Ctl(Of Control)(v, "Impresora").Text
+                                          v.Close()
+                                      End Sub)
+            Herramienta(f, "btnImprimir")
+        End Using
+        Assert.Contains("Debe introducir un nombre de venta para el operario", Mensajes)
+        Assert.Contains("Debe especificar la cantidad de horas", Mensajes)
+        Assert.Equal({"0007|LUIS GIL|OFICIAL LUIS|01"}, Filas("SELECT NOperario, Nombre, NombreVenta, NGrupo FROM Operarios"))
+        Assert.Equal(2, Consulta("SELECT * FROM DetalleFestivosOperario WHERE NOperario='0007'").Rows.Count)
+        Assert.Equal({"01"}, Filas("SELECT NAusencia FROM DetalleBajasOperario WHERE NOperario='0007'"))
+        Assert.Equal({"luis@example.com|127.0.0.1|1"}, Filas("SELECT Nombre, Servidor, Predefinido FROM CuentasCorreo WHERE NOperario='0007'"))
+        Assert.Contains("LUIS GIL", Vista)
+    End Sub
+
+    ''' <summary>Job 35: two operator groups with their hour bands (one without name refused first); the second is taken
+    ''' for the operator, and the choice of hours by delivery note is kept on closing.</summary>
+    <Fact>
+    Public Sub GruposDeOperarios()
+        Ejecuta("DELETE FROM GruposOperarios; DELETE FROM ConfiguracionHoras")
+        Using f As New frmOperarios
+            f.Show()
+            Herramienta(f, "btnNuevo")
+            Responder(Of dlgGruposOperarios)(Sub(d)
+                                                 For Each Nombre In {"OFICIALES", "", "PEONES"}
+                                                     If Nombre <> "PEONES" Then Herramienta(d, "btnNuevo")
+                                                     Escribir(d, "txtNombre", Nombre)
+                                                     Ctl(Of CheckBox)(d, "chLab1").Checked = True
+                                                     Escribir(d, "txtLabDe1", "8", "txtLabHasta1", "18", "txtLabPrecio1", "25")
+                                                     Herramienta(d, "btnGuardar")
+                                                 Next
+                                                 Elegir(d, "02", "btnValidar")
+                                             End Sub)
+            Boton(f, "btnGrupos")
+            Assert.Equal("PEONES", Ctl(Of ComboBox)(f, "cbGrupo").Text)
+            Responder(Of dlgGruposOperarios)(Sub(d)
+                                                 Ctl(Of RadioButton)(d, "chHorasAlbaranes").Checked = True
+                                                 Herramienta(d, "btnCerrar")
+                                             End Sub)
+            Boton(f, "btnGrupos")
+        End Using
+        Assert.Contains("Debe introducir el nombre del grupo", Mensajes)
+        Assert.Equal({"01|OFICIALES|True|25", "02|PEONES|True|25"}, Filas("SELECT Codigo, Nombre, Lab1, LabPrecio1 FROM GruposOperarios ORDER BY Codigo"))
+        Assert.Equal({"True"}, Filas("SELECT HorasAlbaranes FROM ConfiguracionHoras"))
+    End Sub
+
+    ''' <summary>Job 36 in the demo edition: the system users are listed and one is taken for the operator, but none is
+    ''' made: the demo refuses it.</summary>
+    <Fact>
+    Public Sub UsuariosDelSistemaEnLaDemo()
+        Using f As New frmOperarios
+            f.Show()
+            Herramienta(f, "btnNuevo")
+            Responder(Of dlgUsuariosSistema)(Sub(d)
+                                                 Herramienta(d, "btnNuevo")
+                                                 Elegir(d, "1", "")
+                                             End Sub)
+            Boton(f, "btnBuscarUsuarios")
+            Assert.Equal("ADMINISTRADOR - 1", Ctl(Of ComboBox)(f, "cbUsuarios").Text)
+        End Using
+        Assert.Contains("No se pueden editar los usuarios en la version demostrativa.", Mensajes)
+        Assert.Equal({"1|demo"}, Filas("SELECT NOperario, Usuario FROM UsuariosSistema"))
+    End Sub
+
+    ''' <summary>Job 37 in the demo edition: the permission groups and the application's permissions are shown, and
+    ''' changing a group is refused.</summary>
+    <Fact>
+    Public Sub GruposDePermisosEnLaDemo()
+        ' The dialog is Friend: made by its name, as the menu makes it.
+        Using d = DirectCast(Activator.CreateInstance(GetType(frmPrincipal).Assembly.GetType("GestServicios.dlgOperariosPermisos")), Form)
+            d.Show()
+            Dim Grupos = Ctl(Of ListView)(d, "ListaGrupos")
+            Assert.Equal("ADMINISTRADORES", Grupos.Items(0).SubItems(1).Text)
+            Assert.Contains("CLIENTES", Ctl(Of ListView)(d, "Lista").Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+            Grupos.Items(0).Selected = True
+            Herramienta(d, "btnModificar")
+        End Using
+        Assert.Contains("No se pueden editar los permisos en la version demostrativa.", Mensajes)
+        Assert.Equal({"001|ADMINISTRADORES"}, Filas("SELECT NGrupoPermisos, Nombre FROM GruposPermisos"))
     End Sub
 
     ''' <summary>Job 38: two absence types; a nameless one is refused.</summary>
