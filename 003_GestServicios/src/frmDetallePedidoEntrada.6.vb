@@ -359,10 +359,11 @@ Partial Public Class frmDetallePedidoEntrada
 
     ''' <summary>
     ''' Deleting rows changes the order total, so it is worked out again and CambioEstado is called.
+    ''' Clearing the grid (a new order, or the lines reloaded) leaves no line: the state stays then.
     ''' </summary>
     Private Sub dgConceptos_RowsRemoved(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowsRemovedEventArgs) Handles dgConceptos.RowsRemoved
         CalcularTotalMateriales()
-        CambioEstado()
+        If dgConceptos.Rows.Count > 0 AndAlso Not dgConceptos.Rows(0).IsNewRow Then CambioEstado()
 
     End Sub
 End Class

@@ -1,0 +1,438 @@
+Imports System.Windows.Forms
+Imports Xunit
+Imports GestServicios
+
+''' <summary>Purchasing (jobs 77-86): purchase orders, goods received, supplier invoices and their payments, in the
+''' demo edition, on a database made by ActuBD.sql in the SQL Server stand-in. The lists open their detail windows
+''' in the main window, as the program does.</summary>
+Public Class ComprasTests
+    Inherits PruebaDeVentanas
+
+    Private Shared Sembrada As Boolean
+
+    Public Sub New()
+        MyBase.New("ComprasPruebas")
+        If Not Sembrada Then Sembrar() : Sembrada = True
+        For Each t In {"PedidosEntrada", "DetallePedidoEntrada", "AlbaranesEntrada", "DetalleAlbaranEntrada", "FacturasProveedor",
+                       "DetalleFacturaProveedor", "IvaFacturaProveedor", "VencimientosFacturasProveedor"}
+            Ejecuta("DELETE FROM " & t)
+        Next
+        Ejecuta("UPDATE Articulos SET Stock=5")
+        ModuloComun.VersionDemostrativa = True
+        ' The main window, as the login leaves it (no permissions in the demo's empty tables).
+        ModuloComun.conexionPrincipal = ModuloComun.Conexion
+        ModuloComun.CadenaConexion = Servidor & "initial catalog=" & Base & ";"
+        ModuloComun.GenerarDatasetPermisos()
+        ModuloComun.GenerarDatasetEstadoControles()
+        ModuloComun.dsLector = New dsEscaner
+        ModuloComun.Principal = New frmPrincipal
+        ModuloComun.Principal.Show()
+    End Sub
+
+    ''' <summary>A supplier, a tax type, the series, two articles, a worker and an internal article.</summary>
+    Private Sub Sembrar()
+        Ejecuta("INSERT INTO Proveedores (NProveedor, Nombre, Fax, EMail) VALUES ('000001', 'FERRETERIA LOPEZ', '912345678', 'lopez@ejemplo.es')")
+        Ejecuta("INSERT INTO TiposIVA (NIVA, Nombre, Valor, ValorRecargo, Predefinido) VALUES ('01', 'IVA 21%', 21, 0, 1)")
+        Ejecuta("INSERT INTO SeriesPedidosEntrada (Serie) VALUES ('A')")
+        Ejecuta("INSERT INTO SeriesFacturasRecibidas (Serie) VALUES ('R')")
+        Ejecuta("INSERT INTO Articulos (NArticulo, Nombre, Referencia, CosteSinIVA, Precio, NIVA, TipoIVACompra, Stock) VALUES (1, 'MARTILLO', 'MAR', 4, 10, '01', '01', 5)")
+        Ejecuta("INSERT INTO Articulos (NArticulo, Nombre, Referencia, CosteSinIVA, Precio, NIVA, TipoIVACompra, Stock) VALUES (2, 'TENAZAS', 'TEN', 2.5, 5, '01', '01', 5)")
+        Ejecuta("INSERT INTO Operarios (NOperario, Nombre, Baja) VALUES ('0001', 'JUAN', 0)")
+        Ejecuta("INSERT INTO ArticulosInternos (NArticulo, Nombre, Referencia, Precio, Stock) VALUES ('1', 'GUANTES', 'GUA', 3, 20)")
+    End Sub
+
+    ''' <summary>A toolbar button of a form, clicked.</summary>
+    Private Shared Sub Herramienta(ByVal f As Form, ByVal Boton As String)
+        CType(f.GetType.GetProperty(Boton, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), ToolStripItem).PerformClick()
+    End Sub
+
+    ''' <summary>The window the main window opened last (a list's Nuevo, Ver, Albaranar, Facturar).</summary>
+    Private Shared Function Abierta(Of T As Form)() As T
+        Return ModuloComun.Principal.MdiChildren.OfType(Of T).Last
+    End Function
+
+    ''' <summary>A value typed into a cell of the lines grid, then the cell left.</summary>
+    Private Shared Sub Escribir(ByVal f As Form, ByVal Fila As Integer, ByVal Columna As String, ByVal Valor As String)
+        Dim Rejilla = Ctl(Of DataGridView)(f, "dgConceptos")
+        Rejilla.Rows(Fila).Cells(Columna).Value = Valor
+        Llamar(f, "dgConceptos_CellEndEdit", Rejilla, New DataGridViewCellEventArgs(Rejilla.Columns(Columna).Index, Fila))
+    End Sub
+
+    ''' <summary>A new purchase order from the list: the supplier by its code, two lines by reference (10 hammers,
+    ''' 4 pliers), saved.</summary>
+    Private Function PedidoDeDosLineas(ByVal Lista As frmPedidosEntrada) As frmDetallePedidoEntrada
+        Herramienta(Lista, "btnNuevo")
+        Dim Pedido = Abierta(Of frmDetallePedidoEntrada)()
+        Ctl(Of TextBox)(Pedido, "txtNProveedor").Text = "1"
+        Llamar(Pedido, "txtNProveedor_KeyDown", Nothing, New KeyEventArgs(Keys.Enter))
+        Pulsar(Pedido, "btnAñadirLinea")
+        Pulsar(Pedido, "btnAñadirLinea")
+        Escribir(Pedido, 0, "cReferencia", "MAR")
+        Escribir(Pedido, 0, "cCantidad", "10")
+        Escribir(Pedido, 1, "cReferencia", "TEN")
+        Escribir(Pedido, 1, "cCantidad", "4")
+        Herramienta(Pedido, "btnGuardar")
+        Return Pedido
+    End Function
+
+    ''' <summary>Jobs 77-78: a purchase order of two lines made from the list is stored with its supplier, lines and
+    ''' amounts, NO SERVIDO, and the list opens it again.</summary>
+    <Fact>
+    Public Sub PedidoDeDosLineasDesdeLaLista()
+        Using Lista As New frmPedidosEntrada
+            Lista.Show()
+            Dim Pedido = PedidoDeDosLineas(Lista)
+            Assert.Empty(Mensajes)
+            Dim Cabecera = Consulta("SELECT NPedido, NProveedor, Estado, EMail FROM PedidosEntrada")
+            Assert.Equal(1, Cabecera.Rows.Count)
+            Assert.Equal("A" & Now.ToString("yy") & "0001", Cabecera.Rows(0)("NPedido"))
+            Assert.Equal("000001", Cabecera.Rows(0)("NProveedor"))
+            Assert.Equal("lopez@ejemplo.es", Cabecera.Rows(0)("EMail"))
+            Assert.Equal(0, CInt(Cabecera.Rows(0)("Estado")))
+            Dim Lineas = Consulta("SELECT NArticulo, Cantidad, Precio, Importe FROM DetallePedidoEntrada ORDER BY NConcepto")
+            Assert.Equal({"1", "2"}, Lineas.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("NArticulo"))).ToArray)
+            Assert.Equal(40.0, CDbl(Lineas.Rows(0)("Importe")))
+            Assert.Equal(10.0, CDbl(Lineas.Rows(1)("Importe")))
+            Assert.Equal("NO SERVIDO", Ctl(Of Button)(Pedido, "btnEstado").Text)
+            ' Enter on the list opens the order again.
+            Seleccionar(Lista)
+            Llamar(Lista, "Tabla2_KeyDown", Nothing, New KeyEventArgs(Keys.Enter))
+            Dim Visto = Application.OpenForms.OfType(Of frmDetallePedidoEntrada).Last
+            Assert.NotSame(Pedido, Visto)
+            Assert.Equal("FERRETERIA LOPEZ", Ctl(Of Label)(Visto, "lblNombre").Text)
+        End Using
+    End Sub
+
+    ''' <summary>The list's only row, selected.</summary>
+    Private Shared Sub Seleccionar(ByVal Lista As Form)
+        Llamar(Lista, "Filtrar")
+        Ctl(Of ListView)(Lista, "Tabla").Items(0).Selected = True
+    End Sub
+
+    ''' <summary>The saved order received whole from the order list (Albaranar, Todo) with the supplier's delivery
+    ''' note number.</summary>
+    Private Function Recibir(ByVal Lista As frmPedidosEntrada) As frmDetalleAlbaranEntrada
+        Seleccionar(Lista)
+        Herramienta(Lista, "TodoToolStripMenuItem")
+        Dim Albaran = Abierta(Of frmDetalleAlbaranEntrada)()
+        Ctl(Of TextBox)(Albaran, "txtAlbaranProveedor").Text = "AP-1"
+        Herramienta(Albaran, "btnGuardar")
+        Return Albaran
+    End Function
+
+    ''' <summary>Jobs 77, 80-81: the order received whole (Albaranar, Todo) makes a goods-received note with its lines;
+    ''' the stock goes up by what came and the order is SERVIDO.</summary>
+    <Fact>
+    Public Sub PedidoRecibidoEnteroSubeElStock()
+        Using Lista As New frmPedidosEntrada
+            Lista.Show()
+            PedidoDeDosLineas(Lista)
+            Recibir(Lista)
+        End Using
+        Assert.Empty(Mensajes)
+        Dim Albaran = Consulta("SELECT NAlbaran, AlbaranProveedor, NProveedor FROM AlbaranesEntrada")
+        Assert.Equal(1, Albaran.Rows.Count)
+        Assert.Equal("AP-1", Albaran.Rows(0)("AlbaranProveedor"))
+        Dim Lineas = Consulta("SELECT NArticulo, Cantidad, Importe, NPedido FROM DetalleAlbaranEntrada WHERE NArticulo<>'' ORDER BY Linea")
+        Assert.Equal(2, Lineas.Rows.Count)
+        Assert.Equal(10.0, CDbl(Lineas.Rows(0)("Cantidad")))
+        Assert.Equal("A" & Now.ToString("yy") & "0001", Lineas.Rows(1)("NPedido"))
+        Assert.Equal(15.0, Valor("SELECT Stock FROM Articulos WHERE NArticulo=1"))
+        Assert.Equal(9.0, Valor("SELECT Stock FROM Articulos WHERE NArticulo=2"))
+        Assert.Equal(2.0, Valor("SELECT Estado FROM PedidosEntrada"))
+        Assert.Equal(4.0, Valor("SELECT Recibido FROM DetallePedidoEntrada WHERE NArticulo='2'"))
+        Using Lista As New frmAlbaranesEntrada
+            Lista.Show()
+            Llamar(Lista, "Filtrar")
+            Assert.Equal(Albaran.Rows(0)("NAlbaran"), Ctl(Of ListView)(Lista, "Tabla").Items(0).Text)
+        End Using
+    End Sub
+
+    ''' <summary>An order received, then its note invoiced from the goods-received list (Facturar) with the
+    ''' supplier's invoice number.</summary>
+    Private Function Facturar() As frmDetalleFacturaProveedor
+        Using Lista As New frmPedidosEntrada
+            Lista.Show()
+            PedidoDeDosLineas(Lista)
+            Recibir(Lista)
+        End Using
+        Using Albaranes As New frmAlbaranesEntrada
+            Albaranes.Show()
+            Seleccionar(Albaranes)
+            Herramienta(Albaranes, "btnFacturar")
+        End Using
+        Dim Factura = Abierta(Of frmDetalleFacturaProveedor)()
+        Ctl(Of TextBox)(Factura, "txtNFactura").Text = "F-77"
+        Herramienta(Factura, "btnGuardar")
+        Return Factura
+    End Function
+
+    ''' <summary>Jobs 80, 82-83: the goods-received note invoiced (Facturar): the invoice takes its lines, VAT and one
+    ''' due date for the total, and the note is marked invoiced.</summary>
+    <Fact>
+    Public Sub AlbaranFacturadoConSuVencimiento()
+        Facturar()
+        Assert.Empty(Mensajes)
+        Dim Factura = Consulta("SELECT NFactura, FacturaProveedor, NProveedor, BaseImponible, ImporteIVA, Total FROM FacturasProveedor")
+        Assert.Equal(1, Factura.Rows.Count)
+        Assert.Equal("F-77", Factura.Rows(0)("FacturaProveedor"))
+        Assert.Equal(50.0, CDbl(Factura.Rows(0)("BaseImponible")))
+        Assert.Equal(60.5, CDbl(Factura.Rows(0)("Total")))
+        Assert.Equal(2, Consulta("SELECT * FROM DetalleFacturaProveedor WHERE NArticulo<>''").Rows.Count)
+        Assert.Equal(10.5, Valor("SELECT CuotaIva FROM IvaFacturaProveedor"))
+        Assert.Equal(60.5, Valor("SELECT Total FROM VencimientosFacturasProveedor"))
+        Assert.Equal(Factura.Rows(0)("NFactura"), Consulta("SELECT NFactura FROM AlbaranesEntrada").Rows(0)(0))
+    End Sub
+
+    ''' <summary>Job 84: the invoice's due date paid from the invoice list (Vencimientos, Cobrado): the whole amount
+    ''' on today's date; then the list of due dates printed.</summary>
+    <Fact>
+    Public Sub VencimientoDeLaFacturaPagado()
+        Facturar()
+        Using Facturas As New frmFacturasProveedor
+            Facturas.Show()
+            Seleccionar(Facturas)
+            Herramienta(Facturas, "btnVencimientos")
+        End Using
+        Dim Vencimientos = Abierta(Of dlgVencimientosFacturasProveedor)()
+        Seleccionar(Vencimientos)
+        Responder(Of dlgCobrarVencimientoFacturaRecibida)(Sub(d)
+                                                              Ctl(Of DateTimePicker)(d, "dtFechaCobro").Checked = True
+                                                              Pulsar(d, "btnAceptar")
+                                                          End Sub)
+        Dim Barra = Ctl(Of ToolBar)(Vencimientos, "Barra")
+        Llamar(Vencimientos, "Barra_ButtonClick", Barra, New ToolBarButtonClickEventArgs(Barra.Buttons(7)))
+        Assert.Empty(Mensajes)
+        Dim Pago = Consulta("SELECT Cobrado, FechaCobro, CantidadCobrada, Total FROM VencimientosFacturasProveedor")
+        Assert.Equal(True, Pago.Rows(0)("Cobrado"))
+        Assert.Equal(Today, CDate(Pago.Rows(0)("FechaCobro")))
+        Assert.Equal(60.5, CDbl(Pago.Rows(0)("CantidadCobrada")))
+        Assert.Equal("60,50", Ctl(Of ListView)(Vencimientos, "Tabla").Items(0).SubItems(8).Text)
+        ' The list of due dates (ListaVencimientosRec) in the preview.
+        Responder(Of frmImprimir)(Sub(v)
+                                      Assert.Contains("F-77", Ctl(Of Control)(v, "Impresora").Text)
+                                      v.Close()
+                                  End Sub)
+        Llamar(Vencimientos, "Barra_ButtonClick", Barra, New ToolBarButtonClickEventArgs(Barra.Buttons(5)))
+        Assert.Empty(Mensajes)
+    End Sub
+
+    ''' <summary>Jobs 78-79: the saved order previewed (the Pedido report with its lines) and sent by e-mail: the order
+    ''' goes as a PDF named after it, to the supplier's address, through dlgCorreo.</summary>
+    <Fact>
+    Public Sub PedidoVistoYEnviadoPorCorreo()
+        Using Lista As New frmPedidosEntrada
+            Lista.Show()
+            Dim Pedido = PedidoDeDosLineas(Lista)
+            Responder(Of frmImprimir)(Sub(v)
+                                          Assert.Contains("TENAZAS", Ctl(Of Control)(v, "Impresora").Text)
+                                          v.Close()
+                                      End Sub)
+            Herramienta(Pedido, "btnPrevisualizar")
+            Dim Adjunto = Application.StartupPath & "\Pedido A" & Now.ToString("yy") & "0001.pdf"
+            IO.File.Delete(Adjunto)
+            Ctl(Of RadioButton)(Pedido, "opEMail").Checked = True
+            Responder(Of dlgCorreo)(Sub(d)
+                                        Assert.Equal("lopez@ejemplo.es", Ctl(Of TextBox)(d, "txtPara").Text)
+                                        Assert.Equal(Adjunto, Ctl(Of ListBox)(d, "lstArchivos").Items(0))
+                                        Pulsar(d, "btnCancelar")
+                                    End Sub)
+            Herramienta(Pedido, "btnEnviar")
+            Assert.Equal("%PDF", IO.File.ReadAllText(Adjunto).Substring(0, 4))
+            IO.File.Delete(Adjunto)
+        End Using
+        Assert.Empty(Mensajes)
+    End Sub
+
+    ''' <summary>Jobs 77, 81: part of an order received (Albaranar, Lineas: 6 of the 10 hammers): the stock goes up by
+    ''' 6, the order is INCOMPLETO and only what is missing is offered the next time.</summary>
+    <Fact>
+    Public Sub PedidoRecibidoEnParte()
+        Using Lista As New frmPedidosEntrada
+            Lista.Show()
+            PedidoDeDosLineas(Lista)
+            Seleccionar(Lista)
+            Responder(Of dlgAlbaranarLineasPedidos)(Sub(d)
+                                                        Ctl(Of DataGridView)(d, "dgConceptos").Rows(0).Cells("cRecibido").Value = "6"
+                                                        Pulsar(d, "btnAceptar")
+                                                    End Sub)
+            Herramienta(Lista, "LineasToolStripMenuItem")
+            Dim Albaran = Abierta(Of frmDetalleAlbaranEntrada)()
+            Ctl(Of TextBox)(Albaran, "txtAlbaranProveedor").Text = "AP-2"
+            Herramienta(Albaran, "btnGuardar")
+            Assert.Equal(11.0, Valor("SELECT Stock FROM Articulos WHERE NArticulo=1"))
+            Assert.Equal(5.0, Valor("SELECT Stock FROM Articulos WHERE NArticulo=2"))
+            Assert.Equal(1.0, Valor("SELECT Estado FROM PedidosEntrada"))
+            Seleccionar(Lista)
+            Responder(Of dlgAlbaranarLineasPedidos)(Sub(d)
+                                                        Dim Pendiente = Ctl(Of DataGridView)(d, "dgConceptos")
+                                                        Assert.Equal({4.0, 4.0}, {CDbl(Pendiente.Rows(0).Cells("cCantidad").Value), CDbl(Pendiente.Rows(1).Cells("cCantidad").Value)})
+                                                        Pulsar(d, "btnCancelar")
+                                                    End Sub)
+            Herramienta(Lista, "LineasToolStripMenuItem")
+        End Using
+        Assert.Empty(Mensajes)
+    End Sub
+
+    ''' <summary>Job 82: from the invoice list, the selected invoice's dates changed (dlgCambioFechasFactProveedor), its
+    ''' accounting number renumbered (dlgRenumeracionNumCont) and the list printed (preview).</summary>
+    <Fact>
+    Public Sub FacturaConFechasYNumeroContableCambiadosEImpresa()
+        Facturar()
+        Using Facturas As New frmFacturasProveedor
+            Facturas.Show()
+            Seleccionar(Facturas)
+            Responder(Of dlgCambioFechasFactProveedor)(Sub(d)
+                                                           Ctl(Of CheckBox)(d, "chFechaFactura").Checked = True
+                                                           Ctl(Of DateTimePicker)(d, "dtFechaFactura").Value = #3/2/2026#
+                                                           Pulsar(d, "btnAceptar")
+                                                       End Sub)
+            Contestar(DialogResult.Yes)
+            Herramienta(Facturas, "btnCambioFecha")
+            Assert.Equal(#3/2/2026#, CDate(Consulta("SELECT FechaFactura FROM FacturasProveedor").Rows(0)(0)))
+            Seleccionar(Facturas)
+            Responder(Of dlgRenumeracionNumCont)(Sub(d)
+                                                     Ctl(Of NumericUpDown)(d, "numCont").Value = 100
+                                                     Pulsar(d, "btnAceptar")
+                                                 End Sub)
+            Contestar(DialogResult.Yes)
+            Herramienta(Facturas, "btnRenumerar")
+            Assert.Equal(100.0, Valor("SELECT NumCont FROM FacturasProveedor"))
+            Responder(Of frmImprimir)(Sub(v)
+                                          Assert.Contains("F-77", Ctl(Of Control)(v, "Impresora").Text)
+                                          v.Close()
+                                      End Sub)
+            Herramienta(Facturas, "btnImprimir")
+        End Using
+        Assert.Equal(2, Mensajes.Count)
+    End Sub
+
+    ''' <summary>Job 85: a supplier's Facturae file received (Recibir E-Factura) is read by GarreTo; a file that is not
+    ''' one is refused with a message.</summary>
+    <Fact>
+    Public Sub FacturaElectronicaRecibida()
+        Dim Fichero = IO.Path.Combine(IO.Path.GetTempPath(), "recibida.xml")
+        Dim Recibida As New GarreTo.Facturae
+        For Each Parte In {"B12345678 FERRETERIA LOPEZ", "A87654321 TALLER"}
+            Dim Interlocutor As New GarreTo.InterlocutorJuridico With {.IdentificacionFiscal = Parte.Split(" "c)(0), .RazonSocial = Parte.Split(" "c)(1),
+                .TipoResidencia = GarreTo.ResidenceTypeCodeType.Residente, .Direccion = New GarreTo.Direccion With {.DireccionLugar = "Mayor 1", .CodPostal = "46001", .Poblacion = "Valencia", .Provincia = "Valencia", .Pais = GarreTo.CountryType.ES}}
+            If Recibida.Vendedor Is Nothing Then Recibida.Vendedor = Interlocutor Else Recibida.Comprador = Interlocutor
+        Next
+        Dim Linea As New GarreTo.LineaFactura With {.DescripcionArticulo = "MARTILLO", .Cantidad = 10, .PrecioUnitarioSinImpuesto = 4}
+        Linea.AddImpuestoRepercutido(New GarreTo.ImpuestoRepercutido With {.TipoTasa = GarreTo.TaxTypeCodeType.IVA, .Porcentaje = 21})
+        Dim Factura As New GarreTo.Factura With {.NumeroFactura = "F-77", .FechaExpedicion = Today, .LenguajeFactura = GarreTo.LanguageCodeType.Spanish, .TipoMoneda = GarreTo.CurrencyCodeType.EUR,
+            .TipoFactura = GarreTo.InvoiceDocumentTypeType.Factura, .ClaseFactura = GarreTo.InvoiceClassType.Original}
+        Factura.AddLinea(Linea)
+        Recibida.AddFactura(Factura)
+        Recibida.Guardar(Fichero, False, GarreTo.SchemaVersionType.V_3_2)
+        Using Facturas As New frmFacturasProveedor
+            Facturas.Show()
+            Dim Abrir = CType(Facturas.GetType.GetProperty("abrirFact", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Facturas), OpenFileDialog)
+            For Each Leido In {Fichero, Reflection.Assembly.GetExecutingAssembly.Location}
+                Abrir.FileName = Leido
+                ' The file dialog opens on the file named: the user presses Open.
+                Responder(Of Form)(Sub(d) d.Controls.OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick())
+                Herramienta(Facturas, "ToolStripButton3")
+            Next
+        End Using
+        IO.File.Delete(Fichero)
+        Assert.Equal({"Error cargando la factura seleccionada."}, Mensajes)
+    End Sub
+
+    ''' <summary>Job 86: an internal delivery note for a worker from its list, one line by reference: saved with its
+    ''' amount, and the internal article's stock goes down.</summary>
+    <Fact>
+    Public Sub AlbaranInternoDeUnOperario()
+        Ejecuta("DELETE FROM AlbaranesInternos; DELETE FROM DetalleAlbaranInterno; UPDATE ArticulosInternos SET Stock=20")
+        Using Lista As New frmAlbaranesInternos
+            Lista.Show()
+            Herramienta(Lista, "btnNuevo")
+            Dim Albaran = Abierta(Of frmDetalleAlbaranInterno)()
+            Ctl(Of TextBox)(Albaran, "txtNProveedor").Text = "0001"
+            Pulsar(Albaran, "btnAñadirLinea1")
+            Escribir(Albaran, 0, "cReferencia", "GUA")
+            Escribir(Albaran, 0, "cCantidad", "2")
+            Herramienta(Albaran, "btnGuardar")
+            Seleccionar(Lista)
+        End Using
+        Assert.Empty(Mensajes)
+        Assert.Equal("0001", Consulta("SELECT NOperario FROM AlbaranesInternos").Rows(0)(0))
+        Assert.Equal(6.0, Valor("SELECT Importe FROM DetalleAlbaranInterno"))
+        Assert.Equal(18.0, Valor("SELECT Stock FROM ArticulosInternos"))
+    End Sub
+
+    ''' <summary>Mistakes the purchasing windows check for: a goods-received note without the supplier's note number
+    ''' is not saved and the stock stays; orders of two suppliers are not received together.</summary>
+    <Fact>
+    Public Sub ErroresQueSeAvisan()
+        Ejecuta("INSERT INTO Proveedores (NProveedor, Nombre) VALUES ('000002', 'TORNILLOS SL')")
+        Ejecuta("INSERT INTO PedidosEntrada (NPedido, NProveedor, Fecha, Estado) VALUES ('A990001', '000002', '01/01/2099', 0)")
+        Using Lista As New frmPedidosEntrada
+            Lista.Show()
+            PedidoDeDosLineas(Lista)
+            Llamar(Lista, "Filtrar")
+            Dim Tabla = Ctl(Of ListView)(Lista, "Tabla")
+            Tabla.Items(0).Selected = True
+            Herramienta(Lista, "TodoToolStripMenuItem")
+            Herramienta(Abierta(Of frmDetalleAlbaranEntrada)(), "btnGuardar")
+            Tabla.Items(1).Selected = True
+            Herramienta(Lista, "TodoToolStripMenuItem")
+        End Using
+        Assert.Equal({"Debe introducir el número del albarán de entrada", "No se pueden albaranar pedidos de distintos proveedores."}, Mensajes)
+        Assert.Equal(0, Consulta("SELECT * FROM AlbaranesEntrada").Rows.Count)
+        Assert.Equal(5.0, Valor("SELECT Stock FROM Articulos WHERE NArticulo=1"))
+        Ejecuta("DELETE FROM Proveedores WHERE NProveedor='000002'")
+    End Sub
+
+    ''' <summary>Job 80: a received note deleted from its list gives back what it brought: the stock, the order's
+    ''' received quantities and its state.</summary>
+    <Fact>
+    Public Sub AlbaranBorradoDevuelveElStock()
+        Using Lista As New frmPedidosEntrada
+            Lista.Show()
+            PedidoDeDosLineas(Lista)
+            Recibir(Lista)
+        End Using
+        Using Albaranes As New frmAlbaranesEntrada
+            Albaranes.Show()
+            Seleccionar(Albaranes)
+            Contestar(DialogResult.Yes)
+            Herramienta(Albaranes, "btnEliminar")
+        End Using
+        Assert.Equal(0, Consulta("SELECT * FROM AlbaranesEntrada").Rows.Count)
+        Assert.Equal(5.0, Valor("SELECT Stock FROM Articulos WHERE NArticulo=1"))
+        Assert.Equal(0.0, Valor("SELECT SUM(Recibido) FROM DetallePedidoEntrada"))
+        Assert.Equal(0.0, Valor("SELECT Estado FROM PedidosEntrada"))
+    End Sub
+
+    ''' <summary>Job 83: a new supplier invoice from the invoice list, its supplier typed, the supplier's pending
+    ''' goods-received notes brought in (dlgBuscarAlbaranesProveedor): the invoice takes their lines and marks them
+    ''' invoiced.</summary>
+    <Fact>
+    Public Sub FacturaNuevaConLosAlbaranesDelProveedor()
+        Using Lista As New frmPedidosEntrada
+            Lista.Show()
+            PedidoDeDosLineas(Lista)
+            Recibir(Lista)
+        End Using
+        Using Facturas As New frmFacturasProveedor
+            Facturas.Show()
+            Herramienta(Facturas, "btnNuevo")
+        End Using
+        Dim Factura = Abierta(Of frmDetalleFacturaProveedor)()
+        Ctl(Of TextBox)(Factura, "txtNCliente").Text = "000001"
+        Llamar(Factura, "txtNCliente_KeyDown", Nothing, New KeyEventArgs(Keys.Enter))
+        Responder(Of dlgBuscarAlbaranesProveedor)(Sub(d)
+                                                      Assert.Equal("AP-1", Ctl(Of ListView)(d, "Tabla").Items(0).SubItems(1).Text)
+                                                      Pulsar(d, "btnAñadir")
+                                                  End Sub)
+        Pulsar(Factura, "btnAlbaranes")
+        Ctl(Of TextBox)(Factura, "txtNFactura").Text = "F-78"
+        Herramienta(Factura, "btnGuardar")
+        Assert.Empty(Mensajes)
+        Assert.Equal(60.5, Valor("SELECT Total FROM FacturasProveedor WHERE FacturaProveedor='F-78'"))
+        Assert.Equal(2, Consulta("SELECT * FROM DetalleFacturaProveedor WHERE NArticulo<>''").Rows.Count)
+        Assert.Equal(Consulta("SELECT NFactura FROM FacturasProveedor").Rows(0)(0), Consulta("SELECT NFactura FROM AlbaranesEntrada").Rows(0)(0))
+    End Sub
+
+End Class
