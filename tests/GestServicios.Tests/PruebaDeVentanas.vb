@@ -19,6 +19,7 @@ Public MustInherit Class PruebaDeVentanas
     Private ReadOnly Respuestas As New Queue(Of KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form)))
     Private ReadOnly Vistas As New HashSet(Of Form)
     Private Fallo As Exception
+    Private ReadOnly Esperando As New Dictionary(Of Form, Date)
     Private WithEvents Reloj As New Timer With {.Interval = 50}
 
     ''' <summary>The database Base, made the first time with the tables of ActuBD.sql, becomes the program's
@@ -98,6 +99,13 @@ Public MustInherit Class PruebaDeVentanas
             ElseIf EsMensaje(f) Then
                 Mensajes.Add(Texto(f))
                 f.DialogResult = DialogResult.OK
+                Exit For
+            ElseIf Not Esperando.ContainsKey(f) Then
+                Esperando(f) = Now
+            ElseIf Now - Esperando(f) > TimeSpan.FromSeconds(60) Then
+                ' A window the test does not answer would wait for ever: it fails the test instead.
+                If Fallo Is Nothing Then Fallo = New Exception("Ventana sin respuesta: " & f.GetType.Name & " (" & f.Text & ")")
+                f.Close()
                 Exit For
             End If
         Next
