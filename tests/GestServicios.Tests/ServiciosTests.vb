@@ -245,18 +245,7 @@ Public Class ServiciosTests
     ''' valued at cost and sale price.</summary>
     <Fact>
     Public Sub OrdenConSusMaterialesManoDeObraYResumen()
-        Ejecuta("INSERT INTO Ordenes (NOrden, NCliente, Cliente, Asunto, FechaEmision, FechaInicio) VALUES ('26000001', '000001', 'BAR PEPE', 'REFORMA', '01/12/2026', '01/12/2026')")
-        Ejecuta("DELETE FROM Albaranes; INSERT INTO Albaranes (NAlbaran, Fecha, NCliente, Cliente, NOrden) VALUES ('A1', '02/12/2026', '000001', 'BAR PEPE', '26000001')")
-        Ejecuta("DELETE FROM DetalleAlbaran; INSERT INTO DetalleAlbaran (NAlbaran, NConcepto, Referencia, Concepto, Cantidad, Abono, Precio, Importe, Neto, ImporteNeto) VALUES ('A1', 0, 'MAR', 'MARTILLO', 2, 0, 10, 20, 6, 12)")
-        Ejecuta("DELETE FROM DetalleAlbaran2; INSERT INTO DetalleAlbaran2 (NAlbaran, NConcepto, Referencia, Operario, Cantidad, Precio, Importe, Neto, ImporteNeto) VALUES ('A1', 0, '0001', 'MANO DE OBRA', 3, 30, 90, 18, 54)")
-        Ejecuta("INSERT INTO HorasOperarios (NOperario, NOrden, Fecha, Cantidad, TipoHora) VALUES ('0001', '26000001', '02/12/2026', 3, 0)")
-        ConVentanaPrincipal()
-        Using f As New dlgBuscadorOrdenes
-            f.Show()
-            Ctl(Of ListView)(f, "Tabla").Items(0).Selected = True
-            Pulsar(f, "btnVerOrden")
-        End Using
-        Dim Orden = Abierta(Of frmDetalleOrden)()
+        Dim Orden = OrdenAbierta()
         VistaPrevia("Orden", "26000001", "REFORMA")
         Herramienta(Orden, "btnImprimir")
 
@@ -277,6 +266,50 @@ Public Class ServiciosTests
                                           d.Close()
                                       End Sub)
         Herramienta(Orden, "ResumenToolStripMenuItem")
+    End Sub
+
+    ''' <summary>Order 26000001 with a delivery note A1 of base 110 (a part: 20 sold, 12 cost; labour: 90 sold, 54 cost),
+    ''' 3 hours booked on it and an invoice F1 (base 110), opened in the main window from the order finder (Ver Orden).</summary>
+    Private Function OrdenAbierta() As frmDetalleOrden
+        Ejecuta("INSERT INTO Ordenes (NOrden, NCliente, Cliente, Asunto, FechaEmision, FechaInicio) VALUES ('26000001', '000001', 'BAR PEPE', 'REFORMA', '01/12/2026', '01/12/2026')")
+        Ejecuta("DELETE FROM Albaranes; INSERT INTO Albaranes (NAlbaran, Fecha, NCliente, Cliente, NOrden, BaseImponible, Validado) VALUES ('A1', '02/12/2026', '000001', 'BAR PEPE', '26000001', 110, 1)")
+        Ejecuta("DELETE FROM DetalleAlbaran; INSERT INTO DetalleAlbaran (NAlbaran, NConcepto, Referencia, Concepto, Cantidad, Abono, Precio, Importe, Neto, ImporteNeto) VALUES ('A1', 0, 'MAR', 'MARTILLO', 2, 0, 10, 20, 6, 12)")
+        Ejecuta("DELETE FROM DetalleAlbaran2; INSERT INTO DetalleAlbaran2 (NAlbaran, NConcepto, Referencia, Operario, Cantidad, Precio, Importe, Neto, ImporteNeto) VALUES ('A1', 0, '0001', 'MANO DE OBRA', 3, 30, 90, 18, 54)")
+        Ejecuta("DELETE FROM Facturas; INSERT INTO Facturas (NFactura, Fecha, NCliente, NOrden, BaseImponible, Total) VALUES ('F1', '03/12/2026', '000001', '26000001', 110, 133.1)")
+        Ejecuta("INSERT INTO HorasOperarios (NOperario, NOrden, Fecha, Cantidad, TipoHora) VALUES ('0001', '26000001', '02/12/2026', 3, 0)")
+        ConVentanaPrincipal()
+        Using f As New dlgBuscadorOrdenes
+            f.Show()
+            Ctl(Of ListView)(f, "Tabla").Items(0).Selected = True
+            Pulsar(f, "btnVerOrden")
+        End Using
+        Return Abierta(Of frmDetalleOrden)()
+    End Function
+
+    ''' <summary>Job 91: the order's Resumen menu lists its delivery note and its invoice (printed),
+    ''' and totals its costs and income (parts, and hours at the operator's prices), printed too.</summary>
+    <Fact>
+    Public Sub OrdenConSusAlbaranesFacturasYTotales()
+        Dim Orden = OrdenAbierta()
+        Herramienta(Orden, "AlbaranesToolStripMenuItem")
+        Dim Albaranes = Abierta(Of frmAlbaranesPorOrden)()
+        Assert.Equal("110,00", Ctl(Of Label)(Albaranes, "lbTotalImporte").Text)
+        Assert.Equal(2, Ctl(Of ListView)(Albaranes, "tabla4").Items.Count)
+
+        Herramienta(Orden, "FacturasToolStripMenuItem")
+        Dim Facturas = Abierta(Of frmFacturasPorOrden)()
+        Ctl(Of TabControl)(Facturas, "TabControl1").SelectedIndex = 1
+        Dim Emitidas = Ctl(Of ListView)(Facturas, "tabla3").Items
+        Assert.Equal({"F1", "BAR PEPE", "110,00"}, {Emitidas(0).Text, Emitidas(0).SubItems(2).Text, Emitidas(0).SubItems(3).Text})
+        VistaPrevia("lstResumenFactOrdenes", "F1", "133,1")
+        Herramienta(Facturas, "btnImprimir")
+
+        Herramienta(Orden, "TotalesToolStripMenuItem")
+        Dim Totales = Abierta(Of frmTotalesPorOrden)()
+        Dim Importe = Function(Nombre As String) Ctl(Of Label)(Totales, Nombre).Text
+        Assert.Equal({"12,00", "54,00", "110,00", "20,00", "90,00"}, {Importe("lbTotalCostesMateriales"), Importe("lbTotalCostesManoObra"), Importe("lbFacturasEmitidas"), Importe("lbIngresosMateriales"), Importe("lbIngresosManoObra")})
+        VistaPrevia("TotalesOrden", "REFORMA", "220")
+        Herramienta(Totales, "btnImprimir")
     End Sub
 
     ''' <summary>Job 92: a service call entered (Nuevo of frmAvisos, frmDetalleAviso) for a customer and an operator,
