@@ -13,7 +13,7 @@ Public Class ServiciosTests
     Public Sub New()
         MyBase.New("ServiciosPruebas")
         If Not Sembrada Then Sembrar() : Sembrada = True
-        Ejecuta("DELETE FROM Ordenes; DELETE FROM SubOrdenes; DELETE FROM Avisos; DELETE FROM Reparaciones; DELETE FROM DetalleReparacion; DELETE FROM DetalleReparacion2; DELETE FROM HorasOperarios; DELETE FROM UltimaRegularizacionStock")
+        Ejecuta("DELETE FROM Ordenes; DELETE FROM SubOrdenes; DELETE FROM Avisos; DELETE FROM Reparaciones; DELETE FROM DetalleReparacion; DELETE FROM DetalleReparacion2; DELETE FROM HorasOperarios; DELETE FROM UltimaRegularizacionStock; DELETE FROM DetalleBajasOperario")
         Ejecuta("UPDATE Articulos SET Stock=5, StockMinimo=2")
         ModuloComun.VersionDemostrativa = True
         ' The demo user's permissions, as the login leaves them.
@@ -460,6 +460,44 @@ Public Class ServiciosTests
             If Lunes.Month = Today.Month Then Assert.Contains("LAB: 8 h.", Ctl(Of Label)(f, "lbResumen").Text)
             VistaPrevia("ResumenHoras", "ANA - 0001", MonthName(Today.Month))
             Herramienta(f, "btnImprimirResumen")
+        End Using
+    End Sub
+
+    ''' <summary>Job 96: in this month's grid, day 3 of an absence (stored with no hours) is marked, and its buttons
+    ''' show the absence as 8 hours (dlgMostrarAusencia) and the day's hours per order (dlgOrdenesOperarios); the
+    ''' month's salary is saved and printed in the operators' totals.</summary>
+    <Fact>
+    Public Sub AusenciaOrdenesYSalarioDelMesEnElCuadrante()
+        Dim Mes = New Date(Today.Year, Today.Month, 1)
+        Ejecuta("INSERT INTO Ordenes (NOrden, NCliente, Cliente, Asunto, FechaEmision) VALUES ('26000001', '000001', 'BAR PEPE', 'REFORMA', '01/12/2026')")
+        Ejecuta("DELETE FROM TiposAusencias; INSERT INTO TiposAusencias (Codigo, Nombre) VALUES ('01', 'VACACIONES')")
+        Ejecuta("INSERT INTO DetalleBajasOperario (NOperario, Desde, Hasta, Horas, NAusencia) VALUES ('0001', '" & Mes.AddDays(2).ToShortDateString & "', '" & Mes.AddDays(3).ToShortDateString & "', 0, '01')")
+        Ejecuta("INSERT INTO HorasOperarios (NOperario, NOrden, Fecha, Cantidad, TipoHora) VALUES ('0001', '26000001', '" & Mes.AddDays(2).ToShortDateString & "', 5, 0)")
+        Using f As New frmCuadranteHoras
+            f.Show()
+            Pulsar(f, "btnVer")
+            Dim Celda = (CInt(Mes.DayOfWeek) + 6) Mod 7 + 3
+            Dim Ausencia = Ctl(Of Button)(f, "b" & Celda & "3")
+            Assert.Equal("3", Ausencia.Tag)
+            Assert.Equal(Drawing.Color.LightGreen, Ausencia.BackColor)
+            Responder(Of dlgMostrarAusencia)(Sub(d)
+                                                 Assert.Equal({"VACACIONES", "8"}, {Ctl(Of Label)(d, "lbAusencia").Text, Ctl(Of Label)(d, "lbHoras").Text})
+                                                 Pulsar(d, "btnCancelar")
+                                             End Sub)
+            Ausencia.PerformClick()
+            Responder(Of dlgOrdenesOperarios)(Sub(d)
+                                                  Dim Orden = Ctl(Of ListView)(d, "Tabla").Items(0)
+                                                  Assert.Equal({"5", "26000001", "REFORMA"}, {Orden.Text, Orden.SubItems(1).Text, Orden.SubItems(2).Text})
+                                                  Pulsar(d, "btnCerrar")
+                                              End Sub)
+            Ctl(Of Button)(f, "b" & Celda & "2").PerformClick()
+
+            Pulsar(f, "btnModSalario")
+            Ctl(Of TextBox)(f, "txtSalario").Text = "1200,5"
+            Pulsar(f, "btnGuardarSalario")
+            Assert.Equal(1200.5, Valor("SELECT Mensualidad FROM MensualidadesOperarios WHERE NOperario='0001' AND Mes=" & Today.Month))
+            VistaPrevia("lstMensualidadesOperarios", "ANA", "1200,5")
+            Herramienta(f, "TotalOperariosToolStripMenuItem")
         End Using
     End Sub
 
