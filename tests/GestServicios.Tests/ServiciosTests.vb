@@ -26,9 +26,10 @@ Public Class ServiciosTests
         DatosSubpermisos.Columns.Add("IdPermiso")
     End Sub
 
-    ''' <summary>A customer, an operator, a series of repairs, two articles and two serial numbers.</summary>
+    ''' <summary>Two customers, an operator, a series of repairs, two articles and two serial numbers.</summary>
     Private Sub Sembrar()
         Ejecuta("INSERT INTO Clientes (NCliente, Nombre) VALUES ('000001', 'BAR PEPE')")
+        Ejecuta("INSERT INTO Clientes (NCliente, Nombre) VALUES ('000002', 'BAR LOLA')")
         Ejecuta("INSERT INTO Operarios (NOperario, Nombre, NombreVenta, Baja, PVPVenta, PrecioNeto) VALUES ('0001', 'ANA', 'MANO DE OBRA', 0, 30, 18)")
         Ejecuta("INSERT INTO SeriesReparaciones (Serie) VALUES ('A')")
         Ejecuta("INSERT INTO TiposIVA (NIVA, Nombre, Valor, ValorRecargo, Predefinido) VALUES ('01', 'IVA 21%', 21, 0, 1)")
@@ -346,6 +347,34 @@ Public Class ServiciosTests
         Assert.Contains("CALDERA NO ENCIENDE", Parte)
     End Sub
 
+    ''' <summary>Job 92: the internal delivery notes of a service call (Albaranes internos ▸ Ver Albaranes, refused with
+    ''' no call chosen; frmAlbaranesAviso) are listed and one is archived; then the call is archived.</summary>
+    <Fact>
+    Public Sub AvisoConSusAlbaranesArchivados()
+        Ejecuta("INSERT INTO Avisos (NAviso, NCliente, Cliente, Estado, FechaRecepcion) VALUES ('000007', '000001', 'BAR PEPE', 'PENDIENTE', '01/12/2026')")
+        Ejecuta("DELETE FROM Albaranes; INSERT INTO Albaranes (NAlbaran, Fecha, NCliente, Cliente, NOrden, BaseImponible) VALUES ('V1', '02/12/2026', '000001', 'BAR PEPE', '000007', 25)")
+        ConVentanaPrincipal()
+        Dim f As New frmAvisos
+        ModuloComun.Principal.AbrirForm(f, "Avisos")
+        Dim Tabla = Ctl(Of ListView)(f, "Tabla")
+        Esperar(Function() Tabla.Items.Count = 1)
+        Herramienta(f, "VerAlbaranesToolStripMenuItem")
+        Assert.Equal({"Debe seleccionar una aviso."}, Mensajes)
+        Tabla.Items(0).Selected = True
+        Herramienta(f, "VerAlbaranesToolStripMenuItem")
+        Dim Albaran = Ctl(Of ListView)(Abierta(Of frmAlbaranesAviso)(), "tabla3").Items.Cast(Of ListViewItem).Single
+        Assert.Equal("V1", Albaran.Text)
+        Albaran.Selected = True
+        Contestar(DialogResult.Yes)
+        Herramienta(Abierta(Of frmAlbaranesAviso)(), "btnArchivar")
+        Assert.True(CBool(Consulta("SELECT Archivado FROM Albaranes WHERE NAlbaran='V1'").Rows(0)(0)))
+
+        Contestar(DialogResult.Yes)
+        Herramienta(f, "btnArchivar")
+        Assert.Equal(0, Tabla.Items.Count)
+        Assert.True(CBool(Consulta("SELECT Archivado FROM Avisos WHERE NAviso='000007'").Rows(0)(0)))
+    End Sub
+
     ''' <summary>Job 93: a repair moved PENDIENTE → EN CURSO → REPARADO with dlgCambioEstado; opening the dialog again
     ''' shows and keeps its end date, not its start date.</summary>
     <Fact>
@@ -373,6 +402,42 @@ Public Class ServiciosTests
         Dim Reparacion = Consulta("SELECT Estado, FechaFin FROM Reparaciones").Rows(0)
         Assert.Equal("REPARADO", Reparacion("Estado"))
         Assert.Equal(#12/20/2026#, CDate(Reparacion("FechaFin")).Date)
+    End Sub
+
+    ''' <summary>Job 93: two repairs of two customers are refused a delivery note together; the internal delivery note of
+    ''' one (Albaranes internos ▸ Ver Albaranes, frmAlbaranesReparacion) is archived, and the other repair is archived.</summary>
+    <Fact>
+    Public Sub ReparacionesConSusAlbaranesArchivadas()
+        Ejecuta("INSERT INTO Reparaciones (NReparacion, FechaInicio, Estado, NCliente, Cliente) VALUES ('A260001', '01/12/2026', 'PENDIENTE', '000001', 'BAR PEPE')")
+        Ejecuta("INSERT INTO Reparaciones (NReparacion, FechaInicio, Estado, NCliente, Cliente) VALUES ('A260002', '02/12/2026', 'PENDIENTE', '000002', 'BAR LOLA')")
+        Ejecuta("DELETE FROM Albaranes; INSERT INTO Albaranes (NAlbaran, Fecha, NCliente, Cliente, NOrden, BaseImponible) VALUES ('R1', '02/12/2026', '000001', 'BAR PEPE', 'A260001', 40)")
+        ConVentanaPrincipal()
+        Dim f As New frmReparaciones
+        ModuloComun.Principal.AbrirForm(f, "Reparaciones")
+        Dim Tabla = Ctl(Of ListView)(f, "Tabla")
+        Esperar(Function() Tabla.Items.Count = 2)
+        Dim Fila = Function(Numero As String) Tabla.Items.Cast(Of ListViewItem).Single(Function(i) i.SubItems(1).Text = Numero)
+        Fila("A260001").Selected = True
+        Fila("A260002").Selected = True
+        Herramienta(f, "AlbaranToolStripMenuItem")
+        Assert.Equal({"No se pueden albaranar reparaciones de distintos clientes"}, Mensajes)
+
+        Fila("A260002").Selected = False
+        Herramienta(f, "VerAlbaranesToolStripMenuItem")
+        Dim Albaranes = Abierta(Of frmAlbaranesReparacion)()
+        Dim Albaran = Ctl(Of ListView)(Albaranes, "tabla3").Items.Cast(Of ListViewItem).Single
+        Assert.Equal("R1", Albaran.Text)
+        Albaran.Selected = True
+        Contestar(DialogResult.Yes)
+        Herramienta(Albaranes, "btnArchivar")
+
+        Fila("A260001").Selected = False
+        Fila("A260002").Selected = True
+        Contestar(DialogResult.Yes)
+        Herramienta(f, "btnArchivar")
+        Assert.Equal("A260001", Tabla.Items.Cast(Of ListViewItem).Single.SubItems(1).Text)
+        Assert.True(CBool(Consulta("SELECT Archivado FROM Albaranes WHERE NAlbaran='R1'").Rows(0)(0)))
+        Assert.True(CBool(Consulta("SELECT Archivado FROM Reparaciones WHERE NReparacion='A260002'").Rows(0)(0)))
     End Sub
 
     ''' <summary>Job 94: a new repair (Nuevo of frmReparaciones) with a material line and a labour line, filled in
