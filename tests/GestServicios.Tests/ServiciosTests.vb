@@ -242,8 +242,8 @@ Public Class ServiciosTests
     End Sub
 
     ''' <summary>Job 91: an order with a delivery note (a part and labour) and hours booked on it, opened from the order
-    ''' finder (Ver Orden) and printed; its Resumen menu lists the parts and the labour, and the order summary is printed
-    ''' valued at cost and sale price.</summary>
+    ''' finder (Ver Orden) and printed; its Resumen menu lists the parts and the labour, and the order summary shows the delivery
+    ''' note of a line (dlgAlbaranesRelacionados) and is printed valued at cost and sale price.</summary>
     <Fact>
     Public Sub OrdenConSusMaterialesManoDeObraYResumen()
         Dim Orden = OrdenAbierta()
@@ -261,7 +261,14 @@ Public Class ServiciosTests
                                           Ctl(Of CheckBox)(d, "chValorado").Checked = True
                                           Ctl(Of RadioButton)(d, "opNetoPVP").Checked = True
                                           Ctl(Of RadioButton)(d, "opAmbosListado").Checked = True
-                                          Assert.Equal(2, Ctl(Of DataGridView)(d, "Tabla").Rows.Count)
+                                          Dim Lineas = Ctl(Of DataGridView)(d, "Tabla")
+                                          Assert.Equal(2, Lineas.Rows.Count)
+                                          Lineas.Rows(0).Selected = True
+                                          Responder(Of dlgAlbaranesRelacionados)(Sub(a)
+                                                                                     Assert.Equal("A1", Ctl(Of ListView)(a, "Tabla").Items.Cast(Of ListViewItem).Single.Text)
+                                                                                     a.Close()
+                                                                                 End Sub)
+                                          Herramienta(d, "btnModificar")
                                           VistaPrevia("ResumenOrdenAmbos", "MARTILLO", "MANO DE OBRA", "Materiales y Mano de Obra")
                                           Herramienta(d, "btnPrevisualizar")
                                           d.Close()
