@@ -16,6 +16,7 @@ Public Class ServiciosTests
         Ejecuta("DELETE FROM Ordenes; DELETE FROM SubOrdenes; DELETE FROM Avisos; DELETE FROM Reparaciones; DELETE FROM DetalleReparacion; DELETE FROM DetalleReparacion2; DELETE FROM HorasOperarios; DELETE FROM UltimaRegularizacionStock; DELETE FROM DetalleBajasOperario")
         Ejecuta("UPDATE Articulos SET Stock=5, StockMinimo=2")
         ModuloComun.VersionDemostrativa = True
+        HorasDeAlbaranes(False)
         ' The demo user's permissions, as the login leaves them.
         DatosPermisos = New DataTable
         DatosPermisos.Columns.Add("ID") : DatosPermisos.Columns.Add("Nombre") : DatosPermisos.Columns.Add("Valor", GetType(Boolean))
@@ -37,6 +38,12 @@ Public Class ServiciosTests
         Ejecuta("INSERT INTO Articulos (NArticulo, Nombre, Referencia, Precio, CosteSinIva, NIVA) VALUES (2, 'TENAZAS', 'TEN', 5, 3, '01')")
         Ejecuta("INSERT INTO NumerosSerie (NArticulo, NumSerie, MesesGarantia) VALUES ('1', 'MAR-0001', 24)")
         Ejecuta("INSERT INTO NumerosSerie (NArticulo, NumSerie, MesesGarantia, NAlbaranSalida) VALUES ('2', 'TEN-7788', 12, 'A1')")
+    End Sub
+
+    ''' <summary>The setting of the hours taken from delivery notes (Module1.HorasAlbaranes, as the main window loads
+    ''' it from ConfiguracionHoras).</summary>
+    Private Shared Sub HorasDeAlbaranes(ByVal Valor As Boolean)
+        GetType(ModuloComun).Assembly.GetType("GestServicios.Module1").GetField("HorasAlbaranes").SetValue(Nothing, Valor)
     End Sub
 
     ''' <summary>A toolbar item (or menu item) of a form.</summary>
@@ -570,6 +577,29 @@ Public Class ServiciosTests
             Assert.Equal(1200.5, Valor("SELECT Mensualidad FROM MensualidadesOperarios WHERE NOperario='0001' AND Mes=" & Today.Month))
             VistaPrevia("lstMensualidadesOperarios", "ANA", "1200,5")
             Herramienta(f, "TotalOperariosToolStripMenuItem")
+        End Using
+    End Sub
+
+    ''' <summary>Job 96 with the hours taken from delivery notes: double-clicking a day of the grid lists the delivery
+    ''' notes of the operator's hours that day (dlgAlbaranesOperarios), a validated one in green.</summary>
+    <Fact>
+    Public Sub AlbaranesDeUnDiaEnElCuadrante()
+        HorasDeAlbaranes(True)
+        Dim Dia = New Date(Today.Year, Today.Month, 9)
+        Ejecuta("DELETE FROM Albaranes; INSERT INTO Albaranes (NAlbaran, Fecha, NCliente, Cliente, Validado) VALUES ('H1', '" & Dia.ToShortDateString & "', '000001', 'BAR PEPE', 1)")
+        Ejecuta("INSERT INTO HorasOperarios (NOperario, NAlbaran, Fecha, Cantidad, TipoHora) VALUES ('0001', 'H1', '" & Dia.ToShortDateString & "', 4, 0)")
+        Using f As New frmCuadranteHoras
+            f.Show()
+            Pulsar(f, "btnVer")
+            Dim Celda = Ctl(Of Label)(f, "t" & ((CInt(New Date(Today.Year, Today.Month, 1).DayOfWeek) + 6) Mod 7 + 9))
+            Assert.Equal("9", Celda.Tag)
+            Responder(Of dlgAlbaranesOperarios)(Sub(d)
+                                                    Dim Albaran = Ctl(Of ListView)(d, "Tabla").Items.Cast(Of ListViewItem).Single
+                                                    Assert.Equal({"H1", "BAR PEPE"}, {Albaran.Text, Albaran.SubItems(2).Text})
+                                                    Assert.Equal(Drawing.Color.PaleGreen, Albaran.BackColor)
+                                                    d.Close()
+                                                End Sub)
+            Llamar(f, "t1_DoubleClick", Celda, EventArgs.Empty)
         End Using
     End Sub
 
