@@ -170,6 +170,33 @@ Public Class ServiciosTests
         Assert.Equal({5.0, 2.0, 5.0, 3.0}, Articulos.Rows(1).ItemArray.Select(Function(v) CDbl(v)))
     End Sub
 
+    ''' <summary>Job 87: a new stock typed in and Cerrar asks before losing it (No keeps the window); Eliminar entradas de
+    ''' stock removes the stock locations of the chosen article only.</summary>
+    <Fact>
+    Public Sub StockSinGuardarPreguntadoYUbicacionEliminada()
+        Ejecuta("DELETE FROM StockUbicacion; INSERT INTO StockUbicacion (NAlmacen, NArticulo, nPasillo, hilera, altura, Cantidad) VALUES ('01', '1', 1, 1, 1, 5); INSERT INTO StockUbicacion (NAlmacen, NArticulo, nPasillo, hilera, altura, Cantidad) VALUES ('01', '2', 1, 1, 2, 5)")
+        Using Padre As New Form With {.IsMdiContainer = True}, f As New frmStock
+            Padre.Show()
+            f.MdiParent = Padre
+            f.Show()
+            Pulsar(f, "btnFiltrar")
+            Dim Tabla = Ctl(Of DataGridView)(f, "TablaArticulos")
+            Tabla.Rows(1).Cells("cNStockAct").Value = "9"
+            Esperar(Function() Elemento(f, "btnRegularizar").Enabled)
+            Contestar(DialogResult.No)
+            Herramienta(f, "btnCerrar")
+            Assert.True(f.Visible)
+
+            Tabla.ClearSelection()
+            Tabla.Rows(0).Selected = True
+            Contestar(DialogResult.Yes)
+            Herramienta(f, "btnEliminarTarifa")
+        End Using
+        Assert.Equal({"Los datos de las tablas han cambiado, ¿Desea salir sin guardar?", "Se van a eliminar los registros seleccionados de la tabla de stock de artículos,¿Desea Continuar?"}, Mensajes)
+        Assert.Equal("2", Consulta("SELECT NArticulo FROM StockUbicacion").Rows.Cast(Of DataRow).Single()(0))
+        Assert.Equal(5.0, Valor("SELECT Stock FROM Articulos WHERE NArticulo=2"))
+    End Sub
+
     ''' <summary>Job 88: a serial number found by part of it, its list printed, and deleted.</summary>
     <Fact>
     Public Sub NumeroDeSerieEncontradoImpresoYEliminado()
