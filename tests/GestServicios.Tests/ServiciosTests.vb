@@ -219,6 +219,23 @@ Public Class ServiciosTests
         Ejecuta("INSERT INTO NumerosSerie (NArticulo, NumSerie, MesesGarantia, NAlbaranSalida) VALUES ('2', 'TEN-7788', 12, 'A1')")
     End Sub
 
+    ''' <summary>Job 88: the context menu of a serial number opens the incoming delivery note it came in with.</summary>
+    <Fact>
+    Public Sub NumeroDeSerieAbreSuAlbaranDeEntrada()
+        Ejecuta("INSERT INTO NumerosSerie (NArticulo, NumSerie, MesesGarantia, NAlbaranEntrada) VALUES ('1', 'MAR-0002', 24, 'E1')")
+        ConVentanaPrincipal()
+        Using f As New dlgBuscadorNumsSerie
+            f.Show()
+            Ctl(Of CheckBox)(f, "chNumSerie").Checked = True
+            Ctl(Of TextBox)(f, "txtNumSerie").Text = "MAR-0002"
+            Pulsar(f, "btnFiltrar")
+            Ctl(Of DataGridView)(f, "dgConceptos").Rows(0).Selected = True
+            Herramienta(f, "VerFacturaToolStripMenuItem")
+        End Using
+        Ejecuta("DELETE FROM NumerosSerie WHERE NumSerie='MAR-0002'")
+        Assert.Equal("E1", Abierta(Of frmDetalleAlbaranEntrada)().NAlbaran)
+    End Sub
+
     ''' <summary>Job 89: the serial numbers of a ticket line (dlgNumerosSerie as the S/N cell of frmTPV opens it): one
     ''' picked from the article's stock in dlgBuscadorNumsSerie and accepted.</summary>
     <Fact>
