@@ -372,7 +372,7 @@ Public Class ServiciosTests
     End Sub
 
     ''' <summary>Job 92: a service call entered (Nuevo of frmAvisos, frmDetalleAviso) for a customer and an operator,
-    ''' its report printed, then set EN CURSO with Cambio Estado (dlgCambioEstadoAviso).</summary>
+    ''' validated, its report printed, then set EN CURSO with Cambio Estado (dlgCambioEstadoAviso).</summary>
     <Fact>
     Public Sub AvisoRegistradoImpresoYEnCurso()
         ConVentanaPrincipal()
@@ -384,6 +384,7 @@ Public Class ServiciosTests
                                               Ctl(Of TextBox)(d, "txtDescripcion").Text = "CALDERA NO ENCIENDE"
                                               Ctl(Of ComboBox)(d, "cbOperario").SelectedIndex = 1
                                               Herramienta(d, "btnGuardar")
+                                              Pulsar(d, "btnValidar")
                                               Herramienta(d, "btnImprimir")
                                               d.Close()
                                           End Sub)
@@ -397,8 +398,8 @@ Public Class ServiciosTests
                                                End Sub)
             Herramienta(f, "btnCambioEstado")
         End Using
-        Dim Aviso = Consulta("SELECT NAviso, Cliente, NOperario, Estado, FechaInicio FROM Avisos").Rows(0)
-        Assert.Equal({"BAR PEPE", "0001", "EN CURSO", Today.ToShortDateString}, {Aviso("Cliente"), Aviso("NOperario"), Aviso("Estado"), CDate(Aviso("FechaInicio")).ToShortDateString})
+        Dim Aviso = Consulta("SELECT NAviso, Cliente, NOperario, Estado, FechaInicio, Validado FROM Avisos").Rows(0)
+        Assert.Equal({"BAR PEPE", "0001", "EN CURSO", Today.ToShortDateString, "True"}, {Aviso("Cliente"), Aviso("NOperario"), Aviso("Estado"), CDate(Aviso("FechaInicio")).ToShortDateString, CStr(Aviso("Validado"))})
         Dim Parte = Ctl(Of Control)(Abierta(Of frmImprimir)(), "Impresora").Text
         Assert.Contains("Aviso", Parte)
         Assert.Contains(CStr(Aviso("NAviso")) & " | 000001 | BAR PEPE", Parte)
