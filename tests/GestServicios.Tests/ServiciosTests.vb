@@ -500,7 +500,7 @@ Public Class ServiciosTests
     End Sub
 
     ''' <summary>Job 94: a new repair (Nuevo of frmReparaciones) with a material line and a labour line, filled in
-    ''' from the article and the operator, saved, and its final report (Parte Final) shown.</summary>
+    ''' from the article and the operator, saved, and its report (Parte) and final report (Parte Final) shown.</summary>
     <Fact>
     Public Sub ReparacionConMaterialYManoDeObra()
         ConVentanaPrincipal()
@@ -527,11 +527,15 @@ Public Class ServiciosTests
         Dim Trabajo = Consulta("SELECT Cantidad, Referencia, Operario FROM DetalleReparacion2 WHERE NReparacion='" & Numero & "'").Rows(0)
         Assert.Equal({"2", "0001", "MANO DE OBRA"}, {CStr(CDbl(Trabajo(0))), Trabajo(1), Trabajo(2)})
 
+        Herramienta(r, "ImprimirParteInicioToolStripMenuItem")
         Herramienta(r, "ImprimirParteFinalToolStripMenuItem")
-        Dim Parte = Ctl(Of Control)(Abierta(Of frmImprimir)(), "Impresora").Text
-        Assert.Contains("ReparacionFinal", Parte)
-        Assert.Contains(Numero, Parte)
-        Assert.Contains("MARTILLO", Parte)
+        Dim Partes = ModuloComun.Principal.MdiChildren.OfType(Of frmImprimir).Select(Function(v) Ctl(Of Control)(v, "Impresora").Text).ToArray
+        Assert.Equal(2, Partes.Length)
+        Assert.StartsWith("Reparacion" & vbCrLf, Partes(0))
+        Assert.Contains("NO IMPRIME", Partes(0))
+        Assert.StartsWith("ReparacionFinal", Partes(1))
+        Assert.Contains(Numero, Partes(1))
+        Assert.Contains("MARTILLO", Partes(1))
     End Sub
 
     ''' <summary>Job 95: the repair settings (series of the delivery notes, clauses) saved on closing.</summary>
