@@ -550,7 +550,7 @@ Public Class frmDetalleAviso
     Private Sub NuevoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NuevoToolStripMenuItem.Click
         Dim albaran As New frmDetalleAlbaran
         Dim datostemp As DataSet
-        albaran.albaranReparacion = True
+        albaran.albaranAviso = True
         ' The client code is read from the saved row, not the text box, so unsaved edits are not
         ' passed on.
         ConsultaSQL("Select NCliente from Avisos Where NAviso='" & lbNAlbaran.Text & "'", datostemp)
@@ -558,7 +558,7 @@ Public Class frmDetalleAviso
             albaran.NCliente = ExtraeCampo(datostemp.Tables(0).Rows.Item(0).Item("NCliente"), "")
         End If
         albaran.NAviso = lbNAlbaran.Text
-        albaran.ClienteReparacion = txtCliente.Text
+        albaran.ClienteAviso = txtCliente.Text
         Principal.AbrirForm(albaran, "Nuevo Albarán")
     End Sub
 
