@@ -652,4 +652,30 @@ Public Class ServiciosTests
         End Using
     End Sub
 
+    ''' <summary>Job 96, tabs Entre Fechas and Mensual: the month's hours of each operator are calculated and each tab's
+    ''' list printed with Imprimir.</summary>
+    <Fact>
+    Public Sub HorasEntreFechasYMensualesImpresas()
+        Dim Mes = New Date(Today.Year, Today.Month, 1)
+        Ejecuta("INSERT INTO HorasOperarios (NOperario, NOrden, Fecha, Cantidad, TipoHora) VALUES ('0001', '26000001', '" & Mes.AddDays(8).ToShortDateString & "', 6, 0)")
+        Using f As New frmCuadranteHoras
+            f.Show()
+            Ctl(Of TabControl)(f, "TabControl1").SelectedIndex = 1
+            Ctl(Of DateTimePicker)(f, "dtDesde").Value = Mes
+            Ctl(Of DateTimePicker)(f, "dtHasta").Value = Mes.AddMonths(1).AddDays(-1)
+            Pulsar(f, "btnCalcular")
+            Dim Fila = Ctl(Of ListView)(f, "Tabla").Items.Cast(Of ListViewItem).Single
+            Assert.Equal({"0001", "ANA", "6"}, {Fila.Text, Fila.SubItems(1).Text, Fila.SubItems(8).Text})
+            VistaPrevia("lstHoras", "ANA")
+            Herramienta(f, "btnImprimir")
+
+            Ctl(Of TabControl)(f, "TabControl1").SelectedIndex = 2
+            Pulsar(f, "Button1")
+            Fila = Ctl(Of ListView)(f, "Tabla2").Items.Cast(Of ListViewItem).Single
+            Assert.Equal({"6", "-6"}, {Fila.SubItems(9).Text, Fila.SubItems(10).Text})
+            VistaPrevia("lstHoras", "ANA", "-6")
+            Herramienta(f, "btnImprimir")
+        End Using
+    End Sub
+
 End Class
