@@ -593,7 +593,7 @@ Public Class ServiciosTests
 
     ''' <summary>Job 96: in this month's grid, day 3 of an absence (stored with no hours) is marked, and its buttons
     ''' show the absence as 8 hours (dlgMostrarAusencia) and the day's hours per order (dlgOrdenesOperarios); the
-    ''' month's salary is saved and printed in the operators' totals.</summary>
+    ''' month's salary is saved and printed in the operators' totals and in the breakdown with each day's orders.</summary>
     <Fact>
     Public Sub AusenciaOrdenesYSalarioDelMesEnElCuadrante()
         Dim Mes = New Date(Today.Year, Today.Month, 1)
@@ -626,6 +626,8 @@ Public Class ServiciosTests
             Assert.Equal(1200.5, Valor("SELECT Mensualidad FROM MensualidadesOperarios WHERE NOperario='0001' AND Mes=" & Today.Month))
             VistaPrevia("lstMensualidadesOperarios", "ANA", "1200,5")
             Herramienta(f, "TotalOperariosToolStripMenuItem")
+            VistaPrevia("DesgloseHorasOrdenes", "26000001", "1200,5")
+            Herramienta(f, "IncluyendoOrdenesToolStripMenuItem")
         End Using
     End Sub
 
