@@ -57,7 +57,7 @@ Public Class frmReparaciones
 
             For a = 0 To Tabla.Items.Count - 1
                 Tabla.Items(a).Selected = False
-                If Tabla.Items(a).Text = frmB.Codigo Then
+                If Tabla.Items(a).SubItems(1).Text = frmB.Codigo Then
                     Tabla.Items(a).Selected = True
                     Tabla.EnsureVisible(a)
                     Tabla.Focus()

@@ -464,7 +464,8 @@ Public Class ServiciosTests
     End Sub
 
     ''' <summary>Job 93: two repairs of two customers are refused a delivery note together; the internal delivery note of
-    ''' one (Albaranes internos ▸ Ver Albaranes, frmAlbaranesReparacion) is archived, and the other repair is archived.</summary>
+    ''' one (Albaranes internos ▸ Ver Albaranes, frmAlbaranesReparacion) is archived, and the other repair is archived,
+    ''' then found with Buscar in the archived list.</summary>
     <Fact>
     Public Sub ReparacionesConSusAlbaranesArchivadas()
         Ejecuta("INSERT INTO Reparaciones (NReparacion, FechaInicio, Estado, NCliente, Cliente) VALUES ('A260001', '01/12/2026', 'PENDIENTE', '000001', 'BAR PEPE')")
@@ -489,12 +490,22 @@ Public Class ServiciosTests
         Albaran.Selected = True
         Contestar(DialogResult.Yes)
         Herramienta(Albaranes, "btnArchivar")
+        Herramienta(Albaranes, "btnCerrar")
 
         Fila("A260001").Selected = False
         Fila("A260002").Selected = True
         Contestar(DialogResult.Yes)
         Herramienta(f, "btnArchivar")
         Assert.Equal("A260001", Tabla.Items.Cast(Of ListViewItem).Single.SubItems(1).Text)
+        Responder(Of dlgBuscador)(Sub(b)
+                                      Ctl(Of TextBox)(b, "txtCodigo").Text = "A260002"
+                                      Esperar(Function() Ctl(Of ListView)(b, "Tabla").Items.Count = 1)
+                                      Ctl(Of ListView)(b, "Tabla").Items(0).Selected = True
+                                      Pulsar(b, "btnAceptar")
+                                  End Sub)
+        Herramienta(f, "btnBuscarAlbaran")
+        Assert.Equal("A260002", Tabla.SelectedItems.Cast(Of ListViewItem).Single.SubItems(1).Text)
+        Assert.Equal("Reparaciones Archivados", f.Text)
         Assert.True(CBool(Consulta("SELECT Archivado FROM Albaranes WHERE NAlbaran='R1'").Rows(0)(0)))
         Assert.True(CBool(Consulta("SELECT Archivado FROM Reparaciones WHERE NReparacion='A260002'").Rows(0)(0)))
     End Sub
