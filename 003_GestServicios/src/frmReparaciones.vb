@@ -554,7 +554,7 @@ Public Class frmReparaciones
         Filtrar()
 
         For a = 0 To Tabla.Items.Count - 1
-            If Tabla.Items(a).Text = NReparacion Then
+            If Tabla.Items(a).SubItems(1).Text = NReparacion Then
                 Tabla.Items(a).Selected = True
                 Tabla.EnsureVisible(a)
             End If

@@ -510,6 +510,25 @@ Public Class ServiciosTests
         Assert.True(CBool(Consulta("SELECT Archivado FROM Reparaciones WHERE NReparacion='A260002'").Rows(0)(0)))
     End Sub
 
+    ''' <summary>Job 93: Ver opens the chosen repair in its tab with its data; back in the list, the reloaded list
+    ''' selects it again.</summary>
+    <Fact>
+    Public Sub ReparacionVistaYElegidaAlVolver()
+        Ejecuta("INSERT INTO Reparaciones (NReparacion, FechaInicio, Estado, NCliente, Cliente, Descripcion) VALUES ('A260001', '01/12/2026', 'PENDIENTE', '000001', 'BAR PEPE', 'NO ENCIENDE')")
+        ConVentanaPrincipal()
+        Dim f As New frmReparaciones
+        ModuloComun.Principal.AbrirForm(f, "Reparaciones")
+        Dim Tabla = Ctl(Of ListView)(f, "Tabla")
+        Esperar(Function() Tabla.Items.Count = 1)
+        Tabla.Items(0).Selected = True
+        Herramienta(f, "btnVer")
+        Assert.Equal("NO ENCIENDE", Ctl(Of TextBox)(Abierta(Of frmDetalleReparacion)(), "txtDescripcion").Text)
+        Tabla.SelectedItems.Clear()
+        f.Activate()
+        Esperar(Function() Tabla.SelectedItems.Count = 1)
+        Assert.Equal("A260001", Tabla.SelectedItems(0).SubItems(1).Text)
+    End Sub
+
     ''' <summary>Job 94: a new repair (Nuevo of frmReparaciones) with a material line and a labour line, filled in
     ''' from the article and the operator, saved, and its report (Parte) and final report (Parte Final) shown.</summary>
     <Fact>
