@@ -906,7 +906,7 @@ Public Class frmReparaciones
             Dim frm As New frmAlbaranesReparacion
             frm.nOrden = Tabla.SelectedItems(0).SubItems(1).Text
             frm.Owner = Me
-            frm.Orden = Tabla.SelectedItems(0).SubItems(0).Text
+            frm.Orden = Tabla.SelectedItems(0).SubItems(1).Text
             frm.Cliente = Tabla.SelectedItems(0).SubItems(4).Text
             Call Principal.AbrirForm(frm, "Albaranes de la Reparación " & Tabla.SelectedItems(0).SubItems(1).Text)
         Else

@@ -485,6 +485,7 @@ Public Class ServiciosTests
         Fila("A260002").Selected = False
         Herramienta(f, "VerAlbaranesToolStripMenuItem")
         Dim Albaranes = Abierta(Of frmAlbaranesReparacion)()
+        Assert.Equal({"A260001", "BAR PEPE"}, {Albaranes.Orden, Albaranes.Cliente})
         Dim Albaran = Ctl(Of ListView)(Albaranes, "tabla3").Items.Cast(Of ListViewItem).Single
         Assert.Equal("R1", Albaran.Text)
         Albaran.Selected = True
