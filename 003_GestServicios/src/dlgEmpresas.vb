@@ -736,7 +736,7 @@ Public Class dlgEmpresas
                 End If
                 Principal.Text = NombreEmpresa
 
-                Principal.lbStatus.Text = NombreEmpresa
+                CType(Principal, frmPrincipal).lbStatus.Text = NombreEmpresa
 
                 Me.Close()
 
