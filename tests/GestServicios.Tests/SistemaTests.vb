@@ -142,7 +142,8 @@ Public Class SistemaTests
                 Dim boton = CType(f.AcceptButton, Button)
                 If respuesta.Key IsNot Nothing Then boton = f.Controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = respuesta.Value)
                 boton.PerformClick()
-            ElseIf Usuario.ContainsKey(f.GetType()) Then
+            ElseIf Usuario.ContainsKey(f.GetType()) AndAlso CBool(GetType(Form).GetField("shown_raised", Privado).GetValue(f)) Then
+                ' Once shown (Mono's mark), so that the user acts after the window's Load, as a person does.
                 Atendidas.Add(f)
                 Dim accion = Usuario(f.GetType())
                 Dim cerrada = False
@@ -460,24 +461,27 @@ Public Class SistemaTests
     End Sub
 
     <Fact>
-    Public Sub ElCodigoDeBarrasLeidoCargaSuArticulo()
+    Public Sub ElCodigoDeBarrasLeidoBuscaSuArticulo()
         ' Job 22: what the scanner sent (DatosEscaner, filled by the main window's serial port) is read by the open
-        ' articles window, which loads the article of that barcode; a barcode of no article loads nothing.
+        ' article search (it opens with the articles window), which finds the article of that barcode; a barcode of
+        ' no article finds none.
         Ejecutar("INSERT INTO CodigosBarras (NArticulo,CodigoBarras) VALUES ('1','8400000000017')")
         Ejecutar("INSERT INTO CodigosBarras (NArticulo,CodigoBarras) VALUES ('2','8400000000024')")
+        Dim hallados As New List(Of String)
         Try
             Entrar()
-            ' The articles window opens with its search: the user closes it.
-            Usuario(GetType(dlgBuscarArticulo)) = Sub(f) Buscar(Of Button)(f, "btnCancelar").PerformClick()
+            Usuario(GetType(dlgBuscarArticulo)) = Sub(f)
+                                                      Dim tabla = Buscar(Of ListView)(f, "Tabla")
+                                                      For Each leido In {"8400000000017", "8400000000024", "8400000000999"}
+                                                          DatosEscaner = leido
+                                                          Esperar(Function() DatosEscaner = "", 10)
+                                                          hallados.Add(String.Join(",", tabla.Items.Cast(Of ListViewItem).Select(Function(i) i.Text)))
+                                                      Next
+                                                      Buscar(Of Button)(f, "btnCancelar").PerformClick()
+                                                  End Sub
             AbrirMenu("Artículos")
-            Dim articulos = Principal.MdiChildren.OfType(Of frmArticulos).Single()
-            Dim codigo = Buscar(Of Control)(articulos, "lbCodigo")
-            For Each par In {({"8400000000017", "1"}), ({"8400000000024", "2"}), ({"8400000000999", "2"})}
-                DatosEscaner = par(0)
-                Esperar(Function() DatosEscaner = "", 10)
-                Assert.Equal("", DatosEscaner)
-                Assert.Equal(par(1), codigo.Text)
-            Next
+
+            Assert.Equal({"1", "2", ""}, hallados)
         Finally
             Ejecutar("DELETE CodigosBarras WHERE CodigoBarras IN ('8400000000017','8400000000024')")
         End Try
