@@ -579,6 +579,12 @@ Public Class SistemaTests
         Private ReadOnly Proceso As Process
 
         Public Sub New(ByVal inicio As String())
+            Try
+                Using c As New TcpClient("127.0.0.1", 3306)
+                End Using
+                Throw New InvalidOperationException("Another MySQL server holds port 3306")
+            Catch ex As SocketException
+            End Try
             Directory.CreateDirectory(Carpeta)
             File.WriteAllLines(Path.Combine(Carpeta, "inicio.sql"), inicio.Select(Function(l) l & ";"))
             Dim instalar As New ProcessStartInfo("mariadb-install-db", "--no-defaults --user=root --auth-root-authentication-method=normal --datadir=" & Carpeta & "/datos")
@@ -598,6 +604,7 @@ Public Class SistemaTests
                     End Using
                     Exit Do
                 Catch ex As SocketException
+                    If Proceso.HasExited Then Throw New InvalidOperationException("mariadbd: " & File.ReadAllText(Path.Combine(Carpeta, "error.log")))
                     If Now > limite Then Throw
                     Threading.Thread.Sleep(200)
                 End Try
