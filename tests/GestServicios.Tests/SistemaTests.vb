@@ -55,7 +55,12 @@ Public Class SistemaTests
 
     ''' <summary>Leaving the program (it asks first) and the files it leaves beside itself.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
-        If Principal IsNot Nothing AndAlso Not Principal.IsDisposed Then Principal.Close()
+        If Principal IsNot Nothing Then
+            If Not Principal.IsDisposed Then Principal.Close()
+            ' A reminder's balloon is a window of the reminder thread (Mono); left to the finalizer, the notify icon
+            ' closes it again when it is gone and ends the run.
+            GC.SuppressFinalize(Campo(Principal, "_NotifyIcon1"))
+        End If
         Respuestas.Dispose()
         For Each archivo In {"conexiones.xml", "ConfigTpv.xml", "ConfigEscaner.xml", "EstadoControles.xml", "datosTienda.xml", "ActuBD.sql"}
             File.Delete(Path.Combine(Application.StartupPath, archivo))
