@@ -526,6 +526,50 @@ Public Class SistemaTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub LaBaseDelTPVSincronizadoSePideSiNoSeAlcanza()
+        ' Job 23, the TPV's database: with the TPV synchronized, the start opens its connection window when the
+        ' database of the registry can't be reached, filled with what failed. The same data is refused again; the
+        ' right database is kept in the registry and is the TPV's from then on.
+        ' The key as the program names it, written at once: Mono keeps one copy a name, which the program's Close ends.
+        Dim Clave = Function() Microsoft.Win32.Registry.LocalMachine.CreateSubKey("SOFTWARE\\Quavoria Technology\\GestServicios\\SQL")
+        Dim antes As Dictionary(Of String, Object)
+        With Clave()
+            antes = .GetValueNames().ToDictionary(Function(n) n, Function(n) .GetValue(n))
+            .SetValue("ServidorTPV", "(local)\QUAVORIA")
+            .SetValue("baseTPV", "TPVTienda")
+            .Flush()
+        End With
+        Dim vistas As New List(Of String)
+        Usuario(GetType(dlgConfigSQLTPV)) = Sub(f)
+                                                vistas.Add(Buscar(Of TextBox)(f, "txtServidor").Text & " " & Buscar(Of TextBox)(f, "txtBaseDatos").Text)
+                                                Buscar(Of Button)(f, "btnAceptar").PerformClick()
+                                                Buscar(Of TextBox)(f, "txtBaseDatos").Text = "GestServicios"
+                                                Buscar(Of Button)(f, "btnAceptar").PerformClick()
+                                            End Sub
+        sincroTPV = True
+        Try
+            Entrar()
+            SinErrores()
+
+            Assert.Equal({"(local)\QUAVORIA TPVTienda"}, vistas)
+            Assert.Equal(2, Mensajes.Where(Function(m) m.StartsWith("No se ha podido acceder a la base de datos")).Count)
+            Assert.Equal("GestServicios", Clave().GetValue("baseTPV"))
+            Assert.Equal("GestServicios", DataBaseTPV)
+        Finally
+            sincroTPV = False
+            With Clave()
+                For Each nombre In {"ServidorTPV", "baseTPV", "UsuarioTPV", "ContraseñaTPV"}
+                    .DeleteValue(nombre, False)
+                Next
+                For Each valor In antes
+                    .SetValue(valor.Key, valor.Value)
+                Next
+                .Flush()
+            End With
+        End Try
+    End Sub
+
     ''' <summary>A plain HTTP proxy on this machine: answers GET http://host/path with the file of that path, or 404.</summary>
     Private Class ServidorHttp
         Implements IDisposable
