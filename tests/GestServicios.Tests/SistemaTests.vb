@@ -394,13 +394,18 @@ Public Class SistemaTests
     <Fact>
     Public Sub SinElServidorDelDistribuidorElCatalogoNoSeActualizaYSeDesbloquea()
         ' Job 19, the update thread of the full editions 3 and 4 (called here as the main window starts it): the lock
-        ' of another computer is respected; on this one the lock is taken and, with the distributor's server out
-        ' of reach, given back.
+        ' of another computer is respected, and this one's too when the user says so; with no lock the lock is taken
+        ' and, with the distributor's server out of reach, given back.
         Entrar()
-        Ejecutar("DELETE BloqueoActu")
-        Ejecutar("INSERT INTO BloqueoActu (Bloqueo,IP) VALUES (1,'otro equipo')")
-        Invocar(Principal, "CompruebaActualizaciones")
-        Assert.Equal({True}, Consulta("SELECT Bloqueo FROM BloqueoActu WHERE IP='otro equipo'").Rows.Cast(Of DataRow).Select(Function(r) CBool(r(0))).ToArray())
+        Dim esteEquipo = Dns.GetHostByName(Dns.GetHostName()).AddressList(0).ToString
+        Botones("El proceso de actualización se bloqueó en este equipo") = "No"
+        For Each equipo In {"otro equipo", esteEquipo}
+            Ejecutar("DELETE BloqueoActu")
+            Ejecutar("INSERT INTO BloqueoActu (Bloqueo,IP) VALUES (1,'" & equipo & "')")
+            Invocar(Principal, "CompruebaActualizaciones")
+            Assert.Equal({True}, Consulta("SELECT Bloqueo FROM BloqueoActu WHERE IP='" & equipo & "'").Rows.Cast(Of DataRow).Select(Function(r) CBool(r(0))).ToArray())
+        Next
+        Assert.Single(Mensajes, Function(m) m.StartsWith("El proceso de actualización se bloqueó en este equipo"))
 
         Ejecutar("DELETE BloqueoActu")
         Invocar(Principal, "CompruebaActualizaciones")
