@@ -197,9 +197,9 @@ Partial Public Class frmDetallePedido
         ConsultaSQL("SELECT * FROM Articulos WHERE NArticulo='" & Replace(NArticulo, "'", "''") & "'", DatosArticulos)
 
         If DatosArticulos.Tables(0).Rows.Count > 0 Then
-            Dim NFamilia As String = ExtraeCampo(DatosArticulos.Tables(0).Rows(0).Item("NFamilia"), DatosArticulos)
-            Dim NSubfamilia As String = ExtraeCampo(DatosArticulos.Tables(0).Rows(0).Item("NSubfamilia"), DatosArticulos)
-            Dim NGrupo As String = ExtraeCampo(DatosArticulos.Tables(0).Rows(0).Item("NGrupo"), DatosArticulos)
+            Dim NFamilia As String = ExtraeCampo(DatosArticulos.Tables(0).Rows(0).Item("NFamilia"), "")
+            Dim NSubfamilia As String = ExtraeCampo(DatosArticulos.Tables(0).Rows(0).Item("NSubfamilia"), "")
+            Dim NGrupo As String = ExtraeCampo(DatosArticulos.Tables(0).Rows(0).Item("NGrupo"), "")
             Return CDbl(ExtraeCampo(DatosArticulos.Tables(0).Rows(0).Item("Precio"), 0))
         End If
 
@@ -222,9 +222,9 @@ Partial Public Class frmDetallePedido
 
         ConsultaSQL("SELECT * FROM Articulos WHERE NArticulo='" & Replace(NArticulo, "'", "''") & "'", DatosArticulos)
 
-        Dim NFamilia As String = ExtraeCampo(DatosArticulos.Tables(0).Rows(0).Item("NFamilia"), DatosArticulos)
-        Dim NSubfamilia As String = ExtraeCampo(DatosArticulos.Tables(0).Rows(0).Item("NSubfamilia"), DatosArticulos)
-        Dim NGrupo As String = ExtraeCampo(DatosArticulos.Tables(0).Rows(0).Item("NGrupo"), DatosArticulos)
+        Dim NFamilia As String = ExtraeCampo(DatosArticulos.Tables(0).Rows(0).Item("NFamilia"), "")
+        Dim NSubfamilia As String = ExtraeCampo(DatosArticulos.Tables(0).Rows(0).Item("NSubfamilia"), "")
+        Dim NGrupo As String = ExtraeCampo(DatosArticulos.Tables(0).Rows(0).Item("NGrupo"), "")
 
 
     End Function

@@ -468,9 +468,9 @@ Partial Public Class frmDetallePresupuesto
 
         If DatosArt.Tables(0).Rows.Count > 0 Then
 
-            NFamilia = ExtraeCampo(DatosArt.Tables(0).Rows(0)("NFamilia"), DatosArt)
-            NSubfamilia = ExtraeCampo(DatosArt.Tables(0).Rows(0)("NSubfamilia"), DatosArt)
-            NGrupo = ExtraeCampo(DatosArt.Tables(0).Rows(0)("NGrupo"), DatosArt)
+            NFamilia = ExtraeCampo(DatosArt.Tables(0).Rows(0)("NFamilia"), "")
+            NSubfamilia = ExtraeCampo(DatosArt.Tables(0).Rows(0)("NSubfamilia"), "")
+            NGrupo = ExtraeCampo(DatosArt.Tables(0).Rows(0)("NGrupo"), "")
 
             Precio = ExtraeCampo(DatosArt.Tables(0).Rows(0)("Precio"), 0)
 
@@ -509,9 +509,9 @@ Partial Public Class frmDetallePresupuesto
 
         ConsultaSQL("SELECT * FROM Articulos WHERE NArticulo='" & TextoSQL(NArticulo) & "'", DatosArt)
 
-        NFamilia = ExtraeCampo(DatosArt.Tables(0).Rows(0)("NFamilia"), DatosArt)
-        NSubfamilia = ExtraeCampo(DatosArt.Tables(0).Rows(0)("NSubfamilia"), DatosArt)
-        NGrupo = ExtraeCampo(DatosArt.Tables(0).Rows(0)("NGrupo"), DatosArt)
+        NFamilia = ExtraeCampo(DatosArt.Tables(0).Rows(0)("NFamilia"), "")
+        NSubfamilia = ExtraeCampo(DatosArt.Tables(0).Rows(0)("NSubfamilia"), "")
+        NGrupo = ExtraeCampo(DatosArt.Tables(0).Rows(0)("NGrupo"), "")
 
         Return Descuento
 

@@ -1,0 +1,119 @@
+Imports System.IO
+Imports System.Windows.Forms
+Imports Xunit
+Imports GestServicios
+
+''' <summary>Sales (jobs 59-76): quotes, customer orders, delivery notes, invoices, the Facturae file, due dates,
+''' collections and remittances, in the demo edition, on a database made by ActuBD.sql in the SQL Server stand-in.
+''' Reports are read from the viewer of the report stand-in (frmImprimir), Word documents from the Word stand-in.</summary>
+Public Class VentasTests
+    Inherits PruebaDeVentanas
+
+    Private Shared Sembrada As Boolean
+    Private ReadOnly Carpeta As String = Path.Combine(Path.GetTempPath(), "ventas" & Guid.NewGuid.ToString("N"))
+    Private ReadOnly Informes As New List(Of String)
+
+    Public Sub New()
+        MyBase.New("VentasPruebas")
+        If Not Sembrada Then Sembrar() : Sembrada = True
+        For Each t In {"Presupuestos", "DetallePresupuesto", "DetallePresupuesto2", "PartidasPresupuesto", "ClausulasPresupuesto",
+                       "Pedidos", "DetallePedido", "Albaranes", "DetalleAlbaran", "DetalleAlbaran2", "Facturas", "DetalleFactura",
+                       "IvaFactura", "VencimientosFacturas"}
+            Ejecuta("DELETE FROM " & t)
+        Next
+        Directory.CreateDirectory(Carpeta)
+        ModuloComun.VersionDemostrativa = True
+        ' No permission is granted but deleting delivery notes (the demo group's other rights don't change these jobs).
+        ModuloComun.DatosPermisos = New DataTable
+        ModuloComun.DatosPermisos.Columns.Add("ID")
+        ModuloComun.DatosPermisos.Columns.Add("Nombre")
+        ModuloComun.DatosPermisos.Columns.Add("Valor", GetType(Boolean))
+        ModuloComun.DatosPermisos.Rows.Add("11", "ALBARANES CLIENTES", True)
+        ModuloComun.DatosSubpermisos = New DataTable
+        ModuloComun.DatosSubpermisos.Columns.Add("IdPermiso")
+        ModuloComun.DatosSubpermisos.Columns.Add("Nombre")
+        ModuloComun.DatosSubpermisos.Columns.Add("Valor", GetType(Boolean))
+        ModuloComun.DatosSubpermisos.Rows.Add("11", "ELIMINAR", True)
+    End Sub
+
+    Public Overrides Sub Dispose()
+        MyBase.Dispose()
+        Directory.Delete(Carpeta, True)
+    End Sub
+
+    ''' <summary>A tax type, a customer, two articles and the series.</summary>
+    Private Sub Sembrar()
+        Ejecuta("INSERT INTO TiposIVA (NIVA, Nombre, Valor, ValorRecargo, Predefinido) VALUES ('01', 'IVA 21%', 21, 0, 1)")
+        Ejecuta("INSERT INTO Clientes (NCliente, Nombre, NIF, Direccion, CPostal, Poblacion, Provincia, NIVA) VALUES ('000001', 'BAR PEPE', '12345678Z', 'C/ Mayor 1', '28001', 'Madrid', 'Madrid', '01')")
+        Ejecuta("INSERT INTO Articulos (NArticulo, Nombre, Referencia, Precio, CosteSinIVA, NIVA, TipoIVAVenta, Stock) VALUES (1, 'MARTILLO', 'MAR', 10, 6, '01', '01', 10)")
+        Ejecuta("INSERT INTO Articulos (NArticulo, Nombre, Referencia, Precio, CosteSinIVA, NIVA, TipoIVAVenta, Stock) VALUES (2, 'TENAZAS', 'TEN', 5, 3, '01', '01', 10)")
+        Ejecuta("INSERT INTO SeriesAlbaranes (Serie) VALUES ('A')")
+        Ejecuta("INSERT INTO SeriesFacturas (Serie) VALUES ('A')")
+    End Sub
+
+    ''' <summary>Types the text into a cell of the grid as a user does: the cell's editor opens, takes the text and
+    ''' closes (CellEndEdit).</summary>
+    Private Shared Sub Escribir(ByVal dg As DataGridView, ByVal Fila As Integer, ByVal Columna As String, ByVal Texto As String)
+        ' The grid's tab is brought to the front first, as the user does to see it.
+        Dim Padre As Control = dg
+        Do Until Padre Is Nothing
+            If TypeOf Padre Is TabPage Then CType(Padre.Parent, TabControl).SelectedTab = Padre
+            Padre = Padre.Parent
+        Loop
+        dg.CurrentCell = dg.Rows(Fila).Cells(Columna)
+        dg.BeginEdit(True)
+        dg.EditingControl.Text = Texto
+        dg.EndEdit()
+    End Sub
+
+    ''' <summary>The customer typed into txtNCliente and Enter pressed.</summary>
+    Private Shared Sub Cliente(ByVal f As Form, ByVal Codigo As String)
+        Dim txt = Ctl(Of TextBox)(f, "txtNCliente")
+        txt.Text = Codigo
+        Llamar(f, "txtNCliente_KeyDown", txt, New KeyEventArgs(Keys.Return))
+    End Sub
+
+    Private Shared Sub Boton(ByVal f As Form, ByVal Nombre As String)
+        CType(f.GetType.GetProperty(Nombre, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), ToolStripItem).PerformClick()
+    End Sub
+
+    ''' <summary>The next report shown in frmImprimir: its text is kept in Informes.</summary>
+    Private Sub VerInforme()
+        Responder(Of frmImprimir)(Sub(v)
+                                      Informes.Add(v.Controls("Impresora").Text)
+                                      v.Close()
+                                  End Sub)
+    End Sub
+
+    ''' <summary>Job 60: a quote for the customer with two material lines (the second with a 10 % discount) and
+    ''' 21 % VAT is saved with its lines and totals.</summary>
+    <Fact>
+    Public Sub PresupuestoConDosLineas()
+        Using p As New frmDetallePresupuesto
+            p.Show()
+            Cliente(p, "000001")
+            Ctl(Of CheckBox)(p, "chValorado").Checked = True
+            Dim dg = Ctl(Of DataGridView)(p, "dgMateriales")
+            Escribir(dg, 0, "cCantidadMaterial", "2")
+            Escribir(dg, 0, "cReferenciaMaterial", "MAR")
+            Escribir(dg, 1, "cCantidadMaterial", "3")
+            Escribir(dg, 1, "cConceptoMaterial", "Cable de red")
+            Escribir(dg, 1, "cPrecioMaterial", "1,5")
+            Escribir(dg, 1, "cDtoMaterial", "10")
+            Ctl(Of ComboBox)(p, "cbTipoIVA").Text = "IVA 21%"
+            Contestar(DialogResult.Yes)
+            Boton(p, "btnGuardar")
+        End Using
+        Dim cab = Consulta("SELECT NCliente, BaseImponible, ImporteIVA, Total, Estado FROM Presupuestos")
+        Assert.Equal(1, cab.Rows.Count)
+        Assert.Equal(24.05, CDbl(cab.Rows(0)("BaseImponible")), 2)
+        Assert.Equal(5.05, CDbl(cab.Rows(0)("ImporteIVA")), 2)
+        Assert.Equal(29.1, CDbl(cab.Rows(0)("Total")), 2)
+        Dim lineas = Consulta("SELECT NArticulo, Concepto, Cantidad, Importe FROM DetallePresupuesto ORDER BY NConcepto")
+        Assert.Equal(2, lineas.Rows.Count)
+        Assert.Equal("MARTILLO", lineas.Rows(0)("Concepto"))
+        Assert.Equal(20.0, CDbl(lineas.Rows(0)("Importe")), 2)
+        Assert.Equal(4.05, CDbl(lineas.Rows(1)("Importe")), 2)
+    End Sub
+
+End Class
