@@ -77,6 +77,35 @@ Public Class VentasTests
         CType(f.GetType.GetProperty(Nombre, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), ToolStripItem).PerformClick()
     End Sub
 
+    ''' <summary>Lets the form's timers run (the lists reload from a timer once shown).</summary>
+    Private Shared Sub Esperar(Optional ByVal Milisegundos As Integer = 700)
+        Dim Fin = Now.AddMilliseconds(Milisegundos)
+        Do While Now < Fin
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+    End Sub
+
+    ''' <summary>A list window shown and activated, as the main window does when it opens it (the list loads on
+    ''' activation, from a timer).</summary>
+    Private Shared Sub Abrir(ByVal f As Form)
+        f.Show()
+        Llamar(f, "OnActivated", EventArgs.Empty)
+        Esperar()
+    End Sub
+
+    Private Shared Sub Seleccionar(ByVal Lista As ListView, ByVal Texto As String)
+        For Each Elemento As ListViewItem In Lista.Items
+            Elemento.Selected = (Elemento.Text = Texto)
+        Next
+    End Sub
+
+    ''' <summary>A saved quote: a material line and a labour line.</summary>
+    Private Sub PresupuestoGuardado()
+        Ejecuta("INSERT INTO Presupuestos (NPresupuesto, Estado, Fecha, NCliente, Cliente, Valorado, BaseImponible, TipoIVA, ImporteIVA, Total) VALUES ('260001', 'PENDIENTE', '01/03/2026', '000001', 'BAR PEPE', 1, 50, '01', 10.5, 60.5)")
+        Ejecuta("INSERT INTO DetallePresupuesto (NPresupuesto, NConcepto, Cantidad, NArticulo, Referencia, Concepto, Dto, Precio, Importe) VALUES ('260001', 0, 2, '1', 'MAR', 'MARTILLO', 0, 10, 20)")
+        Ejecuta("INSERT INTO DetallePresupuesto2 (NPresupuesto, NConcepto, Cantidad, Operario, Precio, Importe) VALUES ('260001', 0, 1, 'Montaje', 30, 30)")
+    End Sub
     ''' <summary>The next report shown in frmImprimir: its text is kept in Informes.</summary>
     Private Sub VerInforme()
         Responder(Of frmImprimir)(Sub(v)
@@ -116,4 +145,86 @@ Public Class VentasTests
         Assert.Equal(4.05, CDbl(lineas.Rows(1)("Importe")), 2)
     End Sub
 
+
+    ''' <summary>Job 59: in the list the quote is accepted (Estado), archived, and deleted with its lines.</summary>
+    <Fact>
+    Public Sub PresupuestoAceptadoArchivadoYEliminado()
+        PresupuestoGuardado()
+        Using l As New frmPresupuestos
+            Abrir(l)
+            Dim Tabla = Ctl(Of ListView)(l, "Tabla")
+            Seleccionar(Tabla, "260001")
+            Contestar(DialogResult.Yes)
+            Boton(l, "AceptadoToolStripMenuItem")
+            Assert.Equal("ACEPTADO", Consulta("SELECT Estado FROM Presupuestos").Rows(0)(0))
+            Assert.Equal(Today, CDate(Consulta("SELECT FechaRespuesta FROM Presupuestos").Rows(0)(0)))
+            Seleccionar(Tabla, "260001")
+            Contestar(DialogResult.Yes)
+            Boton(l, "btnArchivar")
+            Assert.True(CBool(Consulta("SELECT Archivado FROM Presupuestos").Rows(0)(0)))
+            Assert.Equal(0, Tabla.Items.Count)
+            Pulsar(l, "btnArchivado")
+            Pulsar(l, "btnFiltrar")
+            Seleccionar(Tabla, "260001")
+            Contestar(DialogResult.Yes)
+            Boton(l, "btnEliminar")
+        End Using
+        Assert.Equal(0, Consulta("SELECT * FROM Presupuestos").Rows.Count)
+        Assert.Equal(0, Consulta("SELECT * FROM DetallePresupuesto2").Rows.Count)
+    End Sub
+
+    ''' <summary>Job 61: the quote's summary and its main part (materials, then labour) are shown by the report stand-in
+    ''' with the lines.</summary>
+    <Fact>
+    Public Sub PresupuestoImpreso()
+        PresupuestoGuardado()
+        Using p As New frmDetallePresupuesto With {.NPresupuesto = "260001"}
+            p.Show()
+            VerInforme()
+            Boton(p, "ResumenValoraciónToolStripMenuItem")
+            VerInforme()
+            VerInforme()
+            Boton(p, "PartidaPrincipalToolStripMenuItem")
+        End Using
+        Assert.Equal(3, Informes.Count)
+        Assert.Contains("Partida Principal | 30 | 20", Informes(0))
+        Assert.Contains("60,5 | 50 | 01 | 10,5", Informes(0))
+        Assert.Contains("2 |  | MAR | MARTILLO | 0 | 10 | 20", Informes(1))
+        Assert.Contains("1 |  | Montaje | 30 | 30", Informes(2))
+    End Sub
+
+    ''' <summary>Job 62: Generar Word fills the template's marks in the Word stand-in; Ver Word in the list opens the document
+    ''' kept in the quotes' folder.</summary>
+    <Fact>
+    Public Sub PresupuestoEnWord()
+        PresupuestoGuardado()
+        ' The template beside the program.
+        Dim Plantilla = Path.Combine(Application.StartupPath, "Presupuesto.dot")
+        If Not File.Exists(Plantilla) Then File.Copy(Path.Combine(Path.GetDirectoryName(GetType(ModuloComun).Assembly.Location), "Presupuesto.dot"), Plantilla)
+        Using p As New frmDetallePresupuesto With {.NPresupuesto = "260001"}
+            p.Show()
+            Boton(p, "btnGenerarWord")
+        End Using
+        Dim Word = Application.OpenForms.Cast(Of Form).First(Function(f) f.Text.EndsWith(" - Word"))
+        Dim Texto = Word.Controls(0).Text
+        Word.Close()
+        Assert.Contains("1 de Marzo de 2026", Texto)
+        Assert.Contains("BAR PEPE", Texto)
+        Assert.Contains("C/ Mayor 1", Texto)
+        Assert.Contains("28001 Madrid", Texto)
+        Assert.Contains("260001", Texto)
+        Assert.DoesNotContain("#*", Texto)
+
+        File.WriteAllText(Path.Combine(Carpeta, "260001.doc"), "Presupuesto 260001")
+        ModuloComun.RutaPresupuestos = Carpeta
+        Using l As New frmPresupuestos
+            Abrir(l)
+            Seleccionar(Ctl(Of ListView)(l, "Tabla"), "260001")
+            Boton(l, "btnGenerarWord")
+        End Using
+        Word = Application.OpenForms.Cast(Of Form).First(Function(f) f.Text = "260001.doc - Word")
+        Assert.Equal("Presupuesto 260001", Word.Controls(0).Text)
+        Word.Close()
+        Assert.Empty(Mensajes)
+    End Sub
 End Class
