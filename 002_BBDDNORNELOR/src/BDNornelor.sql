@@ -873,6 +873,7 @@ CREATE TABLE FicherosPrecios (
 GO
 CREATE TABLE FormasPago (
     CPago nvarchar(50),
+    Clase int,
     Descripcion nvarchar(4000),
     Dias nvarchar(255),
     Tipo int

@@ -939,6 +939,7 @@ GO
 IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = 'FormasPago')
 CREATE TABLE FormasPago (
     CPago nvarchar(50),
+    Clase int,
     Descripcion nvarchar(4000),
     Dias nvarchar(255),
     Tipo int

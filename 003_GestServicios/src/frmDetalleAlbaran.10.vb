@@ -247,9 +247,9 @@ Partial Public Class frmDetalleAlbaran
 
         ConsultaSQL("SELECT * FROM Articulos WHERE NArticulo='" & Replace(NArticulo, "'", "''") & "'", dsCalculo)
         If dsCalculo.Tables(0).Rows.Count > 0 Then
-            NFamilia = ExtraeCampo(dsCalculo.Tables(0).Rows(0).Item("NFamilia"), dsCalculo)
-            NSubfamilia = ExtraeCampo(dsCalculo.Tables(0).Rows(0).Item("NSubfamilia"), dsCalculo)
-            NGrupo = ExtraeCampo(dsCalculo.Tables(0).Rows(0).Item("NGrupo"), dsCalculo)
+            NFamilia = ExtraeCampo(dsCalculo.Tables(0).Rows(0).Item("NFamilia"), "")
+            NSubfamilia = ExtraeCampo(dsCalculo.Tables(0).Rows(0).Item("NSubfamilia"), "")
+            NGrupo = ExtraeCampo(dsCalculo.Tables(0).Rows(0).Item("NGrupo"), "")
             Precio = ExtraeCampo(dsCalculo.Tables(0).Rows(0).Item("Precio"), 0)
         End If
         Return Precio
@@ -279,9 +279,9 @@ Partial Public Class frmDetalleAlbaran
 
         ConsultaSQL("SELECT * FROM Articulos WHERE NArticulo='" & Replace(NArticulo, "'", "''") & "'", dsCalculo)
 
-        NFamilia = ExtraeCampo(dsCalculo.Tables(0).Rows(0).Item("NFamilia"), dsCalculo)
-        NSubfamilia = ExtraeCampo(dsCalculo.Tables(0).Rows(0).Item("NSubfamilia"), dsCalculo)
-        NGrupo = ExtraeCampo(dsCalculo.Tables(0).Rows(0).Item("NGrupo"), dsCalculo)
+        NFamilia = ExtraeCampo(dsCalculo.Tables(0).Rows(0).Item("NFamilia"), "")
+        NSubfamilia = ExtraeCampo(dsCalculo.Tables(0).Rows(0).Item("NSubfamilia"), "")
+        NGrupo = ExtraeCampo(dsCalculo.Tables(0).Rows(0).Item("NGrupo"), "")
 
     End Function
     ''' <summary>

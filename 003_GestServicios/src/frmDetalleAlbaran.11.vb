@@ -129,9 +129,9 @@ Partial Public Class frmDetalleAlbaran
         Dim NArticulo As String, NFamilia As String, NSubfamilia As String, NGrupo As String
         ConsultaSQL("SELECT * FROM Articulos WHERE Referencia='" & Replace(Referencia, "'", "''") & "'", datos)
         If datos.Tables(0).Rows.Count > 0 Then
-            NFamilia = ExtraeCampo(datos.Tables(0).Rows(0).Item("NFamilia"), datos)
-            NSubfamilia = ExtraeCampo(datos.Tables(0).Rows(0).Item("NSubfamilia"), datos)
-            NGrupo = ExtraeCampo(datos.Tables(0).Rows(0).Item("NGrupo"), datos)
+            NFamilia = ExtraeCampo(datos.Tables(0).Rows(0).Item("NFamilia"), "")
+            NSubfamilia = ExtraeCampo(datos.Tables(0).Rows(0).Item("NSubfamilia"), "")
+            NGrupo = ExtraeCampo(datos.Tables(0).Rows(0).Item("NGrupo"), "")
             NArticulo = ExtraeCampo(datos.Tables(0).Rows(0).Item("NArticulo"), 0)
         End If
 

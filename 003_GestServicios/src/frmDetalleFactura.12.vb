@@ -112,9 +112,9 @@ Partial Public Class frmDetalleFactura
         Dim precio As Decimal
 
         If dr.Tables(0).Rows.Count > 0 Then
-            Familia = ExtraeCampo(dr.Tables(0).Rows(0).Item("NFamilia"), dr)
-            Subfamilia = ExtraeCampo(dr.Tables(0).Rows(0).Item("NSubfamilia"), dr)
-            Grupo = ExtraeCampo(dr.Tables(0).Rows(0).Item("NGrupo"), dr)
+            Familia = ExtraeCampo(dr.Tables(0).Rows(0).Item("NFamilia"), "")
+            Subfamilia = ExtraeCampo(dr.Tables(0).Rows(0).Item("NSubfamilia"), "")
+            Grupo = ExtraeCampo(dr.Tables(0).Rows(0).Item("NGrupo"), "")
             precio = ExtraeCampo(dr.Tables(0).Rows(0).Item("Precio"), 0)
         End If
 

@@ -12,6 +12,7 @@ Public Class VentasTests
     Private Shared Sembrada As Boolean
     Private ReadOnly Carpeta As String = Path.Combine(Path.GetTempPath(), "ventas" & Guid.NewGuid.ToString("N"))
     Private ReadOnly Informes As New List(Of String)
+    Private Ventana As frmPrincipal
 
     Public Sub New()
         MyBase.New("VentasPruebas")
@@ -21,8 +22,15 @@ Public Class VentasTests
                        "IvaFactura", "VencimientosFacturas"}
             Ejecuta("DELETE FROM " & t)
         Next
+        Ejecuta("UPDATE Articulos SET Stock=10")
         Directory.CreateDirectory(Carpeta)
         ModuloComun.VersionDemostrativa = True
+        ' What the login leaves set (frmSplash): the scanner and TPV settings.
+        ModuloComun.dsLector = New dsEscaner
+        ModuloComun.dsTPV = New dsConfigTPV
+        ModuloComun.GenerarDatasetEstadoControles()
+        ModuloComun.CadenaConexion = ModuloComun.Conexion.ConnectionString
+        ModuloComun.conexionPrincipal = New Data.SqlClient.SqlConnection(ModuloComun.CadenaConexion)
         ' No permission is granted but deleting delivery notes (the demo group's other rights don't change these jobs).
         ModuloComun.DatosPermisos = New DataTable
         ModuloComun.DatosPermisos.Columns.Add("ID")
@@ -41,14 +49,16 @@ Public Class VentasTests
         Directory.Delete(Carpeta, True)
     End Sub
 
-    ''' <summary>A tax type, a customer, two articles and the series.</summary>
+    ''' <summary>A tax type, a customer, two articles, the series and a sales subaccount.</summary>
     Private Sub Sembrar()
         Ejecuta("INSERT INTO TiposIVA (NIVA, Nombre, Valor, ValorRecargo, Predefinido) VALUES ('01', 'IVA 21%', 21, 0, 1)")
         Ejecuta("INSERT INTO Clientes (NCliente, Nombre, NIF, Direccion, CPostal, Poblacion, Provincia, NIVA) VALUES ('000001', 'BAR PEPE', '12345678Z', 'C/ Mayor 1', '28001', 'Madrid', 'Madrid', '01')")
-        Ejecuta("INSERT INTO Articulos (NArticulo, Nombre, Referencia, Precio, CosteSinIVA, NIVA, TipoIVAVenta, Stock) VALUES (1, 'MARTILLO', 'MAR', 10, 6, '01', '01', 10)")
+        Ejecuta("INSERT INTO Articulos (NArticulo, Nombre, Referencia, Precio, CosteSinIVA, NIVA, TipoIVAVenta, Stock, NFamilia, NSubfamilia, NGrupo) VALUES (1, 'MARTILLO', 'MAR', 10, 6, '01', '01', 10, '01', '0101', '010101')")
         Ejecuta("INSERT INTO Articulos (NArticulo, Nombre, Referencia, Precio, CosteSinIVA, NIVA, TipoIVAVenta, Stock) VALUES (2, 'TENAZAS', 'TEN', 5, 3, '01', '01', 10)")
         Ejecuta("INSERT INTO SeriesAlbaranes (Serie) VALUES ('A')")
         Ejecuta("INSERT INTO SeriesFacturas (Serie) VALUES ('A')")
+        Ejecuta("INSERT INTO SeriesPedidos (Serie) VALUES ('A')")
+        Ejecuta("INSERT INTO SubcuentasVentas (Codigo, Nombre, Subcuenta) VALUES ('1', 'VENTAS', '70000000')")
     End Sub
 
     ''' <summary>Types the text into a cell of the grid as a user does: the cell's editor opens, takes the text and
@@ -86,10 +96,14 @@ Public Class VentasTests
         Loop
     End Sub
 
-    ''' <summary>A list window shown and activated, as the main window does when it opens it (the list loads on
-    ''' activation, from a timer).</summary>
-    Private Shared Sub Abrir(ByVal f As Form)
-        f.Show()
+    ''' <summary>A window opened in the main window as the menu opens it, and activated (lists load on activation, from a
+    ''' timer; documents load their article lists then).</summary>
+    Private Sub Abrir(ByVal f As Form)
+        If Ventana Is Nothing Then
+            Ventana = New frmPrincipal
+            Ventana.Show()
+        End If
+        If f.MdiParent Is Nothing Then Ventana.AbrirForm(f, f.Name & " " & Ventana.MdiChildren.Length)
         Llamar(f, "OnActivated", EventArgs.Empty)
         Esperar()
     End Sub
@@ -106,6 +120,34 @@ Public Class VentasTests
         Ejecuta("INSERT INTO DetallePresupuesto (NPresupuesto, NConcepto, Cantidad, NArticulo, Referencia, Concepto, Dto, Precio, Importe) VALUES ('260001', 0, 2, '1', 'MAR', 'MARTILLO', 0, 10, 20)")
         Ejecuta("INSERT INTO DetallePresupuesto2 (NPresupuesto, NConcepto, Cantidad, Operario, Precio, Importe) VALUES ('260001', 0, 1, 'Montaje', 30, 30)")
     End Sub
+    ''' <summary>Two lines typed in the material grid of a sales document: two hammers by reference, and three metres
+    ''' of cable at 1,50 with a 10 % discount. The quantity goes first: Mono ends the edit of the grid's new row
+    ''' before it keeps the value, so a reference typed first into a new row is not looked up.</summary>
+    Private Shared Sub DosLineas(ByVal f As Form)
+        Ctl(Of CheckBox)(f, "chValorado").Checked = True
+        Dim dg = Ctl(Of DataGridView)(f, "dgMateriales")
+        Escribir(dg, 0, "cCantidadMaterial", "2")
+        Escribir(dg, 0, "cReferenciaMaterial", "MAR")
+        Escribir(dg, 1, "cCantidadMaterial", "3")
+        Escribir(dg, 1, "cConceptoMaterial", "Cable de red")
+        Escribir(dg, 1, "cPrecioMaterial", "1,5")
+        Escribir(dg, 1, "cDtoMaterial", "10")
+        ' Orders have no tax type.
+        If f.Controls.Find("cbTipoIVA", True).Length > 0 Then Ctl(Of ComboBox)(f, "cbTipoIVA").Text = "IVA 21%"
+    End Sub
+
+    ''' <summary>A saved customer order of two hammers.</summary>
+    Private Sub PedidoGuardado()
+        Ejecuta("INSERT INTO Pedidos (NPedido, Fecha, NCliente, Cliente, Valorado, Estado, BaseImponible) VALUES ('10001', '02/03/2026', '000001', 'BAR PEPE', 1, 'PENDIENTE', 20)")
+        Ejecuta("INSERT INTO DetallePedido (NPedido, NConcepto, NArticulo, Cantidad, CantidadServida, Referencia, Concepto, Dto, Precio, Importe) VALUES ('10001', 0, '1', 2, 0, 'MAR', 'MARTILLO', 0, 10, 20)")
+    End Sub
+
+    ''' <summary>A validated delivery note of two hammers and a labour line, not invoiced.</summary>
+    Private Sub AlbaranGuardado(Optional ByVal NAlbaran As String = "A00001")
+        Ejecuta("INSERT INTO Albaranes (NAlbaran, Fecha, NCliente, Cliente, Valorado, Validado, BaseImponible, TipoIVA, ImporteIVA, Total) VALUES ('" & NAlbaran & "', '03/03/2026', '000001', 'BAR PEPE', 1, 1, 50, '01', 10.5, 60.5)")
+        Ejecuta("INSERT INTO DetalleAlbaran (NAlbaran, NConcepto, NArticulo, Cantidad, Abono, Referencia, Concepto, Dto, Precio, Importe, Facturar) VALUES ('" & NAlbaran & "', 0, '1', 2, 0, 'MAR', 'MARTILLO', 0, 10, 20, 1)")
+        Ejecuta("INSERT INTO DetalleAlbaran2 (NAlbaran, NConcepto, Cantidad, Referencia, Operario, Dto, Precio, Importe, Facturar) VALUES ('" & NAlbaran & "', 0, 1, '0001', 'Montaje', 0, 30, 30, 1)")
+    End Sub
     ''' <summary>The next report shown in frmImprimir: its text is kept in Informes.</summary>
     Private Sub VerInforme()
         Responder(Of frmImprimir)(Sub(v)
@@ -119,17 +161,9 @@ Public Class VentasTests
     <Fact>
     Public Sub PresupuestoConDosLineas()
         Using p As New frmDetallePresupuesto
-            p.Show()
+            Abrir(p)
             Cliente(p, "000001")
-            Ctl(Of CheckBox)(p, "chValorado").Checked = True
-            Dim dg = Ctl(Of DataGridView)(p, "dgMateriales")
-            Escribir(dg, 0, "cCantidadMaterial", "2")
-            Escribir(dg, 0, "cReferenciaMaterial", "MAR")
-            Escribir(dg, 1, "cCantidadMaterial", "3")
-            Escribir(dg, 1, "cConceptoMaterial", "Cable de red")
-            Escribir(dg, 1, "cPrecioMaterial", "1,5")
-            Escribir(dg, 1, "cDtoMaterial", "10")
-            Ctl(Of ComboBox)(p, "cbTipoIVA").Text = "IVA 21%"
+            DosLineas(p)
             Contestar(DialogResult.Yes)
             Boton(p, "btnGuardar")
         End Using
@@ -179,7 +213,7 @@ Public Class VentasTests
     Public Sub PresupuestoImpreso()
         PresupuestoGuardado()
         Using p As New frmDetallePresupuesto With {.NPresupuesto = "260001"}
-            p.Show()
+            Abrir(p)
             VerInforme()
             Boton(p, "ResumenValoraciónToolStripMenuItem")
             VerInforme()
@@ -202,7 +236,7 @@ Public Class VentasTests
         Dim Plantilla = Path.Combine(Application.StartupPath, "Presupuesto.dot")
         If Not File.Exists(Plantilla) Then File.Copy(Path.Combine(Path.GetDirectoryName(GetType(ModuloComun).Assembly.Location), "Presupuesto.dot"), Plantilla)
         Using p As New frmDetallePresupuesto With {.NPresupuesto = "260001"}
-            p.Show()
+            Abrir(p)
             Boton(p, "btnGenerarWord")
         End Using
         Dim Word = Application.OpenForms.Cast(Of Form).First(Function(f) f.Text.EndsWith(" - Word"))
@@ -226,5 +260,97 @@ Public Class VentasTests
         Assert.Equal("Presupuesto 260001", Word.Controls(0).Text)
         Word.Close()
         Assert.Empty(Mensajes)
+    End Sub
+
+    ''' <summary>Job 64: an order with two lines is saved PENDIENTE with its lines, and its preview shows them.</summary>
+    <Fact>
+    Public Sub PedidoConDosLineasYSuVistaPrevia()
+        Using p As New frmDetallePedido
+            Abrir(p)
+            Cliente(p, "000001")
+            DosLineas(p)
+            Contestar(DialogResult.Yes)
+            Boton(p, "btnGuardar")
+            VerInforme()
+            Boton(p, "btnPrevisualizar")
+        End Using
+        Dim cab = Consulta("SELECT NPedido, Estado, BaseImponible FROM Pedidos")
+        Assert.Equal("PENDIENTE", cab.Rows(0)("Estado"))
+        Assert.Equal(24.05, CDbl(cab.Rows(0)("BaseImponible")), 2)
+        Assert.Equal(2, Consulta("SELECT * FROM DetallePedido").Rows.Count)
+        Assert.Contains("PedidoCli", Informes(0))
+        Assert.Contains("MAR | MARTILLO", Informes(0))
+        Assert.Contains("Cable de red | 10 | 1,5 | 4,05", Informes(0))
+    End Sub
+
+    ''' <summary>Job 63: Albaranar makes a delivery note of the order's lines; saving it serves the order.</summary>
+    <Fact>
+    Public Sub PedidoAlbaranado()
+        PedidoGuardado()
+        Using l As New frmPedidos
+            Abrir(l)
+            Seleccionar(Ctl(Of ListView)(l, "Tabla"), "10001")
+            Boton(l, "btnFacturar")
+            Dim a = Ventana.MdiChildren.OfType(Of frmDetalleAlbaran).Single
+            Ctl(Of ComboBox)(a, "cbTipoIVA").Text = "IVA 21%"
+            Contestar(DialogResult.Yes)
+            Boton(a, "btnGuardar")
+        End Using
+        ' The order's line, under a heading line that names the order.
+        Dim lineas = Consulta("SELECT Concepto, NPedido, Cantidad, Importe FROM DetalleAlbaran ORDER BY NConcepto")
+        Assert.StartsWith("PEDIDO N", CStr(lineas.Rows(0)("Concepto")))
+        Assert.Equal("10001", lineas.Rows(1)("NPedido"))
+        Assert.Equal(20.0, CDbl(lineas.Rows(1)("Importe")), 2)
+        Assert.Equal("SERVIDO", Consulta("SELECT Estado FROM Pedidos").Rows(0)(0))
+        Assert.Equal(8.0, Valor("SELECT Stock FROM Articulos WHERE NArticulo=1"))
+    End Sub
+
+    ''' <summary>Job 66: a delivery note with two lines is saved with its lines and totals and takes the hammers out of
+    ''' stock.</summary>
+    <Fact>
+    Public Sub AlbaranConDosLineas()
+        Using a As New frmDetalleAlbaran
+            Abrir(a)
+            Cliente(a, "000001")
+            DosLineas(a)
+            Contestar(DialogResult.Yes)
+            Boton(a, "btnGuardar")
+        End Using
+        Dim cab = Consulta("SELECT BaseImponible, ImporteIVA, Total FROM Albaranes")
+        Assert.Equal(24.05, CDbl(cab.Rows(0)("BaseImponible")), 2)
+        Assert.Equal(5.05, CDbl(cab.Rows(0)("ImporteIVA")), 2)
+        Assert.Equal(29.1, CDbl(cab.Rows(0)("Total")), 2)
+        Assert.Equal(2, Consulta("SELECT * FROM DetalleAlbaran").Rows.Count)
+        Assert.Equal(8.0, Valor("SELECT Stock FROM Articulos WHERE NArticulo=1"))
+    End Sub
+
+    ''' <summary>Job 65: Facturar in the list opens an invoice with the note's lines; saved, the note is invoiced, and the
+    ''' list refuses to invoice it again.</summary>
+    <Fact>
+    Public Sub AlbaranFacturadoUnaSolaVez()
+        AlbaranGuardado()
+        Using l As New frmAlbaranes
+            Abrir(l)
+            Dim Tabla = Ctl(Of ListView)(l, "Tabla")
+            Seleccionar(Tabla, "A00001")
+            Boton(l, "btnFacturar")
+            Dim f = Ventana.MdiChildren.OfType(Of frmDetalleFactura).Single
+            Contestar(DialogResult.Yes)
+            Boton(f, "btnGuardar")
+            f.Close()
+            ' The invoiced note is listed once "Mostrar alb. facturados" is ticked.
+            Ctl(Of CheckBox)(l, "chFacturacion").Checked = True
+            Seleccionar(Tabla, "A00001")
+            Boton(l, "btnFacturar")
+            Assert.Single(Ventana.MdiChildren)
+        End Using
+        Assert.Contains("No se pueden facturar albaranes ya facturados", Mensajes)
+        Dim fra = Consulta("SELECT NFactura, BaseImponible, ImporteIVA, Total FROM Facturas")
+        Assert.Equal(1, fra.Rows.Count)
+        Assert.Equal(60.5, CDbl(fra.Rows(0)("Total")), 2)
+        Assert.Equal(fra.Rows(0)("NFactura"), Consulta("SELECT NFactura FROM Albaranes").Rows(0)(0))
+        ' The note's lines, under its heading line.
+        Assert.Equal(50.0, Valor("SELECT SUM(Importe) FROM DetalleFactura"), 2)
+        Assert.StartsWith("ALBARAN N", CStr(Consulta("SELECT Concepto FROM DetalleFactura ORDER BY NConcepto").Rows(0)(0)))
     End Sub
 End Class
