@@ -19,7 +19,7 @@ Public Class VentasTests
         If Not Sembrada Then Sembrar() : Sembrada = True
         For Each t In {"Presupuestos", "DetallePresupuesto", "DetallePresupuesto2", "PartidasPresupuesto", "ClausulasPresupuesto",
                        "Pedidos", "DetallePedido", "Albaranes", "DetalleAlbaran", "DetalleAlbaran2", "Facturas", "DetalleFactura",
-                       "IvaFactura", "VencimientosFacturas"}
+                       "IvaFactura", "VencimientosFacturas", "DevolucionesVencimientos"}
             Ejecuta("DELETE FROM " & t)
         Next
         Ejecuta("UPDATE Articulos SET Stock=10")
@@ -45,11 +45,18 @@ Public Class VentasTests
     End Sub
 
     Public Overrides Sub Dispose()
+        ' The main window last: Mono fails to dispose it with its windows still inside.
+        If Ventana IsNot Nothing Then
+            For Each f In Ventana.MdiChildren
+                f.Dispose()
+            Next
+            Ventana.Dispose()
+        End If
         MyBase.Dispose()
         Directory.Delete(Carpeta, True)
     End Sub
 
-    ''' <summary>A tax type, a customer, two articles, the series and a sales subaccount.</summary>
+    ''' <summary>A tax type, two customers, two articles, the series, a sales subaccount, the company and its bank.</summary>
     Private Sub Sembrar()
         Ejecuta("INSERT INTO TiposIVA (NIVA, Nombre, Valor, ValorRecargo, Predefinido) VALUES ('01', 'IVA 21%', 21, 0, 1)")
         Ejecuta("INSERT INTO Clientes (NCliente, Nombre, NIF, Direccion, CPostal, Poblacion, Provincia, NIVA) VALUES ('000001', 'BAR PEPE', '12345678Z', 'C/ Mayor 1', '28001', 'Madrid', 'Madrid', '01')")
@@ -59,6 +66,12 @@ Public Class VentasTests
         Ejecuta("INSERT INTO SeriesFacturas (Serie) VALUES ('A')")
         Ejecuta("INSERT INTO SeriesPedidos (Serie) VALUES ('A')")
         Ejecuta("INSERT INTO SubcuentasVentas (Codigo, Nombre, Subcuenta) VALUES ('1', 'VENTAS', '70000000')")
+        ' A customer who pays by bank receipts at 30 and 60 days, with a bank account; the company and its bank.
+        Ejecuta("INSERT INTO FormasPago (CPago, Descripcion, Dias, Tipo, Clase) VALUES ('R3060', 'RECIBO 30-60', '30,60', 2, 2)")
+        Ejecuta("INSERT INTO Clientes (NCliente, Nombre, NIF, Direccion, CPostal, Poblacion, Provincia, NIVA, FPago, CPago) VALUES ('000002', 'TALLERES SUR SL', 'B12345678', 'C/ Sol 2', '41001', 'Sevilla', 'Sevilla', '01', 1, 'R3060')")
+        Ejecuta("INSERT INTO CuentasBancarias (NCliente, NCuenta, Nombre, Entidad, Oficina, DC, Cuenta, IBAN, PorDefecto) VALUES ('000002', '1', 'CAJA', '2100', '0001', '12', '1234567890', 'ES9121000001121234567890', 1)")
+        Ejecuta("INSERT INTO DatosEmpresa (Cif, Nombre, RazonSocial, Direccion, cPostal, poblacion, Provincia) VALUES ('A11111111', 'FERRETERIA LUNA', 'Ferreteria Luna SA', 'C/ Luna 3', '46870', 'Ontinyent', 'Valencia')")
+        Ejecuta("INSERT INTO Entidades (Codigo, Nombre, Entidad, Oficina, DC, Cuenta, Sufijo, CodPlaza) VALUES ('01', 'BANCO LUNA', '0049', '0002', '34', '0987654321', '000', '46870')")
     End Sub
 
     ''' <summary>Types the text into a cell of the grid as a user does: the cell's editor opens, takes the text and
@@ -108,9 +121,10 @@ Public Class VentasTests
         Esperar()
     End Sub
 
-    Private Shared Sub Seleccionar(ByVal Lista As ListView, ByVal Texto As String)
+    ''' <summary>Selects the rows of the list that show the text in a column.</summary>
+    Private Shared Sub Seleccionar(ByVal Lista As ListView, ByVal Texto As String, Optional ByVal Columna As Integer = 0)
         For Each Elemento As ListViewItem In Lista.Items
-            Elemento.Selected = (Elemento.Text = Texto)
+            Elemento.Selected = (Elemento.SubItems(Columna).Text = Texto)
         Next
     End Sub
 
@@ -147,6 +161,33 @@ Public Class VentasTests
         Ejecuta("INSERT INTO Albaranes (NAlbaran, Fecha, NCliente, Cliente, Valorado, Validado, BaseImponible, TipoIVA, ImporteIVA, Total) VALUES ('" & NAlbaran & "', '03/03/2026', '000001', 'BAR PEPE', 1, 1, 50, '01', 10.5, 60.5)")
         Ejecuta("INSERT INTO DetalleAlbaran (NAlbaran, NConcepto, NArticulo, Cantidad, Abono, Referencia, Concepto, Dto, Precio, Importe, Facturar) VALUES ('" & NAlbaran & "', 0, '1', 2, 0, 'MAR', 'MARTILLO', 0, 10, 20, 1)")
         Ejecuta("INSERT INTO DetalleAlbaran2 (NAlbaran, NConcepto, Cantidad, Referencia, Operario, Dto, Precio, Importe, Facturar) VALUES ('" & NAlbaran & "', 0, 1, '0001', 'Montaje', 0, 30, 30, 1)")
+    End Sub
+    ''' <summary>A saved invoice of the customer who pays by receipts: two lines (20 and 4,05), 21 % VAT, due dates at 30
+    ''' and 60 days of 14,55 each.</summary>
+    Private Sub FacturaGuardada()
+        Ejecuta("INSERT INTO Facturas (NFactura, Fecha, NCliente, FPago, CPago, NCuenta, TipoIVA, BaseImponible, ImporteIVA, Total, Importe) VALUES ('A260001', '04/03/2026', '000002', 1, 'R3060', '1', '01', 24.05, 5.05, 29.1, 24.05)")
+        Ejecuta("INSERT INTO DetalleFactura (NFactura, NConcepto, Tipo, Referencia, NArticulo, Concepto, Cantidad, Precio, Dto, Importe, TipoIva) VALUES ('A260001', 0, 1, 'MAR', '1', 'MARTILLO', 2, 10, 0, 20, '01'), ('A260001', 1, 0, '', '', 'Cable de red', 3, 1.5, 10, 4.05, '01')")
+        Ejecuta("INSERT INTO IvaFactura (NFactura, TipoIva, BaseImponible, CuotaIva, CuotaRecargo, Total) VALUES ('A260001', '01', 24.05, 5.05, 0, 29.1)")
+        Ejecuta("INSERT INTO VencimientosFacturas (NFactura, Numero, Clase, Fecha, Total, Cobrado) VALUES ('A260001', 1, 2, '03/04/2026', 14.55, 0), ('A260001', 2, 2, '03/05/2026', 14.55, 0)")
+    End Sub
+
+    ''' <summary>The invoices' due dates window, from the invoice list (Vencimientos), with the invoice's due dates
+    ''' listed.</summary>
+    Private Function Vencimientos() As dlgVencimientos2
+        Dim l As New frmFacturas
+        Abrir(l)
+        Seleccionar(Ctl(Of ListView)(l, "Tabla"), "A260001", 1)
+        Boton(l, "btnVencimientos")
+        ' It lists them from two timers, one after the other.
+        Dim v = Ventana.MdiChildren.OfType(Of dlgVencimientos2).Single
+        Esperar(1500)
+        Return v
+    End Function
+
+    ''' <summary>A button of the due dates window's toolbar, by its place.</summary>
+    Private Shared Sub Barra(ByVal v As dlgVencimientos2, ByVal Indice As Integer)
+        Dim b = Ctl(Of ToolBar)(v, "Barra")
+        Llamar(v, "Barra_ButtonClick", b, New ToolBarButtonClickEventArgs(b.Buttons(Indice)))
     End Sub
     ''' <summary>The next report shown in frmImprimir: its text is kept in Informes.</summary>
     Private Sub VerInforme()
@@ -352,5 +393,137 @@ Public Class VentasTests
         ' The note's lines, under its heading line.
         Assert.Equal(50.0, Valor("SELECT SUM(Importe) FROM DetalleFactura"), 2)
         Assert.StartsWith("ALBARAN N", CStr(Consulta("SELECT Concepto FROM DetalleFactura ORDER BY NConcepto").Rows(0)(0)))
+    End Sub
+
+    ''' <summary>Job 69: an invoice for the customer who pays by receipts, with two lines: its totals, VAT, lines and two due
+    ''' dates (30 and 60 days) that add up to the total.</summary>
+    <Fact>
+    Public Sub FacturaConDosLineasYSusVencimientos()
+        Using f As New frmDetalleFactura
+            Abrir(f)
+            Cliente(f, "000002")
+            Ctl(Of CheckBox)(f, "chDescuento").Checked = True
+            Dim dg = Ctl(Of DataGridView)(f, "dgConceptos")
+            Escribir(dg, 0, "cCantidad", "2")
+            Escribir(dg, 0, "cReferencia", "MAR")
+            Escribir(dg, 1, "cCantidad", "3")
+            Escribir(dg, 1, "cConcepto", "Cable de red")
+            Escribir(dg, 1, "cPrecio", "1,5")
+            Escribir(dg, 1, "cDto", "10")
+            Contestar(DialogResult.Yes)
+            Boton(f, "btnGuardar")
+        End Using
+        Assert.Empty(Mensajes.Where(Function(m) Not m.StartsWith("Atenci")))
+        Dim fra = Consulta("SELECT NFactura, BaseImponible, ImporteIVA, Total FROM Facturas")
+        Assert.Equal(24.05, CDbl(fra.Rows(0)("BaseImponible")), 2)
+        Assert.Equal(5.05, CDbl(fra.Rows(0)("ImporteIVA")), 2)
+        Assert.Equal(29.1, CDbl(fra.Rows(0)("Total")), 2)
+        Assert.Equal(29.1, Valor("SELECT Total FROM IvaFactura"), 2)
+        Assert.Equal(24.05, Valor("SELECT SUM(Importe) FROM DetalleFactura"), 2)
+        Dim vtos = Consulta("SELECT Fecha, Total, Clase FROM VencimientosFacturas ORDER BY Numero")
+        Assert.Equal(2, vtos.Rows.Count)
+        Assert.Equal(Today.AddDays(30), CDate(vtos.Rows(0)("Fecha")))
+        Assert.Equal(Today.AddDays(60), CDate(vtos.Rows(1)("Fecha")))
+        Assert.Equal(29.1, CDbl(vtos.Rows(0)("Total")) + CDbl(vtos.Rows(1)("Total")), 2)
+    End Sub
+
+    ''' <summary>Job 70: the invoice printed (Imprimir Factura, in the layout of Informes\Factura.rpt) shows its lines and totals.</summary>
+    <Fact>
+    Public Sub FacturaImpresa()
+        FacturaGuardada()
+        Dim Plantilla = Path.Combine(Application.StartupPath, "Informes", "Factura.rpt")
+        If Not File.Exists(Plantilla) Then
+            Directory.CreateDirectory(Path.GetDirectoryName(Plantilla))
+            File.Copy(Path.Combine(Path.GetDirectoryName(GetType(ModuloComun).Assembly.Location), "Informes", "Factura.rpt"), Plantilla)
+        End If
+        Using f As New frmDetalleFactura With {.NFactura = "A260001"}
+            Abrir(f)
+            VerInforme()
+            Boton(f, "btnImprimir")
+        End Using
+        Assert.Contains("Factura", Informes(0))
+        Assert.Contains("MARTILLO", Informes(0))
+        Assert.Contains("Cable de red", Informes(0))
+        Assert.Contains("29,1", Informes(0))
+    End Sub
+
+    ''' <summary>Job 71: Generar E-Factura in the list writes the invoice's Facturae file (GarreTo) in the folder chosen:
+    ''' seller, buyer, both lines and the totals.</summary>
+    <Fact>
+    Public Sub FacturaElectronica()
+        FacturaGuardada()
+        Using l As New frmFacturas
+            Abrir(l)
+            Seleccionar(Ctl(Of ListView)(l, "Tabla"), "A260001", 1)
+            Dim Carpetas = CType(l.GetType.GetProperty("fbFactura", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(l), FolderBrowserDialog)
+            Carpetas.SelectedPath = Carpeta
+            Responder(Of Form)(Sub(d) d.DialogResult = DialogResult.OK)
+            Boton(l, "ToolStripButton3")
+        End Using
+        Dim xml = File.ReadAllText(Path.Combine(Carpeta, "A260001.xml"))
+        Assert.Contains("A11111111", xml)
+        Assert.Contains("B12345678", xml)
+        Assert.Contains("MARTILLO", xml)
+        Assert.Contains("Cable de red", xml)
+        Assert.Contains("29.10", xml)
+    End Sub
+
+    ''' <summary>Job 72: the first due date collected in cash (Cobrado, dlgCobrarVencimiento with the whole amount).</summary>
+    <Fact>
+    Public Sub VencimientoCobrado()
+        FacturaGuardada()
+        Dim v = Vencimientos()
+        Dim Tabla = Ctl(Of ListView)(v, "Tabla")
+        Seleccionar(Tabla, "1", 5)
+        Responder(Of dlgCobrarVencimiento)(Sub(d)
+                                               Ctl(Of ComboBox)(d, "cmbTipo").Text = "Contado"
+                                               Ctl(Of DateTimePicker)(d, "dtFechaCobro").Checked = True
+                                               Ctl(Of RadioButton)(d, "opCobroTotal").Checked = True
+                                               Pulsar(d, "btnAceptar")
+                                           End Sub)
+        Barra(v, 8)
+        Dim vto = Consulta("SELECT Cobrado, CantidadCobrada, Clase, FechaCobro FROM VencimientosFacturas ORDER BY Numero")
+        Assert.True(CBool(vto.Rows(0)("Cobrado")))
+        Assert.Equal(3, CInt(vto.Rows(0)("Clase")))
+        Assert.Equal(14.55, CDbl(vto.Rows(0)("CantidadCobrada")), 2)
+        Assert.False(CBool(vto.Rows(1)("Cobrado")))
+    End Sub
+
+    ''' <summary>Job 73: both due dates remitted to the bank (Remesar, dlgGenerarRemesa, norm 19): the CSB 19 file's records
+    ''' and the due dates marked as remitted and collected.</summary>
+    <Fact>
+    Public Sub RemesaNorma19()
+        FacturaGuardada()
+        Dim v = Vencimientos()
+        For Each i As ListViewItem In Ctl(Of ListView)(v, "Tabla").Items
+            i.Selected = True
+        Next
+        Responder(Of dlgGenerarRemesa)(Sub(d) Pulsar(d, "btnAceptar"))
+        ' The file goes where the save dialog says: cancelled, the name it suggests, in the current folder.
+        Responder(Of Form)(Sub(d) d.Close())
+        Contestar(DialogResult.No)
+        Dim Antes = Environment.CurrentDirectory
+        Environment.CurrentDirectory = Carpeta
+        Try
+            Barra(v, 12)
+        Finally
+            Environment.CurrentDirectory = Antes
+        End Try
+        Dim Lineas = File.ReadAllLines(Directory.GetFiles(Carpeta, "*.txt").Single)
+        Assert.Equal({"5180", "5380", "5680", "5686", "5680", "5686", "5880", "5980"}, Lineas.Select(Function(r) r.Substring(0, 4)).ToArray)
+        Assert.StartsWith("5180A11111111000", Lineas(0))
+        Assert.Contains("FERRETERIA LUNA", Lineas(0))
+        Assert.Contains("00490002340987654321", Lineas(1))
+        Assert.Contains("TALLERES SUR SL", Lineas(2))
+        Assert.Contains("21000001121234567890" & "0000001455", Lineas(2))
+        Assert.Contains("C/ SOL 2", Lineas(3))
+        Assert.Contains("0000002910", Lineas(6))
+        Assert.Contains("0000000002" & "0000000006", Lineas(6))
+        Assert.Contains("0000000002" & "0000000008", Lineas(7))
+        Dim vtos = Consulta("SELECT Norma, NRemesa, Cobrado FROM VencimientosFacturas")
+        Assert.All(vtos.Rows.Cast(Of DataRow), Sub(r)
+                                                    Assert.Equal("19", r("Norma"))
+                                                    Assert.True(CBool(r("Cobrado")))
+                                                End Sub)
     End Sub
 End Class
