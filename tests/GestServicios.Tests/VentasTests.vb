@@ -58,7 +58,7 @@ Public Class VentasTests
 
     ''' <summary>A tax type, two customers, two articles, the series, a sales subaccount, the company and its bank.</summary>
     Private Sub Sembrar()
-        Ejecuta("INSERT INTO TiposIVA (NIVA, Nombre, Valor, ValorRecargo, Predefinido) VALUES ('01', 'IVA 21%', 21, 0, 1)")
+        Ejecuta("INSERT INTO TiposIVA (NIVA, Nombre, Valor, ValorRecargo, Predefinido, Ventas) VALUES ('01', 'IVA 21%', 21, 0, 1, 1)")
         Ejecuta("INSERT INTO Clientes (NCliente, Nombre, NIF, Direccion, CPostal, Poblacion, Provincia, NIVA) VALUES ('000001', 'BAR PEPE', '12345678Z', 'C/ Mayor 1', '28001', 'Madrid', 'Madrid', '01')")
         Ejecuta("INSERT INTO Articulos (NArticulo, Nombre, Referencia, Precio, CosteSinIVA, NIVA, TipoIVAVenta, Stock, NFamilia, NSubfamilia, NGrupo) VALUES (1, 'MARTILLO', 'MAR', 10, 6, '01', '01', 10, '01', '0101', '010101')")
         Ejecuta("INSERT INTO Articulos (NArticulo, Nombre, Referencia, Precio, CosteSinIVA, NIVA, TipoIVAVenta, Stock) VALUES (2, 'TENAZAS', 'TEN', 5, 3, '01', '01', 10)")
@@ -525,5 +525,124 @@ Public Class VentasTests
                                                     Assert.Equal("19", r("Norma"))
                                                     Assert.True(CBool(r("Cobrado")))
                                                 End Sub)
+    End Sub
+
+    ''' <summary>Job 67: the delivery note printed shows its lines; the dot-matrix print goes as raw text to the printer of
+    ''' delivery notes (the raw printer stand-in writes it to a file).</summary>
+    <Fact>
+    Public Sub AlbaranImpresoYEnMatricial()
+        AlbaranGuardado()
+        Environment.SetEnvironmentVariable("NORNELOR_DISPOSITIVOS", Carpeta)
+        ModuloComun.ImpresoraAlbaran = "EPSON LX"
+        Using a As New frmDetalleAlbaran With {.NAlbaran = "A00001"}
+            Abrir(a)
+            VerInforme()
+            Boton(a, "btnImprimir")
+            Boton(a, "btnImprimirMatricial")
+        End Using
+        Assert.Contains("2 | MARTILLO | 0 | 10 | 20 | MAR", Informes(0))
+        Assert.Contains("Montaje", Informes(0))
+        Dim Papel = File.ReadAllText(Path.Combine(Carpeta, "EPSON LX.prn"), Text.Encoding.GetEncoding(1252))
+        Assert.Contains("A00001", Papel)
+        Assert.Contains("MARTILLO", Papel)
+        Assert.Contains("BAR PEPE", Papel)
+    End Sub
+
+    ''' <summary>Job 68: Cambio Nº Fra. moves the invoice, its lines, tax, due dates and delivery note to the new number
+    ''' and date; deleting it frees the delivery note.</summary>
+    <Fact>
+    Public Sub FacturaRenumeradaYEliminada()
+        FacturaGuardada()
+        AlbaranGuardado()
+        Ejecuta("UPDATE Albaranes SET NFactura='A260001'")
+        Using l As New frmFacturas
+            Abrir(l)
+            Dim Tabla = Ctl(Of ListView)(l, "Tabla")
+            Seleccionar(Tabla, "A260001", 1)
+            Responder(Of dlgCambioNFactura)(Sub(d)
+                                                Ctl(Of TextBox)(d, "txtNumero").Text = "0007"
+                                                Ctl(Of DateTimePicker)(d, "dtFecha").Value = #3/5/2026#
+                                                Contestar(DialogResult.Yes)
+                                                Pulsar(d, "btnAceptar")
+                                            End Sub)
+            Boton(l, "btnCambioNFactura")
+            For Each t In {"Facturas", "DetalleFactura", "IvaFactura", "VencimientosFacturas", "Albaranes"}
+                Assert.Equal({"A260007"}, Consulta("SELECT DISTINCT NFactura FROM " & t).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))).ToArray)
+            Next
+            Assert.Equal(#3/5/2026#, CDate(Consulta("SELECT Fecha FROM Facturas").Rows(0)(0)))
+
+            Seleccionar(Tabla, "A260007", 1)
+            Contestar(DialogResult.Yes)
+            Contestar(DialogResult.Yes)
+            Boton(l, "btnEliminar")
+        End Using
+        Assert.Equal(0, Consulta("SELECT * FROM Facturas").Rows.Count)
+        Assert.Equal(0, Consulta("SELECT * FROM VencimientosFacturas").Rows.Count)
+        Assert.True(IsDBNull(Consulta("SELECT NFactura FROM Albaranes").Rows(0)(0)))
+    End Sub
+
+    ''' <summary>Job 74: the due dates' list and the receipt of one of them (its amount in words) in the report stand-in.</summary>
+    <Fact>
+    Public Sub ListaDeVencimientosYRecibo()
+        FacturaGuardada()
+        Dim v = Vencimientos()
+        VerInforme()
+        Barra(v, 5)
+        Seleccionar(Ctl(Of ListView)(v, "Tabla"), "2", 5)
+        VerInforme()
+        Barra(v, 6)
+        Assert.Contains("A260001 |  | TALLERES SUR SL | 1 | 03/04/2026", Informes(0))
+        Assert.Contains("Todos los Vencimientos", Informes(0))
+        Assert.Contains("********14,55 EUR | 03/05/2026 | TALLERES SUR SL", Informes(1))
+        Assert.Contains("CATORCE EUROS CON CINCUENTA Y CINCO CÉNTIMOS", Informes(1))
+    End Sub
+
+    ''' <summary>Job 76: the invoiced articles in the statistics (Facturación de Artículos), listed and printed.</summary>
+    <Fact>
+    Public Sub EstadisticaDeFacturacionDeArticulos()
+        FacturaGuardada()
+        Using s As New dlgEstadisticas
+            Abrir(s)
+            Pulsar(s, "btnVerPedido")
+            Dim Tabla = Ctl(Of ListView)(s, "TablaArt")
+            Assert.Equal(1, Tabla.Items.Count)
+            Assert.Equal({"1", "MAR", "MARTILLO", "2,00", "20,00"}, Tabla.Items(0).SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(c) c.Text).ToArray)
+            VerInforme()
+            Boton(s, "btnImprimir")
+        End Using
+        Assert.Contains("Facturación de Artículos", Informes(0))
+        Assert.Contains("1 | MAR | MARTILLO | 2,00 | 20,00", Informes(0))
+    End Sub
+
+    ''' <summary>Job 75: the day's TPV tickets imported as an invoice (Importar Ventas TPV): a ticket of two hammers becomes
+    ''' an invoice with its line, tax and a collected due date.</summary>
+    <Fact>
+    Public Sub VentasDelTPVImportadas()
+        ' The point of sale's own database (an outside system's): the tables the import reads.
+        Ejecuta("IF NOT EXISTS (SELECT name FROM master.dbo.sysdatabases WHERE name = 'VentasTPV') CREATE DATABASE VentasTPV", "master")
+        For Each Tabla In {"Terminal (Codigo nvarchar(50))", "TiposIva (Valor float, Defecto bit)", "Clientes (NCliente nvarchar(50), CIF nvarchar(50), Nombre nvarchar(255), Direccion nvarchar(255), CPostal nvarchar(50), Poblacion nvarchar(255), Provincia nvarchar(255), Pais nvarchar(255))",
+                           "CabTicket (NTicket nvarchar(50), Cliente nvarchar(50), Total float, TotalSinDescuento float, FechaCobro datetime)", "Tickets (NTicket nvarchar(50), CodArticulo nvarchar(50), Concepto nvarchar(255), Cantidad float, PVP float, Cobrar bit)",
+                           "Articulos (CodArticulo nvarchar(50), Impuestos float, CodigoBarras nvarchar(50), Reffab nvarchar(50))"}
+            Ejecuta("IF OBJECT_ID('" & Tabla.Split(" "c)(0) & "') IS NOT NULL DROP TABLE " & Tabla.Split(" "c)(0), "VentasTPV")
+            Ejecuta("CREATE TABLE " & Tabla, "VentasTPV")
+        Next
+        Dim NTicket = "T" & Format(Today, "yy") & "0101000001"
+        Ejecuta("INSERT INTO Terminal VALUES ('01'); INSERT INTO TiposIva VALUES (21, 1); INSERT INTO Clientes (NCliente, CIF, Nombre) VALUES ('1', '12345678Z', 'BAR PEPE'); " &
+                "INSERT INTO CabTicket VALUES ('" & NTicket & "', '1', 24.2, 24.2, '" & Format(Today, "dd/MM/yyyy") & " 10:00:00'); " &
+                "INSERT INTO Tickets VALUES ('" & NTicket & "', 'M1', 'MARTILLO', 2, 12.1, 1); INSERT INTO Articulos VALUES ('M1', 21, '', 'MAR')", "VentasTPV")
+        ModuloComun.ConexionTPV = New Data.SqlClient.SqlConnection(Servidor & "initial catalog=VentasTPV;")
+        Using l As New frmFacturas
+            Abrir(l)
+            Responder(Of dlgImportarVentasTPV)(Sub(d)
+                                                   Pulsar(d, "btnExportar")
+                                                   Pulsar(d, "btnCancelar")
+                                               End Sub)
+            Boton(l, "btnEnviarTPV")
+        End Using
+        Dim fra = Consulta("SELECT NFactura, NCliente, Total FROM Facturas")
+        Assert.Equal(1, fra.Rows.Count)
+        Assert.Equal(24.2, CDbl(fra.Rows(0)("Total")), 2)
+        Assert.Equal(20.0, Valor("SELECT SUM(Importe) FROM DetalleFactura"), 2)
+        Assert.True(CBool(Consulta("SELECT Cobrado FROM VencimientosFacturas").Rows(0)(0)))
     End Sub
 End Class
