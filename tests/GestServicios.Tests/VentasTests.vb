@@ -645,4 +645,69 @@ Public Class VentasTests
         Assert.Equal(20.0, Valor("SELECT SUM(Importe) FROM DetalleFactura"), 2)
         Assert.True(CBool(Consulta("SELECT Cobrado FROM VencimientosFacturas").Rows(0)(0)))
     End Sub
+
+    ''' <summary>The remittance refuses a customer without a bank account (nothing is marked), and in norm 58 writes its
+    ''' own records, each due date with its date.</summary>
+    <Fact>
+    Public Sub RemesaSinCuentaYNorma58()
+        FacturaGuardada()
+        Ejecuta("UPDATE Facturas SET NCuenta=''")
+        Dim v = Vencimientos()
+        Dim Remesar = Sub(Norma58 As Boolean, Generada As Boolean)
+                          For Each i As ListViewItem In Ctl(Of ListView)(v, "Tabla").Items
+                              i.Selected = True
+                          Next
+                          Responder(Of dlgGenerarRemesa)(Sub(d)
+                                                             Ctl(Of RadioButton)(d, "opNorma58").Checked = Norma58
+                                                             Pulsar(d, "btnAceptar")
+                                                         End Sub)
+                          Responder(Of Form)(Sub(d) d.Close())
+                          ' "Remesa generada correctamente. ¿Desea imprimirla?"
+                          If Generada Then Contestar(DialogResult.No)
+                          Dim Antes = Environment.CurrentDirectory
+                          Environment.CurrentDirectory = Carpeta
+                          Try
+                              Barra(v, 12)
+                          Finally
+                              Environment.CurrentDirectory = Antes
+                          End Try
+                      End Sub
+        Remesar(False, False)
+        Assert.Contains("Debe introducir la cuenta bancaria para el cliente", Mensajes)
+        Assert.Equal(0, Valor("SELECT COUNT(*) FROM VencimientosFacturas WHERE Cobrado=1"))
+
+        Ejecuta("UPDATE Facturas SET NCuenta='1'")
+        Remesar(True, True)
+        Dim Lineas = File.ReadAllLines(Directory.GetFiles(Carpeta, "*.txt").Single)
+        Assert.Equal({"5170", "5370", "5670", "5676", "5670", "5676", "5870", "5970"}, Lineas.Select(Function(r) r.Substring(0, 4)).ToArray)
+        Assert.Contains("0000001455" & Space(16) & "FRA. A260001  VTO. FECHA 03/05/2026", Lineas(4))
+        Assert.Contains("030526", Lineas(4))
+        Assert.Contains("C/ SOL 2", Lineas(5))
+        Assert.Equal(2, Valor("SELECT COUNT(*) FROM VencimientosFacturas WHERE Cobrado=1 AND Norma='58'"))
+    End Sub
+
+    ''' <summary>Delivery notes of two customers are not invoiced together, and a note without a customer is not saved.</summary>
+    <Fact>
+    Public Sub AlbaranesQueNoSeFacturanONoSeGuardan()
+        AlbaranGuardado("A00001")
+        AlbaranGuardado("A00002")
+        Ejecuta("UPDATE Albaranes SET NCliente='000002', Cliente='TALLERES SUR SL' WHERE NAlbaran='A00002'")
+        Using l As New frmAlbaranes
+            Abrir(l)
+            For Each i As ListViewItem In Ctl(Of ListView)(l, "Tabla").Items
+                i.Selected = True
+            Next
+            Boton(l, "btnFacturar")
+            Assert.Single(Ventana.MdiChildren)
+        End Using
+        Assert.Equal({"No se pueden facturar albaranes de distintos clientes"}, Mensajes.ToArray)
+
+        Using a As New frmDetalleAlbaran
+            Abrir(a)
+            DosLineas(a)
+            Boton(a, "btnGuardar")
+        End Using
+        Assert.Contains("Debe seleccionar un cliente para el albarán.", Mensajes)
+        Assert.Equal(2, Valor("SELECT COUNT(*) FROM Albaranes"))
+    End Sub
 End Class
