@@ -302,7 +302,7 @@ Partial Public Class frmDetalleFactura
         Dim Imp As New DatosImp2
         Dim Cabecera As Object() = CabeceraEmpresaInforme()
         Imp.CabeceraEmpresa.AddCabeceraEmpresaRow(Cabecera(0), Cabecera(1), Cabecera(2))
-        CargarTablaInforme(Imp.Factura, ConsultaSQLParametros("SELECT Facturas.NFactura AS Codigo, Facturas.NCliente AS Cliente, Clientes.Nombre AS NomCli, Clientes.CIF, Clientes.Direccion, " & _
+        CargarTablaInforme(Imp.Factura, ConsultaSQLParametros("SELECT Facturas.NFactura AS Codigo, Facturas.NCliente AS Cliente, Clientes.Nombre AS NomCli, Clientes.NIF AS CIF, Clientes.Direccion, " & _
             "Clientes.CPostal AS CP, Clientes.Poblacion, Clientes.Provincia, Clientes.Pais, Clientes.Telefono, Clientes.Fax, Facturas.Fecha, Facturas.BaseImponible, Facturas.ImporteIVA AS Cuotaiva, " & _
             "Facturas.Total, Facturas.FPago AS Fpago, Facturas.CPago, FormasPago.Descripcion AS DPago, CuentasBancarias.Entidad, CuentasBancarias.Oficina, CuentasBancarias.DC, CuentasBancarias.Cuenta, " & _
             "CASE WHEN Facturas.ImprimirObservaciones=1 THEN Facturas.Observaciones ELSE '' END AS Observaciones, Facturas.ImporteRetencion AS CuotaRetencion " & _

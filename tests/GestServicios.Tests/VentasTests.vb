@@ -54,6 +54,8 @@ Public Class VentasTests
         End If
         MyBase.Dispose()
         Directory.Delete(Carpeta, True)
+        ' No job may meet a failing query (ConsultaSQL and EjecutaSQL show the database's error and go on).
+        Assert.DoesNotContain(Mensajes, Function(m) m.StartsWith("Error"))
     End Sub
 
     ''' <summary>A tax type, two customers, two articles, the series, a sales subaccount, the company and its bank.</summary>
@@ -442,6 +444,7 @@ Public Class VentasTests
             Boton(f, "btnImprimir")
         End Using
         Assert.Contains("Factura", Informes(0))
+        Assert.Contains("TALLERES SUR SL | B12345678 | C/ Sol 2", Informes(0))
         Assert.Contains("MARTILLO", Informes(0))
         Assert.Contains("Cable de red", Informes(0))
         Assert.Contains("29,1", Informes(0))
