@@ -492,6 +492,35 @@ Public Class VentasTests
         Assert.False(CBool(vto.Rows(1)("Cobrado")))
     End Sub
 
+    ''' <summary>Job 72: Devolución refuses a due date not collected and booked; the collected one, booked (Contabilizar),
+    ''' is returned with its expenses (dlgDevolucion) and listed as returned.</summary>
+    <Fact>
+    Public Sub VencimientoDevuelto()
+        FacturaGuardada()
+        Ejecuta("UPDATE VencimientosFacturas SET Cobrado=1, CantidadCobrada=14.55, FechaCobro='10/04/2026' WHERE Numero=1")
+        Dim v = Vencimientos()
+        Dim Tabla = Ctl(Of ListView)(v, "Tabla")
+        Seleccionar(Tabla, "2", 5)
+        Barra(v, 13)
+        Assert.Equal({"El vencimiento debe de estar pagado y contabilizado para poder incluir la devolución."}, Mensajes.ToArray)
+        Seleccionar(Tabla, "1", 5)
+        Contestar(DialogResult.Yes)
+        Barra(v, 10)
+        Seleccionar(Tabla, "1", 5)
+        Responder(Of dlgDevolucion)(Sub(d)
+                                        Ctl(Of TextBox)(d, "txtGasto").Text = "3,5"
+                                        Pulsar(d, "btnAceptar")
+                                    End Sub)
+        Barra(v, 13)
+        Dim dev = Consulta("SELECT NVto, Numero, Gasto, FechaCobro FROM DevolucionesVencimientos")
+        Assert.Equal(1, dev.Rows.Count)
+        Assert.Equal(1, CInt(dev.Rows(0)("NVto")))
+        Assert.Equal(1, CInt(dev.Rows(0)("Numero")))
+        Assert.Equal(3.5, CDbl(dev.Rows(0)("Gasto")), 2)
+        Assert.Equal(#4/10/2026#, CDate(dev.Rows(0)("FechaCobro")))
+        Assert.Equal("Si", Tabla.Items.Cast(Of ListViewItem).Single(Function(i) i.SubItems(5).Text = "1").SubItems(11).Text)
+    End Sub
+
     ''' <summary>Job 73: both due dates remitted to the bank (Remesar, dlgGenerarRemesa, norm 19): the CSB 19 file's records
     ''' and the due dates marked as remitted and collected.</summary>
     <Fact>
