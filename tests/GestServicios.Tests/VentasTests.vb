@@ -367,6 +367,46 @@ Public Class VentasTests
         Assert.Equal(8.0, Valor("SELECT Stock FROM Articulos WHERE NArticulo=1"))
     End Sub
 
+    ''' <summary>Job 66: the fees of a delivery note line (dlgTasasFactura, offered at the article's fee price) are saved
+    ''' with the note and go on to the invoice made from it (job 69).</summary>
+    <Fact>
+    Public Sub TasasDelAlbaranFacturadas()
+        Ejecuta("DELETE FROM Tasas; DELETE FROM TasasArticulos; DELETE FROM TasasAlbaran; DELETE FROM TasasFactura")
+        Ejecuta("INSERT INTO Tasas (NTasa, Nombre, Precio) VALUES ('1', 'ECOTASA', 0), ('2', 'CANON', 0)")
+        Ejecuta("INSERT INTO TasasArticulos (NArticulo, NTasa, Precio) VALUES ('1', '1', 0.5)")
+        Dim Ofrecidas As String() = Nothing
+        Using a As New frmDetalleAlbaran
+            Abrir(a)
+            Cliente(a, "000001")
+            DosLineas(a)
+            Dim dg = Ctl(Of DataGridView)(a, "dgMateriales")
+            Responder(Of dlgTasasFactura)(Sub(d)
+                                              Dim Filas = Ctl(Of DataGridView)(d, "dgConceptos").Rows.Cast(Of DataGridViewRow)
+                                              Ofrecidas = Filas.Where(Function(r) Not r.IsNewRow).Select(Function(r) String.Format("{0} {1}", r.Cells(0).Value, r.Cells(1).Value)).ToArray
+                                              Pulsar(d, "Button1")
+                                          End Sub)
+            Llamar(a, "dgMateriales_CellClick", dg, New DataGridViewCellEventArgs(dg.Columns("cTasas").Index, 0))
+            Contestar(DialogResult.Yes)
+            Boton(a, "btnGuardar")
+        End Using
+        Assert.Equal({"ECOTASA 0,50", "CANON 0,00"}, Ofrecidas)
+        Dim Tasa = Consulta("SELECT NConcepto, NArticulo, NTasa, Precio FROM TasasAlbaran")
+        Assert.Equal(1, Tasa.Rows.Count)
+        Assert.Equal({"0", "1", "1", "0,5"}, Tasa.Rows(0).ItemArray.Select(Function(c) CStr(c)).ToArray)
+
+        Using l As New frmAlbaranes
+            Abrir(l)
+            Seleccionar(Ctl(Of ListView)(l, "Tabla"), Consulta("SELECT NAlbaran FROM Albaranes").Rows(0)(0))
+            Boton(l, "btnFacturar")
+            Dim f = Ventana.MdiChildren.OfType(Of frmDetalleFactura).Single
+            Contestar(DialogResult.Yes)
+            Boton(f, "btnGuardar")
+            f.Close()
+        End Using
+        Dim Linea = Valor("SELECT NConcepto FROM DetalleFactura WHERE NArticulo='1'")
+        Assert.Equal({CStr(Linea), "1", "0,5"}, Consulta("SELECT NConcepto, NTasa, Precio FROM TasasFactura").Rows(0).ItemArray.Select(Function(c) CStr(c)).ToArray)
+    End Sub
+
     ''' <summary>Job 65: Facturar in the list opens an invoice with the note's lines; saved, the note is invoiced, and the
     ''' list refuses to invoice it again.</summary>
     <Fact>
