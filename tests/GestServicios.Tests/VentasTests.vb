@@ -79,16 +79,19 @@ Public Class VentasTests
     ''' <summary>Types the text into a cell of the grid as a user does: the cell's editor opens, takes the text and
     ''' closes (CellEndEdit).</summary>
     Private Shared Sub Escribir(ByVal dg As DataGridView, ByVal Fila As Integer, ByVal Columna As String, ByVal Texto As String)
-        ' The grid's tab is brought to the front first, as the user does to see it.
-        Dim Padre As Control = dg
-        Do Until Padre Is Nothing
-            If TypeOf Padre Is TabPage Then CType(Padre.Parent, TabControl).SelectedTab = Padre
-            Padre = Padre.Parent
-        Loop
+        AlFrente(dg)
         dg.CurrentCell = dg.Rows(Fila).Cells(Columna)
         dg.BeginEdit(True)
         dg.EditingControl.Text = Texto
         dg.EndEdit()
+    End Sub
+
+    ''' <summary>The tabs that hold the control brought to the front, as the user does to see it.</summary>
+    Private Shared Sub AlFrente(ByVal c As Control)
+        Do Until c Is Nothing
+            If TypeOf c Is TabPage Then CType(c.Parent, TabControl).SelectedTab = c
+            c = c.Parent
+        Loop
     End Sub
 
     ''' <summary>The customer typed into txtNCliente and Enter pressed.</summary>
@@ -222,6 +225,42 @@ Public Class VentasTests
         Assert.Equal(4.05, CDbl(lineas.Rows(1)("Importe")), 2)
     End Sub
 
+
+    ''' <summary>Job 60: a quote with a part (Agregar Partida, dlgAgregarPartida) whose material line is typed after
+    ''' Modificar Datos and kept with Guardar Datos, and a predefined clause picked from the clauses' menu: all saved with
+    ''' the quote.</summary>
+    <Fact>
+    Public Sub PresupuestoConPartidaYClausula()
+        Ejecuta("DELETE FROM ClausulasPredefinidas; DELETE FROM DetallePartidaPresupuesto")
+        Ejecuta("INSERT INTO ClausulasPredefinidas (Clausula) VALUES ('Validez de la oferta: 30 dias')")
+        Using p As New frmDetallePresupuesto
+            Abrir(p)
+            Cliente(p, "000001")
+            Ctl(Of CheckBox)(p, "chValorado").Checked = True
+            Responder(Of dlgAgregarPartida)(Sub(d)
+                                                Ctl(Of TextBox)(d, "txtTitulo").Text = "BAÑO"
+                                                Pulsar(d, "Button1")
+                                            End Sub)
+            AlFrente(Ctl(Of Button)(p, "btnAgregarPartida"))
+            Pulsar(p, "btnAgregarPartida")
+            Pulsar(p, "btnModificarDatos")
+            Dim dg = Ctl(Of DataGridView)(p, "dgMateriales2")
+            Escribir(dg, 0, "cCantidadMaterial2", "3")
+            Escribir(dg, 0, "cReferenciaMaterial2", "MAR")
+            Pulsar(p, "btnGuardarDatos")
+
+            Dim Clausulas = Ctl(Of DataGridView)(p, "dgClausulas")
+            AlFrente(Clausulas)
+            Clausulas.CurrentCell = Clausulas.Rows(0).Cells(0)
+            Dim Menu = CType(p.GetType.GetProperty("mClausulas", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(p), ContextMenuStrip)
+            Llamar(p, "mClausulas_ItemClicked", Menu, New ToolStripItemClickedEventArgs(Menu.Items(2)))
+            Contestar(DialogResult.Yes)
+            Boton(p, "btnGuardar")
+        End Using
+        Assert.Equal({"01", "BAÑO", "30"}, Consulta("SELECT NPartida, Titulo, Total FROM PartidasPresupuesto").Rows(0).ItemArray.Select(Function(c) CStr(c)).ToArray)
+        Assert.Equal({"01", "3", "MAR", "MARTILLO", "30"}, Consulta("SELECT NPartida, Cantidad, Referencia, Concepto, Importe FROM DetallePartidaPresupuesto").Rows(0).ItemArray.Select(Function(c) CStr(c)).ToArray)
+        Assert.Equal("Validez de la oferta: 30 dias", Consulta("SELECT Clausula FROM ClausulasPresupuesto").Rows(0)(0))
+    End Sub
 
     ''' <summary>Job 59: in the list the quote is accepted (Estado), archived, and deleted with its lines.</summary>
     <Fact>
