@@ -476,6 +476,29 @@ Public Class VentasTests
         Assert.StartsWith("ALBARAN N", CStr(Consulta("SELECT Concepto FROM DetalleFactura ORDER BY NConcepto").Rows(0)(0)))
     End Sub
 
+    ''' <summary>Job 65: Asociar Factura joins a delivery note to an invoice of its customer picked in dlgAsociarFactura.</summary>
+    <Fact>
+    Public Sub AlbaranAsociadoAFactura()
+        AlbaranGuardado()
+        FacturaGuardada()
+        Ejecuta("UPDATE Facturas SET NCliente='000001'")
+        Dim Listadas As String() = Nothing
+        Using l As New frmAlbaranes
+            Abrir(l)
+            Seleccionar(Ctl(Of ListView)(l, "Tabla"), "A00001")
+            Responder(Of dlgAsociarFactura)(Sub(d)
+                                                Dim Tabla = Ctl(Of ListView)(d, "Tabla")
+                                                Listadas = Tabla.Items.Cast(Of ListViewItem).Select(Function(i) i.Text & " " & i.SubItems(2).Text).ToArray
+                                                Seleccionar(Tabla, "A260001")
+                                                Contestar(DialogResult.Yes)
+                                                Pulsar(d, "Button1")
+                                            End Sub)
+            Boton(l, "btnAsociarFactura")
+        End Using
+        Assert.Equal({"A260001 BAR PEPE"}, Listadas)
+        Assert.Equal("A260001", Consulta("SELECT NFactura FROM Albaranes").Rows(0)(0))
+    End Sub
+
     ''' <summary>Job 69: an invoice for the customer who pays by receipts, with two lines: its totals, VAT, lines and two due
     ''' dates (30 and 60 days) that add up to the total.</summary>
     <Fact>
