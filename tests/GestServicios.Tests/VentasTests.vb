@@ -552,6 +552,28 @@ Public Class VentasTests
         Assert.Contains("29,1", Informes(0))
     End Sub
 
+    ''' <summary>Job 70: the invoice list printed (Imprimir in the list) and the invoice's summary (Imprimir Resumen) with
+    ''' the delivery note it invoices.</summary>
+    <Fact>
+    Public Sub ListaDeFacturasYResumenImpresos()
+        FacturaGuardada()
+        AlbaranGuardado()
+        Ejecuta("UPDATE Albaranes SET NFactura='A260001'")
+        Using l As New frmFacturas
+            Abrir(l)
+            VerInforme()
+            Boton(l, "btnImprimir")
+        End Using
+        Using f As New frmDetalleFactura With {.NFactura = "A260001"}
+            Abrir(f)
+            VerInforme()
+            Boton(f, "btnImprimirResumen")
+        End Using
+        Assert.Contains("A260001 | 04/03/2026 0:00:00 |  | TALLERES SUR SL | 24,05 |  | 5,05 | 29,1", Informes(0))
+        Assert.Contains("000001 | BAR PEPE |  |  |  |  |  |  |  | A00001 | 03/03/2026 0:00:00 | 60,5", Informes(1))
+        Assert.Contains("A260001 | 000002 | TALLERES SUR SL", Informes(1))
+    End Sub
+
     ''' <summary>Job 71: Generar E-Factura in the list writes the invoice's Facturae file (GarreTo) in the folder chosen:
     ''' seller, buyer, both lines and the totals.</summary>
     <Fact>
