@@ -365,7 +365,8 @@ Public Class VentasTests
         Assert.Contains("Cable de red | 10 | 1,5 | 4,05", Informes(0))
     End Sub
 
-    ''' <summary>Job 63: Albaranar makes a delivery note of the order's lines; saving it serves the order.</summary>
+    ''' <summary>Job 63: Albaranar makes a delivery note of the order's lines; saving it serves the order, deleting it
+    ''' (job 65) undoes that.</summary>
     <Fact>
     Public Sub PedidoAlbaranado()
         PedidoGuardado()
@@ -385,6 +386,18 @@ Public Class VentasTests
         Assert.Equal(20.0, CDbl(lineas.Rows(1)("Importe")), 2)
         Assert.Equal("SERVIDO", Consulta("SELECT Estado FROM Pedidos").Rows(0)(0))
         Assert.Equal(8.0, Valor("SELECT Stock FROM Articulos WHERE NArticulo=1"))
+
+        ' Deleted in the list of delivery notes, the order is pending again and the hammers back in stock.
+        Using l As New frmAlbaranes
+            Abrir(l)
+            Seleccionar(Ctl(Of ListView)(l, "Tabla"), Consulta("SELECT NAlbaran FROM Albaranes").Rows(0)(0))
+            Contestar(DialogResult.Yes)
+            Boton(l, "btnEliminar")
+        End Using
+        Assert.Equal(0, Valor("SELECT COUNT(*) FROM DetalleAlbaran"))
+        Assert.Equal("PENDIENTE", Consulta("SELECT Estado FROM Pedidos").Rows(0)(0))
+        Assert.Equal(0.0, Valor("SELECT CantidadServida FROM DetallePedido"))
+        Assert.Equal(10.0, Valor("SELECT Stock FROM Articulos WHERE NArticulo=1"))
     End Sub
 
     ''' <summary>Job 66: a delivery note with two lines is saved with its lines and totals and takes the hammers out of
