@@ -181,9 +181,9 @@ Public Class FacturaE
 
             Dim vencimiento As GarreTo.Vencimiento = New GarreTo.Vencimiento()
 
-            ' The payment method is taken from the due-date Numero. Values 2, 4 and 5 all map to
-            ' transfer, and values outside 0 to 5 leave FormaPago at its default.
-            Dim formapago As Object = ExtraeCampo(Rr("Numero"), "")
+            ' The payment method is taken from the due date's Clase (0 Talón to 5 Tarjeta). Values 2, 4
+            ' and 5 all map to transfer, and values outside 0 to 5 leave FormaPago at its default.
+            Dim formapago As Object = ExtraeCampo(Rr("Clase"), "")
             If formapago = 0 Then
                 vencimiento.FormaPago = GarreTo.PaymentMeansType.Cheque
             Else

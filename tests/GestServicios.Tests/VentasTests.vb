@@ -588,24 +588,37 @@ Public Class VentasTests
     End Sub
 
     ''' <summary>Job 71: Generar E-Factura in the list writes the invoice's Facturae file (GarreTo) in the folder chosen:
-    ''' seller, buyer, both lines and the totals.</summary>
+    ''' seller, buyer, both lines, the totals and each due date's means of payment; none without the account a transfer
+    ''' needs.</summary>
     <Fact>
     Public Sub FacturaElectronica()
         FacturaGuardada()
         Using l As New frmFacturas
             Abrir(l)
-            Seleccionar(Ctl(Of ListView)(l, "Tabla"), "A260001", 1)
-            Dim Carpetas = CType(l.GetType.GetProperty("fbFactura", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(l), FolderBrowserDialog)
-            Carpetas.SelectedPath = Carpeta
-            Responder(Of Form)(Sub(d) d.DialogResult = DialogResult.OK)
-            Boton(l, "ToolStripButton3")
+            Dim Generar = Sub()
+                              Seleccionar(Ctl(Of ListView)(l, "Tabla"), "A260001", 1)
+                              Dim Carpetas = CType(l.GetType.GetProperty("fbFactura", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(l), FolderBrowserDialog)
+                              Carpetas.SelectedPath = Carpeta
+                              Responder(Of Form)(Sub(d) d.DialogResult = DialogResult.OK)
+                              Boton(l, "ToolStripButton3")
+                          End Sub
+            Generar()
+            Dim xml = File.ReadAllText(Path.Combine(Carpeta, "A260001.xml"))
+            Assert.Contains("A11111111", xml)
+            Assert.Contains("B12345678", xml)
+            Assert.Contains("MARTILLO", xml)
+            Assert.Contains("Cable de red", xml)
+            Assert.Contains("29.10", xml)
+            ' Both due dates by bank receipt (Clase 2) are paid by transfer (04).
+            Assert.Equal(2, Text.RegularExpressions.Regex.Matches(xml, "<PaymentMeans>04</PaymentMeans>").Count)
+
+            ' Paid by transfer, the invoice is refused without the customer's account.
+            File.Delete(Path.Combine(Carpeta, "A260001.xml"))
+            Ejecuta("UPDATE Facturas SET NCuenta=''")
+            Generar()
+            Assert.False(File.Exists(Path.Combine(Carpeta, "A260001.xml")))
+            Assert.Contains("No se puede generar la factura electronica debido a que la forma de pago requiere que se indique la cuenta bancaria del cliente.", Mensajes)
         End Using
-        Dim xml = File.ReadAllText(Path.Combine(Carpeta, "A260001.xml"))
-        Assert.Contains("A11111111", xml)
-        Assert.Contains("B12345678", xml)
-        Assert.Contains("MARTILLO", xml)
-        Assert.Contains("Cable de red", xml)
-        Assert.Contains("29.10", xml)
     End Sub
 
     ''' <summary>Job 72: the first due date collected in cash (Cobrado, dlgCobrarVencimiento with the whole amount).</summary>
