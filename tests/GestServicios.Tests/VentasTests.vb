@@ -779,7 +779,8 @@ Public Class VentasTests
         Assert.Contains("CATORCE EUROS CON CINCUENTA Y CINCO CÉNTIMOS", Informes(1))
     End Sub
 
-    ''' <summary>Job 76: the invoiced articles in the statistics (Facturación de Artículos), listed and printed.</summary>
+    ''' <summary>Job 76: the invoiced articles in the statistics (Facturación de Artículos), listed and printed; the month's
+    ''' sales by customer and the year's summary (Imprimir Resumen).</summary>
     <Fact>
     Public Sub EstadisticaDeFacturacionDeArticulos()
         FacturaGuardada()
@@ -791,9 +792,22 @@ Public Class VentasTests
             Assert.Equal({"1", "MAR", "MARTILLO", "2,00", "20,00"}, Tabla.Items(0).SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(c) c.Text).ToArray)
             VerInforme()
             Boton(s, "btnImprimir")
+
+            ' The month's sales by customer (Ventas Mensuales Clientes) and the year's summary by month, printed.
+            AlFrente(Ctl(Of Button)(s, "btnFiltrar5"))
+            Ctl(Of NumericUpDown)(s, "udAño2").Value = 2026
+            Ctl(Of NumericUpDown)(s, "udMes2").Value = 3
+            Pulsar(s, "btnFiltrar5")
+            Dim Filas = Function(Lista As String) Ctl(Of ListView)(s, Lista).Items.Cast(Of ListViewItem).Select(Function(i) String.Join(" | ", i.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(c) c.Text))).ToArray
+            Assert.Equal({"TALLERES SUR SL | 24,05 | 5,05 | 29,10"}, Filas("Tabla3"))
+            Assert.Equal({"MARZO | 24,05 | 5,05 | 29,10"}, Filas("TablaResumen2"))
+            VerInforme()
+            Pulsar(s, "Button3")
         End Using
         Assert.Contains("Facturación de Artículos", Informes(0))
         Assert.Contains("1 | MAR | MARTILLO | 2,00 | 20,00", Informes(0))
+        Assert.Contains("Resumen Ventas Mensuales Clientes", Informes(1))
+        Assert.Contains("MARZO | 0 | 29,1 | 24,05 | 5,05", Informes(1))
     End Sub
 
     ''' <summary>Job 75: the day's TPV tickets imported as an invoice (Importar Ventas TPV): a ticket of two hammers becomes
