@@ -459,6 +459,37 @@ Public Class VentasTests
         Assert.Equal({CStr(Linea), "1", "0,5"}, Consulta("SELECT NConcepto, NTasa, Precio FROM TasasFactura").Rows(0).ItemArray.Select(Function(c) CStr(c)).ToArray)
     End Sub
 
+    ''' <summary>Job 66: a delivery note's supplements (Suplementos, dlgAñadirSuplemento): a day's allowance of the operator,
+    ''' priced at his group's rate, is saved with the note.</summary>
+    <Fact>
+    Public Sub AlbaranConSuplemento()
+        Ejecuta("DELETE FROM GruposOperarios; DELETE FROM Operarios; DELETE FROM DetalleAlbaranSuplementos")
+        Ejecuta("INSERT INTO GruposOperarios (Codigo, Nombre, Dieta, Km) VALUES ('01', 'OFICIALES', 15, 0.3)")
+        Ejecuta("INSERT INTO Operarios (NOperario, Nombre, NGrupo) VALUES ('0001', 'JUAN', '01')")
+        Dim Precio As String = Nothing
+        Using a As New frmDetalleAlbaran
+            Abrir(a)
+            Cliente(a, "000001")
+            DosLineas(a)
+            Responder(Of dlgSuplementos)(Sub(d)
+                                             Responder(Of dlgAñadirSuplemento)(Sub(s)
+                                                                                   Ctl(Of ComboBox)(s, "cbTipo").SelectedIndex = 4
+                                                                                   Precio = Ctl(Of TextBox)(s, "txtPrecio").Text
+                                                                                   Ctl(Of TextBox)(s, "txtCantidad").Text = "2"
+                                                                                   Pulsar(s, "btnAceptar")
+                                                                               End Sub)
+                                             Pulsar(d, "btnAñadirLinea1")
+                                             Pulsar(d, "btnCerrar")
+                                         End Sub)
+            Pulsar(a, "btnSuplementos")
+            Assert.Equal(Drawing.Color.LightGreen, Ctl(Of Button)(a, "btnSuplementos").BackColor)
+            Contestar(DialogResult.Yes)
+            Boton(a, "btnGuardar")
+        End Using
+        Assert.Equal("15", Precio)
+        Assert.Equal({"0001", "2", "4", "15"}, Consulta("SELECT NOperario, Cantidad, Tipo, Precio FROM DetalleAlbaranSuplementos").Rows(0).ItemArray.Select(Function(c) CStr(c)).ToArray)
+    End Sub
+
     ''' <summary>Job 65: Facturar in the list opens an invoice with the note's lines; saved, the note is invoiced, and the
     ''' list refuses to invoice it again.</summary>
     <Fact>
