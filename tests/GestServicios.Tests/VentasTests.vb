@@ -490,6 +490,38 @@ Public Class VentasTests
         Assert.Equal({"0001", "2", "4", "15"}, Consulta("SELECT NOperario, Cantidad, Tipo, Precio FROM DetalleAlbaranSuplementos").Rows(0).ItemArray.Select(Function(c) CStr(c)).ToArray)
     End Sub
 
+    ''' <summary>Job 66: a line's options (dlgOpcionesArticulo): its net price taken from the last purchase (dlgUltimasCompras,
+    ''' the supplier's price less his discount), and its price kept as the customer's special price.</summary>
+    <Fact>
+    Public Sub UltimaCompraYPrecioEspecial()
+        Ejecuta("DELETE FROM FacturasProveedor; DELETE FROM DetalleFacturaProveedor; DELETE FROM Proveedores; DELETE FROM DescuentosClientes")
+        Ejecuta("INSERT INTO Proveedores (NProveedor, Nombre) VALUES ('0001', 'SUMINISTROS SA')")
+        Ejecuta("INSERT INTO FacturasProveedor (NFactura, FacturaProveedor, Fecha, NProveedor) VALUES ('E260001', 'F-77', '01/02/2026', '0001')")
+        Ejecuta("INSERT INTO DetalleFacturaProveedor (NFactura, NConcepto, NArticulo, Cantidad, Dto, Precio, Importe) VALUES ('E260001', 1, '1', 10, 20, 7.5, 60)")
+        Using a As New frmDetalleAlbaran
+            Abrir(a)
+            Cliente(a, "000001")
+            DosLineas(a)
+            Dim dg = Ctl(Of DataGridView)(a, "dgMateriales")
+            Dim Opcion = Sub(Boton As String, Despues As Action)
+                             Responder(Of dlgOpcionesArticulo)(Sub(d)
+                                                                   Ctl(Of RadioButton)(d, Boton).Checked = True
+                                                                   Despues()
+                                                                   Pulsar(d, "btnAceptar")
+                                                               End Sub)
+                             Llamar(a, "dgMateriales_CellClick", dg, New DataGridViewCellEventArgs(dg.Columns("cBoton").Index, 0))
+                         End Sub
+            Opcion("rbUltimasCompras", Sub() Responder(Of dlgUltimasCompras)(Sub(d)
+                                                                                Seleccionar(Ctl(Of ListView)(d, "TablaFraEntrada"), "E260001")
+                                                                                Pulsar(d, "Button1")
+                                                                            End Sub))
+            Assert.Equal("6,0000", dg.Rows(0).Cells("cPrecioNetoMaterial").Value)
+            Opcion("RadioButton1", Sub() Exit Sub)
+        End Using
+        Assert.Equal({"Precio especial insertado correctamente."}, Mensajes.ToArray)
+        Assert.Equal({"0", "1", "1", "10"}, Consulta("SELECT Tipo, Codigo, PVP, Neto FROM DescuentosClientes WHERE NCliente='000001'").Rows(0).ItemArray.Select(Function(c) CStr(c)).ToArray)
+    End Sub
+
     ''' <summary>Job 65: Facturar in the list opens an invoice with the note's lines; saved, the note is invoiced, and the
     ''' list refuses to invoice it again.</summary>
     <Fact>
