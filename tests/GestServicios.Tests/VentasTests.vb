@@ -176,6 +176,15 @@ Public Class VentasTests
         Ejecuta("INSERT INTO VencimientosFacturas (NFactura, Numero, Clase, Fecha, Total, Cobrado) VALUES ('A260001', 1, 2, '03/04/2026', 14.55, 0), ('A260001', 2, 2, '03/05/2026', 14.55, 0)")
     End Sub
 
+    ''' <summary>The invoice's layout beside the program (Informes\Factura.rpt), as the installation leaves it.</summary>
+    Private Shared Sub PlantillaFactura()
+        Dim Plantilla = Path.Combine(Application.StartupPath, "Informes", "Factura.rpt")
+        If Not File.Exists(Plantilla) Then
+            Directory.CreateDirectory(Path.GetDirectoryName(Plantilla))
+            File.Copy(Path.Combine(Path.GetDirectoryName(GetType(ModuloComun).Assembly.Location), "Informes", "Factura.rpt"), Plantilla)
+        End If
+    End Sub
+
     ''' <summary>The invoices' due dates window, from the invoice list (Vencimientos), with the invoice's due dates
     ''' listed.</summary>
     Private Function Vencimientos() As dlgVencimientos2
@@ -611,11 +620,7 @@ Public Class VentasTests
     <Fact>
     Public Sub FacturaImpresa()
         FacturaGuardada()
-        Dim Plantilla = Path.Combine(Application.StartupPath, "Informes", "Factura.rpt")
-        If Not File.Exists(Plantilla) Then
-            Directory.CreateDirectory(Path.GetDirectoryName(Plantilla))
-            File.Copy(Path.Combine(Path.GetDirectoryName(GetType(ModuloComun).Assembly.Location), "Informes", "Factura.rpt"), Plantilla)
-        End If
+        PlantillaFactura()
         Using f As New frmDetalleFactura With {.NFactura = "A260001"}
             Abrir(f)
             VerInforme()
@@ -648,6 +653,34 @@ Public Class VentasTests
         Assert.Contains("A260001 | 04/03/2026 0:00:00 |  | TALLERES SUR SL | 24,05 |  | 5,05 | 29,1", Informes(0))
         Assert.Contains("000001 | BAR PEPE |  |  |  |  |  |  |  | A00001 | 03/03/2026 0:00:00 | 60,5", Informes(1))
         Assert.Contains("A260001 | 000002 | TALLERES SUR SL", Informes(1))
+    End Sub
+
+    ''' <summary>Job 68: Simulación Fact. opens the invoice to try changes: printed as on screen, nothing saved; Contabilizar
+    ''' marks the invoice as booked.</summary>
+    <Fact>
+    Public Sub FacturaSimuladaYContabilizada()
+        FacturaGuardada()
+        PlantillaFactura()
+        Using l As New frmFacturas
+            Abrir(l)
+            Dim Tabla = Ctl(Of ListView)(l, "Tabla")
+            Seleccionar(Tabla, "A260001", 1)
+            Boton(l, "btnSimular")
+            Dim f = Ventana.MdiChildren.OfType(Of frmDetalleFactura).Single
+            Esperar()
+            Assert.False(Ctl(Of ToolStrip)(f, "ToolStrip1").Items("btnGuardar").Visible)
+            Escribir(Ctl(Of DataGridView)(f, "dgConceptos"), 1, "cPrecio", "2")
+            VerInforme()
+            Boton(f, "btnImprimir")
+            f.Close()
+
+            Seleccionar(Tabla, "A260001", 1)
+            Contestar(DialogResult.Yes)
+            Boton(l, "btnContabilidad")
+        End Using
+        Assert.Contains("3 | Cable de red | 2 | 10 | 5,40", Informes(0))
+        Assert.Equal(4.05, Valor("SELECT Importe FROM DetalleFactura WHERE NConcepto=1"), 2)
+        Assert.True(CBool(Consulta("SELECT Contabilizada FROM Facturas").Rows(0)(0)))
     End Sub
 
     ''' <summary>Job 71: Generar E-Factura in the list writes the invoice's Facturae file (GarreTo) in the folder chosen:
