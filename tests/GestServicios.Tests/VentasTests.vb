@@ -298,24 +298,36 @@ Public Class VentasTests
         Assert.Equal(0, Consulta("SELECT * FROM DetallePresupuesto2").Rows.Count)
     End Sub
 
-    ''' <summary>Job 61: the quote's summary and its main part (materials, then labour) are shown by the report stand-in
-    ''' with the lines.</summary>
+    ''' <summary>Job 61: the quote's cover with its clauses, its summary, its main part (materials, then labour), its parts
+    ''' and its articles' data sheets are shown by the report stand-in; the demo refuses a second quote.</summary>
     <Fact>
     Public Sub PresupuestoImpreso()
         PresupuestoGuardado()
+        Ejecuta("INSERT INTO ClausulasPresupuesto (NPresupuesto, Indice, Clausula) VALUES ('260001', 0, 'Validez 30 dias')")
+        Ejecuta("INSERT INTO PartidasPresupuesto (NPresupuesto, NPartida, Titulo, Total) VALUES ('260001', '01', 'BAÑO', 15)")
+        Ejecuta("INSERT INTO DetallePartidaPresupuesto (NPresupuesto, NPartida, NConcepto, Cantidad, Referencia, NArticulo, Concepto, Precio, Importe) VALUES ('260001', '01', 1, 3, 'TEN', '2', 'TENAZAS', 5, 15)")
+        Ejecuta("UPDATE Articulos SET Descripcion='Martillo de carpintero' WHERE NArticulo=1")
         Using p As New frmDetallePresupuesto With {.NPresupuesto = "260001"}
             Abrir(p)
-            VerInforme()
-            Boton(p, "ResumenValoraciónToolStripMenuItem")
-            VerInforme()
-            VerInforme()
-            Boton(p, "PartidaPrincipalToolStripMenuItem")
+            For Each Opcion In {"PortadaToolStripMenuItem", "ResumenValoraciónToolStripMenuItem", "PartidaPrincipalToolStripMenuItem", "PartidasToolStripMenuItem", "FichasDeArticToolStripMenuItem"}
+                VerInforme()
+                ' The main part and the parts are shown as two reports, materials then labour.
+                If Opcion.StartsWith("Partida") Then VerInforme()
+                Boton(p, Opcion)
+            Next
+            Boton(p, "btnNuevo")
         End Using
-        Assert.Equal(3, Informes.Count)
-        Assert.Contains("Partida Principal | 30 | 20", Informes(0))
-        Assert.Contains("60,5 | 50 | 01 | 10,5", Informes(0))
-        Assert.Contains("2 |  | MAR | MARTILLO | 0 | 10 | 20", Informes(1))
-        Assert.Contains("1 |  | Montaje | 30 | 30", Informes(2))
+        Assert.Equal(7, Informes.Count)
+        Assert.Contains("Validez 30 dias", Informes(0))
+        Assert.Contains("Partida Principal | 30 | 20", Informes(1))
+        Assert.Contains("BAÑO | 0 | 15", Informes(1))
+        Assert.Contains("60,5 | 50 | 01 | 10,5", Informes(1))
+        Assert.Contains("2 |  | MAR | MARTILLO | 0 | 10 | 20", Informes(2))
+        Assert.Contains("1 |  | Montaje | 30 | 30", Informes(3))
+        Assert.Contains("01 | 3 |  | TEN | TENAZAS |  | 5 | 15", Informes(4))
+        Assert.Contains("01 | BAÑO", Informes(4))
+        Assert.Contains("Martillo de carpintero", Informes(6))
+        Assert.Equal({"En la versión demo no es posible crear mas un presupuesto."}, Mensajes.ToArray)
     End Sub
 
     ''' <summary>Job 62: Generar Word fills the template's marks in the Word stand-in; Ver Word in the list opens the document
