@@ -543,6 +543,32 @@ Public Class VentasTests
         Assert.Equal({"0", "1", "1", "10"}, Consulta("SELECT Tipo, Codigo, PVP, Neto FROM DescuentosClientes WHERE NCliente='000001'").Rows(0).ItemArray.Select(Function(c) CStr(c)).ToArray)
     End Sub
 
+    ''' <summary>Job 66: a serial number in stock picked for a line (dlgNumerosSerie, dlgBuscadorNumsSerie) leaves with the
+    ''' delivery note.</summary>
+    <Fact>
+    Public Sub AlbaranConNumeroDeSerie()
+        Ejecuta("DELETE FROM NumerosSerie")
+        Ejecuta("INSERT INTO NumerosSerie (NArticulo, NumSerie, NAlbaranEntrada, MesesGarantia) VALUES ('1', 'SN-001', 'E00001', 24)")
+        Using a As New frmDetalleAlbaran
+            Abrir(a)
+            Cliente(a, "000001")
+            DosLineas(a)
+            Dim dg = Ctl(Of DataGridView)(a, "dgMateriales")
+            Responder(Of dlgNumerosSerie)(Sub(d)
+                                              Responder(Of dlgBuscadorNumsSerie)(Sub(b)
+                                                                                     Ctl(Of DataGridView)(b, "dgConceptos").Rows(0).Selected = True
+                                                                                     Boton(b, "btnSeleccionar")
+                                                                                 End Sub)
+                                              Pulsar(d, "btnBuscarArticulos1")
+                                              Pulsar(d, "Button1")
+                                          End Sub)
+            Llamar(a, "dgMateriales_CellClick", dg, New DataGridViewCellEventArgs(dg.Columns("cNumsSerie").Index, 0))
+            Contestar(DialogResult.Yes)
+            Boton(a, "btnGuardar")
+        End Using
+        Assert.Equal(Consulta("SELECT NAlbaran FROM Albaranes").Rows(0)(0), Consulta("SELECT NAlbaranSalida FROM NumerosSerie WHERE NumSerie='SN-001'").Rows(0)(0))
+    End Sub
+
     ''' <summary>Job 65: Facturar in the list opens an invoice with the note's lines; saved, the note is invoiced, and the
     ''' list refuses to invoice it again.</summary>
     <Fact>
