@@ -805,6 +805,24 @@ Public Class VentasTests
         Assert.Equal("Si", Tabla.Items.Cast(Of ListViewItem).Single(Function(i) i.SubItems(5).Text = "1").SubItems(11).Text)
     End Sub
 
+    ''' <summary>Job 72: Eliminar adds a due date's amount to the other one still to collect; the last one left is refused.</summary>
+    <Fact>
+    Public Sub VencimientoEliminado()
+        FacturaGuardada()
+        Dim v = Vencimientos()
+        Dim Tabla = Ctl(Of ListView)(v, "Tabla")
+        Seleccionar(Tabla, "2", 5)
+        Contestar(DialogResult.Yes)
+        Barra(v, 3)
+        Esperar(1500)
+        Assert.Equal({"1 29,1"}, Consulta("SELECT Numero, Total FROM VencimientosFacturas").Rows.Cast(Of DataRow).Select(Function(r) r(0) & " " & r(1)).ToArray)
+        Seleccionar(Tabla, "1", 5)
+        Contestar(DialogResult.Yes)
+        Barra(v, 3)
+        Assert.Contains("No se puede eliminar el vencimiento porque es el único que queda por cobrar.", Mensajes)
+        Assert.Equal(1, Valor("SELECT COUNT(*) FROM VencimientosFacturas"))
+    End Sub
+
     ''' <summary>Job 73: both due dates remitted to the bank (Remesar, dlgGenerarRemesa, norm 19): the CSB 19 file's records
     ''' and the due dates marked as remitted and collected.</summary>
     <Fact>
