@@ -569,6 +569,23 @@ Public Class VentasTests
         Assert.Equal(Consulta("SELECT NAlbaran FROM Albaranes").Rows(0)(0), Consulta("SELECT NAlbaranSalida FROM NumerosSerie WHERE NumSerie='SN-001'").Rows(0)(0))
     End Sub
 
+    ''' <summary>The demo edition makes no fourth delivery note or invoice.</summary>
+    <Fact>
+    Public Sub LimitesDeLaDemo()
+        For Each N In {"A00001", "A00002", "A00003"}
+            AlbaranGuardado(N)
+            Ejecuta("INSERT INTO Facturas (NFactura, Fecha, NCliente) VALUES ('F" & N & "', '04/03/2026', '000001')")
+        Next
+        ' The new document is not opened for editing: there is nothing to save.
+        For Each Nuevo As Form In {New frmDetalleAlbaran, New frmDetalleFactura}
+            Using Nuevo
+                Abrir(Nuevo)
+                Assert.False(Ctl(Of ToolStrip)(Nuevo, "ToolStrip1").Items("btnGuardar").Enabled)
+            End Using
+        Next
+        Assert.Equal({"En la versión demo no es posible crear mas de tres albaranes.", "En la versión demo no es posible crear mas de tres facturas."}, Mensajes.ToArray)
+    End Sub
+
     ''' <summary>Job 65: Facturar in the list opens an invoice with the note's lines; saved, the note is invoiced, and the
     ''' list refuses to invoice it again.</summary>
     <Fact>
