@@ -772,25 +772,40 @@ Public Class VentasTests
         End Using
     End Sub
 
-    ''' <summary>Job 72: the first due date collected in cash (Cobrado, dlgCobrarVencimiento with the whole amount).</summary>
+    ''' <summary>Job 72: the first due date collected in cash (Cobrado, dlgCobrarVencimiento with the whole amount); the
+    ''' second refused as collected by remittance, then collected in part: the rest is left due in a new due date.</summary>
     <Fact>
     Public Sub VencimientoCobrado()
         FacturaGuardada()
         Dim v = Vencimientos()
         Dim Tabla = Ctl(Of ListView)(v, "Tabla")
-        Seleccionar(Tabla, "1", 5)
-        Responder(Of dlgCobrarVencimiento)(Sub(d)
-                                               Ctl(Of ComboBox)(d, "cmbTipo").Text = "Contado"
-                                               Ctl(Of DateTimePicker)(d, "dtFechaCobro").Checked = True
-                                               Ctl(Of RadioButton)(d, "opCobroTotal").Checked = True
-                                               Pulsar(d, "btnAceptar")
-                                           End Sub)
-        Barra(v, 8)
-        Dim vto = Consulta("SELECT Cobrado, CantidadCobrada, Clase, FechaCobro FROM VencimientosFacturas ORDER BY Numero")
+        Dim Cobrar = Sub(Numero As String, Tipo As String, Cantidad As String)
+                         Seleccionar(Tabla, Numero, 5)
+                         Responder(Of dlgCobrarVencimiento)(Sub(d)
+                                                                Ctl(Of ComboBox)(d, "cmbTipo").Text = Tipo
+                                                                Ctl(Of DateTimePicker)(d, "dtFechaCobro").Checked = True
+                                                                Ctl(Of RadioButton)(d, If(Cantidad = "", "opCobroTotal", "opCobroParcial")).Checked = True
+                                                                Ctl(Of TextBox)(d, "txtCantidad").Text = Cantidad
+                                                                Pulsar(d, "btnAceptar")
+                                                                ' Refused, the window stays open.
+                                                                If d.Visible Then Pulsar(d, "btnCancelar")
+                                                            End Sub)
+                         Barra(v, 8)
+                         Esperar(1500)
+                     End Sub
+        Cobrar("1", "Contado", "")
+        Cobrar("2", "Remesa", "")
+        Assert.Equal({"Para marcar como cobrada una remesa tiene que proceder a la generación de la misma"}, Mensajes.ToArray)
+        Cobrar("2", "Contado", "10")
+        Dim vto = Consulta("SELECT Cobrado, CantidadCobrada, Clase, Total FROM VencimientosFacturas ORDER BY Numero")
+        Assert.Equal(3, vto.Rows.Count)
         Assert.True(CBool(vto.Rows(0)("Cobrado")))
         Assert.Equal(3, CInt(vto.Rows(0)("Clase")))
         Assert.Equal(14.55, CDbl(vto.Rows(0)("CantidadCobrada")), 2)
-        Assert.False(CBool(vto.Rows(1)("Cobrado")))
+        Assert.True(CBool(vto.Rows(1)("Cobrado")))
+        Assert.Equal(10.0, CDbl(vto.Rows(1)("Total")), 2)
+        Assert.NotEqual(True, vto.Rows(2)("Cobrado"))
+        Assert.Equal(4.55, CDbl(vto.Rows(2)("Total")), 2)
     End Sub
 
     ''' <summary>Job 72: Devolución refuses a due date not collected and booked; the collected one, booked (Contabilizar),
