@@ -271,7 +271,7 @@ CREATE TABLE Clientes (
 GO
 CREATE TABLE CodigosBarras (
     CodigoBarras nvarchar(50),
-    NArticulo nvarchar(50),
+    NArticulo int,
     CodArticulo nvarchar(50)
 )
 GO
@@ -422,7 +422,7 @@ CREATE TABLE DatosEmpresa (
 )
 GO
 CREATE TABLE DescuentosArticulos (
-    NArticulo nvarchar(50)
+    NArticulo int
 )
 GO
 CREATE TABLE DescuentosClientes (
@@ -531,7 +531,6 @@ CREATE TABLE DetalleFactura (
     Concepto nvarchar(255),
     Dto float,
     DtoNeto float,
-    Fecha datetime,
     Importe float,
     ImporteNeto float,
     NArticulo nvarchar(50),
@@ -1305,7 +1304,7 @@ CREATE TABLE PuertoImpresora (
 )
 GO
 CREATE TABLE ReferenciasProveedores (
-    NArticulo nvarchar(50),
+    NArticulo int,
     NProveedor nvarchar(50),
     Referencia nvarchar(255)
 )
@@ -1538,7 +1537,7 @@ CREATE TABLE TasasAlbaranEntrada (
 )
 GO
 CREATE TABLE TasasArticulos (
-    NArticulo nvarchar(50),
+    NArticulo int,
     NTasa nvarchar(50),
     Precio float
 )

@@ -288,7 +288,7 @@ GO
 IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = 'CodigosBarras')
 CREATE TABLE CodigosBarras (
     CodigoBarras nvarchar(50),
-    NArticulo nvarchar(50),
+    NArticulo int,
     CodArticulo nvarchar(50)
 )
 GO
@@ -453,7 +453,7 @@ CREATE TABLE DatosEmpresa (
 GO
 IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = 'DescuentosArticulos')
 CREATE TABLE DescuentosArticulos (
-    NArticulo nvarchar(50)
+    NArticulo int
 )
 GO
 IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = 'DescuentosClientes')
@@ -571,7 +571,6 @@ CREATE TABLE DetalleFactura (
     Concepto nvarchar(255),
     Dto float,
     DtoNeto float,
-    Fecha datetime,
     Importe float,
     ImporteNeto float,
     NArticulo nvarchar(50),
@@ -1411,7 +1410,7 @@ CREATE TABLE PuertoImpresora (
 GO
 IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = 'ReferenciasProveedores')
 CREATE TABLE ReferenciasProveedores (
-    NArticulo nvarchar(50),
+    NArticulo int,
     NProveedor nvarchar(50),
     Referencia nvarchar(255)
 )
@@ -1670,7 +1669,7 @@ CREATE TABLE TasasAlbaranEntrada (
 GO
 IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = 'TasasArticulos')
 CREATE TABLE TasasArticulos (
-    NArticulo nvarchar(50),
+    NArticulo int,
     NTasa nvarchar(50),
     Precio float
 )

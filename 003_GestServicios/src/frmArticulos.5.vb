@@ -15,8 +15,8 @@ Partial Public Class frmArticulos
     Dim NArticuloOnline As String
     Dim calculoMargenPvp As Boolean
 
-    Private rel As dsRelacionados.RelacionadosDataTable
-    Private car As dsCaracteristicas
+    Private rel As New dsRelacionados.RelacionadosDataTable
+    Private car As New dsCaracteristicas
     Dim moduloIccat As Boolean
     Dim cargandoRelacionados As Boolean
     Dim relacionadosCargados As Boolean

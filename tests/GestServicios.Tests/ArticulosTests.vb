@@ -1,0 +1,183 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports Xunit
+Imports GestServicios
+
+''' <summary>Articles, catalogue, prices, labels and warehouses (jobs 42-58), in the demo edition, on a database
+''' made by ActuBD.sql in the SQL Server stand-in.</summary>
+Public Class ArticulosTests
+    Inherits PruebaDeVentanas
+
+    Private Shared Sembrada As Boolean
+
+    Public Sub New()
+        MyBase.New("ArticulosPruebas")
+        If Not Sembrada Then Sembrar() : Sembrada = True
+        Ejecuta("DELETE FROM Articulos; DELETE FROM CodigosBarras; DELETE FROM ReferenciasProveedores; DELETE FROM TasasArticulos")
+        ModuloComun.VersionDemostrativa = True
+        ' The main window, unshown: the article forms ask it for its active child.
+        If ModuloComun.Principal Is Nothing Then ModuloComun.Principal = New frmPrincipal
+        Dim Permisos As New DataTable
+        Permisos.Columns.Add("ID")
+        Permisos.Columns.Add("Nombre")
+        Permisos.Columns.Add("Valor", GetType(Boolean))
+        ModuloComun.DatosPermisos = Permisos
+        ModuloComun.DatosSubpermisos = Permisos.Clone
+    End Sub
+
+    ''' <summary>A tax type, a family tree of one branch and a brand.</summary>
+    Private Sub Sembrar()
+        Ejecuta("INSERT INTO TiposIVA (NIVA, Nombre, Valor, ValorRecargo, Predefinido) VALUES ('01', 'IVA 21%', 21, 0, 1)")
+        Ejecuta("INSERT INTO Familias (NFamilia, Nombre, Margen, AplicarMargen) VALUES ('01', 'FERRETERIA', 30, 1)")
+        Ejecuta("INSERT INTO Subfamilias (NFamilia, NSubfamilia, Nombre, Margen, AplicarMargen) VALUES ('01', '0101', 'HERRAMIENTAS', 25, 1)")
+        Ejecuta("INSERT INTO Grupos (NFamilia, NSubfamilia, NGrupo, Nombre, Margen, AplicarMargen) VALUES ('01', '0101', '010101', 'MANUALES', 20, 1)")
+        Ejecuta("INSERT INTO Marcas (NMarca, Nombre) VALUES ('0001', 'BELLOTA')")
+    End Sub
+
+    ''' <summary>A toolbar button pressed: a ToolStrip's item clicked, or the ButtonClick of an old ToolBar raised.</summary>
+    Private Shared Sub Barra(ByVal f As Form, ByVal Boton As String)
+        Dim b = f.GetType.GetProperty(Boton, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(f)
+        If TypeOf b Is ToolStripItem Then
+            DirectCast(b, ToolStripItem).PerformClick()
+        Else
+            Dim t = DirectCast(b, ToolBarButton).Parent
+            GetType(ToolBar).GetMethod("OnButtonClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(t, {New ToolBarButtonClickEventArgs(b)})
+        End If
+    End Sub
+
+    ''' <summary>In a dialog of codes (families, brands...), the row of that code selected and taken (Validar).</summary>
+    Private Shared Sub Validar(ByVal d As Form, ByVal Codigo As String)
+        For Each i As ListViewItem In Ctl(Of ListView)(d, "Tabla").Items
+            If i.Text = Codigo Then i.Selected = True
+        Next
+        Barra(d, "btnValidar")
+    End Sub
+
+    ''' <summary>The next article finder answered once it is up: its Load and first activation pump messages
+    ''' (DoEvents) and then clear the choice, so the answer waits a second.</summary>
+    Private Sub Buscador(ByVal Accion As Action(Of dlgBuscarArticulo))
+        Responder(Of dlgBuscarArticulo)(Sub(d)
+                                            Dim Espera As New Timer With {.Interval = 1000, .Enabled = True}
+                                            AddHandler Espera.Tick, Sub()
+                                                                        Espera.Dispose()
+                                                                        Try
+                                                                            Accion(d)
+                                                                        Finally
+                                                                            If d.Visible Then d.Close()
+                                                                        End Try
+                                                                    End Sub
+                                        End Sub)
+    End Sub
+
+    ''' <summary>frmArticulos as the menu opens it: its load opens the article finder, here closed empty.</summary>
+    Private Function AbrirArticulos() As frmArticulos
+        Responder(Of dlgBuscarArticulo)(Sub(d) Pulsar(d, "btnCancelar"))
+        Dim f As New frmArticulos
+        f.Show()
+        Return f
+    End Function
+
+    ''' <summary>Job 43: from an article's family buttons, a family made in dlgFamilias (first without its name, which
+    ''' is refused), a subfamily, a group and a brand made and chosen.</summary>
+    <Fact>
+    Public Sub FamiliaSubfamiliaGrupoYMarcaDesdeElArticulo()
+        Using f = AbrirArticulos()
+            Barra(f, "btnNuevo")
+            Responder(Of dlgFamilias)(Sub(d)
+                                          Barra(d, "btnNuevo")
+                                          Contestar(DialogResult.No)
+                                          Barra(d, "btnGuardar")
+                                          Ctl(Of TextBox)(d, "txtNombre").Text = "JARDIN"
+                                          Barra(d, "btnGuardar")
+                                          Validar(d, "02")
+                                      End Sub)
+            Pulsar(f, "btnFamilias")
+            Responder(Of dlgSubfamilias)(Sub(d)
+                                             Barra(d, "btnNuevo")
+                                             Ctl(Of TextBox)(d, "txtNombre").Text = "RIEGO"
+                                             Contestar(DialogResult.No)
+                                             Barra(d, "btnGuardar")
+                                             Validar(d, "0201")
+                                         End Sub)
+            Pulsar(f, "btnSubfamilias")
+            Responder(Of dlgGrupos)(Sub(d)
+                                        Barra(d, "btnNuevo")
+                                        Ctl(Of TextBox)(d, "txtNombre").Text = "MANGUERAS"
+                                        Contestar(DialogResult.No)
+                                        Barra(d, "btnGuardar")
+                                        Validar(d, "020101")
+                                    End Sub)
+            Pulsar(f, "Button1")
+            Responder(Of dlgMarcas)(Sub(d)
+                                        Barra(d, "btnNuevo")
+                                        Ctl(Of TextBox)(d, "txtNombre").Text = "GARDENA"
+                                        Barra(d, "btnGuardar")
+                                        Validar(d, "0002")
+                                    End Sub)
+            Pulsar(f, "btnMarcas")
+            Assert.Equal({"02", "0201", "020101", "0002"}, {Ctl(Of Label)(f, "lbNFamilia").Text, Ctl(Of Label)(f, "lbNSubfamilia").Text, Ctl(Of Label)(f, "lbNGrupo").Text, Ctl(Of Label)(f, "lbNMarca").Text})
+        End Using
+        Assert.Equal({"Debe introducir el nombre de la familia"}, Mensajes.Where(Function(m) Not m.Contains("¿")))
+        Assert.Equal("JARDIN", Consulta("SELECT Nombre FROM Familias WHERE NFamilia='02'").Rows(0)(0))
+        Assert.Equal("RIEGO", Consulta("SELECT Nombre FROM Subfamilias WHERE NSubfamilia='0201' AND NFamilia='02'").Rows(0)(0))
+        Assert.Equal("MANGUERAS", Consulta("SELECT Nombre FROM Grupos WHERE NGrupo='020101' AND NSubfamilia='0201'").Rows(0)(0))
+        Assert.Equal("GARDENA", Consulta("SELECT Nombre FROM Marcas WHERE NMarca='0002'").Rows(0)(0))
+    End Sub
+
+    ''' <summary>The seeded family, subfamily and group, chosen in the dialogs the buttons beside the fields open.</summary>
+    Private Sub ElegirFamilia(ByVal f As frmArticulos)
+        Responder(Of dlgFamilias)(Sub(d) Validar(d, "01"))
+        Pulsar(f, "btnFamilias")
+        Responder(Of dlgSubfamilias)(Sub(d) Validar(d, "0101"))
+        Pulsar(f, "btnSubfamilias")
+        Responder(Of dlgGrupos)(Sub(d) Validar(d, "010101"))
+        Pulsar(f, "Button1")
+    End Sub
+
+    ''' <summary>A new article in frmArticulos: family tree, reference, name and cost; its price follows from the
+    ''' group's margin.</summary>
+    Private Sub Nuevo(ByVal f As frmArticulos, ByVal Referencia As String, ByVal Nombre As String, ByVal Coste As String)
+        Barra(f, "btnNuevo")
+        ElegirFamilia(f)
+        Ctl(Of TextBox)(f, "txtReferencia").Text = Referencia
+        Ctl(Of TextBox)(f, "txtNombre").Text = Nombre
+        Ctl(Of TextBox)(f, "txtPrecioCoste").Text = Coste
+    End Sub
+
+    ''' <summary>Job 42: two articles made in frmArticulos, the second first saved with the first's reference (refused),
+    ''' the first with a barcode and its price from the cost and the group's 20 % margin; then the first found in the
+    ''' finder and renamed.</summary>
+    <Fact>
+    Public Sub DosArticulosNuevosYUnoModificado()
+        Using f = AbrirArticulos()
+            Nuevo(f, "MAR-1", "MARTILLO", "8")
+            Ctl(Of DataGridView)(f, "dgCodigosBarras").Rows.Add("8412345678905")
+            Barra(f, "btnGuardar")
+            Nuevo(f, "MAR-1", "TENAZAS", "4")
+            Barra(f, "btnGuardar")
+            Ctl(Of TextBox)(f, "txtReferencia").Text = "TEN-1"
+            Barra(f, "btnGuardar")
+
+            Buscador(Sub(d)
+                         Ctl(Of TextBox)(d, "txtReferencia").Text = "MAR-1"
+                         Pulsar(d, "btnBuscar")
+                         Ctl(Of ListView)(d, "Tabla").Items(0).Selected = True
+                         Pulsar(d, "btnAceptar")
+                     End Sub)
+            Barra(f, "btnBuscar")
+            Assert.Equal("8412345678905", Ctl(Of DataGridView)(f, "dgCodigosBarras").Rows(0).Cells(0).Value)
+            Barra(f, "btnModificar")
+            Ctl(Of TextBox)(f, "txtNombre").Text = "MARTILLO DE BOLA"
+            Barra(f, "btnGuardar")
+        End Using
+        Assert.Equal({"Ya existe esta referencia para otro artículo"}, Mensajes)
+        Dim a = Consulta("SELECT NArticulo, Referencia, Nombre, NGrupo, CosteSinIVA, Precio, NIVA FROM Articulos ORDER BY NArticulo")
+        Assert.Equal(2, a.Rows.Count)
+        Assert.Equal({"MAR-1", "MARTILLO DE BOLA", "010101"}, {a.Rows(0)("Referencia"), a.Rows(0)("Nombre"), a.Rows(0)("NGrupo")})
+        Assert.Equal({"TEN-1", "TENAZAS", "01"}, {a.Rows(1)("Referencia"), a.Rows(1)("Nombre"), a.Rows(1)("NIVA")})
+        Assert.Equal(9.6, CDbl(a.Rows(0)("Precio")), 4)
+        Assert.Equal("1", CStr(Consulta("SELECT NArticulo FROM CodigosBarras WHERE CodigoBarras='8412345678905'").Rows(0)(0)))
+    End Sub
+
+End Class
