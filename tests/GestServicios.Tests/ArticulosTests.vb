@@ -14,7 +14,7 @@ Public Class ArticulosTests
     Public Sub New()
         MyBase.New("ArticulosPruebas")
         If Not Sembrada Then Sembrar() : Sembrada = True
-        Ejecuta("DELETE FROM Articulos; DELETE FROM CodigosBarras; DELETE FROM ReferenciasProveedores; DELETE FROM TasasArticulos")
+        Ejecuta("DELETE FROM Articulos; DELETE FROM CodigosBarras; DELETE FROM ReferenciasProveedores; DELETE FROM TasasArticulos; DELETE FROM Tasas; DELETE FROM DescuentosClientes")
         ModuloComun.VersionDemostrativa = True
         ' The main window, unshown: the article forms ask it for its active child.
         If ModuloComun.Principal Is Nothing Then ModuloComun.Principal = New frmPrincipal
@@ -32,6 +32,9 @@ Public Class ArticulosTests
         Ejecuta("INSERT INTO Familias (NFamilia, Nombre, Margen, AplicarMargen) VALUES ('01', 'FERRETERIA', 30, 1)")
         Ejecuta("INSERT INTO Subfamilias (NFamilia, NSubfamilia, Nombre, Margen, AplicarMargen) VALUES ('01', '0101', 'HERRAMIENTAS', 25, 1)")
         Ejecuta("INSERT INTO Grupos (NFamilia, NSubfamilia, NGrupo, Nombre, Margen, AplicarMargen) VALUES ('01', '0101', '010101', 'MANUALES', 20, 1)")
+        Ejecuta("INSERT INTO Grupos (NFamilia, NSubfamilia, NGrupo, Nombre) VALUES ('01', '0101', '010102', 'ELECTRICAS')")
+        Ejecuta("INSERT INTO Clientes (NCliente, Nombre) VALUES ('000001', 'BAR PEPE')")
+        Ejecuta("INSERT INTO Proveedores (NProveedor, Nombre) VALUES ('000001', 'SUMINISTROS')")
         Ejecuta("INSERT INTO Marcas (NMarca, Nombre) VALUES ('0001', 'BELLOTA')")
     End Sub
 
@@ -126,7 +129,7 @@ Public Class ArticulosTests
     End Sub
 
     ''' <summary>The seeded family, subfamily and group, chosen in the dialogs the buttons beside the fields open.</summary>
-    Private Sub ElegirFamilia(ByVal f As frmArticulos)
+    Private Sub ElegirFamilia(ByVal f As Form)
         Responder(Of dlgFamilias)(Sub(d) Validar(d, "01"))
         Pulsar(f, "btnFamilias")
         Responder(Of dlgSubfamilias)(Sub(d) Validar(d, "0101"))
@@ -146,13 +149,22 @@ Public Class ArticulosTests
     End Sub
 
     ''' <summary>Job 42: two articles made in frmArticulos, the second first saved with the first's reference (refused),
-    ''' the first with a barcode and its price from the cost and the group's 20 % margin; then the first found in the
+    ''' the first with a barcode, a fee made in dlgTasas and its price from the cost and the group's 20 % margin; then the first found in the
     ''' finder and renamed.</summary>
     <Fact>
     Public Sub DosArticulosNuevosYUnoModificado()
         Using f = AbrirArticulos()
             Nuevo(f, "MAR-1", "MARTILLO", "8")
             Ctl(Of DataGridView)(f, "dgCodigosBarras").Rows.Add("8412345678905")
+            Ctl(Of TabControl)(f, "TabControl1").SelectedIndex = 1
+            Responder(Of dlgTasas)(Sub(d)
+                                       Ctl(Of TextBox)(d, "txtNombre").Text = "ECOTASA"
+                                       Ctl(Of TextBox)(d, "txtPrecio").Text = "0,5"
+                                       Pulsar(d, "btnGuardar")
+                                       Pulsar(d, "btnCerrar")
+                                   End Sub)
+            Pulsar(f, "Button5")
+            Ctl(Of TabControl)(f, "TabControl1").SelectedIndex = 0
             Barra(f, "btnGuardar")
             Nuevo(f, "MAR-1", "TENAZAS", "4")
             Barra(f, "btnGuardar")
@@ -178,6 +190,82 @@ Public Class ArticulosTests
         Assert.Equal({"TEN-1", "TENAZAS", "01"}, {a.Rows(1)("Referencia"), a.Rows(1)("Nombre"), a.Rows(1)("NIVA")})
         Assert.Equal(9.6, CDbl(a.Rows(0)("Precio")), 4)
         Assert.Equal("1", CStr(Consulta("SELECT NArticulo FROM CodigosBarras WHERE CodigoBarras='8412345678905'").Rows(0)(0)))
+        Assert.Equal(0.5, Valor("SELECT Precio FROM Tasas WHERE Nombre='ECOTASA'"))
+    End Sub
+
+
+    ''' <summary>Two articles of the seeded tree, one in each group.</summary>
+    Private Sub DosArticulos()
+        Ejecuta("INSERT INTO Articulos (NArticulo, Referencia, Nombre, NFamilia, NSubfamilia, NGrupo, NIVA, Precio, CosteSinIVA) VALUES (1, 'MAR-1', 'MARTILLO', '01', '0101', '010101', '01', 10, 8)")
+        Ejecuta("INSERT INTO Articulos (NArticulo, Referencia, Nombre, NFamilia, NSubfamilia, NGrupo, NIVA, Precio, CosteSinIVA) VALUES (2, 'TAL-1', 'TALADRO', '01', '0101', '010102', '01', 50, 40)")
+    End Sub
+
+    ''' <summary>Job 44: in the finder, the family tree walked down to a group and searched; articles moved to another
+    ''' group (cut first with none chosen, which is refused) and one marked to be discontinued.</summary>
+    <Fact>
+    Public Sub BuscadorMueveArticulosDeGrupoYLosMarcaAExtinguir()
+        DosArticulos()
+        Using f = AbrirArticulos()
+            Buscador(Sub(d)
+                         Dim Arbol = Ctl(Of TreeView)(d, "Arbol")
+                         Arbol.SelectedNode = Arbol.Nodes(0)
+                         Arbol.SelectedNode = Arbol.Nodes(0).Nodes(0)
+                         Pulsar(d, "btnBuscar")
+                         Dim Tabla = Ctl(Of ListView)(d, "Tabla")
+                         Assert.Equal(2, Tabla.Items.Count)
+                         Pulsar(d, "btnCortarArticulos")
+                         Tabla.Items(0).Selected = True
+                         Pulsar(d, "btnCortarArticulos")
+                         Arbol.SelectedNode = Arbol.Nodes(0).Nodes(0).Nodes(1)
+                         Pulsar(d, "btnPegarArticulos")
+                         Tabla.Items(0).Selected = False
+                         Tabla.Items(1).Selected = True
+                         Contestar(DialogResult.Yes)
+                         Pulsar(d, "btnAExtinguir")
+                         Pulsar(d, "btnCancelar")
+                     End Sub)
+            Barra(f, "btnBuscar")
+        End Using
+        Assert.Equal({"Debe seleccionar los artículos a cambiar de grupo", "Artículos cambiados correctamente de grupo", "¿Desea marcar los artículos seleccionados como a extinguir?"}, Mensajes)
+        Assert.Equal("010102", Consulta("SELECT NGrupo FROM Articulos WHERE NArticulo=1").Rows(0)(0))
+        Assert.Equal(True, Consulta("SELECT AExtinguir FROM Articulos WHERE NArticulo=2").Rows(0)(0))
+    End Sub
+
+
+    ''' <summary>Job 45: articles made from lines of unknown reference, each dialog opened as its document does: a sale
+    ''' line (dlgAgregarArticulo2, first closed without a family, which is refused) keeps the customer's special price,
+    ''' a purchase line (dlgAgregarArticulo) the supplier's reference.</summary>
+    <Fact>
+    Public Sub ArticulosDesdeLineasDeDocumentos()
+        Using v As New dlgAgregarArticulo2 With {.Referencia = "CIN-1", .Concepto = "CINTA AISLANTE", .NCliente = "000001", .Cliente = "BAR PEPE", .Precio = 2.5}
+            Responder(Of dlgAgregarArticulo2)(Sub(d)
+                                                  Contestar(DialogResult.Yes)
+                                                  Barra(d, "btnCerrar")
+                                                  ElegirFamilia(d)
+                                                  Ctl(Of CheckBox)(d, "chActualizar").Checked = True
+                                                  Contestar(DialogResult.Yes)
+                                                  Barra(d, "btnCerrar")
+                                              End Sub)
+            v.ShowDialog()
+            Assert.True(v.guardado)
+            Assert.Equal("1", v.NArticulo)
+        End Using
+        Using c As New dlgAgregarArticulo With {.Referencia = "BRO-1", .RefFabricante = "SU-778", .Concepto = "BROCA 6MM", .NProveedor = "000001", .Precio = 1.2}
+            Responder(Of dlgAgregarArticulo)(Sub(d)
+                                                 ElegirFamilia(d)
+                                                 Contestar(DialogResult.Yes)
+                                                 Contestar(DialogResult.Yes)
+                                                 Barra(d, "btnCerrar")
+                                             End Sub)
+            c.ShowDialog()
+            Assert.True(c.guardado)
+        End Using
+        Assert.Equal("Debe asignar una familia al artículo", Mensajes(1))
+        Dim a = Consulta("SELECT Referencia, Nombre, NGrupo FROM Articulos ORDER BY NArticulo")
+        Assert.Equal({"CIN-1", "CINTA AISLANTE", "010101"}, {a.Rows(0)(0), a.Rows(0)(1), a.Rows(0)(2)})
+        Assert.Equal({"BRO-1", "BROCA 6MM"}, {a.Rows(1)(0), a.Rows(1)(1)})
+        Assert.Equal(2.5, Valor("SELECT Neto FROM DescuentosClientes WHERE NCliente='000001' AND Codigo='1'"))
+        Assert.Equal("SU-778", Consulta("SELECT Referencia FROM ReferenciasProveedores WHERE NArticulo=2 AND NProveedor='000001'").Rows(0)(0))
     End Sub
 
 End Class
