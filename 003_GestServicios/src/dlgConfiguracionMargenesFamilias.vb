@@ -197,17 +197,17 @@ Public Class dlgConfiguracionMargenesFamilias
                 Dim Familia As String = Mid$(Arbol.Nodes(i).Text, 1, 2)
 
                 ' AplicarMargen is written as the text 'True' or 'False'.
-                EjecutaSQL("Update Familias Set AplicarMargen='" & IIf(chAplicarMargen.Checked, "True", "False") & "', Margen='" & TextoNumerico(txtMargen.Text, "0") & _
+                EjecutaSQL("Update Familias Set AplicarMargen='" & IIf(chAplicarMargen.Checked, "True", "False") & "', Margen='" & Replace(TextoNumerico(txtMargen.Text, "0"), ",", ".") & _
                            "' WHERE Familias.NFamilia='" & Familia & "'")
 
             Case 1
                 Dim SubFamilia As String = Mid$(Arbol.Nodes(i).Nodes(j).Text, 1, 4)
-                EjecutaSQL("Update Subfamilias Set AplicarMargen='" & IIf(chAplicarMargen.Checked, "True", "False") & "', Margen='" & TextoNumerico(txtMargen.Text, "0") & _
+                EjecutaSQL("Update Subfamilias Set AplicarMargen='" & IIf(chAplicarMargen.Checked, "True", "False") & "', Margen='" & Replace(TextoNumerico(txtMargen.Text, "0"), ",", ".") & _
                            "' WHERE SubFamilias.NSubfamilia='" & SubFamilia & "' ")
 
             Case 2
                 Dim NGrupo As String = Mid$(Arbol.Nodes(i).Nodes(j).Nodes(k).Text, 1, 6)
-                EjecutaSQL("Update Grupos Set AplicarMargen='" & IIf(chAplicarMargen.Checked, "True", "False") & "', Margen='" & TextoNumerico(txtMargen.Text, "0") & _
+                EjecutaSQL("Update Grupos Set AplicarMargen='" & IIf(chAplicarMargen.Checked, "True", "False") & "', Margen='" & Replace(TextoNumerico(txtMargen.Text, "0"), ",", ".") & _
                            "' WHERE Grupos.NGrupo='" & NGrupo & "'")
         End Select
     End Sub

@@ -30,7 +30,7 @@ Public Class dlgContenidoAltura
         tabla.Items.Clear()
 
         ' Only rows with a quantity above zero are listed; a null quantity counts as zero.
-        ConsultaSQL("Select Articulos.Nombre AS Art, StockUbicacion.* From StockUbicacion  INNER JOIN Articulos ON StockUbicacion.NArticulo = Articulos.NArticulo where  isnull(cantidad,0)>0 and NAlmacen='" & Replace(almacen, "'", "''") & "' and nPasillo='" & Replace(pasillo, "'", "''") & "' and hilera='" & Replace(hilera, "'", "''") & "' and altura='" & Replace(altura, "'", "''") & "' order by StockUbicacion.NArticulo", RstConsulta2)
+        ConsultaSQL("Select Articulos.Nombre AS Art,Articulos.Referencia, StockUbicacion.* From StockUbicacion  INNER JOIN Articulos ON StockUbicacion.NArticulo = Articulos.NArticulo where  isnull(cantidad,0)>0 and NAlmacen='" & Replace(almacen, "'", "''") & "' and nPasillo='" & Replace(pasillo, "'", "''") & "' and hilera='" & Replace(hilera, "'", "''") & "' and altura='" & Replace(altura, "'", "''") & "' order by StockUbicacion.NArticulo", RstConsulta2)
 
         For Each rw In RstConsulta2.Tables(0).Rows()
             ' Subitems must follow the column order: code, reference, name, quantity.

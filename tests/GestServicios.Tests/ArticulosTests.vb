@@ -16,6 +16,7 @@ Public Class ArticulosTests
         If Not Sembrada Then Sembrar() : Sembrada = True
         Ejecuta("DELETE FROM Articulos; DELETE FROM CodigosBarras; DELETE FROM ReferenciasProveedores; DELETE FROM TasasArticulos; DELETE FROM Tasas; DELETE FROM DescuentosClientes")
         ModuloComun.VersionDemostrativa = True
+        ModuloComun.calculoRespectoPvp = False
         ' The main window, unshown: the article forms ask it for its active child.
         If ModuloComun.Principal Is Nothing Then ModuloComun.Principal = New frmPrincipal
         Dim Permisos As New DataTable
@@ -266,6 +267,135 @@ Public Class ArticulosTests
         Assert.Equal({"BRO-1", "BROCA 6MM"}, {a.Rows(1)(0), a.Rows(1)(1)})
         Assert.Equal(2.5, Valor("SELECT Neto FROM DescuentosClientes WHERE NCliente='000001' AND Codigo='1'"))
         Assert.Equal("SU-778", Consulta("SELECT Referencia FROM ReferenciasProveedores WHERE NArticulo=2 AND NProveedor='000001'").Rows(0)(0))
+    End Sub
+
+
+    Private Shared Function Texto(ByVal f As Form, ByVal Caja As String) As String
+        Return Ctl(Of Control)(f, Caja).Text
+    End Function
+
+    ''' <summary>Job 50: the margin worked on the retail price, chosen in dlgCalculoMargen (the menu opens it as a dialog),
+    ''' is kept in CalculoMargenes and a new article follows it: cost 60 at 25 % sells at 80.</summary>
+    <Fact>
+    Public Sub MargenCalculadoSobreElPVP()
+        Responder(Of dlgCalculoMargen)(Sub(d)
+                                           Ctl(Of RadioButton)(d, "rbPvp").Checked = True
+                                           Pulsar(d, "Button1")
+                                       End Sub)
+        Call New dlgCalculoMargen().ShowDialog()
+        Assert.Equal(True, Consulta("SELECT PVP FROM CalculoMargenes").Rows(0)(0))
+        Using f = AbrirArticulos()
+            Nuevo(f, "MAR-1", "MARTILLO", "60")
+            Ctl(Of Control)(f, "txtBeneficio1").Text = "25"
+            Assert.Equal("80,0000", Texto(f, "txtPrecio"))
+        End Using
+    End Sub
+
+    ''' <summary>The price rules of frmArticulos: a margin on cost or on the retail price, the price with its tax, and the
+    ''' price and margin worked back from a price with tax.</summary>
+    <Fact>
+    Public Sub PrecioSegunElMargenYElIVA()
+        Using f = AbrirArticulos()
+            Nuevo(f, "MAR-1", "MARTILLO", "60")
+            Ctl(Of Control)(f, "txtBeneficio1").Text = "25"
+            Assert.Equal({"75,0000", "90,7500"}, {Texto(f, "txtPrecio"), Texto(f, "txtPVP")})
+            Ctl(Of RadioButton)(f, "rbPvp").Checked = True
+            Assert.Equal({"80,0000", "96,8000", "20,0000"}, {Texto(f, "txtPrecio"), Texto(f, "txtPVP"), Texto(f, "txtBeneficio")})
+            Ctl(Of Control)(f, "txtPVP").Text = "121"
+            Assert.Equal({"100,0000", "40,00"}, {Texto(f, "txtPrecio"), Texto(f, "txtBeneficio1")})
+        End Using
+    End Sub
+
+
+    ''' <summary>Job 49: in dlgConfiguracionMargenesFamilias a fixed margin set on a family and taken off a subfamily,
+    ''' after a first save with nothing chosen (refused).</summary>
+    <Fact>
+    Public Sub MargenesDeFamiliaYSubfamilia()
+        Responder(Of dlgConfiguracionMargenesFamilias)(Sub(d)
+                                                           Dim Arbol = Ctl(Of TreeView)(d, "Arbol")
+                                                           Arbol.SelectedNode = Nothing
+                                                           Pulsar(d, "Button1")
+                                                           Arbol.SelectedNode = Arbol.Nodes(0)
+                                                           Ctl(Of CheckBox)(d, "chAplicarMargen").Checked = True
+                                                           Ctl(Of TextBox)(d, "txtMargen").Text = "35,5"
+                                                           Pulsar(d, "Button1")
+                                                           Arbol.SelectedNode = Arbol.Nodes(0).Nodes(0)
+                                                           Assert.Equal("25", Texto(d, "txtMargen"))
+                                                           Ctl(Of CheckBox)(d, "chAplicarMargen").Checked = False
+                                                           Pulsar(d, "Button1")
+                                                           Pulsar(d, "btnAceptar")
+                                                       End Sub)
+        Call New dlgConfiguracionMargenesFamilias().ShowDialog()
+        Assert.Equal({"Seleccione una familia/subfamilia/grupo para poder guardar."}, Mensajes)
+        Assert.Equal({True, 35.5}, {Consulta("SELECT AplicarMargen FROM Familias WHERE NFamilia='01'").Rows(0)(0), Valor("SELECT Margen FROM Familias WHERE NFamilia='01'")})
+        Assert.Equal(False, Consulta("SELECT AplicarMargen FROM Subfamilias WHERE NSubfamilia='0101'").Rows(0)(0))
+    End Sub
+
+
+    ''' <summary>Job 57: two internal articles made in frmArticulosInt, the first saved once without its name (refused).</summary>
+    <Fact>
+    Public Sub ArticulosInternos()
+        Ejecuta("DELETE FROM ArticulosInternos")
+        Using f As New frmArticulosInt
+            f.Show()
+            For Each a In {({"GUA-1", "GUANTES", "3,5"}), ({"CAS-1", "CASCO", "12"})}
+                Barra(f, "btnNuevo")
+                Ctl(Of TextBox)(f, "txtReferencia").Text = a(0)
+                If Mensajes.Count = 0 Then Barra(f, "btnGuardar")
+                Ctl(Of TextBox)(f, "txtNombre").Text = a(1)
+                Ctl(Of Control)(f, "txtPrecioCoste").Text = a(2)
+                Ctl(Of TextBox)(f, "txtStockActual").Text = "10"
+                Barra(f, "btnGuardar")
+            Next
+        End Using
+        Assert.Equal({"Debe introducir un nombre para el artículo"}, Mensajes)
+        Dim t = Consulta("SELECT NArticulo, Referencia, Nombre, Precio, Stock FROM ArticulosInternos ORDER BY NArticulo")
+        Assert.Equal({"000001", "GUA-1", "GUANTES", "3,5", "10"}, t.Rows(0).ItemArray.Select(Function(v) CStr(v)))
+        Assert.Equal({"000002", "CAS-1", "CASCO"}, t.Rows(1).ItemArray.Take(3).Select(Function(v) CStr(v)))
+    End Sub
+
+
+    ''' <summary>A cell of a form's grid clicked: made current, then its CellClick handler (Tabla_CellClick) called.</summary>
+    Private Shared Sub Celda(ByVal f As Form, ByVal Tabla As String, ByVal Columna As Integer, ByVal Fila As Integer)
+        Dim g = Ctl(Of DataGridView)(f, Tabla)
+        g.CurrentCell = g(Columna, Fila)
+        Llamar(f, Tabla & "_CellClick", g, New DataGridViewCellEventArgs(Columna, Fila))
+    End Sub
+
+    ''' <summary>Job 58: a warehouse made in frmAlmacenes (first saved without its name, refused; a second one refused by
+    ''' the demo) with its first aisle, row and level; a second row and a second level added, one level disabled, and the
+    ''' stock of a level seen in dlgContenidoAltura.</summary>
+    <Fact>
+    Public Sub AlmacenConHilerasYAlturas()
+        Ejecuta("DELETE FROM Almacenes; DELETE FROM Pasillos; DELETE FROM Hileras; DELETE FROM Alturas; DELETE FROM StockUbicacion")
+        ModuloComun.DatosPermisos.Rows.Add("8", "ALMACENES", True)
+        DosArticulos()
+        Using f As New frmAlmacenes
+            f.Show()
+            Barra(f, "btnNuevo")
+            Barra(f, "btnGuardar")
+            Ctl(Of TextBox)(f, "txtDescripcion").Text = "PRINCIPAL"
+            Barra(f, "btnGuardar")
+            Barra(f, "btnNuevo")
+            Ctl(Of ListView)(f, "listaAlmacenes").Items(0).Selected = True
+            Celda(f, "TablaPasillos", 0, 0)
+            Barra(f, "btnAñadirHilera")
+            Pulsar(f, "btnAñadirAltura")
+            Celda(f, "TablaHileras", 1, 1)
+            Pulsar(f, "btnDeshabilitarAltura")
+            Ejecuta("INSERT INTO StockUbicacion (NAlmacen, nPasillo, hilera, altura, NArticulo, Cantidad, EAN) VALUES ('01', 1, 1, 1, '1', 5, '01010101')")
+            Celda(f, "TablaHileras", 0, 0)
+            Responder(Of dlgContenidoAltura)(Sub(d)
+                                                 Assert.Equal({"1", "MAR-1", "MARTILLO", "5"}, Ctl(Of ListView)(d, "tabla").Items(0).SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))
+                                                 Barra(d, "btnCerrar")
+                                             End Sub)
+            Pulsar(f, "btnVerArticulos")
+        End Using
+        Assert.Equal({"Debe introducir el nombre del almacén", "En la versión demo no es posible crear mas de un almacén."}, Mensajes)
+        Assert.Equal("PRINCIPAL", Consulta("SELECT Nombre FROM Almacenes WHERE NAlmacen='01'").Rows(0)(0))
+        Assert.Equal(2.0, Valor("SELECT COUNT(*) FROM Hileras WHERE NAlmacen='01' AND NPasillo='1'"))
+        Dim Alturas = Consulta("SELECT Hilera, Altura, Activo, EAN FROM Alturas ORDER BY Hilera, Altura")
+        Assert.Equal({"1 1 True 01010101", "1 2 True 01010102", "2 1 True 01010201", "2 2 False "}, Alturas.Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray)))
     End Sub
 
 End Class
