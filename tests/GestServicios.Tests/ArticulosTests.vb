@@ -398,4 +398,79 @@ Public Class ArticulosTests
         Assert.Equal({"1 1 True 01010101", "1 2 True 01010102", "2 1 True 01010201", "2 2 False "}, Alturas.Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray)))
     End Sub
 
+
+    ''' <summary>Job 56: the article listing of a family ticked in the tree, first exported with nothing listed (refused),
+    ''' then previewed and exported as tab-separated text.</summary>
+    <Fact>
+    Public Sub ListadoDeArticulosExportado()
+        DosArticulos()
+        Dim Fichero = Path.Combine(Path.GetTempPath(), "listado-articulos.xls")
+        File.Delete(Fichero)
+        Using d As New dlgListadoArticulos
+            d.Show()
+            Barra(d, "ToolStripButton2")
+            Ctl(Of TreeView)(d, "Arbol").Nodes(0).Checked = True
+            Pulsar(d, "btnBuscar")
+            Responder(Of frmImprimir)(Sub(p) p.Close())
+            Barra(d, "ToolStripButton1")
+            CType(d.GetType.GetProperty("guardarExcel", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d), SaveFileDialog).FileName = Fichero
+            ' The file dialog opens on the file named: the user presses Save.
+            Responder(Of Form)(Sub(g) g.Controls.OfType(Of Button).First(Function(b) b.Text = "Save").PerformClick())
+            Barra(d, "ToolStripButton2")
+        End Using
+        Assert.Equal({"No hay artículos seleccionados", "Listado exportado correctamente"}, Mensajes)
+        ' Under the header (written in the system's code page), a line an article.
+        Assert.Equal({"MAR-1	MARTILLO	10	FERRETERIA	HERRAMIENTAS	MANUALES	", "TAL-1	TALADRO	50	FERRETERIA	HERRAMIENTAS	ELECTRICAS	"}, File.ReadAllLines(Fichero).Skip(1))
+    End Sub
+
+
+    ''' <summary>Job 48: in dlgFamiliasActPrecios a group's prices revised first without a margin set (refused), then with
+    ''' 50 % set through Modificar margen (dlgMargenFamilia); then a supplier's price file (text, ';') imported through
+    ''' dlgImportacionPrecios.</summary>
+    <Fact>
+    Public Sub MargenesYActualizacionDePrecios()
+        DosArticulos()
+        Dim Fichero = Path.Combine(Path.GetTempPath(), "precios-proveedor.csv")
+        File.WriteAllLines(Fichero, {"MAR-1;12;7", "XXX-9;1;1", "TAL-1;70;45"})
+        Using d As New dlgFamiliasActPrecios
+            d.Show()
+            Dim Arbol = Ctl(Of TreeView)(d, "Arbol")
+            Arbol.SelectedNode = Arbol.Nodes(0)
+            Arbol.SelectedNode = Arbol.Nodes(0).Nodes(0)
+            Arbol.SelectedNode = Arbol.Nodes(0).Nodes(0).Nodes(1)
+            Barra(d, "btnRevisar")
+            Responder(Of dlgMargenFamilia)(Sub(m)
+                                               Ctl(Of TextBox)(m, "txtMargen").Text = "50"
+                                               Ctl(Of CheckBox)(m, "chAplicarMargen").Checked = True
+                                               Pulsar(m, "btnAceptar")
+                                           End Sub)
+            Barra(d, "ModificarMargenF2ToolStripMenuItem")
+            Contestar(DialogResult.Yes)
+            Contestar(DialogResult.No)
+            Barra(d, "btnRevisar")
+            Assert.Equal(60.0, Valor("SELECT Precio FROM Articulos WHERE NArticulo=2"))
+            Responder(Of dlgImportacionPrecios)(Sub(i)
+                                                    Ctl(Of ComboBox)(i, "cbTipoArchivo").SelectedIndex = 0
+                                                    Ctl(Of TextBox)(i, "txtRuta").Text = Fichero
+                                                    Ctl(Of TextBox)(i, "txtSeparador").Text = ";"
+                                                    Ctl(Of CheckBox)(i, "chEncabezados").Checked = False
+                                                    Ctl(Of TextBox)(i, "txtReferencia").Text = "1"
+                                                    Ctl(Of TextBox)(i, "txtPrecioV").Text = "2"
+                                                    Ctl(Of TextBox)(i, "txtPrecioC").Text = "3"
+                                                    Pulsar(i, "btnVer")
+                                                    Assert.Equal(2, Ctl(Of DataGridView)(i, "dgArticulos").Rows.Count)
+                                                    Contestar(DialogResult.Yes)
+                                                    Pulsar(i, "btnImportar")
+                                                    Barra(i, "btnCerrar")
+                                                End Sub)
+            Barra(d, "btnImportar")
+        End Using
+        File.Delete(Fichero)
+        Assert.Equal("La familia seleccionada no tiene configurada la aplicación del margen.", Mensajes(0))
+        Assert.Equal("Datos guardados correctamente", Mensajes.Last)
+        Assert.Equal(True, Consulta("SELECT AplicarMargen FROM Grupos WHERE NGrupo='010102'").Rows(0)(0))
+        Dim a = Consulta("SELECT CosteSinIVA, Precio FROM Articulos ORDER BY NArticulo")
+        Assert.Equal({7.0, 12.0, 45.0, 70.0}, {CDbl(a.Rows(0)(0)), CDbl(a.Rows(0)(1)), CDbl(a.Rows(1)(0)), CDbl(a.Rows(1)(1))})
+    End Sub
+
 End Class
