@@ -92,13 +92,13 @@ Public Class dlgBarraProg
                 If Resultado = "" Then Resultado = EjecutaSQLTPVTransaccion("INSERT INTO Articulos(CodArticulo,Nombre,Descripcion,CodigoFam,Observaciones,Coste,PVP,Beneficio,Impuestos,Precio,Compuesto," _
                 + "LstCompuesto,CodigoBarras,CodigoMarca,RefFab,PVP1,PVP2,PVP3,PrecioActual,Recargo,ImpuestosR,CosteR," _
                 + "PedirCantidad,PedirPrecio,PedirDescripcion,Detalle,GrupoTallas,UsarTallas,ACocina,UsarEnvases,IAE,RutaEtiq," _
-                + "TipoEtiq,PasarAWeb,FechaAlta) VALUES('" + ExtraeCampo(DR("NArticulo"), "") + "','" _
+                + "TipoEtiq,PasarAWeb,FechaAlta) VALUES('" & ExtraeCampo(DR("NArticulo"), "") & "','" _
                 + Replace(IIf(Len(ExtraeCampo(DR("Nombre"), "")) > 25, Mid(ExtraeCampo(DR("Nombre"), ""), 1, 25), ExtraeCampo(DR("Nombre"), "")), "'", "´") _
                 + "','" + Replace(ExtraeCampo(DR("Nombre"), ""), "'", "´") + "','" + ExtraeCampo(DR("NFamilia"), "") _
                 + "','" + "" + "'," + Replace(ExtraeCampo(DR("CosteSinIVa"), 0), ",", ".") + "," + Replace(TotalIva, ",", ".") _
                 + "," + Replace(ExtraeCampo(DR("Beneficio1"), 0), ",", ".") + "," + Replace(Iva, ",", ".") _
                 + "," + Replace(Temp, ",", ".") _
-                + ",0,'||','" + ExtraeCampo(DR("NArticulo"), "") + "','" + "" + "','" + ExtraeCampo(DR("Referencia"), "") _
+                + ",0,'||','" & ExtraeCampo(DR("NArticulo"), "") & "','" + "" + "','" + ExtraeCampo(DR("Referencia"), "") _
                 + "',0,0,0,0,0," + Replace(Iva, ",", ".") + "," + Replace(ExtraeCampo(DR("CosteSinIVa"), 0), ",", ".") + ",0,0,0" _
                 + ",'" + "" + "','" + "" + "','" + "0" + "','" + "0" + "','" + "0" + "','" + "" + "','" + "" + "','" + "" + "','" + "0" + "','" _
                 + Format(Now, "dd/MM/yy") + "')", Trans)

@@ -39,9 +39,14 @@ Public Class ArticulosTests
         Ejecuta("INSERT INTO Marcas (NMarca, Nombre) VALUES ('0001', 'BELLOTA')")
     End Sub
 
+    ''' <summary>A field of the form's designer (a toolbar's item, a dialog...).</summary>
+    Private Shared Function Campo(ByVal f As Form, ByVal Nombre As String) As Object
+        Return f.GetType.GetProperty(Nombre, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(f)
+    End Function
+
     ''' <summary>A toolbar button pressed: a ToolStrip's item clicked, or the ButtonClick of an old ToolBar raised.</summary>
     Private Shared Sub Barra(ByVal f As Form, ByVal Boton As String)
-        Dim b = f.GetType.GetProperty(Boton, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(f)
+        Dim b = Campo(f, Boton)
         If TypeOf b Is ToolStripItem Then
             DirectCast(b, ToolStripItem).PerformClick()
         Else
@@ -413,7 +418,7 @@ Public Class ArticulosTests
             Pulsar(d, "btnBuscar")
             Responder(Of frmImprimir)(Sub(p) p.Close())
             Barra(d, "ToolStripButton1")
-            CType(d.GetType.GetProperty("guardarExcel", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d), SaveFileDialog).FileName = Fichero
+            CType(Campo(d, "guardarExcel"), SaveFileDialog).FileName = Fichero
             ' The file dialog opens on the file named: the user presses Save.
             Responder(Of Form)(Sub(g) g.Controls.OfType(Of Button).First(Function(b) b.Text = "Save").PerformClick())
             Barra(d, "ToolStripButton2")
@@ -471,6 +476,94 @@ Public Class ArticulosTests
         Assert.Equal(True, Consulta("SELECT AplicarMargen FROM Grupos WHERE NGrupo='010102'").Rows(0)(0))
         Dim a = Consulta("SELECT CosteSinIVA, Precio FROM Articulos ORDER BY NArticulo")
         Assert.Equal({7.0, 12.0, 45.0, 70.0}, {CDbl(a.Rows(0)(0)), CDbl(a.Rows(0)(1)), CDbl(a.Rows(1)(0)), CDbl(a.Rows(1)(1))})
+    End Sub
+
+
+    ''' <summary>Job 51: labels from a template with variables, sent to the label printer of PuertoImpresora (the Ezttnt
+    ''' stand-in writes what port 1 is sent): two of an article from frmArticulos (first asked with a count that is not
+    ''' a number, which prints nothing), then those of a purchase delivery note's lines (dlgImpresionEtiquetas), where
+    ''' the line of an article with no label model is refused.</summary>
+    <Fact>
+    Public Sub EtiquetasDeArticulos()
+        Dim Dispositivos = Path.Combine(Path.GetTempPath(), "articulos-dispositivos")
+        Directory.CreateDirectory(Dispositivos)
+        Environment.SetEnvironmentVariable("NORNELOR_DISPOSITIVOS", Dispositivos)
+        Dim Spool = Path.Combine(Dispositivos, "Ezttnt-puerto1.txt")
+        File.Delete(Spool)
+        Dim Plantilla = Path.Combine(Dispositivos, "precio.lbl")
+        File.WriteAllLines(Plantilla, {"V00,30,NOMARTICULO", "V01,10,PRECIO", "V02,13,EAN", "A50,10,0,3,1,1,N,""^V00""", "B50,40,0,E30,2,4,60,B,""^V02""", "A50,110,0,4,1,1,N,""^V01 EUR""", "P1"})
+        Ejecuta("DELETE FROM ModelosEtiquetas; DELETE FROM PuertoImpresora; DELETE FROM DetalleAlbaranEntrada")
+        Ejecuta("INSERT INTO ModelosEtiquetas (NModelo, Nombre, Ruta) VALUES ('01', 'PRECIO', '" & Plantilla & "')")
+        Ejecuta("INSERT INTO PuertoImpresora (Puerto) VALUES ('COM1')")
+        DosArticulos()
+        Ejecuta("UPDATE Articulos SET NModelo='01' WHERE NArticulo=1")
+        Ejecuta("INSERT INTO CodigosBarras (NArticulo, CodigoBarras) VALUES (1, '8412345678905')")
+        Using f = AbrirArticulos()
+            Llamar(f, "CargarArticulo", "1")
+            For Each Cuantas In {"x", "2"}
+                CType(Campo(f, "txtNumEtiq"), ToolStripTextBox).Text = Cuantas
+                Barra(f, "btnImprimirEtiq")
+            Next
+        End Using
+        Ejecuta("INSERT INTO DetalleAlbaranEntrada (NAlbaran, Linea, Referencia, Cantidad) VALUES ('E1', 1, 'MAR-1', 1)")
+        Ejecuta("INSERT INTO DetalleAlbaranEntrada (NAlbaran, Linea, Referencia, Cantidad) VALUES ('E1', 2, 'TAL-1', 3)")
+        Responder(Of dlgImpresionEtiquetas)(Sub(d)
+                                                Barra(d, "btnImprimirEtiquetas")
+                                                Barra(d, "btnCerrar")
+                                            End Sub)
+        Call New dlgImpresionEtiquetas With {.NAlbaran = "E1"}.ShowDialog()
+        Assert.Equal({"Introduzca el modelo de etiqueta del artículo TALADRO"}, Mensajes)
+        Dim Etiqueta = "V00,30,NOMARTICULO" & vbCr & "V01,10,PRECIO" & vbCr & "V02,13,EAN" & vbCr & "A50,10,0,3,1,1,N,""MARTILLO""" & vbCr & "B50,40,0,E30,2,4,60,B,""{0}""" & vbCr & "A50,110,0,4,1,1,N,""12,10 EUR""" & vbCr & "P1" & vbCr
+        Assert.Equal(String.Format(Etiqueta, "8412345678905") & String.Format(Etiqueta, "8412345678905") & String.Format(Etiqueta, "MAR-1"), File.ReadAllText(Spool))
+    End Sub
+
+
+    ''' <summary>Job 52: articles sent from frmArticulos (Enviar a TPV, shown when TPV sync is on) through
+    ''' dlgTipoEnvioTPV: first a range with no first article (refused), then all of them to the TPV's database
+    ''' (dlgBarraProg), then two by number to an XML file.</summary>
+    <Fact>
+    Public Sub ArticulosEnviadosAlTPV()
+        Ejecuta("IF EXISTS (SELECT name FROM master.dbo.sysdatabases WHERE name = 'TPVArticulos') DROP DATABASE TPVArticulos", "master")
+        Ejecuta("CREATE DATABASE TPVArticulos", "master")
+        ' The TPV program's tables, with the columns the article forms write.
+        Ejecuta("CREATE TABLE Familias (Codigo nvarchar(50), Familia nvarchar(255), MostrarTPV bit)", "TPVArticulos")
+        Ejecuta("CREATE TABLE CodigosBarras (CodArticulo nvarchar(50), CodigoBarras nvarchar(50))", "TPVArticulos")
+        Ejecuta("CREATE TABLE Articulos (CodArticulo nvarchar(50), Nombre nvarchar(25), Descripcion nvarchar(255), CodigoFam nvarchar(50), Observaciones nvarchar(255), Coste float, PVP float, Beneficio float, Impuestos float, Precio float, Compuesto bit, LstCompuesto nvarchar(255), CodigoBarras nvarchar(50), CodigoMarca nvarchar(50), RefFab nvarchar(50), PVP1 float, PVP2 float, PVP3 float, PrecioActual float, Recargo float, ImpuestosR float, CosteR float, PedirCantidad bit, PedirPrecio bit, PedirDescripcion bit, Detalle nvarchar(255), GrupoTallas nvarchar(50), UsarTallas bit, ACocina bit, UsarEnvases bit, IAE nvarchar(50), RutaEtiq nvarchar(255), TipoEtiq nvarchar(50), PasarAWeb bit, FechaAlta datetime)", "TPVArticulos")
+        DosArticulos()
+        ModuloComun.sincroTPV = True
+        Dim Fichero = Path.Combine(Path.GetTempPath(), "articulos-tpv.xml")
+        File.Delete(Fichero)
+        Using f = AbrirArticulos()
+            Llamar(f, "CargarArticulo", "1")
+            For Each Envio In {"rbIntervalo", "rbTodos", "rbArticulosSueltos"}
+                Dim Tipo = Envio
+                Responder(Of dlgTipoEnvioTPV)(Sub(d)
+                                                  Ctl(Of TextBox)(d, "txtServidor").Text = "(local)"
+                                                  Ctl(Of TextBox)(d, "txtBaseDatos").Text = "TPVArticulos"
+                                                  Ctl(Of RadioButton)(d, Tipo).Checked = True
+                                                  Ctl(Of TextBox)(d, "txtSueltos").Text = "1,2"
+                                                  If Tipo = "rbArticulosSueltos" Then Ctl(Of ComboBox)(d, "cbDestino").SelectedIndex = 1
+                                                  Pulsar(d, "btnAceptar")
+                                                  If Tipo = "rbIntervalo" Then Pulsar(d, "btnCancelar")
+                                              End Sub)
+                Contestar(DialogResult.Yes)
+                If Tipo = "rbArticulosSueltos" Then
+                    CType(Campo(f, "save"), SaveFileDialog).FileName = Fichero
+                    Responder(Of Form)(Sub(g) g.Controls.OfType(Of Button).First(Function(b) b.Text = "Save").PerformClick())
+                End If
+                Barra(f, "btnEnviarTPV")
+            Next
+        End Using
+        Assert.Equal("Debe indicar un articulo inicial para poder exportarlos.", Mensajes(0))
+        Assert.Contains("Importación finalizada correctamente", Mensajes)
+        Dim Tpv As New DataTable
+        Using da As New SqlClient.SqlDataAdapter("SELECT Articulos.CodArticulo, Nombre, Precio, PVP, CodigosBarras.CodigoBarras, Familia FROM Articulos INNER JOIN CodigosBarras ON CodigosBarras.CodArticulo=Articulos.CodArticulo INNER JOIN Familias ON Familias.Codigo=Articulos.CodigoFam ORDER BY Articulos.CodArticulo", Servidor & "initial catalog=TPVArticulos;")
+            da.Fill(Tpv)
+        End Using
+        Assert.Equal({"1 MARTILLO 10 12,1 MAR-1 FERRETERIA", "2 TALADRO 50 60,5 TAL-1 FERRETERIA"}, Tpv.Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray)))
+        Dim Exportado As New Exportacion
+        Exportado.ReadXml(Fichero)
+        Assert.Equal({"MAR-1", "TAL-1"}, Exportado.Articulos.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Referencia"))))
     End Sub
 
 End Class
