@@ -566,4 +566,39 @@ Public Class ArticulosTests
         Assert.Equal({"MAR-1", "TAL-1"}, Exportado.Articulos.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Referencia"))))
     End Sub
 
+
+    ''' <summary>Job 46: the article's sheet from frmArticulos (Imprimir, dlgOpcionesImpresion): previewed with its
+    ''' price, then kept as a PDF in a customer's follow-up, first asked with no customer chosen (refused).</summary>
+    <Fact>
+    Public Sub FichaDelArticuloVistaYGuardadaEnElCliente()
+        DosArticulos()
+        Ejecuta("DELETE FROM SeguimientoClientes; DELETE FROM AdjuntosSeguimientoClientes")
+        Dim Vista As String = ""
+        Using f = AbrirArticulos()
+            Llamar(f, "CargarArticulo", "1")
+            For Each Cliente In {"vista", "", "000001"}
+                Dim Elegido = Cliente
+                Responder(Of dlgOpcionesImpresion)(Sub(o)
+                                                       Ctl(Of RadioButton)(o, If(Elegido = "vista", "chImprimir", "chGuardarDocCliente")).Checked = True
+                                                       Ctl(Of CheckBox)(o, "chIvaIncluido").Checked = True
+                                                       ' The customer as its finder (Buscar) leaves it chosen.
+                                                       Ctl(Of Label)(o, "lblNombre").Tag = Elegido
+                                                       Pulsar(o, "btnAceptar")
+                                                   End Sub)
+                If Elegido = "vista" Then Responder(Of frmImprimir)(Sub(p)
+                                                                        Vista = CType(CType(Campo(p, "Impresora"), CrystalDecisions.Windows.Forms.CrystalReportViewer).ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument).Texto
+                                                                        p.Close()
+                                                                    End Sub)
+                Barra(f, "btnImprimir")
+            Next
+        End Using
+        Assert.Contains("MARTILLO", Vista)
+        Assert.Contains("12,10 € (IVA incluido)", Vista)
+        Assert.Equal({"Debe seleccionar un cliente", "Ficha guardada correctamente"}, Mensajes)
+        Assert.Equal("FICHA DE ARTICULO", Consulta("SELECT Asunto FROM SeguimientoClientes WHERE NCliente=1").Rows(0)(0))
+        Dim Adjunto = Consulta("SELECT Nombre, Documento FROM AdjuntosSeguimientoClientes WHERE NCliente=1 AND IndiceSeguimiento=1")
+        Assert.Equal("FICHA.pdf", CStr(Adjunto.Rows(0)(0)).Trim)
+        Assert.Equal("%PDF", Text.Encoding.ASCII.GetString(CType(Adjunto.Rows(0)(1), Byte()), 0, 4))
+    End Sub
+
 End Class
