@@ -250,7 +250,7 @@ Public Class frmImportacionICCAT
     Private Function AsignaCodigoLog() As Integer
         Dim dtsLogActu As DataSet
         ConsultaSQL("SELECT MAX(id) as Maximo FROM LogActualizaciones", dtsLogActu)
-        If ExtraeCampo(dtsLogActu.Tables(0).Rows(0).Item(0), "") = "" Then
+        If CStr(ExtraeCampo(dtsLogActu.Tables(0).Rows(0).Item(0), "")) = "" Then
             Return 1
         Else
             Return ExtraeCampo(dtsLogActu.Tables(0).Rows(0).Item(0), "") + 1
@@ -327,7 +327,7 @@ Public Class frmImportacionICCAT
 
         ConsultaSQL("SELECT MAX(NArticulo) as Maximo FROM Articulos", dtsIva)
         Dim MaximoArticulo As Integer
-        If ExtraeCampo(dtsIva.Tables(0).Rows(0).Item(0), "") = "" Then
+        If CStr(ExtraeCampo(dtsIva.Tables(0).Rows(0).Item(0), "")) = "" Then
             MaximoArticulo = 1
         Else
             MaximoArticulo = ExtraeCampo(dtsIva.Tables(0).Rows(0).Item(0), 0) + 1

@@ -1,4 +1,8 @@
 Imports System.IO
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.Text
+
 Imports System.Reflection
 Imports System.Windows.Forms
 Imports Xunit
@@ -40,12 +44,12 @@ Public Class ArticulosTests
     End Sub
 
     ''' <summary>A field of the form's designer (a toolbar's item, a dialog...).</summary>
-    Private Shared Function Campo(ByVal f As Form, ByVal Nombre As String) As Object
+    Friend Shared Function Campo(ByVal f As Form, ByVal Nombre As String) As Object
         Return f.GetType.GetProperty(Nombre, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(f)
     End Function
 
     ''' <summary>A toolbar button pressed: a ToolStrip's item clicked, or the ButtonClick of an old ToolBar raised.</summary>
-    Private Shared Sub Barra(ByVal f As Form, ByVal Boton As String)
+    Friend Shared Sub Barra(ByVal f As Form, ByVal Boton As String)
         Dim b = Campo(f, Boton)
         If TypeOf b Is ToolStripItem Then
             DirectCast(b, ToolStripItem).PerformClick()
@@ -599,6 +603,186 @@ Public Class ArticulosTests
         Dim Adjunto = Consulta("SELECT Nombre, Documento FROM AdjuntosSeguimientoClientes WHERE NCliente=1 AND IndiceSeguimiento=1")
         Assert.Equal("FICHA.pdf", CStr(Adjunto.Rows(0)(0)).Trim)
         Assert.Equal("%PDF", Text.Encoding.ASCII.GetString(CType(Adjunto.Rows(0)(1), Byte()), 0, 4))
+    End Sub
+
+End Class
+
+''' <summary>A plain HTTP proxy on 127.0.0.1 standing for the catalogue and price servers that can't be had: answers
+''' GET http://host/path with the sample text given for that host and path, or 404. The program's web requests reach
+''' it as the machine's proxy (what http_proxy sets for a run).</summary>
+Friend Class ServidorDePrueba
+    Implements IDisposable
+    Private ReadOnly Escucha As New TcpListener(IPAddress.Loopback, 0)
+    Private ReadOnly Respuestas As Dictionary(Of String, String)
+    Private ReadOnly ProxyAnterior As IWebProxy = WebRequest.DefaultWebProxy
+
+    Public Sub New(ByVal Respuestas As Dictionary(Of String, String))
+        Me.Respuestas = Respuestas
+        Escucha.Start()
+        Dim Hilo As New Threading.Thread(AddressOf Atender) With {.IsBackground = True}
+        Hilo.Start()
+        WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:" & CType(Escucha.LocalEndpoint, IPEndPoint).Port)
+    End Sub
+
+    Private Sub Atender()
+        Try
+            Do
+                Using Cliente = Escucha.AcceptTcpClient(), Flujo = Cliente.GetStream()
+                    Dim Lector As New StreamReader(Flujo, Encoding.ASCII)
+                    Dim Direccion As New Uri(Lector.ReadLine().Split(" "c)(1))
+                    Do While Lector.ReadLine() <> ""
+                    Loop
+                    Dim Cuerpo As String = Nothing
+                    Dim Estado = If(Respuestas.TryGetValue(Direccion.Host & Direccion.AbsolutePath, Cuerpo), "200 OK", "404 Not Found")
+                    Dim Bytes = Encoding.UTF8.GetBytes(If(Cuerpo, ""))
+                    Dim Cabecera = Encoding.ASCII.GetBytes("HTTP/1.0 " & Estado & vbCrLf & "Content-Type: text/xml" & vbCrLf & "Content-Length: " & Bytes.Length & vbCrLf & "Connection: close" & vbCrLf & vbCrLf)
+                    Flujo.Write(Cabecera, 0, Cabecera.Length)
+                    Flujo.Write(Bytes, 0, Bytes.Length)
+                End Using
+            Loop
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        WebRequest.DefaultWebProxy = ProxyAnterior
+        Escucha.Stop()
+    End Sub
+End Class
+
+''' <summary>The catalogue imports (jobs 54-55), which replace the families, brands and articles: on a database of their
+''' own.</summary>
+Public Class CatalogoTests
+    Inherits PruebaDeVentanas
+
+    Public Sub New()
+        MyBase.New("CatalogoPruebas")
+        ModuloComun.CadenaConexion = Servidor & "initial catalog=" & Base & ";"
+        Ejecuta("DELETE FROM Articulos; DELETE FROM CodigosBarras; DELETE FROM Marcas; DELETE FROM Familias; DELETE FROM Subfamilias; DELETE FROM Grupos")
+    End Sub
+
+    ''' <summary>Job 54: the ICECAT import (dlgImportacionArticulos) from the catalogue's files, where the code looks for
+    ''' them (E:\iccat, here a file of that name in the program's working folder): its brands and categories (Importar
+    ''' Datos), then its articles on the market in Spain, each read from the catalogue server (a product off the market
+    ''' is left out).</summary>
+    <Fact>
+    Public Sub ImportacionICECAT()
+        ' Mono reads the drives of these paths as folders of the working folder: E:\iccat, and C: where the product
+        ' read from the server is kept.
+        Directory.CreateDirectory("E:/iccat")
+        Directory.CreateDirectory("c:")
+        File.WriteAllText("E:/iccat/export_urls_rich2.xml", "<ICECAT-interface><SuppliersList><Supplier supplier_id=""1"" Name=""hp""/><Supplier supplier_id=""5"" Name=""sony""/></SuppliersList></ICECAT-interface>")
+        Dim Categoria = "<Category ID=""{0}"" Visible=""1""><ParentCategory ID=""{1}""><Names><Name ID=""1"" langid=""6"">x</Name></Names></ParentCategory><Name ID=""{0}"" Value=""{2}"" langid=""6""/></Category>"
+        File.WriteAllText("E:/iccat/categories.xml", "<ICECAT-interface><Response ID=""1""><CategoriesList>" & String.Format(Categoria, 1, 1, "") & String.Format(Categoria, 220, 1, "monitores") & String.Format(Categoria, 1078, 220, "televisores lcd") & String.Format(Categoria, 2001, 1078, "de 32 pulgadas") & "</CategoriesList></Response></ICECAT-interface>")
+        Dim Fichero = "<file path=""export/freexml.int/ES/{0}.xml"" Product_ID=""{0}"" Prod_ID=""{1}"" Supplier_id=""{2}"" Catid=""{3}"" On_Market=""{4}""><EAN_UPCS><EAN_UPC Value=""{5}""/></EAN_UPCS><Country_Markets><Country_Market Value=""ES""/></Country_Markets></file>"
+        File.WriteAllText("E:/iccat/files.index.xml", "<ICECAT-interface><files.index Generated=""20251215"">" & String.Format(Fichero, 101, "KDL-32", 5, 2001, 1, "4905524000001") & String.Format(Fichero, 102, "L1940", 1, 220, 1, "0882780000002") & String.Format(Fichero, 103, "OLD-1", 1, 220, 0, "0882780000003") & "</files.index></ICECAT-interface>")
+        Dim Producto = "<ICECAT-interface><Product ID=""{0}"" Name=""{1}"" LowPic=""http://images.icecat.biz/{0}.jpg"" HighPic=""http://images.icecat.biz/{0}g.jpg""><ProductDescription LangId=""1"" ShortDesc=""{1} TV""/><ProductDescription LangId=""6"" ShortDesc=""{2}""/></Product></ICECAT-interface>"
+        Using Catalogo As New ServidorDePrueba(New Dictionary(Of String, String) From {
+                {"data.icecat.biz/export/freexml.int/ES/101.xml", String.Format(Producto, 101, "KDL-32 BRAVIA", "Televisor 32 pulgadas")},
+                {"data.icecat.biz/export/freexml.int/ES/102.xml", String.Format(Producto, 102, "L1940", "Monitor 19 pulgadas")}})
+            Responder(Of dlgImportacionArticulos)(Sub(d)
+                                                      Pulsar(d, "btnImportar")
+                                                      Pulsar(d, "btnImportarArticulos")
+                                                      Pulsar(d, "btnCerrar")
+                                                  End Sub)
+            Call New dlgImportacionArticulos().ShowDialog()
+        End Using
+        Directory.Delete("E:", True)
+        Directory.Delete("c:", True)
+        Assert.Equal({"Fin de la importacion."}, Mensajes)
+        Assert.Equal({"0001 HP", "0005 SONY"}, Consulta("SELECT NMarca, Nombre FROM Marcas ORDER BY NMarca").Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray)))
+        Assert.Equal({"01 MONITORES 220"}, Consulta("SELECT NFamilia, Nombre, CodExterno FROM Familias").Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray)))
+        Assert.Equal("0101", Consulta("SELECT NSubfamilia FROM Subfamilias WHERE CodExterno=1078").Rows(0)(0))
+        Assert.Equal("010101", Consulta("SELECT NGrupo FROM Grupos WHERE CodExterno=2001").Rows(0)(0))
+        Dim a = Consulta("SELECT NArticulo, Referencia, Nombre, NGrupo, NMarca, Descripcion FROM Articulos ORDER BY NArticulo")
+        Assert.Equal({"101 KDL-32 KDL-32 BRAVIA 010101 0005 Televisor 32 pulgadas", "102 L1940 L1940 010000 0001 Monitor 19 pulgadas"}, a.Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray)))
+        Assert.Equal("101", CStr(Consulta("SELECT NArticulo FROM CodigosBarras WHERE CodigoBarras='4905524000001'").Rows(0)(0)))
+    End Sub
+
+    ''' <summary>A catalogue export of the program's own format (dsDatosTraspaso with its schema): one brand, one branch of the
+    ''' family tree and the articles given as (number, reference, name, external code, modified on), each with a barcode.</summary>
+    Private Shared Function Exportacion(ByVal Fichero As String, ByVal ParamArray Articulos()() As Object) As String
+        Dim Ds As New dsDatosTraspaso
+        For Each Tabla In {"Marcas", "Familias", "Subfamilias", "Grupos"}
+            Dim Fila = Ds.Tables(Tabla).NewRow
+            For Each Campo In {"NMarca|0001", "NFamilia|01", "NSubFamilia|0101", "NGrupo|010101", "Nombre|" & Tabla.ToUpper, "CodExterno|" & (Array.IndexOf({"Marcas", "Familias", "Subfamilias", "Grupos"}, Tabla) + 1)}
+                If Fila.Table.Columns.Contains(Campo.Split("|"c)(0)) Then Fila(Campo.Split("|"c)(0)) = Campo.Split("|"c)(1)
+            Next
+            Ds.Tables(Tabla).Rows.Add(Fila)
+        Next
+        For Each a In Articulos
+            Dim Fila = Ds.Articulos.NewRow
+            For Each Columna As DataColumn In Ds.Articulos.Columns
+                If Columna.DataType Is GetType(String) Then Fila(Columna) = ""
+            Next
+            Fila("NArticulo") = a(0) : Fila("Referencia") = a(1) : Fila("Nombre") = a(2) : Fila("CodExterno") = a(3) : Fila("Modificado") = a(4)
+            Fila("NFamilia") = "01" : Fila("NSubfamilia") = "0101" : Fila("NGrupo") = "010101" : Fila("NMarca") = "0001" : Fila("EnMercado") = True : Fila("Pvp") = "100,5"
+            Fila("IdMarcaExt") = "1" : Fila("IdFamiliaExt") = "2" : Fila("IdSubfamiliaExt") = "3" : Fila("IdGrupoExt") = "4"
+            Ds.Articulos.Rows.Add(Fila)
+            Dim Codigo = Ds.CodigosBarras.NewRow
+            Codigo("NArticulo") = CStr(a(0))
+            Codigo("CodigoBarras") = "84000000" & a(0)
+            Ds.CodigosBarras.Rows.Add(Codigo)
+        Next
+        Ds.WriteXml(Fichero, XmlWriteMode.WriteSchema)
+        Return Fichero
+    End Function
+
+    ''' <summary>Waits, pumping the windows' messages, for the background import to leave its mark.</summary>
+    Private Sub Esperar(ByVal Hecho As Func(Of Boolean))
+        For i = 1 To 300
+            If Hecho() Then Exit Sub
+            Application.DoEvents()
+            Threading.Thread.Sleep(100)
+        Next
+        Assert.True(Hecho())
+    End Sub
+
+    ''' <summary>Job 55: frmImportacionICCAT: the whole catalogue from a file (Importar Fichero de Todo), then a file of
+    ''' changes (Importar Fichero Manual) first while another computer holds the update lock (nothing is done), again
+    ''' once unlocked (Desbloquear Actualizaciones); its log seen in dlgLogActualizaciones.</summary>
+    <Fact>
+    Public Sub ImportacionDeFicherosYRegistro()
+        Ejecuta("DELETE FROM FechasImportaciones; DELETE FROM LogActualizaciones; DELETE FROM DetalleLogActualizaciones; DELETE FROM BloqueoActu")
+        Dim Todo = Exportacion(Path.Combine(Path.GetTempPath(), "catalogo-todo.xml"), {101, "L1940", "MONITOR L1940", "9001", #12/1/2025#}, {102, "L2245", "MONITOR L2245", "9002", #12/1/2025#})
+        Dim Cambios = Exportacion(Path.Combine(Path.GetTempPath(), "catalogo-cambios.xml"), {101, "L1940", "MONITOR L1940 HP", "9001", #12/10/2025#}, {7, "W2207", "MONITOR W2207", "9003", #12/10/2025#})
+        Using f As New frmImportacionICCAT
+            f.Show()
+            ' The window reads itself idle from its status label, which its timer fills.
+            Esperar(Function() Ctl(Of Label)(f, "lbEstado").Text = "Esperando...")
+            Dim Abrir = CType(ArticulosTests.Campo(f, "Abrir"), OpenFileDialog)
+            Abrir.FileName = Todo
+            Responder(Of Form)(Sub(g) g.Controls.OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick())
+            Contestar(DialogResult.Yes)
+            Pulsar(f, "Button1")
+            Esperar(Function() Valor("SELECT COUNT(*) FROM FechasImportaciones") = 1)
+            Ejecuta("INSERT INTO BloqueoActu (Bloqueo, NomEquipo) VALUES (1, 'OTRO-PC')")
+            For Each Desbloquear In {False, True}
+                If Desbloquear Then
+                    Contestar(DialogResult.Yes)
+                    ArticulosTests.Barra(f, "ToolStripButton2")
+                End If
+                Abrir.FileName = Cambios
+                Responder(Of Form)(Sub(g) g.Controls.OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick())
+                Pulsar(f, "Button3")
+                Threading.Thread.Sleep(1500)
+                Assert.Equal(If(Desbloquear, 1.0, 0.0), Valor("SELECT COUNT(*) FROM LogActualizaciones"))
+            Next
+            Esperar(Function() Equals(Consulta("SELECT Ok FROM LogActualizaciones").Rows(0)(0), True))
+            Responder(Of dlgLogActualizaciones)(Sub(d)
+                                                    Ctl(Of ComboBox)(d, "cbActualizaciones").SelectedIndex = 1
+                                                    Assert.Equal("Importación OK", Ctl(Of Label)(d, "lbMensaje").Text)
+                                                    Assert.Equal(2, Ctl(Of ListView)(d, "Tabla").Items.Count)
+                                                    ArticulosTests.Barra(d, "btnCerrar")
+                                                End Sub)
+            ArticulosTests.Barra(f, "ToolStripButton1")
+        End Using
+        File.Delete(Todo)
+        File.Delete(Cambios)
+        Dim a = Consulta("SELECT NArticulo, Referencia, Nombre, PvpRecomendado FROM Articulos ORDER BY NArticulo")
+        Assert.Equal({"101 L1940 MONITOR L1940 HP 100,5", "102 L2245 MONITOR L2245 100,5", "103 W2207 MONITOR W2207 100,5"}, a.Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray)))
+        Assert.Equal("103", CStr(Consulta("SELECT NArticulo FROM CodigosBarras WHERE CodigoBarras='840000007'").Rows(0)(0)))
+        Assert.Equal(False, Consulta("SELECT Bloqueo FROM BloqueoActu").Rows(0)(0))
     End Sub
 
 End Class
