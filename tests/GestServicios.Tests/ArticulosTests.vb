@@ -605,6 +605,78 @@ Public Class ArticulosTests
         Assert.Equal("%PDF", Text.Encoding.ASCII.GetString(CType(Adjunto.Rows(0)(1), Byte()), 0, 4))
     End Sub
 
+    ''' <summary>Job 47: the reference price sources set in dlgPreciosReferencia: the TechData customer and a supplier's
+    ''' price file (dlgAñadirFicheroPrecios, first given a file that doesn't exist, refused); then the article's
+    ''' reference prices in frmArticulos, TechData's price and stock read from its XML service through a local proxy
+    ''' (the spreadsheet would need the Jet provider, which Mono lacks).</summary>
+    <Fact>
+    Public Sub PreciosDeReferencia()
+        Ejecuta("DELETE FROM ServidoresPrecios; DELETE FROM FicherosPrecios")
+        DosArticulos()
+        Dim Tarifa = Path.Combine(Path.GetTempPath(), "tarifa-ingram.xls")
+        File.WriteAllText(Tarifa, "")
+        Responder(Of dlgPreciosReferencia)(Sub(d)
+                                               Ctl(Of TextBox)(d, "txtUsuarioTechdata").Text = "C12345"
+                                               Responder(Of dlgAñadirFicheroPrecios)(Sub(a)
+                                                                                        Ctl(Of TextBox)(a, "txtProveedor").Text = "INGRAM"
+                                                                                        For Each Ruta In {Tarifa & ".no", Tarifa}
+                                                                                            Ctl(Of TextBox)(a, "txtArchivo").Text = Ruta
+                                                                                            Ctl(Of TextBox)(a, "txtHoja").Text = "1"
+                                                                                            Ctl(Of TextBox)(a, "txtColReferencia").Text = "1"
+                                                                                            Ctl(Of TextBox)(a, "txtColPrecio").Text = "3"
+                                                                                            Ctl(Of TextBox)(a, "txtColStock").Text = "4"
+                                                                                            Pulsar(a, "btnAceptar")
+                                                                                        Next
+                                                                                    End Sub)
+                                               Pulsar(d, "btnAñadirContacto")
+                                               Pulsar(d, "btnAceptar")
+                                           End Sub)
+        Call New dlgPreciosReferencia().ShowDialog()
+        Assert.Equal({"El archivo indicado no existe, comprueba la ruta."}, Mensajes)
+        Assert.Equal("C12345", Consulta("SELECT Usuario FROM ServidoresPrecios WHERE Servidor='TECHDATA'").Rows(0)(0))
+        Assert.Equal({"INGRAM", Tarifa, "1", "1", "3", "4"}, Consulta("SELECT Proveedor, Ruta, Hoja, ColReferencia, ColPrecio, ColStock FROM FicherosPrecios").Rows(0).ItemArray.Select(Function(v) CStr(v)))
+        ' Mono has no OleDb (Jet) to open the spreadsheet with, and its stand-in fails again when collected: the file
+        ' is gone before the prices load, so the program passes it by.
+        File.Delete(Tarifa)
+        Using TechData As New ServidorDePrueba(New Dictionary(Of String, String) From {{"newintouch.techdata.com/xml/xmlonl.asp", "<XML_Response><RealData><ITEM><REF>MAR-1</REF><DESC>MARTILLO</DESC><PRICE>7,25</PRICE><AVAIL>14</AVAIL></ITEM></RealData></XML_Response>"}}),
+              f = AbrirArticulos()
+            Llamar(f, "CargarArticulo", "1")
+            ' As the article's catalogue data, once loaded, has it done.
+            Llamar(f, "CargaPreciosReferencia")
+            Dim Precios = CType(Campo(f, "dgPreciosReferencia"), DataGridView)
+            Assert.Equal({"TECHDATA", "7,25", "14"}, Precios.Rows(0).Cells.Cast(Of DataGridViewCell).Take(3).Select(Function(c) CStr(c.Value)))
+            Assert.Equal(1, Precios.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+        End Using
+    End Sub
+
+    ''' <summary>Job 53: Baselec's catalogue (Agregar Artículos, shown with the ARTICULOS BASELEC permission): with no
+    ''' catalogue file yet, dlgConfigTraspaso asks for it and its password and keeps them; then dlgTraspaso, asked to add
+    ''' with no group chosen, refuses. Reading the Access file itself needs the Jet provider, which Mono lacks.</summary>
+    <Fact>
+    Public Sub CatalogoBaselecConfigurado()
+        ModuloComun.DatosPermisos.Rows.Add("20", "ARTICULOS BASELEC", True)
+        ModuloComun.RutaArchivoBaselec = ""
+        Dim Catalogo = Path.Combine(Path.GetTempPath(), "baselec.mde")
+        Using f = AbrirArticulos()
+            Responder(Of dlgConfigTraspaso)(Sub(c)
+                                                ' The file as the Examinar dialog leaves it chosen.
+                                                Ctl(Of Label)(c, "lbRuta").Text = Catalogo
+                                                Ctl(Of TextBox)(c, "txtContraseña").Text = "clave"
+                                                Pulsar(c, "Button1")
+                                            End Sub)
+            Responder(Of dlgTraspaso)(Sub(t)
+                                          Assert.Equal(Catalogo, Ctl(Of Label)(t, "lbRuta").Text)
+                                          Pulsar(t, "btnAceptar")
+                                          Pulsar(t, "btnCancelar")
+                                      End Sub)
+            Barra(f, "btnAgregarArticulos")
+        End Using
+        Assert.Equal({"Debe seleccionar el grupo de los artículos"}, Mensajes)
+        Assert.Equal({Catalogo, "clave"}, {ModuloComun.RutaArchivoBaselec, ModuloComun.ContraseñaBaselec})
+        Dim Clave = If(Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\Quavoria Technology\GestServicios\Configuracion\RutaBaselec"), Microsoft.Win32.Registry.CurrentUser.OpenSubKey("SOFTWARE\Quavoria Technology\GestServicios\Configuracion\RutaBaselec"))
+        Assert.Equal(Catalogo, Clave.GetValue("Ruta"))
+    End Sub
+
 End Class
 
 ''' <summary>A plain HTTP proxy on 127.0.0.1 standing for the catalogue and price servers that can't be had: answers
