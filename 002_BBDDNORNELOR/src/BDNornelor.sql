@@ -84,7 +84,7 @@ CREATE TABLE Articulos (
     Catalogo bit,
     CodArticulo nvarchar(50),
     CodBarras nvarchar(50),
-    CodExterno int,
+    CodExterno nvarchar(50),
     CodigoBarras nvarchar(50),
     CodigoFam nvarchar(50),
     CodigoMarca nvarchar(50),

@@ -605,6 +605,39 @@ Public Class ArticulosTests
         Assert.Equal("%PDF", Text.Encoding.ASCII.GetString(CType(Adjunto.Rows(0)(1), Byte()), 0, 4))
     End Sub
 
+    ''' <summary>Job 46: an article of the catalogue (ICECAT permission) shows its product sheet in frmArticulos (Ficha
+    ''' Producto): the name, the description without its marks, the features by group (the source line left out) and the
+    ''' related products that are on file, read from the catalogue server through a local proxy.</summary>
+    <Fact>
+    Public Sub FichaProductoDelCatalogo()
+        DosArticulos()
+        Ejecuta("UPDATE Articulos SET CodExterno='101' WHERE NArticulo=1; UPDATE Articulos SET CodExterno='202' WHERE NArticulo=2")
+        ModuloComun.DatosPermisos.Rows.Add("18", "ICECAT", True)
+        ' The loader's own connection, as the login leaves it.
+        ModuloComun.CadenaConexion = Servidor & "initial catalog=" & Base & ";"
+        Dim Grupo = "<CategoryFeatureGroup ID=""{0}""><FeatureGroup ID=""{0}""><Name ID=""{0}"" Value=""{1}"" langid=""6""/></FeatureGroup></CategoryFeatureGroup>"
+        Dim Rasgo = "<ProductFeature ID=""{0}"" CategoryFeatureGroup_ID=""{1}"" Presentation_Value=""{3}""><Feature ID=""{0}""><Name ID=""{0}"" Value=""{2}"" langid=""6""/></Feature></ProductFeature>"
+        Dim Ficha = "<ICECAT-interface><Product ID=""101"" Name=""MARTILLO""><ProductDescription ID=""1"" ShortDesc=""Martillo de carpintero"" LongDesc=""&lt;b&gt;Acero&lt;/b&gt; forjado"" URL=""http://www.bellota.com/m1"" ManualPDFURL="""" langid=""6""/>" &
+            String.Format(Grupo, 10, "Cabeza") & String.Format(Grupo, 11, "Otros") & String.Format(Rasgo, 100, 10, "Peso", "500 g") & String.Format(Rasgo, 101, 10, "Material", "Acero") & String.Format(Rasgo, 102, 11, "Source data-sheet", "ICEcat") &
+            "<ProductRelated ID=""1"" Preferred=""1""><Product ID=""202"" Prod_ID=""TAL-1""/></ProductRelated><ProductRelated ID=""2"" Preferred=""0""><Product ID=""999"" Prod_ID=""NO-HAY""/></ProductRelated></Product></ICECAT-interface>"
+        Using Catalogo As New ServidorDePrueba(New Dictionary(Of String, String) From {{"data.icecat.biz/export/freexml.int/ES/101.xml", Ficha}})
+            Using f = AbrirArticulos()
+                Llamar(f, "CargarArticulo", "1")
+                ' The loader's thread first asks the name server for the catalogue, which can't be had here: the sheet is
+                ' read as that thread would read it, and the form's timer shows it.
+                Threading.Thread.Sleep(500)
+                Llamar(f, "CargarRelacionados", "101")
+                Llamar(f, "Timer1_Tick", Nothing, EventArgs.Empty)
+                Assert.Equal({"Martillo de carpintero", "Acero forjado"}, {Texto(f, "lbNombreFicha"), Texto(f, "lbDescripcion")})
+                Assert.Equal("http://www.bellota.com/m1", Ctl(Of Control)(f, "lbPaginaProducto").Tag)
+                Dim Arbol = Ctl(Of TreeView)(f, "Caracteristicas")
+                Assert.Equal({"Cabeza"}, Arbol.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
+                Assert.Equal({"Peso > 500 g", "Material > Acero"}, Arbol.Nodes(0).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
+                Assert.Equal({"TAL-1"}, Ctl(Of ListView)(f, "Relacionados").Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text))
+            End Using
+        End Using
+    End Sub
+
     ''' <summary>Job 47: the reference price sources set in dlgPreciosReferencia: the TechData customer and a supplier's
     ''' price file (dlgAñadirFicheroPrecios, first given a file that doesn't exist, refused); then the article's
     ''' reference prices in frmArticulos, TechData's price and stock read from its XML service through a local proxy
