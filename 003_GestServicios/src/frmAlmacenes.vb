@@ -913,18 +913,13 @@ Public Class frmAlmacenes
         'Añadir/Actualizar la cantidad en la ubicación destino
         For A As Integer = 0 To filas.NArticulo.Length - 1
             If Not filas.NArticulo(A) Is Nothing Then
-                ' Subitem positions follow the six-column layout this method writes back into
-                ' tabla: 0 article, 3 color, 4 talla, 5 cantidad. An empty color or talla is
-                ' stored as null.
-                EjecutaSQL("Insert into StockUbicacion (Narticulo,Talla,Color,Nalmacen,NPasillo,Hilera,altura,cantidad) values ('" & TextoSQL(filas.NArticulo(A).SubItems(0).Text) & "'," & _
-                                                           IIf(filas.NArticulo(A).SubItems(4).Text = "", "null", "'" & TextoSQL(filas.NArticulo(A).SubItems(4).Text) & "'") & "," & _
-                                                           IIf(filas.NArticulo(A).SubItems(3).Text = "", "null", "'" & TextoSQL(filas.NArticulo(A).SubItems(3).Text) & "'") & ",'" & _
-                                                           TextoSQL(NAlmacen) & "','" & TextoSQL(NPasillo) & "','" & TextoSQL(Hilera) & "','" & TextoSQL(Altura) & "','" & TextoSQL(Replace(filas.NArticulo(A).SubItems(5).Text, ",", ".")) & "')")
+                ' Subitem positions follow the four columns of tabla (as its cell click fills it):
+                ' 0 article, 3 cantidad.
+                EjecutaSQL("Insert into StockUbicacion (Narticulo,Nalmacen,NPasillo,Hilera,altura,cantidad) values ('" & TextoSQL(filas.NArticulo(A).SubItems(0).Text) & "','" & _
+                                                           TextoSQL(NAlmacen) & "','" & TextoSQL(NPasillo) & "','" & TextoSQL(Hilera) & "','" & TextoSQL(Altura) & "','" & TextoSQL(Replace(filas.NArticulo(A).SubItems(3).Text, ",", ".")) & "')")
 
                 'Eliminar las lineas que estan en la altura anterior
-                EjecutaSQL("Delete StockUbicacion Where Narticulo='" & TextoSQL(filas.NArticulo(A).SubItems(0).Text) & _
-                           "' and  Talla" & IIf(filas.NArticulo(A).SubItems(4).Text = "", " is null", "='" & TextoSQL(filas.NArticulo(A).SubItems(4).Text) & "'") & _
-                           " and  Color" & IIf(filas.NArticulo(A).SubItems(3).Text = "", " is null", "='" & TextoSQL(filas.NArticulo(A).SubItems(3).Text) & "'") & _
+                EjecutaSQL("Delete StockUbicacion Where Narticulo='" & TextoSQL(filas.NArticulo(A).SubItems(0).Text) & "'" & _
                            " and  Nalmacen='" & TextoSQL(NAlmacen2) & "' and  NPasillo='" & TextoSQL(NPasillo2) & "' and  Hilera='" & TextoSQL(Hilera2) & "' and  altura='" & TextoSQL(Altura2) & "'")
             End If
         Next
@@ -947,8 +942,6 @@ Public Class frmAlmacenes
             Me.tabla.Items.Add(ExtraeCampo(Fila.Item("NArticulo"), ""))
             Me.tabla.Items(Me.tabla.Items.Count - 1).SubItems.Add(ExtraeCampo(Fila.Item("Referencia"), ""))
             Me.tabla.Items(Me.tabla.Items.Count - 1).SubItems.Add(ExtraeCampo(Fila.Item("Art"), ""))
-            Me.tabla.Items(Me.tabla.Items.Count - 1).SubItems.Add(ExtraeCampo(Fila.Item("Color"), ""))
-            Me.tabla.Items(Me.tabla.Items.Count - 1).SubItems.Add(ExtraeCampo(Fila.Item("Talla"), ""))
             Me.tabla.Items(Me.tabla.Items.Count - 1).SubItems.Add(ExtraeCampo(Fila.Item("Cantidad"), ""))
         Next
         MsgBox("Copiado correctamente")

@@ -408,6 +408,34 @@ Public Class ArticulosTests
     End Sub
 
 
+    ''' <summary>Job 58: an article's stock line moved from one level of a row to the next (COPIAR, then PEGAR on the
+    ''' other level), first pasted on the level it came from (refused).</summary>
+    <Fact>
+    Public Sub StockMovidoEntreUbicaciones()
+        Ejecuta("DELETE FROM Almacenes; DELETE FROM Pasillos; DELETE FROM Hileras; DELETE FROM Alturas; DELETE FROM StockUbicacion")
+        ModuloComun.DatosPermisos.Rows.Add("8", "ALMACENES", True)
+        DosArticulos()
+        Ejecuta("INSERT INTO Almacenes (NAlmacen, Nombre) VALUES ('01', 'PRINCIPAL'); INSERT INTO Pasillos (NAlmacen, NPasillo) VALUES ('01', 1); INSERT INTO Hileras (NAlmacen, NPasillo, Hilera) VALUES ('01', 1, 1)")
+        Ejecuta("INSERT INTO Alturas (NAlmacen, NPasillo, Hilera, Altura, Activo, EAN) VALUES ('01', 1, 1, 1, 1, '01010101'); INSERT INTO Alturas (NAlmacen, NPasillo, Hilera, Altura, Activo, EAN) VALUES ('01', 1, 1, 2, 1, '01010102')")
+        Ejecuta("INSERT INTO StockUbicacion (NAlmacen, nPasillo, hilera, altura, NArticulo, Cantidad, EAN) VALUES ('01', 1, 1, 1, '1', 5, '01010101')")
+        Using f As New frmAlmacenes
+            f.Show()
+            Ctl(Of ListView)(f, "listaAlmacenes").Items(0).Selected = True
+            Celda(f, "TablaPasillos", 0, 0)
+            Celda(f, "TablaHileras", 0, 0)
+            Ctl(Of ListView)(f, "tabla").Items(0).Selected = True
+            Pulsar(f, "btnCopiar")
+            Dim Pegar = CType(Campo(f, "PEGARToolStripMenuItem"), ToolStripItem)
+            Pegar.PerformClick()
+            Celda(f, "TablaHileras", 0, 1)
+            Contestar(DialogResult.Yes)
+            Pegar.PerformClick()
+            Assert.Equal({"1", "MAR-1", "MARTILLO", "5"}, Ctl(Of ListView)(f, "tabla").Items(0).SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))
+        End Using
+        Assert.Equal({"Debe seleccionar una ubicación distinta para pegar", "Copiado correctamente"}, {Mensajes.First, Mensajes.Last})
+        Assert.Equal({"1 1 2 5"}, Consulta("SELECT NArticulo, hilera, altura, Cantidad FROM StockUbicacion").Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray)))
+    End Sub
+
     ''' <summary>Job 56: the article listing of a family ticked in the tree, first exported with nothing listed (refused),
     ''' then previewed and exported as tab-separated text.</summary>
     <Fact>
