@@ -633,6 +633,47 @@ Public Class ArticulosTests
         Assert.Equal("%PDF", Text.Encoding.ASCII.GetString(CType(Adjunto.Rows(0)(1), Byte()), 0, 4))
     End Sub
 
+    ''' <summary>Job 46: the sheet of a catalogue article from the finder (Ver Ficha del Artículo, dlgFichaArticulo) previewed
+    ''' through its Imprimir; an article that is not of the catalogue opens no sheet.</summary>
+    <Fact>
+    Public Sub FichaDesdeElBuscador()
+        DosArticulos()
+        Ejecuta("UPDATE Articulos SET CodExterno='101' WHERE NArticulo=2")
+        Dim Vista As String = ""
+        Dim Fichas As Integer
+        Using f = AbrirArticulos()
+            Buscador(Sub(d)
+                         Dim Arbol = Ctl(Of TreeView)(d, "Arbol")
+                         Arbol.SelectedNode = Arbol.Nodes(0)
+                         Pulsar(d, "btnBuscar")
+                         ' One answer, for the one sheet that opens.
+                         Responder(Of dlgFichaArticulo)(Sub(h)
+                                                           Fichas += 1
+                                                           Responder(Of dlgOpcionesImpresion)(Sub(o)
+                                                                                                  Ctl(Of RadioButton)(o, "chImprimir").Checked = True
+                                                                                                  Pulsar(o, "btnAceptar")
+                                                                                              End Sub)
+                                                           Responder(Of frmImprimir)(Sub(p)
+                                                                                         Vista = CType(CType(Campo(p, "Impresora"), CrystalDecisions.Windows.Forms.CrystalReportViewer).ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument).Texto
+                                                                                         p.Close()
+                                                                                     End Sub)
+                                                           Barra(h, "btnImprimir")
+                                                           h.Close()
+                                                       End Sub)
+                         Dim Tabla = Ctl(Of ListView)(d, "Tabla")
+                         For Each i As ListViewItem In Tabla.Items
+                             Tabla.SelectedItems.Clear()
+                             i.Selected = True
+                             Pulsar(d, "Button1")
+                         Next
+                         Pulsar(d, "btnCancelar")
+                     End Sub)
+            Barra(f, "btnBuscar")
+        End Using
+        Assert.Equal(1, Fichas)
+        Assert.Contains("TALADRO", Vista)
+    End Sub
+
     ''' <summary>Job 46: an article of the catalogue (ICECAT permission) shows its product sheet in frmArticulos (Ficha
     ''' Producto): the name, the description without its marks, the features by group (the source line left out) and the
     ''' related products that are on file, read from the catalogue server through a local proxy.</summary>
