@@ -204,6 +204,30 @@ Public Class ArticulosTests
     End Sub
 
 
+    ''' <summary>Job 42: an article's serial numbers (Numeros de Serie tab), filtered to those in stock, then by number
+    ''' (with its sale delivery note).</summary>
+    <Fact>
+    Public Sub NumerosDeSerieDelArticulo()
+        DosArticulos()
+        Ejecuta("DELETE FROM NumerosSerie")
+        Ejecuta("INSERT INTO NumerosSerie (NArticulo, NumSerie, NAlbaranSalida) VALUES ('1', 'SN-001', 'A-7'); INSERT INTO NumerosSerie (NArticulo, NumSerie) VALUES ('1', 'SN-002')")
+        Using f = AbrirArticulos()
+            Llamar(f, "CargarArticulo", "1")
+            Dim Pestañas = Ctl(Of TabControl)(f, "TabControl1")
+            Pestañas.SelectedTab = Pestañas.TabPages("tNumsSerie")
+            Dim Lista = Ctl(Of DataGridView)(f, "dgNumsSerie")
+            Ctl(Of CheckBox)(f, "chStock").Checked = True
+            Pulsar(f, "btnFiltrar")
+            Assert.Equal({"SN-002"}, Lista.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("cNumSerie").Value)))
+            Ctl(Of CheckBox)(f, "chStock").Checked = False
+            Ctl(Of CheckBox)(f, "chNumSerie").Checked = True
+            Ctl(Of TextBox)(f, "txtNumSerie").Text = "001"
+            Pulsar(f, "btnFiltrar")
+            Assert.Equal({"SN-001"}, Lista.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("cNumSerie").Value)))
+            Assert.Equal("A-7", Lista.Rows(0).Cells("cNAlbaranS").Value)
+        End Using
+    End Sub
+
     ''' <summary>Two articles of the seeded tree, one in each group.</summary>
     Private Sub DosArticulos()
         Ejecuta("INSERT INTO Articulos (NArticulo, Referencia, Nombre, NFamilia, NSubfamilia, NGrupo, NIVA, Precio, CosteSinIVA) VALUES (1, 'MAR-1', 'MARTILLO', '01', '0101', '010101', '01', 10, 8)")
