@@ -711,4 +711,57 @@ Public Class ServiciosTests
         End Using
     End Sub
 
+    ''' <summary>Job 93, Cobrar: a repair with a material line and a labour line goes to a new delivery note
+    ''' (Cobrar ▸ Albarán), saved with both lines; charged again it is refused; another repair goes to a new invoice
+    ''' (Cobrar ▸ Factura) with its line.</summary>
+    <Fact>
+    Public Sub ReparacionesCobradasConAlbaranYFactura()
+        For Each Numero In {"A260001", "A260002"}
+            Ejecuta("INSERT INTO Reparaciones (NReparacion, FechaInicio, Estado, NCliente, Cliente, TipoIVA) VALUES ('" & Numero & "', '01/12/2026', 'REPARADO', '000001', 'BAR PEPE', '01')")
+            Ejecuta("INSERT INTO DetalleReparacion (NConcepto, NReparacion, Cantidad, Concepto, Dto, Facturar, Importe, NArticulo, Precio, Referencia) VALUES (0, '" & Numero & "', 1, 'MARTILLO', 0, 1, 10, '1', 10, 'MAR')")
+            Ejecuta("INSERT INTO DetalleReparacion2 (NConcepto, NReparacion, Cantidad, Dto, Facturar, Importe, Operario, Precio, Referencia, TipoHora) VALUES (0, '" & Numero & "', 2, 0, 1, 60, 'MANO DE OBRA', 30, '0001', 0)")
+        Next
+        Ejecuta("DELETE FROM Albaranes; DELETE FROM DetalleAlbaran; DELETE FROM DetalleAlbaran2; DELETE FROM Facturas; DELETE FROM DetalleFactura")
+        ' The invoice's lines take the first sales account.
+        Ejecuta("DELETE FROM SubcuentasVentas; INSERT INTO SubcuentasVentas (Codigo, Nombre, Subcuenta) VALUES ('1', 'VENTAS', '70000000')")
+        ConVentanaPrincipal()
+        Dim f As New frmReparaciones
+        ModuloComun.Principal.AbrirForm(f, "Reparaciones")
+        Dim Tabla = Ctl(Of ListView)(f, "Tabla")
+        Esperar(Function() Tabla.Items.Count = 2)
+        Dim Elegir = Sub(Numero As String)
+                         Tabla.SelectedItems.Clear()
+                         Tabla.Items.Cast(Of ListViewItem).Single(Function(i) i.SubItems(1).Text = Numero).Selected = True
+                     End Sub
+        Elegir("A260001")
+        Herramienta(f, "AlbaranToolStripMenuItem")
+        Dim Albaran = Abierta(Of frmDetalleAlbaran)()
+        Contestar(DialogResult.Yes)
+        Herramienta(Albaran, "btnGuardar")
+        Albaran.Close()
+        Assert.Empty(Mensajes)
+        Dim NAlbaran = CStr(Valor("SELECT NAlbaran FROM Reparaciones WHERE NReparacion='A260001'"))
+        Assert.Equal(NAlbaran, Valor("SELECT NAlbaran FROM Albaranes"))
+        Assert.Contains("MARTILLO", Consulta("SELECT Concepto FROM DetalleAlbaran").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
+        Assert.Equal({"MANO DE OBRA", "60"}, Consulta("SELECT Operario, Importe FROM DetalleAlbaran2").Rows(0).ItemArray.Select(Function(c) CStr(c)))
+
+        ' The charged repair leaves the list, and is back with "Mostrar reparaciones facturadas", refused.
+        f.Activate()
+        Esperar(Function() Tabla.Items.Count = 1)
+        Ctl(Of CheckBox)(f, "chFacturacion").Checked = True
+        Pulsar(f, "btnFiltrar")
+        Elegir("A260001")
+        Herramienta(f, "FacturaToolStripMenuItem")
+        Assert.Equal({"No se pueden facturar reparaciones ya cobradas"}, Mensajes)
+        Elegir("A260002")
+        Herramienta(f, "FacturaToolStripMenuItem")
+        Dim Factura = Abierta(Of frmDetalleFactura)()
+        Contestar(DialogResult.Yes)
+        Herramienta(Factura, "btnGuardar")
+        Factura.Close()
+        Dim NFactura = CStr(Valor("SELECT NFactura FROM Reparaciones WHERE NReparacion='A260002'"))
+        Assert.Equal(NFactura, Valor("SELECT NFactura FROM Facturas"))
+        Assert.Contains("MARTILLO", Consulta("SELECT Concepto FROM DetalleFactura").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
+    End Sub
+
 End Class
