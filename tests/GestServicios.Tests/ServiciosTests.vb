@@ -345,7 +345,7 @@ Public Class ServiciosTests
         Return Abierta(Of frmDetalleOrden)()
     End Function
 
-    ''' <summary>Job 91: the order's Resumen menu lists its delivery note and its invoice (printed),
+    ''' <summary>Job 91: the order's Resumen menu lists its delivery note (opened with Ver) and its invoice (printed),
     ''' and totals its costs and income (parts, and hours at the operator's prices), printed too.</summary>
     <Fact>
     Public Sub OrdenConSusAlbaranesFacturasYTotales()
@@ -354,6 +354,9 @@ Public Class ServiciosTests
         Dim Albaranes = Abierta(Of frmAlbaranesPorOrden)()
         Assert.Equal("110,00", Ctl(Of Label)(Albaranes, "lbTotalImporte").Text)
         Assert.Equal(2, Ctl(Of ListView)(Albaranes, "tabla4").Items.Count)
+        Ctl(Of ListView)(Albaranes, "tabla3").Items(0).Selected = True
+        Herramienta(Albaranes, "btnVer")
+        Assert.Equal("MARTILLO", Ctl(Of DataGridView)(Abierta(Of frmDetalleAlbaran)(), "dgMateriales").Rows(0).Cells("cConceptoMaterial").Value)
 
         Herramienta(Orden, "FacturasToolStripMenuItem")
         Dim Facturas = Abierta(Of frmFacturasPorOrden)()
@@ -407,7 +410,7 @@ Public Class ServiciosTests
     End Sub
 
     ''' <summary>Job 92: the internal delivery notes of a service call (Albaranes internos ▸ Ver Albaranes, refused with
-    ''' no call chosen; frmAlbaranesAviso) are listed and one is archived; then the call is archived.</summary>
+    ''' no call chosen; frmAlbaranesAviso) are listed, one opened with Ver and archived; then the call is archived.</summary>
     <Fact>
     Public Sub AvisoConSusAlbaranesArchivados()
         Ejecuta("INSERT INTO Avisos (NAviso, NCliente, Cliente, Estado, FechaRecepcion) VALUES ('000007', '000001', 'BAR PEPE', 'PENDIENTE', '01/12/2026')")
@@ -424,8 +427,11 @@ Public Class ServiciosTests
         Dim Albaran = Ctl(Of ListView)(Abierta(Of frmAlbaranesAviso)(), "tabla3").Items.Cast(Of ListViewItem).Single
         Assert.Equal("V1", Albaran.Text)
         Albaran.Selected = True
+        Herramienta(Abierta(Of frmAlbaranesAviso)(), "btnVer")
+        Assert.Equal("BAR PEPE", Ctl(Of TextBox)(Abierta(Of frmDetalleAlbaran)(), "txtCliente").Text)
         Contestar(DialogResult.Yes)
         Herramienta(Abierta(Of frmAlbaranesAviso)(), "btnArchivar")
+        Herramienta(Abierta(Of frmAlbaranesAviso)(), "btnCerrar")
         Assert.True(CBool(Consulta("SELECT Archivado FROM Albaranes WHERE NAlbaran='V1'").Rows(0)(0)))
 
         Contestar(DialogResult.Yes)
@@ -736,12 +742,11 @@ Public Class ServiciosTests
         Elegir("A260001")
         Herramienta(f, "AlbaranToolStripMenuItem")
         Dim Albaran = Abierta(Of frmDetalleAlbaran)()
-        Contestar(DialogResult.Yes)
         Herramienta(Albaran, "btnGuardar")
         Albaran.Close()
         Assert.Empty(Mensajes)
-        Dim NAlbaran = CStr(Valor("SELECT NAlbaran FROM Reparaciones WHERE NReparacion='A260001'"))
-        Assert.Equal(NAlbaran, Valor("SELECT NAlbaran FROM Albaranes"))
+        Dim NAlbaran = CStr(Consulta("SELECT NAlbaran FROM Reparaciones WHERE NReparacion='A260001'").Rows(0)(0))
+        Assert.Equal(NAlbaran, Consulta("SELECT NAlbaran FROM Albaranes").Rows(0)(0))
         Assert.Contains("MARTILLO", Consulta("SELECT Concepto FROM DetalleAlbaran").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
         Assert.Equal({"MANO DE OBRA", "60"}, Consulta("SELECT Operario, Importe FROM DetalleAlbaran2").Rows(0).ItemArray.Select(Function(c) CStr(c)))
 
@@ -756,12 +761,48 @@ Public Class ServiciosTests
         Elegir("A260002")
         Herramienta(f, "FacturaToolStripMenuItem")
         Dim Factura = Abierta(Of frmDetalleFactura)()
-        Contestar(DialogResult.Yes)
         Herramienta(Factura, "btnGuardar")
         Factura.Close()
-        Dim NFactura = CStr(Valor("SELECT NFactura FROM Reparaciones WHERE NReparacion='A260002'"))
-        Assert.Equal(NFactura, Valor("SELECT NFactura FROM Facturas"))
+        Dim NFactura = CStr(Consulta("SELECT NFactura FROM Reparaciones WHERE NReparacion='A260002'").Rows(0)(0))
+        Assert.Equal(NFactura, Consulta("SELECT NFactura FROM Facturas").Rows(0)(0))
         Assert.Contains("MARTILLO", Consulta("SELECT Concepto FROM DetalleFactura").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
+    End Sub
+
+    ''' <summary>Job 92: from a service call (Ver of frmAvisos), Albaranes internos ▸ Nuevo opens a delivery note
+    ''' tied to the call and its customer, saved as the call's; the call's Ver Albaranes lists it and Ver opens it.</summary>
+    <Fact>
+    Public Sub AvisoConAlbaranNuevoYVisto()
+        Ejecuta("INSERT INTO Avisos (NAviso, NCliente, Cliente, Estado, FechaRecepcion) VALUES ('000007', '000001', 'BAR PEPE', 'PENDIENTE', '01/12/2026')")
+        Ejecuta("DELETE FROM Albaranes; DELETE FROM DetalleAlbaran")
+        ConVentanaPrincipal()
+        Dim f As New frmAvisos
+        ModuloComun.Principal.AbrirForm(f, "Avisos")
+        Dim Tabla = Ctl(Of ListView)(f, "Tabla")
+        Esperar(Function() Tabla.Items.Count = 1)
+        Tabla.Items(0).Selected = True
+        Responder(Of frmDetalleAviso)(Sub(d)
+                                          Herramienta(d, "NuevoToolStripMenuItem")
+                                          d.Close()
+                                      End Sub)
+        Herramienta(f, "btnVer")
+        Dim Albaran = Abierta(Of frmDetalleAlbaran)()
+        Assert.Equal({"Aviso Asociado", "000007", "BAR PEPE"}, {Ctl(Of Control)(Albaran, "frOrden").Text, Ctl(Of Label)(Albaran, "lbNOrden").Text, Ctl(Of Label)(Albaran, "lbAsuntoOrden").Text})
+        Herramienta(Albaran, "btnGuardar")
+        Albaran.Close()
+        Dim Guardado = Consulta("SELECT NAlbaran, NOrden, TipoOrden, NCliente FROM Albaranes").Rows(0)
+        Assert.Equal({"000007", "2", "000001"}, {CStr(Guardado("NOrden")), CStr(Guardado("TipoOrden")), CStr(Guardado("NCliente"))})
+
+        Esperar(Function() Tabla.SelectedItems.Count = 1)
+        Responder(Of frmDetalleAviso)(Sub(d)
+                                          Herramienta(d, "VerAlbaranesToolStripMenuItem")
+                                          d.Close()
+                                      End Sub)
+        Herramienta(f, "btnVer")
+        Dim Lista = Abierta(Of frmAlbaranesReparacion)()
+        Ctl(Of ListView)(Lista, "tabla3").Items.Cast(Of ListViewItem).Single.Selected = True
+        Herramienta(Lista, "btnVer")
+        Assert.Equal(Guardado("NAlbaran"), Abierta(Of frmDetalleAlbaran)().NAlbaran)
+        Herramienta(Lista, "btnCerrar")
     End Sub
 
 End Class
