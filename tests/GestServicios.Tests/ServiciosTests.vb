@@ -805,4 +805,35 @@ Public Class ServiciosTests
         Herramienta(Lista, "btnCerrar")
     End Sub
 
+    ''' <summary>Job 93, Cobrar ▸ Ticket TPV: the repair's lines go to the till (frmTPV), are sold in cash and the
+    ''' repair takes the ticket's number.</summary>
+    <Fact>
+    Public Sub ReparacionCobradaConTicket()
+        Ejecuta("INSERT INTO Reparaciones (NReparacion, FechaInicio, Estado, NCliente, Cliente) VALUES ('A260001', '01/12/2026', 'REPARADO', '000001', 'BAR PEPE')")
+        Ejecuta("INSERT INTO DetalleReparacion (NConcepto, NReparacion, Cantidad, Concepto, Dto, Facturar, Importe, NArticulo, Precio, Referencia) VALUES (0, 'A260001', 1, 'MARTILLO', 0, 1, 10, '1', 10, 'MAR')")
+        Ejecuta("DELETE FROM CabTicket; DELETE FROM Tickets; DELETE FROM Terminal; INSERT INTO Terminal (Codigo, Descripcion) VALUES ('01', 'CAJA')")
+        ModuloComun.dsTPV = New dsConfigTPV
+        GetType(frmTPV).Assembly.GetType("GestServicios.Module1").GetField("NOperarioActual").SetValue(Nothing, "0001")
+        ComunTPV.CodigoTerminal = "01"
+        ComunTPV.CodigoCajon = "01"
+        ComunTPV.CajaActual = "T"
+        Dim Lineas As Integer
+        Using f As New frmReparaciones
+            f.Show()
+            Esperar(Function() Ctl(Of ListView)(f, "Tabla").Items.Count = 1)
+            Ctl(Of ListView)(f, "Tabla").Items(0).Selected = True
+            Responder(Of frmTPV)(Sub(t)
+                                     Lineas = Ctl(Of DataGridView)(t, "lstTicket1").Rows.Count - 1
+                                     Responder(Of frmVenta)(Sub(v) Pulsar(v, "btnAceptar"))
+                                     Pulsar(t, "btnVenta")
+                                     t.Close()
+                                 End Sub)
+            Herramienta(f, "TicketTPVToolStripMenuItem")
+        End Using
+        Assert.True(Lineas > 0)
+        Assert.Empty(Mensajes)
+        Assert.Equal(Consulta("SELECT NTicket FROM CabTicket").Rows(0)(0), Consulta("SELECT NTicket FROM Reparaciones").Rows(0)(0))
+        Assert.Equal("MARTILLO", Consulta("SELECT Concepto FROM Tickets WHERE CodArticulo='1'").Rows(0)(0))
+    End Sub
+
 End Class
