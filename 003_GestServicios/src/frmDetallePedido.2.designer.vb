@@ -2,6 +2,16 @@
 Partial Class frmDetallePedido
     Inherits System.Windows.Forms.Form
 
+    'Form reemplaza a Dispose para limpiar la lista de componentes.
+    Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
     'NOTA: el Diseñador de Windows Forms requiere el siguiente procedimiento
     'Se puede modificar en el Diseñador de Windows Forms.  
     'No lo modifique con el editor de código.
