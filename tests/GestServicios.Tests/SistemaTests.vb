@@ -348,11 +348,20 @@ Public Class SistemaTests
             Assert.Empty(Consulta("SELECT NEmpresa FROM Empresas").Rows)
             Assert.Empty(Consulta("SELECT name FROM master.dbo.sysdatabases WHERE name LIKE 'GestServicios0%'", "master").Rows)
         Finally
-            Microsoft.Win32.Registry.CurrentUser.CreateSubKey("SOFTWARE\Quavoria Technology\GestServicios\Empresa").SetValue("Empresa", "00")
+            ' The key the program reads (the machine's; the user's only where that can't be written).
+            With Microsoft.Win32.Registry.LocalMachine.CreateSubKey("SOFTWARE\\Quavoria Technology\\GestServicios\\Empresa")
+                .SetValue("Empresa", "00")
+                .Flush()
+            End With
             For Each codigo In {"01", "02"}
                 Ejecutar("DELETE Empresas WHERE NEmpresa='" & codigo & "'")
                 Ejecutar("IF EXISTS (SELECT name FROM master.dbo.sysdatabases WHERE name = 'GestServicios" & codigo & "') DROP DATABASE GestServicios" & codigo, "master")
             Next
+            ' Each statement that built the new databases opened a connection of its own ("Pooling=false"), and Mono's
+            ' SqlClient leaves a timer of its connect timeout (30 s) for each: hundreds, which its timer thread
+            ' sorts as they run out. The run waits them out: the test domain's unload, aborting that thread in the
+            ' middle of a sort, hangs the runner.
+            Esperar(Function() False, 31)
         End Try
     End Sub
 
