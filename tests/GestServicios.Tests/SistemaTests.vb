@@ -49,6 +49,8 @@ Public Class SistemaTests
     End Sub
 
     Public Sub New()
+        ' As a new process of the program has it (another class's test may leave it set).
+        sincroTPV = False
         AddHandler Respuestas.Tick, AddressOf Responder
         Respuestas.Start()
     End Sub
