@@ -586,6 +586,28 @@ Public Class VentasTests
         Assert.Equal({"En la versión demo no es posible crear mas de tres albaranes.", "En la versión demo no es posible crear mas de tres facturas."}, Mensajes.ToArray)
     End Sub
 
+    ''' <summary>Job 66: from its own window a delivery note not validated is not invoiced; Validar marks it, and Facturar
+    ''' then opens the invoice of its lines.</summary>
+    <Fact>
+    Public Sub AlbaranValidadoYFacturadoDesdeSuFicha()
+        AlbaranGuardado()
+        Ejecuta("UPDATE Albaranes SET Validado=0")
+        Using a As New frmDetalleAlbaran With {.NAlbaran = "A00001"}
+            Abrir(a)
+            Boton(a, "btnFacturar")
+            Assert.Equal({"No se pueden facturar albaranes no validados."}, Mensajes.ToArray)
+            Pulsar(a, "btnValidar")
+            Assert.True(CBool(Consulta("SELECT Validado FROM Albaranes").Rows(0)(0)))
+            Boton(a, "btnFacturar")
+            Dim f = Ventana.MdiChildren.OfType(Of frmDetalleFactura).Single
+            Contestar(DialogResult.Yes)
+            Boton(f, "btnGuardar")
+            f.Close()
+        End Using
+        Assert.Equal(Consulta("SELECT NFactura FROM Facturas").Rows(0)(0), Consulta("SELECT NFactura FROM Albaranes").Rows(0)(0))
+        Assert.Equal(50.0, Valor("SELECT SUM(Importe) FROM DetalleFactura"), 2)
+    End Sub
+
     ''' <summary>Job 65: Facturar in the list opens an invoice with the note's lines; saved, the note is invoiced, and the
     ''' list refuses to invoice it again.</summary>
     <Fact>
