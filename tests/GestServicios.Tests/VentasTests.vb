@@ -936,8 +936,8 @@ Public Class VentasTests
         Assert.Contains("BAR PEPE", Papel)
     End Sub
 
-    ''' <summary>Job 68: Cambio Nº Fra. moves the invoice, its lines, tax, due dates and delivery note to the new number
-    ''' and date; deleting it frees the delivery note.</summary>
+    ''' <summary>Job 68: Cambio Nº Fra. refuses a short number or another year's date, then moves the invoice, its lines,
+    ''' tax, due dates and delivery note to the new number and date; deleting it frees the delivery note.</summary>
     <Fact>
     Public Sub FacturaRenumeradaYEliminada()
         FacturaGuardada()
@@ -948,12 +948,18 @@ Public Class VentasTests
             Dim Tabla = Ctl(Of ListView)(l, "Tabla")
             Seleccionar(Tabla, "A260001", 1)
             Responder(Of dlgCambioNFactura)(Sub(d)
+                                                ' Refused: a number of three digits, then a date of another year than the number's.
+                                                Ctl(Of TextBox)(d, "txtNumero").Text = "007"
+                                                Pulsar(d, "btnAceptar")
                                                 Ctl(Of TextBox)(d, "txtNumero").Text = "0007"
+                                                Ctl(Of DateTimePicker)(d, "dtFecha").Value = #3/5/2025#
+                                                Pulsar(d, "btnAceptar")
                                                 Ctl(Of DateTimePicker)(d, "dtFecha").Value = #3/5/2026#
                                                 Contestar(DialogResult.Yes)
                                                 Pulsar(d, "btnAceptar")
                                             End Sub)
             Boton(l, "btnCambioNFactura")
+            Assert.Equal({"El número de factura debe tener 4 dígitos", "La serie del año de la factura debe coincidir con el año de la fecha de factura"}, Mensajes.Take(2).ToArray)
             For Each t In {"Facturas", "DetalleFactura", "IvaFactura", "VencimientosFacturas", "Albaranes"}
                 Assert.Equal({"A260007"}, Consulta("SELECT DISTINCT NFactura FROM " & t).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))).ToArray)
             Next
