@@ -57,7 +57,7 @@ Public Class frmReparaciones
 
             For a = 0 To Tabla.Items.Count - 1
                 Tabla.Items(a).Selected = False
-                If Tabla.Items(a).Text = frmB.Codigo Then
+                If Tabla.Items(a).SubItems(1).Text = frmB.Codigo Then
                     Tabla.Items(a).Selected = True
                     Tabla.EnsureVisible(a)
                     Tabla.Focus()
@@ -554,7 +554,7 @@ Public Class frmReparaciones
         Filtrar()
 
         For a = 0 To Tabla.Items.Count - 1
-            If Tabla.Items(a).Text = NReparacion Then
+            If Tabla.Items(a).SubItems(1).Text = NReparacion Then
                 Tabla.Items(a).Selected = True
                 Tabla.EnsureVisible(a)
             End If
@@ -647,7 +647,7 @@ Public Class frmReparaciones
         Else
 
             ' The current state is recovered from the row colour set in RedibujaTabla. A colour
-            ' not listed leaves frm.Estado as the dialog sets it.
+            ' not listed leaves frm.Estado as the dialog sets it. Column 3 is Fecha Fin.
             Select Case Tabla.SelectedItems(0).SubItems(1).BackColor.ToArgb
                 Case System.Drawing.Color.LightPink.ToArgb 'Pendiente
                     frm.Estado = "PENDIENTE"
@@ -655,10 +655,10 @@ Public Class frmReparaciones
                     frm.Estado = "EN CURSO"
                 Case System.Drawing.Color.LightGreen.ToArgb  'Reparado
                     frm.Estado = "REPARADO"
-                    frm.fechaFin = CDate(Tabla.SelectedItems(0).SubItems(2).Text)
+                    frm.fechaFin = CDate(Tabla.SelectedItems(0).SubItems(3).Text)
                 Case System.Drawing.Color.LightSalmon.ToArgb  'No reparacion
                     frm.Estado = "NO REPARACION"
-                    frm.fechaFin = CDate(Tabla.SelectedItems(0).SubItems(2).Text)
+                    frm.fechaFin = CDate(Tabla.SelectedItems(0).SubItems(3).Text)
             End Select
         End If
 
@@ -906,7 +906,7 @@ Public Class frmReparaciones
             Dim frm As New frmAlbaranesReparacion
             frm.nOrden = Tabla.SelectedItems(0).SubItems(1).Text
             frm.Owner = Me
-            frm.Orden = Tabla.SelectedItems(0).SubItems(0).Text
+            frm.Orden = Tabla.SelectedItems(0).SubItems(1).Text
             frm.Cliente = Tabla.SelectedItems(0).SubItems(4).Text
             Call Principal.AbrirForm(frm, "Albaranes de la Reparación " & Tabla.SelectedItems(0).SubItems(1).Text)
         Else
