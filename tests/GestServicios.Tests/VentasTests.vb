@@ -693,6 +693,33 @@ Public Class VentasTests
         Assert.Equal(29.1, CDbl(vtos.Rows(0)("Total")) + CDbl(vtos.Rows(1)("Total")), 2)
     End Sub
 
+    ''' <summary>Job 69: the invoice's due dates changed by hand: with one of them removed the sum no longer matches the
+    ''' total and the invoice is not saved; with the rest put on the other, it is saved with that one due date.</summary>
+    <Fact>
+    Public Sub VencimientosCambiadosAMano()
+        Using f As New frmDetalleFactura
+            Abrir(f)
+            Cliente(f, "000002")
+            Dim dg = Ctl(Of DataGridView)(f, "dgConceptos")
+            Escribir(dg, 0, "cCantidad", "2")
+            Escribir(dg, 0, "cReferencia", "MAR")
+            Dim Vtos = Ctl(Of DataGridView)(f, "dgVencimientos2")
+            Assert.Equal(2, Vtos.Rows.Count)
+            Vtos.ClearSelection()
+            Vtos.Rows(1).Selected = True
+            Contestar(DialogResult.Yes)
+            Pulsar(f, "btnEliminarVto")
+            Boton(f, "btnGuardar")
+            Assert.Contains("Atención: La suma de vencimientos no coincide con el total de la factura", Mensajes)
+            Assert.Equal(0, Valor("SELECT COUNT(*) FROM Facturas"))
+            Escribir(Vtos, 0, "cTotal", "24,2")
+            Contestar(DialogResult.Yes)
+            Boton(f, "btnGuardar")
+        End Using
+        Assert.Equal(24.2, Valor("SELECT Total FROM Facturas"), 2)
+        Assert.Equal({"1 24,2"}, Consulta("SELECT Numero, Total FROM VencimientosFacturas").Rows.Cast(Of DataRow).Select(Function(r) r(0) & " " & r(1)).ToArray)
+    End Sub
+
     ''' <summary>Job 70: the invoice printed (Imprimir Factura, in the layout of Informes\Factura.rpt) shows its lines and totals.</summary>
     <Fact>
     Public Sub FacturaImpresa()
