@@ -1019,7 +1019,7 @@ Public Class VentasTests
     End Sub
 
     ''' <summary>Job 76: the invoiced articles in the statistics (Facturación de Artículos), listed and printed; the month's
-    ''' sales by customer and the year's summary (Imprimir Resumen).</summary>
+    ''' sales by customer and by article, and the year's summaries (Imprimir Resumen).</summary>
     <Fact>
     Public Sub EstadisticaDeFacturacionDeArticulos()
         FacturaGuardada()
@@ -1042,7 +1042,18 @@ Public Class VentasTests
             Assert.Equal({"MARZO | 24,05 | 5,05 | 29,10"}, Filas("TablaResumen2"))
             VerInforme()
             Pulsar(s, "Button3")
+
+            ' The year's sales of each article by month (Ventas Artículos Mensuales) and their summary, printed.
+            AlFrente(Ctl(Of Button)(s, "btnFiltrar2"))
+            Ctl(Of NumericUpDown)(s, "udAño").Value = 2026
+            Ctl(Of NumericUpDown)(s, "udMes").Value = 3
+            Pulsar(s, "btnFiltrar2")
+            Assert.Equal({"1 | MAR | MARTILLO | 2,00 | 20,00"}, Filas("Tabla2"))
+            Assert.Equal({"MARZO | 2,00 | 20,00"}, Filas("lstResumenMeses"))
+            VerInforme()
+            Pulsar(s, "Button1")
         End Using
+        Assert.Contains("MARZO | 2 | 20", Informes(2))
         Assert.Contains("Facturación de Artículos", Informes(0))
         Assert.Contains("1 | MAR | MARTILLO | 2,00 | 20,00", Informes(0))
         Assert.Contains("Resumen Ventas Mensuales Clientes", Informes(1))
