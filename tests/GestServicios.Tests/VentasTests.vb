@@ -1019,7 +1019,7 @@ Public Class VentasTests
     End Sub
 
     ''' <summary>Job 76: the invoiced articles in the statistics (Facturación de Artículos), listed and printed; the month's
-    ''' sales by customer and by article, and the year's summaries (Imprimir Resumen).</summary>
+    ''' sales by customer and by article, the year's summaries (Imprimir Resumen), the units sold to each customer.</summary>
     <Fact>
     Public Sub EstadisticaDeFacturacionDeArticulos()
         FacturaGuardada()
@@ -1042,6 +1042,12 @@ Public Class VentasTests
             Assert.Equal({"MARZO | 24,05 | 5,05 | 29,10"}, Filas("TablaResumen2"))
             VerInforme()
             Pulsar(s, "Button3")
+
+            ' The units of each article sold to each customer (Consumos Artículos, with the customer's detail).
+            AlFrente(Ctl(Of Button)(s, "btnFiltrar"))
+            Ctl(Of CheckBox)(s, "chDetalleCliente").Checked = True
+            Pulsar(s, "btnFiltrar")
+            Assert.Equal({" | TALLERES SUR SL | ", "MAR | MARTILLO | 2,00"}, Filas("lstConsumos"))
 
             ' The year's sales of each article by month (Ventas Artículos Mensuales) and their summary, printed.
             AlFrente(Ctl(Of Button)(s, "btnFiltrar2"))
