@@ -586,6 +586,28 @@ Public Class VentasTests
         Assert.Equal({"En la versión demo no es posible crear mas de tres albaranes.", "En la versión demo no es posible crear mas de tres facturas."}, Mensajes.ToArray)
     End Sub
 
+    ''' <summary>Job 66: from its own window a delivery note not validated is not invoiced; Validar marks it, and Facturar
+    ''' then opens the invoice of its lines.</summary>
+    <Fact>
+    Public Sub AlbaranValidadoYFacturadoDesdeSuFicha()
+        AlbaranGuardado()
+        Ejecuta("UPDATE Albaranes SET Validado=0")
+        Using a As New frmDetalleAlbaran With {.NAlbaran = "A00001"}
+            Abrir(a)
+            Boton(a, "btnFacturar")
+            Assert.Equal({"No se pueden facturar albaranes no validados."}, Mensajes.ToArray)
+            Pulsar(a, "btnValidar")
+            Assert.True(CBool(Consulta("SELECT Validado FROM Albaranes").Rows(0)(0)))
+            Boton(a, "btnFacturar")
+            Dim f = Ventana.MdiChildren.OfType(Of frmDetalleFactura).Single
+            Contestar(DialogResult.Yes)
+            Boton(f, "btnGuardar")
+            f.Close()
+        End Using
+        Assert.Equal(Consulta("SELECT NFactura FROM Facturas").Rows(0)(0), Consulta("SELECT NFactura FROM Albaranes").Rows(0)(0))
+        Assert.Equal(50.0, Valor("SELECT SUM(Importe) FROM DetalleFactura"), 2)
+    End Sub
+
     ''' <summary>Job 65: Facturar in the list opens an invoice with the note's lines; saved, the note is invoiced, and the
     ''' list refuses to invoice it again.</summary>
     <Fact>
@@ -669,6 +691,33 @@ Public Class VentasTests
         Assert.Equal(Today.AddDays(30), CDate(vtos.Rows(0)("Fecha")))
         Assert.Equal(Today.AddDays(60), CDate(vtos.Rows(1)("Fecha")))
         Assert.Equal(29.1, CDbl(vtos.Rows(0)("Total")) + CDbl(vtos.Rows(1)("Total")), 2)
+    End Sub
+
+    ''' <summary>Job 69: the invoice's due dates changed by hand: with one of them removed the sum no longer matches the
+    ''' total and the invoice is not saved; with the rest put on the other, it is saved with that one due date.</summary>
+    <Fact>
+    Public Sub VencimientosCambiadosAMano()
+        Using f As New frmDetalleFactura
+            Abrir(f)
+            Cliente(f, "000002")
+            Dim dg = Ctl(Of DataGridView)(f, "dgConceptos")
+            Escribir(dg, 0, "cCantidad", "2")
+            Escribir(dg, 0, "cReferencia", "MAR")
+            Dim Vtos = Ctl(Of DataGridView)(f, "dgVencimientos2")
+            Assert.Equal(2, Vtos.Rows.Count)
+            Vtos.ClearSelection()
+            Vtos.Rows(1).Selected = True
+            Contestar(DialogResult.Yes)
+            Pulsar(f, "btnEliminarVto")
+            Boton(f, "btnGuardar")
+            Assert.Contains("Atención: La suma de vencimientos no coincide con el total de la factura", Mensajes)
+            Assert.Equal(0, Valor("SELECT COUNT(*) FROM Facturas"))
+            Escribir(Vtos, 0, "cTotal", "24,2")
+            Contestar(DialogResult.Yes)
+            Boton(f, "btnGuardar")
+        End Using
+        Assert.Equal(24.2, Valor("SELECT Total FROM Facturas"), 2)
+        Assert.Equal({"1 24,2"}, Consulta("SELECT Numero, Total FROM VencimientosFacturas").Rows.Cast(Of DataRow).Select(Function(r) r(0) & " " & r(1)).ToArray)
     End Sub
 
     ''' <summary>Job 70: the invoice printed (Imprimir Factura, in the layout of Informes\Factura.rpt) shows its lines and totals.</summary>
@@ -914,8 +963,8 @@ Public Class VentasTests
         Assert.Contains("BAR PEPE", Papel)
     End Sub
 
-    ''' <summary>Job 68: Cambio Nº Fra. moves the invoice, its lines, tax, due dates and delivery note to the new number
-    ''' and date; deleting it frees the delivery note.</summary>
+    ''' <summary>Job 68: Cambio Nº Fra. refuses a short number or another year's date, then moves the invoice, its lines,
+    ''' tax, due dates and delivery note to the new number and date; deleting it frees the delivery note.</summary>
     <Fact>
     Public Sub FacturaRenumeradaYEliminada()
         FacturaGuardada()
@@ -926,12 +975,18 @@ Public Class VentasTests
             Dim Tabla = Ctl(Of ListView)(l, "Tabla")
             Seleccionar(Tabla, "A260001", 1)
             Responder(Of dlgCambioNFactura)(Sub(d)
+                                                ' Refused: a number of three digits, then a date of another year than the number's.
+                                                Ctl(Of TextBox)(d, "txtNumero").Text = "007"
+                                                Pulsar(d, "btnAceptar")
                                                 Ctl(Of TextBox)(d, "txtNumero").Text = "0007"
+                                                Ctl(Of DateTimePicker)(d, "dtFecha").Value = #3/5/2025#
+                                                Pulsar(d, "btnAceptar")
                                                 Ctl(Of DateTimePicker)(d, "dtFecha").Value = #3/5/2026#
                                                 Contestar(DialogResult.Yes)
                                                 Pulsar(d, "btnAceptar")
                                             End Sub)
             Boton(l, "btnCambioNFactura")
+            Assert.Equal({"El número de factura debe tener 4 dígitos", "La serie del año de la factura debe coincidir con el año de la fecha de factura"}, Mensajes.Take(2).ToArray)
             For Each t In {"Facturas", "DetalleFactura", "IvaFactura", "VencimientosFacturas", "Albaranes"}
                 Assert.Equal({"A260007"}, Consulta("SELECT DISTINCT NFactura FROM " & t).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))).ToArray)
             Next
@@ -964,7 +1019,7 @@ Public Class VentasTests
     End Sub
 
     ''' <summary>Job 76: the invoiced articles in the statistics (Facturación de Artículos), listed and printed; the month's
-    ''' sales by customer and the year's summary (Imprimir Resumen).</summary>
+    ''' sales by customer and by article, the year's summaries (Imprimir Resumen), the units sold to each customer.</summary>
     <Fact>
     Public Sub EstadisticaDeFacturacionDeArticulos()
         FacturaGuardada()
@@ -987,7 +1042,24 @@ Public Class VentasTests
             Assert.Equal({"MARZO | 24,05 | 5,05 | 29,10"}, Filas("TablaResumen2"))
             VerInforme()
             Pulsar(s, "Button3")
+
+            ' The units of each article sold to each customer (Consumos Artículos, with the customer's detail).
+            AlFrente(Ctl(Of Button)(s, "btnFiltrar"))
+            Ctl(Of CheckBox)(s, "chDetalleCliente").Checked = True
+            Pulsar(s, "btnFiltrar")
+            Assert.Equal({" | TALLERES SUR SL | ", "MAR | MARTILLO | 2,00"}, Filas("lstConsumos"))
+
+            ' The year's sales of each article by month (Ventas Artículos Mensuales) and their summary, printed.
+            AlFrente(Ctl(Of Button)(s, "btnFiltrar2"))
+            Ctl(Of NumericUpDown)(s, "udAño").Value = 2026
+            Ctl(Of NumericUpDown)(s, "udMes").Value = 3
+            Pulsar(s, "btnFiltrar2")
+            Assert.Equal({"1 | MAR | MARTILLO | 2,00 | 20,00"}, Filas("Tabla2"))
+            Assert.Equal({"MARZO | 2,00 | 20,00"}, Filas("lstResumenMeses"))
+            VerInforme()
+            Pulsar(s, "Button1")
         End Using
+        Assert.Contains("MARZO | 2 | 20", Informes(2))
         Assert.Contains("Facturación de Artículos", Informes(0))
         Assert.Contains("1 | MAR | MARTILLO | 2,00 | 20,00", Informes(0))
         Assert.Contains("Resumen Ventas Mensuales Clientes", Informes(1))
