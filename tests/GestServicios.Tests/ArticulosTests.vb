@@ -204,6 +204,26 @@ Public Class ArticulosTests
     End Sub
 
 
+    ''' <summary>Job 42: an article duplicated (Duplicar) and saved under a new reference, first with the original's
+    ''' (refused); then the original deleted (Eliminar).</summary>
+    <Fact>
+    Public Sub ArticuloDuplicadoYElOriginalEliminado()
+        DosArticulos()
+        Using f = AbrirArticulos()
+            Llamar(f, "CargarArticulo", "1")
+            Barra(f, "btnDuplicar")
+            Barra(f, "btnGuardar")
+            Ctl(Of TextBox)(f, "txtReferencia").Text = "MAR-2"
+            Barra(f, "btnGuardar")
+            Llamar(f, "CargarArticulo", "1")
+            Contestar(DialogResult.Yes)
+            Barra(f, "btnEliminar")
+        End Using
+        Assert.Equal("Ya existe esta referencia para otro artículo", Mensajes(0))
+        Dim a = Consulta("SELECT NArticulo, Referencia, Nombre, NGrupo FROM Articulos ORDER BY NArticulo")
+        Assert.Equal({"2 TAL-1 TALADRO 010102", "3 MAR-2 MARTILLO 010101"}, a.Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray)))
+    End Sub
+
     ''' <summary>Job 42: an article's serial numbers (Numeros de Serie tab), filtered to those in stock, then by number
     ''' (with its sale delivery note).</summary>
     <Fact>
