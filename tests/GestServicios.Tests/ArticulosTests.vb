@@ -224,6 +224,30 @@ Public Class ArticulosTests
         Assert.Equal({"2 TAL-1 TALADRO 010102", "3 MAR-2 MARTILLO 010101"}, a.Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray)))
     End Sub
 
+    ''' <summary>Job 42: a fee of the fees table given to an article (Tasas y Cánones, chosen in the finder), chosen a
+    ''' second time (refused), kept with the article's price of it.</summary>
+    <Fact>
+    Public Sub TasaAsignadaAlArticulo()
+        DosArticulos()
+        Ejecuta("INSERT INTO Tasas (NTasa, Nombre, Precio) VALUES ('01', 'ECOTASA', 0.5)")
+        Using f = AbrirArticulos()
+            Llamar(f, "CargarArticulo", "1")
+            Barra(f, "btnModificar")
+            Dim Pestañas = Ctl(Of TabControl)(f, "TabControl1")
+            Pestañas.SelectedTab = Pestañas.TabPages("tTasas")
+            For i = 1 To 2
+                Responder(Of dlgBuscador)(Sub(b)
+                                              Ctl(Of ListView)(b, "Tabla").Items(0).Selected = True
+                                              Pulsar(b, "btnAceptar")
+                                          End Sub)
+                Pulsar(f, "btnAñadirAdjunto")
+            Next
+            Barra(f, "btnGuardar")
+        End Using
+        Assert.Equal({"La tasa ya está asignada al artículo"}, Mensajes)
+        Assert.Equal({"1 01 0,5"}, Consulta("SELECT NArticulo, NTasa, Precio FROM TasasArticulos").Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray)))
+    End Sub
+
     ''' <summary>Job 42: an article's serial numbers (Numeros de Serie tab), filtered to those in stock, then by number
     ''' (with its sale delivery note).</summary>
     <Fact>
