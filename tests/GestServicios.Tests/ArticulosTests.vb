@@ -579,6 +579,33 @@ Public Class ArticulosTests
     End Sub
 
 
+    ''' <summary>Job 48: in dlgFamiliasActPrecios a group's articles listed (Ver artículos), one given a fixed margin of
+    ''' 50 % in the list (Modificar, then Guardar): its price follows from its cost.</summary>
+    <Fact>
+    Public Sub MargenFijadoEnLaListaDeArticulos()
+        DosArticulos()
+        Using d As New dlgFamiliasActPrecios
+            d.Show()
+            Dim Arbol = Ctl(Of TreeView)(d, "Arbol")
+            Arbol.SelectedNode = Arbol.Nodes(0)
+            Arbol.SelectedNode = Arbol.Nodes(0).Nodes(0)
+            Arbol.SelectedNode = Arbol.Nodes(0).Nodes(0).Nodes(0)
+            Pulsar(d, "btnVerArticulos")
+            Dim Lista = Ctl(Of DataGridView)(d, "dgArticulos")
+            Assert.Equal(1, Lista.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+            Barra(d, "btnModificar")
+            For Each c In {({"cTipoAct", "Fijar Margen"}), ({"cMargenPorc", "50"})}
+                Lista.Rows(0).Cells(c(0)).Value = c(1)
+                Llamar(d, "dgArticulos_CellEndEdit", Lista, New DataGridViewCellEventArgs(Lista.Columns(c(0)).Index, 0))
+            Next
+            Contestar(DialogResult.Yes)
+            Barra(d, "btnGuardar")
+        End Using
+        Dim a = Consulta("SELECT Precio, Beneficio1, TipoActualizacion FROM Articulos WHERE NArticulo=1").Rows(0)
+        Assert.Equal({12.0, 50.0, 1.0}, a.ItemArray.Select(Function(v) CDbl(v)))
+        Assert.Equal(50.0, Valor("SELECT Precio FROM Articulos WHERE NArticulo=2"))
+    End Sub
+
     ''' <summary>Job 51: labels from a template with variables, sent to the label printer of PuertoImpresora (the Ezttnt
     ''' stand-in writes what port 1 is sent): two of an article from frmArticulos (first asked with a count that is not
     ''' a number, which prints nothing), then those of a purchase delivery note's lines (dlgImpresionEtiquetas), where
