@@ -310,6 +310,37 @@ Public Class ArticulosTests
     End Sub
 
 
+    ''' <summary>Job 44: in the finder, the serial numbers in stock of an article that has them (Ver S/N opens
+    ''' dlgBuscadorNumsSerie on it); for one with none nothing opens.</summary>
+    <Fact>
+    Public Sub NumerosDeSerieDesdeElBuscador()
+        DosArticulos()
+        Ejecuta("DELETE FROM NumerosSerie")
+        Ejecuta("INSERT INTO NumerosSerie (NArticulo, NumSerie) VALUES ('1', 'SN-001')")
+        Dim Abiertos As New List(Of String)
+        Using f = AbrirArticulos()
+            Buscador(Sub(d)
+                         Dim Arbol = Ctl(Of TreeView)(d, "Arbol")
+                         Arbol.SelectedNode = Arbol.Nodes(0)
+                         Pulsar(d, "btnBuscar")
+                         Responder(Of dlgBuscadorNumsSerie)(Sub(n)
+                                                                Abiertos.Add(n.NArticulo)
+                                                                n.Close()
+                                                            End Sub)
+                         Dim Tabla = Ctl(Of ListView)(d, "Tabla")
+                         Assert.Equal({"1", "0"}, Tabla.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(9).Text))
+                         For Each i As ListViewItem In Tabla.Items
+                             Tabla.SelectedItems.Clear()
+                             i.Selected = True
+                             Pulsar(d, "btnVerNumsSerie")
+                         Next
+                         Pulsar(d, "btnCancelar")
+                     End Sub)
+            Barra(f, "btnBuscar")
+        End Using
+        Assert.Equal({"1"}, Abiertos)
+    End Sub
+
     ''' <summary>Job 45: articles made from lines of unknown reference, each dialog opened as its document does: a sale
     ''' line (dlgAgregarArticulo2, first closed without a family, which is refused) keeps the customer's special price,
     ''' a purchase line (dlgAgregarArticulo) the supplier's reference.</summary>
