@@ -248,6 +248,29 @@ Public Class ArticulosTests
         Assert.Equal({"1 01 0,5"}, Consulta("SELECT NArticulo, NTasa, Precio FROM TasasArticulos").Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray)))
     End Sub
 
+    ''' <summary>Job 42: a picture chosen for a new article (Cargar Imagen, first pressed while not editing, which does
+    ''' nothing) is kept by its path and shown again when the article is loaded.</summary>
+    <Fact>
+    Public Sub ImagenDelArticulo()
+        Dim Foto = Path.Combine(Path.GetTempPath(), "articulo-foto.png")
+        Using b As New Drawing.Bitmap(40, 30)
+            b.Save(Foto, Drawing.Imaging.ImageFormat.Png)
+        End Using
+        Using f = AbrirArticulos()
+            CType(Campo(f, "abrir"), OpenFileDialog).FileName = Foto
+            Pulsar(f, "Button3")
+            Nuevo(f, "MAR-1", "MARTILLO", "8")
+            Responder(Of Form)(Sub(g) g.Controls.OfType(Of Button).First(Function(x) x.Text = "Open").PerformClick())
+            Pulsar(f, "Button3")
+            Barra(f, "btnGuardar")
+            Llamar(f, "CargarArticulo", "1")
+            Llamar(f, "tmrImg_Tick", Nothing, EventArgs.Empty)
+            Assert.Equal(New Drawing.Size(40, 30), Ctl(Of PictureBox)(f, "imgWeb").Image.Size)
+        End Using
+        File.Delete(Foto)
+        Assert.Equal(Foto, Consulta("SELECT Url_Imagen FROM Articulos").Rows(0)(0))
+    End Sub
+
     ''' <summary>Job 42: an article's serial numbers (Numeros de Serie tab), filtered to those in stock, then by number
     ''' (with its sale delivery note).</summary>
     <Fact>
