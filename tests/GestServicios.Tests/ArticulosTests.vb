@@ -271,6 +271,28 @@ Public Class ArticulosTests
         Assert.Equal(Foto, Consulta("SELECT Url_Imagen FROM Articulos").Rows(0)(0))
     End Sub
 
+    ''' <summary>Job 42: the articles found in the finder walked with ► and ◄ (► on the last one stays there).</summary>
+    <Fact>
+    Public Sub RecorridoDeLosArticulosEncontrados()
+        DosArticulos()
+        Using f = AbrirArticulos()
+            Buscador(Sub(d)
+                         Dim Arbol = Ctl(Of TreeView)(d, "Arbol")
+                         Arbol.SelectedNode = Arbol.Nodes(0)
+                         Pulsar(d, "btnBuscar")
+                         Ctl(Of ListView)(d, "Tabla").Items(0).Selected = True
+                         Pulsar(d, "btnAceptar")
+                     End Sub)
+            Barra(f, "btnBuscar")
+            Dim Vistos As New List(Of String) From {Texto(f, "txtReferencia")}
+            For Each b In {"btnSiguiente", "btnSiguiente", "btnAnterior"}
+                Pulsar(f, b)
+                Vistos.Add(Texto(f, "txtReferencia"))
+            Next
+            Assert.Equal({"MAR-1", "TAL-1", "TAL-1", "MAR-1"}, Vistos)
+        End Using
+    End Sub
+
     ''' <summary>Job 42: an article's serial numbers (Numeros de Serie tab), filtered to those in stock, then by number
     ''' (with its sale delivery note).</summary>
     <Fact>
