@@ -293,6 +293,36 @@ Public Class ArticulosTests
         End Using
     End Sub
 
+    ''' <summary>Job 42: the article's purchases (Alb. Entrada tab): this year's supplier delivery note, as the tab's date
+    ''' filter starts, then last year's too once the filter is off; the note opened in the main window (Ver albarán).</summary>
+    <Fact>
+    Public Sub AlbaranesDeEntradaDelArticulo()
+        DosArticulos()
+        Ejecuta("DELETE FROM AlbaranesEntrada; DELETE FROM DetalleAlbaranEntrada")
+        ModuloComun.DatosPermisos.Rows.Add("7", "ALBARANES PROVEEDORES", True)
+        For Each a In {({"E-1", "10/06/" & (Now.Year - 1), "2"}), ({"E-2", "01/01/" & Now.Year, "3"})}
+            Ejecuta("INSERT INTO AlbaranesEntrada (NAlbaran, AlbaranProveedor, Fecha, NProveedor) VALUES ('" & a(0) & "', 'P" & a(0) & "', '" & a(1) & "', '000001')")
+            Ejecuta("INSERT INTO DetalleAlbaranEntrada (NAlbaran, Linea, Referencia, Cantidad, Precio, Dto, Importe) VALUES ('" & a(0) & "', 1, 'MAR-1', " & a(2) & ", 8, 0, " & a(2) & " * 8)")
+        Next
+        Using f = AbrirArticulos()
+            Llamar(f, "CargarArticulo", "1")
+            Dim Pestañas = Ctl(Of TabControl)(f, "TabControl1")
+            Pestañas.SelectedTab = Pestañas.TabPages("tpAlbsEntrada")
+            Dim Lista = Ctl(Of ListView)(f, "TablaAlbEntrada")
+            Assert.Equal({"E-2"}, Lista.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+            Assert.Equal({"3", "24,00"}, {Texto(f, "lbTotalAlbEntrada"), Texto(f, "lbImporteAlbEntrada")})
+            Ctl(Of CheckBox)(f, "chFechaAlbEntrada").Checked = False
+            Assert.Equal({"E-1", "E-2"}, Lista.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+            Lista.Items(1).Selected = True
+            ' The column widths the main window keeps for its windows, as the program's start reads them.
+            ModuloComun.GenerarDatasetEstadoControles()
+            Pulsar(f, "btnVerAlbaranEntrada")
+        End Using
+        Dim Albaran = ModuloComun.Principal.MdiChildren.OfType(Of frmDetalleAlbaranEntrada).Single
+        Assert.Equal("E-2", Albaran.NAlbaran)
+        Albaran.Close()
+    End Sub
+
     ''' <summary>Job 42: an article's serial numbers (Numeros de Serie tab), filtered to those in stock, then by number
     ''' (with its sale delivery note).</summary>
     <Fact>
