@@ -1,0 +1,714 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports Xunit
+Imports GestServicios
+
+''' <summary>Stock, serial numbers, work orders, service calls, repairs and staff hours (jobs 87-97), in the demo
+''' edition, on a database made by ActuBD.sql in the SQL Server stand-in.</summary>
+Public Class ServiciosTests
+    Inherits PruebaDeVentanas
+
+    Private Shared Sembrada As Boolean
+
+    Public Sub New()
+        MyBase.New("ServiciosPruebas")
+        If Not Sembrada Then Sembrar() : Sembrada = True
+        Ejecuta("DELETE FROM Ordenes; DELETE FROM SubOrdenes; DELETE FROM Avisos; DELETE FROM Reparaciones; DELETE FROM DetalleReparacion; DELETE FROM DetalleReparacion2; DELETE FROM HorasOperarios; DELETE FROM UltimaRegularizacionStock; DELETE FROM DetalleBajasOperario")
+        Ejecuta("UPDATE Articulos SET Stock=5, StockMinimo=2")
+        ModuloComun.VersionDemostrativa = True
+        HorasDeAlbaranes(False)
+        ' The demo user's permissions, as the login leaves them.
+        DatosPermisos = New DataTable
+        DatosPermisos.Columns.Add("ID") : DatosPermisos.Columns.Add("Nombre") : DatosPermisos.Columns.Add("Valor", GetType(Boolean))
+        For Each Permiso In {"ALMACENES", "ORDENES", "CUADRANTE TODOS OPERARIOS"}
+            DatosPermisos.Rows.Add(DatosPermisos.Rows.Count + 1, Permiso, True)
+        Next
+        DatosSubpermisos = DatosPermisos.Clone
+        DatosSubpermisos.Columns.Add("IdPermiso")
+    End Sub
+
+    ''' <summary>Two customers, an operator, a series of repairs, two articles and two serial numbers.</summary>
+    Private Sub Sembrar()
+        Ejecuta("INSERT INTO Clientes (NCliente, Nombre) VALUES ('000001', 'BAR PEPE')")
+        Ejecuta("INSERT INTO Clientes (NCliente, Nombre) VALUES ('000002', 'BAR LOLA')")
+        Ejecuta("INSERT INTO Operarios (NOperario, Nombre, NombreVenta, Baja, PVPVenta, PrecioNeto) VALUES ('0001', 'ANA', 'MANO DE OBRA', 0, 30, 18)")
+        Ejecuta("INSERT INTO SeriesReparaciones (Serie) VALUES ('A')")
+        Ejecuta("INSERT INTO TiposIVA (NIVA, Nombre, Valor, ValorRecargo, Predefinido) VALUES ('01', 'IVA 21%', 21, 0, 1)")
+        Ejecuta("INSERT INTO Articulos (NArticulo, Nombre, Referencia, Precio, CosteSinIva, NIVA, NFamilia, NSubfamilia, NGrupo) VALUES (1, 'MARTILLO', 'MAR', 10, 6, '01', '01', '01', '01')")
+        Ejecuta("INSERT INTO Articulos (NArticulo, Nombre, Referencia, Precio, CosteSinIva, NIVA) VALUES (2, 'TENAZAS', 'TEN', 5, 3, '01')")
+        Ejecuta("INSERT INTO NumerosSerie (NArticulo, NumSerie, MesesGarantia) VALUES ('1', 'MAR-0001', 24)")
+        Ejecuta("INSERT INTO NumerosSerie (NArticulo, NumSerie, MesesGarantia, NAlbaranSalida) VALUES ('2', 'TEN-7788', 12, 'A1')")
+    End Sub
+
+    ''' <summary>The setting of the hours taken from delivery notes (Module1.HorasAlbaranes, as the main window loads
+    ''' it from ConfiguracionHoras).</summary>
+    Private Shared Sub HorasDeAlbaranes(ByVal Valor As Boolean)
+        GetType(ModuloComun).Assembly.GetType("GestServicios.Module1").GetField("HorasAlbaranes").SetValue(Nothing, Valor)
+    End Sub
+
+    ''' <summary>A toolbar item (or menu item) of a form.</summary>
+    Private Shared Function Elemento(ByVal f As Form, ByVal Nombre As String) As ToolStripItem
+        Return CType(f.GetType.GetProperty(Nombre, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), ToolStripItem)
+    End Function
+
+    Private Shared Sub Herramienta(ByVal f As Form, ByVal Nombre As String)
+        Elemento(f, Nombre).PerformClick()
+    End Sub
+
+    ''' <summary>The next report preview (frmImprimir) is checked for the given texts and closed.</summary>
+    Private Sub VistaPrevia(ByVal ParamArray Textos() As String)
+        Responder(Of frmImprimir)(Sub(v)
+                                      For Each t In Textos
+                                          Assert.Contains(t, Ctl(Of Control)(v, "Impresora").Text)
+                                      Next
+                                      v.Close()
+                                  End Sub)
+    End Sub
+
+    ''' <summary>Lets the windows' timers run until the condition holds.</summary>
+    Private Shared Sub Esperar(ByVal Condicion As Func(Of Boolean))
+        Dim Fin = Now.AddSeconds(10)
+        Do Until Condicion() OrElse Now > Fin
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+    End Sub
+
+    ''' <summary>The main window, for the windows that open in its tabs (its menu from the same database).</summary>
+    Private Sub ConVentanaPrincipal()
+        GenerarDatasetEstadoControles()
+        dsLector = New dsEscaner
+        conexionPrincipal = Conexion
+        CadenaConexion = Conexion.ConnectionString
+        ModuloComun.Principal = New frmPrincipal
+        ModuloComun.Principal.Show()
+        Mensajes.Clear()
+    End Sub
+
+    Public Overrides Sub Dispose()
+        Try
+            If ModuloComun.Principal IsNot Nothing Then
+                ' The last opened first: a preview is owned by the window that opened it.
+                For Each Hija In ModuloComun.Principal.MdiChildren.Reverse
+                    Hija.Dispose()
+                Next
+                ModuloComun.Principal.Dispose()
+            End If
+            ModuloComun.Principal = Nothing
+        Finally
+            MyBase.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>The open window of type T (one opened in a tab of the main window).</summary>
+    Private Shared Function Abierta(Of T As Form)() As T
+        Return ModuloComun.Principal.MdiChildren.OfType(Of T).Single
+    End Function
+
+    ''' <summary>A value typed in a cell of a grid, ended as the grid ends an edit.</summary>
+    Private Shared Sub Teclear(ByVal f As Form, ByVal Rejilla As DataGridView, ByVal Fila As Integer, ByVal Columna As String, ByVal Texto As String)
+        Rejilla.CurrentCell = Nothing
+        Rejilla.Rows(Fila).Cells(Columna).Value = Texto
+        Llamar(f, Rejilla.Name & "_CellEndEdit", Rejilla, New DataGridViewCellEventArgs(Rejilla.Columns(Columna).Index, Fila))
+    End Sub
+
+    ''' <summary>Job 87: the stock of two articles seen, raised by 3 (minimum by 1) with dlgIncrementarStock, written
+    ''' with Regularizar Stock, and the list printed.</summary>
+    <Fact>
+    Public Sub StockIncrementadoRegularizadoEImpreso()
+        Using Padre As New Form With {.IsMdiContainer = True}, f As New frmStock
+            Padre.Show()
+            f.MdiParent = Padre
+            f.Show()
+            Pulsar(f, "btnFiltrar")
+            Dim Tabla = Ctl(Of DataGridView)(f, "TablaArticulos")
+            Assert.Equal(2, Tabla.Rows.Count)
+            Tabla.Rows(0).Selected = True
+            Tabla.Rows(1).Selected = True
+            Responder(Of dlgIncrementarStock)(Sub(d)
+                                                  Ctl(Of NumericUpDown)(d, "udStock").Value = 3
+                                                  Ctl(Of NumericUpDown)(d, "udStockMin").Value = 1
+                                                  Pulsar(d, "btnAceptar")
+                                              End Sub)
+            Herramienta(f, "btnIncrementar")
+            Esperar(Function() Elemento(f, "btnRegularizar").Enabled)
+            Contestar(DialogResult.Yes)
+            Herramienta(f, "btnRegularizar")
+            Assert.Equal(8.0, Valor("SELECT Stock FROM Articulos WHERE NArticulo=2"))
+            Assert.Equal(3.0, Valor("SELECT StockMinimo FROM Articulos WHERE NArticulo=1"))
+            Assert.Equal(1, Consulta("SELECT * FROM UltimaRegularizacionStock").Rows.Count)
+
+            Contestar(DialogResult.No)
+            VistaPrevia("StockArticulos", "MARTILLO", "8,00")
+            Herramienta(f, "btnImprimir")
+        End Using
+    End Sub
+
+    ''' <summary>Establecer nuevo stock replaces the stock and minimum of the chosen row only; regularizing writes just
+    ''' the new values given and leaves prices and the other rows as they were.</summary>
+    <Fact>
+    Public Sub StockEstablecidoSoloEnLaFilaElegida()
+        Using Padre As New Form With {.IsMdiContainer = True}, f As New frmStock
+            Padre.Show()
+            f.MdiParent = Padre
+            f.Show()
+            Pulsar(f, "btnFiltrar")
+            Ctl(Of DataGridView)(f, "TablaArticulos").Rows(0).Selected = True
+            Responder(Of dlgIncrementarStock)(Sub(d)
+                                                  Ctl(Of RadioButton)(d, "rbEstablecer").Checked = True
+                                                  Ctl(Of NumericUpDown)(d, "udStock").Value = 20
+                                                  Ctl(Of NumericUpDown)(d, "udStockMin").Value = 4
+                                                  Pulsar(d, "btnAceptar")
+                                              End Sub)
+            Herramienta(f, "btnIncrementar")
+            Esperar(Function() Elemento(f, "btnRegularizar").Enabled)
+            Contestar(DialogResult.Yes)
+            Herramienta(f, "btnRegularizar")
+        End Using
+        Dim Articulos = Consulta("SELECT Stock, StockMinimo, Precio, CosteSinIva FROM Articulos ORDER BY NArticulo")
+        Assert.Equal({20.0, 4.0, 10.0, 6.0}, Articulos.Rows(0).ItemArray.Select(Function(v) CDbl(v)))
+        Assert.Equal({5.0, 2.0, 5.0, 3.0}, Articulos.Rows(1).ItemArray.Select(Function(v) CDbl(v)))
+    End Sub
+
+    ''' <summary>Job 87: a new stock typed in and Cerrar asks before losing it (No keeps the window); Eliminar entradas de
+    ''' stock removes the stock locations of the chosen article only.</summary>
+    <Fact>
+    Public Sub StockSinGuardarPreguntadoYUbicacionEliminada()
+        Ejecuta("DELETE FROM StockUbicacion; INSERT INTO StockUbicacion (NAlmacen, NArticulo, nPasillo, hilera, altura, Cantidad) VALUES ('01', '1', 1, 1, 1, 5); INSERT INTO StockUbicacion (NAlmacen, NArticulo, nPasillo, hilera, altura, Cantidad) VALUES ('01', '2', 1, 1, 2, 5)")
+        Using Padre As New Form With {.IsMdiContainer = True}, f As New frmStock
+            Padre.Show()
+            f.MdiParent = Padre
+            f.Show()
+            Pulsar(f, "btnFiltrar")
+            Dim Tabla = Ctl(Of DataGridView)(f, "TablaArticulos")
+            Tabla.Rows(1).Cells("cNStockAct").Value = "9"
+            Esperar(Function() Elemento(f, "btnRegularizar").Enabled)
+            Contestar(DialogResult.No)
+            Herramienta(f, "btnCerrar")
+            Assert.True(f.Visible)
+
+            Tabla.ClearSelection()
+            Tabla.Rows(0).Selected = True
+            Contestar(DialogResult.Yes)
+            Herramienta(f, "btnEliminarTarifa")
+        End Using
+        Assert.Equal({"Los datos de las tablas han cambiado, ¿Desea salir sin guardar?", "Se van a eliminar los registros seleccionados de la tabla de stock de artículos,¿Desea Continuar?"}, Mensajes)
+        Assert.Equal("2", Consulta("SELECT NArticulo FROM StockUbicacion").Rows.Cast(Of DataRow).Single()(0))
+        Assert.Equal(5.0, Valor("SELECT Stock FROM Articulos WHERE NArticulo=2"))
+    End Sub
+
+    ''' <summary>Job 88: a serial number found by part of it, its list printed, and deleted.</summary>
+    <Fact>
+    Public Sub NumeroDeSerieEncontradoImpresoYEliminado()
+        Using f As New dlgBuscadorNumsSerie
+            f.Show()
+            Ctl(Of CheckBox)(f, "chNumSerie").Checked = True
+            Ctl(Of TextBox)(f, "txtNumSerie").Text = "7788"
+            Pulsar(f, "btnFiltrar")
+            Dim Tabla = Ctl(Of DataGridView)(f, "dgConceptos")
+            Assert.Equal(1, Tabla.Rows.Count)
+            Assert.Equal("TENAZAS", Tabla.Rows(0).Cells("cArticulo").Value)
+            VistaPrevia("lstNumerosSerie", "TEN-7788", "A1")
+            Herramienta(f, "btnImprimir")
+            Tabla.Rows(0).Selected = True
+            Contestar(DialogResult.Yes)
+            Herramienta(f, "btnEliminar")
+            Assert.Equal(0, Tabla.Rows.Count)
+        End Using
+        Assert.Equal(0, Consulta("SELECT * FROM NumerosSerie WHERE NumSerie='TEN-7788'").Rows.Count)
+        Ejecuta("INSERT INTO NumerosSerie (NArticulo, NumSerie, MesesGarantia, NAlbaranSalida) VALUES ('2', 'TEN-7788', 12, 'A1')")
+    End Sub
+
+    ''' <summary>Job 88: the context menu of a serial number opens the incoming delivery note it came in with.</summary>
+    <Fact>
+    Public Sub NumeroDeSerieAbreSuAlbaranDeEntrada()
+        Ejecuta("INSERT INTO NumerosSerie (NArticulo, NumSerie, MesesGarantia, NAlbaranEntrada) VALUES ('1', 'MAR-0002', 24, 'E1')")
+        ConVentanaPrincipal()
+        Using f As New dlgBuscadorNumsSerie
+            f.Show()
+            Ctl(Of CheckBox)(f, "chNumSerie").Checked = True
+            Ctl(Of TextBox)(f, "txtNumSerie").Text = "MAR-0002"
+            Pulsar(f, "btnFiltrar")
+            Ctl(Of DataGridView)(f, "dgConceptos").Rows(0).Selected = True
+            Herramienta(f, "VerFacturaToolStripMenuItem")
+        End Using
+        Ejecuta("DELETE FROM NumerosSerie WHERE NumSerie='MAR-0002'")
+        Assert.Equal("E1", Abierta(Of frmDetalleAlbaranEntrada)().NAlbaran)
+    End Sub
+
+    ''' <summary>Job 89: the serial numbers of a ticket line (dlgNumerosSerie as the S/N cell of frmTPV opens it): one
+    ''' picked from the article's stock in dlgBuscadorNumsSerie and accepted.</summary>
+    <Fact>
+    Public Sub NumeroDeSerieDelStockElegidoParaUnaLinea()
+        Dim Numeros As New DataTable
+        For Each Columna In {"NArticulo", "NumSerie", "NAlbaranEntrada", "NAlbaranSalida", "NTicket", "NFacturaEntrada", "NFacturaSalida", "MesesGarantia", "Comentario"}
+            Numeros.Columns.Add(Columna)
+        Next
+        Using d As New dlgNumerosSerie With {.numerosSerie = Numeros, .tipoDocumento = 4, .codigo = "T260001", .NArticulo = "1", .Referencia = "MAR", .Nombre = "MARTILLO"}
+            d.Show()
+            Responder(Of dlgBuscadorNumsSerie)(Sub(b)
+                                                   Dim Stock = Ctl(Of DataGridView)(b, "dgConceptos")
+                                                   Assert.Equal(1, Stock.Rows.Count)
+                                                   Stock.Rows(0).Selected = True
+                                                   Herramienta(b, "btnSeleccionar")
+                                               End Sub)
+            Pulsar(d, "btnBuscarArticulos1")
+            Dim Linea = Ctl(Of DataGridView)(d, "dgConceptos").Rows
+            Assert.Equal(1, Linea.Count)
+            Assert.Equal({"MAR-0001", "24"}, {CStr(Linea(0).Cells("cNumSerie").Value), CStr(Linea(0).Cells("cGarantia").Value)})
+            Pulsar(d, "Button1")
+            Assert.True(d.ok)
+        End Using
+    End Sub
+
+    ''' <summary>Job 90: from the order finder, an order created in frmDetalleOrden (saving it first without a subject
+    ''' is refused), then a sub-order of it.</summary>
+    <Fact>
+    Public Sub OrdenYSubordenCreadas()
+        Using f As New dlgBuscadorOrdenes
+            f.Cliente = "BAR PEPE"
+            f.NCliente = "000001"
+            f.Show()
+            Responder(Of frmDetalleOrden)(Sub(d)
+                                              Herramienta(d, "btnGuardar")
+                                              Ctl(Of TextBox)(d, "txtAsunto").Text = "REFORMA"
+                                              Herramienta(d, "btnGuardar")
+                                              d.Close()
+                                          End Sub)
+            Pulsar(f, "btnCrearOrden")
+            Dim Tabla = Ctl(Of ListView)(f, "Tabla")
+            Assert.Equal(1, Tabla.Items.Count)
+            Tabla.Items(0).Selected = True
+            Responder(Of frmDetalleOrden)(Sub(d)
+                                              Ctl(Of TextBox)(d, "txtAsunto").Text = "PLANTA BAJA"
+                                              Herramienta(d, "btnGuardar")
+                                              d.Close()
+                                          End Sub)
+            Pulsar(f, "btnCrearSuborden")
+            Assert.Equal(2, Tabla.Items.Count)
+        End Using
+        Assert.Equal({"Debe especificar un asunto"}, Mensajes)
+        Dim Orden = CStr(Consulta("SELECT NOrden FROM Ordenes WHERE Asunto='REFORMA' AND NCliente='000001'").Rows(0)(0))
+        Assert.Equal("S" & Orden & "/01", Consulta("SELECT NSubOrden FROM SubOrdenes WHERE NOrden='" & Orden & "'").Rows(0)(0))
+    End Sub
+
+    ''' <summary>Job 91: an order with a delivery note (a part and labour) and hours booked on it, opened from the order
+    ''' finder (Ver Orden) and printed; its Resumen menu lists the parts and the labour, and the order summary shows the delivery
+    ''' note of a line (dlgAlbaranesRelacionados) and is printed valued at cost and sale price.</summary>
+    <Fact>
+    Public Sub OrdenConSusMaterialesManoDeObraYResumen()
+        Dim Orden = OrdenAbierta()
+        VistaPrevia("Orden", "26000001", "REFORMA")
+        Herramienta(Orden, "btnImprimir")
+
+        Herramienta(Orden, "MaterialesToolStripMenuItem")
+        Dim Material = Ctl(Of ListView)(Abierta(Of frmMaterialesPorOrden)(), "tabla").Items(0)
+        Assert.Equal({"A1", "MAR", "2"}, {Material.Text, Material.SubItems(1).Text, Material.SubItems(3).Text})
+        Herramienta(Orden, "ManoObraToolStripMenuItem")
+        Dim Horas = Ctl(Of ListView)(Abierta(Of frmManoObraPorOrden)(), "tabla5").Items(0)
+        Assert.Equal({"ANA", "3 horas"}, {Horas.Text, Horas.SubItems(1).Text})
+
+        Responder(Of dlgResumenOrden)(Sub(d)
+                                          Ctl(Of CheckBox)(d, "chValorado").Checked = True
+                                          Ctl(Of RadioButton)(d, "opNetoPVP").Checked = True
+                                          Ctl(Of RadioButton)(d, "opAmbosListado").Checked = True
+                                          Dim Lineas = Ctl(Of DataGridView)(d, "Tabla")
+                                          Assert.Equal(2, Lineas.Rows.Count)
+                                          Lineas.Rows(0).Selected = True
+                                          Responder(Of dlgAlbaranesRelacionados)(Sub(a)
+                                                                                     Assert.Equal("A1", Ctl(Of ListView)(a, "Tabla").Items.Cast(Of ListViewItem).Single.Text)
+                                                                                     a.Close()
+                                                                                 End Sub)
+                                          Herramienta(d, "btnModificar")
+                                          VistaPrevia("ResumenOrdenAmbos", "MARTILLO", "MANO DE OBRA", "Materiales y Mano de Obra")
+                                          Herramienta(d, "btnPrevisualizar")
+                                          d.Close()
+                                      End Sub)
+        Herramienta(Orden, "ResumenToolStripMenuItem")
+    End Sub
+
+    ''' <summary>Order 26000001 with a delivery note A1 of base 110 (a part: 20 sold, 12 cost; labour: 90 sold, 54 cost),
+    ''' 3 hours booked on it and an invoice F1 (base 110), opened in the main window from the order finder (Ver Orden).</summary>
+    Private Function OrdenAbierta() As frmDetalleOrden
+        Ejecuta("INSERT INTO Ordenes (NOrden, NCliente, Cliente, Asunto, FechaEmision, FechaInicio) VALUES ('26000001', '000001', 'BAR PEPE', 'REFORMA', '01/12/2026', '01/12/2026')")
+        Ejecuta("DELETE FROM Albaranes; INSERT INTO Albaranes (NAlbaran, Fecha, NCliente, Cliente, NOrden, BaseImponible, Validado) VALUES ('A1', '02/12/2026', '000001', 'BAR PEPE', '26000001', 110, 1)")
+        Ejecuta("DELETE FROM DetalleAlbaran; INSERT INTO DetalleAlbaran (NAlbaran, NConcepto, Referencia, Concepto, Cantidad, Abono, Precio, Importe, Neto, ImporteNeto) VALUES ('A1', 0, 'MAR', 'MARTILLO', 2, 0, 10, 20, 6, 12)")
+        Ejecuta("DELETE FROM DetalleAlbaran2; INSERT INTO DetalleAlbaran2 (NAlbaran, NConcepto, Referencia, Operario, Cantidad, Precio, Importe, Neto, ImporteNeto) VALUES ('A1', 0, '0001', 'MANO DE OBRA', 3, 30, 90, 18, 54)")
+        Ejecuta("DELETE FROM Facturas; INSERT INTO Facturas (NFactura, Fecha, NCliente, NOrden, BaseImponible, Total) VALUES ('F1', '03/12/2026', '000001', '26000001', 110, 133.1)")
+        Ejecuta("INSERT INTO HorasOperarios (NOperario, NOrden, Fecha, Cantidad, TipoHora) VALUES ('0001', '26000001', '02/12/2026', 3, 0)")
+        ConVentanaPrincipal()
+        Using f As New dlgBuscadorOrdenes
+            f.Show()
+            Ctl(Of ListView)(f, "Tabla").Items(0).Selected = True
+            Pulsar(f, "btnVerOrden")
+        End Using
+        Return Abierta(Of frmDetalleOrden)()
+    End Function
+
+    ''' <summary>Job 91: the order's Resumen menu lists its delivery note and its invoice (printed),
+    ''' and totals its costs and income (parts, and hours at the operator's prices), printed too.</summary>
+    <Fact>
+    Public Sub OrdenConSusAlbaranesFacturasYTotales()
+        Dim Orden = OrdenAbierta()
+        Herramienta(Orden, "AlbaranesToolStripMenuItem")
+        Dim Albaranes = Abierta(Of frmAlbaranesPorOrden)()
+        Assert.Equal("110,00", Ctl(Of Label)(Albaranes, "lbTotalImporte").Text)
+        Assert.Equal(2, Ctl(Of ListView)(Albaranes, "tabla4").Items.Count)
+
+        Herramienta(Orden, "FacturasToolStripMenuItem")
+        Dim Facturas = Abierta(Of frmFacturasPorOrden)()
+        Ctl(Of TabControl)(Facturas, "TabControl1").SelectedIndex = 1
+        Dim Emitidas = Ctl(Of ListView)(Facturas, "tabla3").Items
+        Assert.Equal({"F1", "BAR PEPE", "110,00"}, {Emitidas(0).Text, Emitidas(0).SubItems(2).Text, Emitidas(0).SubItems(3).Text})
+        VistaPrevia("lstResumenFactOrdenes", "F1", "133,1")
+        Herramienta(Facturas, "btnImprimir")
+
+        Herramienta(Orden, "TotalesToolStripMenuItem")
+        Dim Totales = Abierta(Of frmTotalesPorOrden)()
+        Dim Importe = Function(Nombre As String) Ctl(Of Label)(Totales, Nombre).Text
+        Assert.Equal({"12,00", "54,00", "110,00", "20,00", "90,00"}, {Importe("lbTotalCostesMateriales"), Importe("lbTotalCostesManoObra"), Importe("lbFacturasEmitidas"), Importe("lbIngresosMateriales"), Importe("lbIngresosManoObra")})
+        VistaPrevia("TotalesOrden", "REFORMA", "220")
+        Herramienta(Totales, "btnImprimir")
+    End Sub
+
+    ''' <summary>Job 92: a service call entered (Nuevo of frmAvisos, frmDetalleAviso) for a customer and an operator,
+    ''' validated, its report printed, then set EN CURSO with Cambio Estado (dlgCambioEstadoAviso).</summary>
+    <Fact>
+    Public Sub AvisoRegistradoImpresoYEnCurso()
+        ConVentanaPrincipal()
+        Using f As New frmAvisos
+            f.Show()
+            Responder(Of frmDetalleAviso)(Sub(d)
+                                              Ctl(Of TextBox)(d, "txtNCliente").Text = "000001"
+                                              Llamar(d, "CargarDatosCliente")
+                                              Ctl(Of TextBox)(d, "txtDescripcion").Text = "CALDERA NO ENCIENDE"
+                                              Ctl(Of ComboBox)(d, "cbOperario").SelectedIndex = 1
+                                              Herramienta(d, "btnGuardar")
+                                              Pulsar(d, "btnValidar")
+                                              Herramienta(d, "btnImprimir")
+                                              d.Close()
+                                          End Sub)
+            Herramienta(f, "btnNuevo")
+            Dim Tabla = Ctl(Of ListView)(f, "Tabla")
+            Esperar(Function() Tabla.Items.Count = 1)
+            Tabla.Items(0).Selected = True
+            Responder(Of dlgCambioEstadoAviso)(Sub(d)
+                                                   Ctl(Of RadioButton)(d, "rbEnCurso").Checked = True
+                                                   Pulsar(d, "btnAceptar")
+                                               End Sub)
+            Herramienta(f, "btnCambioEstado")
+        End Using
+        Dim Aviso = Consulta("SELECT NAviso, Cliente, NOperario, Estado, FechaInicio, Validado FROM Avisos").Rows(0)
+        Assert.Equal({"BAR PEPE", "0001", "EN CURSO", Today.ToShortDateString, "True"}, {Aviso("Cliente"), Aviso("NOperario"), Aviso("Estado"), CDate(Aviso("FechaInicio")).ToShortDateString, CStr(Aviso("Validado"))})
+        Dim Parte = Ctl(Of Control)(Abierta(Of frmImprimir)(), "Impresora").Text
+        Assert.Contains("Aviso", Parte)
+        Assert.Contains(CStr(Aviso("NAviso")) & " | 000001 | BAR PEPE", Parte)
+        Assert.Contains("CALDERA NO ENCIENDE", Parte)
+    End Sub
+
+    ''' <summary>Job 92: the internal delivery notes of a service call (Albaranes internos ▸ Ver Albaranes, refused with
+    ''' no call chosen; frmAlbaranesAviso) are listed and one is archived; then the call is archived.</summary>
+    <Fact>
+    Public Sub AvisoConSusAlbaranesArchivados()
+        Ejecuta("INSERT INTO Avisos (NAviso, NCliente, Cliente, Estado, FechaRecepcion) VALUES ('000007', '000001', 'BAR PEPE', 'PENDIENTE', '01/12/2026')")
+        Ejecuta("DELETE FROM Albaranes; INSERT INTO Albaranes (NAlbaran, Fecha, NCliente, Cliente, NOrden, BaseImponible) VALUES ('V1', '02/12/2026', '000001', 'BAR PEPE', '000007', 25)")
+        ConVentanaPrincipal()
+        Dim f As New frmAvisos
+        ModuloComun.Principal.AbrirForm(f, "Avisos")
+        Dim Tabla = Ctl(Of ListView)(f, "Tabla")
+        Esperar(Function() Tabla.Items.Count = 1)
+        Herramienta(f, "VerAlbaranesToolStripMenuItem")
+        Assert.Equal({"Debe seleccionar una aviso."}, Mensajes)
+        Tabla.Items(0).Selected = True
+        Herramienta(f, "VerAlbaranesToolStripMenuItem")
+        Dim Albaran = Ctl(Of ListView)(Abierta(Of frmAlbaranesAviso)(), "tabla3").Items.Cast(Of ListViewItem).Single
+        Assert.Equal("V1", Albaran.Text)
+        Albaran.Selected = True
+        Contestar(DialogResult.Yes)
+        Herramienta(Abierta(Of frmAlbaranesAviso)(), "btnArchivar")
+        Assert.True(CBool(Consulta("SELECT Archivado FROM Albaranes WHERE NAlbaran='V1'").Rows(0)(0)))
+
+        Contestar(DialogResult.Yes)
+        Herramienta(f, "btnArchivar")
+        Assert.Equal(0, Tabla.Items.Count)
+        Assert.True(CBool(Consulta("SELECT Archivado FROM Avisos WHERE NAviso='000007'").Rows(0)(0)))
+    End Sub
+
+    ''' <summary>Job 93: a repair moved PENDIENTE → EN CURSO → REPARADO with dlgCambioEstado; opening the dialog again
+    ''' shows and keeps its end date, not its start date.</summary>
+    <Fact>
+    Public Sub ReparacionPorSusEstados()
+        Ejecuta("INSERT INTO Reparaciones (NReparacion, FechaInicio, Estado, NCliente, Cliente) VALUES ('A260001', '01/12/2026', 'PENDIENTE', '000001', 'BAR PEPE')")
+        Using f As New frmReparaciones
+            f.Show()
+            Esperar(Function() Ctl(Of ListView)(f, "Tabla").Items.Count = 1)
+            Dim Cambiar = Sub(Accion As Action(Of dlgCambioEstado))
+                              Ctl(Of ListView)(f, "Tabla").Items(0).Selected = True
+                              Responder(Of dlgCambioEstado)(Sub(d)
+                                                                Accion(d)
+                                                                Pulsar(d, "btnAceptar")
+                                                            End Sub)
+                              Herramienta(f, "btnCambioEstado")
+                          End Sub
+            Cambiar(Sub(d) Ctl(Of RadioButton)(d, "rbEnCurso").Checked = True)
+            Assert.Equal("EN CURSO", Consulta("SELECT Estado FROM Reparaciones").Rows(0)(0))
+            Cambiar(Sub(d)
+                        Ctl(Of RadioButton)(d, "rbReparado").Checked = True
+                        Ctl(Of DateTimePicker)(d, "dtFechaFin").Value = #12/20/2026#
+                    End Sub)
+            Cambiar(Sub(d) Assert.Equal(#12/20/2026#, Ctl(Of DateTimePicker)(d, "dtFechaFin").Value.Date))
+        End Using
+        Dim Reparacion = Consulta("SELECT Estado, FechaFin FROM Reparaciones").Rows(0)
+        Assert.Equal("REPARADO", Reparacion("Estado"))
+        Assert.Equal(#12/20/2026#, CDate(Reparacion("FechaFin")).Date)
+    End Sub
+
+    ''' <summary>Job 93: two repairs of two customers are refused a delivery note together; the internal delivery note of
+    ''' one (Albaranes internos ▸ Ver Albaranes, frmAlbaranesReparacion) is archived, and the other repair is archived,
+    ''' then found with Buscar in the archived list.</summary>
+    <Fact>
+    Public Sub ReparacionesConSusAlbaranesArchivadas()
+        Ejecuta("INSERT INTO Reparaciones (NReparacion, FechaInicio, Estado, NCliente, Cliente) VALUES ('A260001', '01/12/2026', 'PENDIENTE', '000001', 'BAR PEPE')")
+        Ejecuta("INSERT INTO Reparaciones (NReparacion, FechaInicio, Estado, NCliente, Cliente) VALUES ('A260002', '02/12/2026', 'PENDIENTE', '000002', 'BAR LOLA')")
+        Ejecuta("DELETE FROM Albaranes; INSERT INTO Albaranes (NAlbaran, Fecha, NCliente, Cliente, NOrden, BaseImponible) VALUES ('R1', '02/12/2026', '000001', 'BAR PEPE', 'A260001', 40)")
+        ConVentanaPrincipal()
+        Dim f As New frmReparaciones
+        ModuloComun.Principal.AbrirForm(f, "Reparaciones")
+        Dim Tabla = Ctl(Of ListView)(f, "Tabla")
+        Esperar(Function() Tabla.Items.Count = 2)
+        Dim Fila = Function(Numero As String) Tabla.Items.Cast(Of ListViewItem).Single(Function(i) i.SubItems(1).Text = Numero)
+        Fila("A260001").Selected = True
+        Fila("A260002").Selected = True
+        Herramienta(f, "AlbaranToolStripMenuItem")
+        Assert.Equal({"No se pueden albaranar reparaciones de distintos clientes"}, Mensajes)
+
+        Fila("A260002").Selected = False
+        Herramienta(f, "VerAlbaranesToolStripMenuItem")
+        Dim Albaranes = Abierta(Of frmAlbaranesReparacion)()
+        Assert.Equal({"A260001", "BAR PEPE"}, {Albaranes.Orden, Albaranes.Cliente})
+        Dim Albaran = Ctl(Of ListView)(Albaranes, "tabla3").Items.Cast(Of ListViewItem).Single
+        Assert.Equal("R1", Albaran.Text)
+        Albaran.Selected = True
+        Contestar(DialogResult.Yes)
+        Herramienta(Albaranes, "btnArchivar")
+        Herramienta(Albaranes, "btnCerrar")
+
+        Fila("A260001").Selected = False
+        Fila("A260002").Selected = True
+        Contestar(DialogResult.Yes)
+        Herramienta(f, "btnArchivar")
+        Assert.Equal("A260001", Tabla.Items.Cast(Of ListViewItem).Single.SubItems(1).Text)
+        Responder(Of dlgBuscador)(Sub(b)
+                                      Ctl(Of TextBox)(b, "txtCodigo").Text = "A260002"
+                                      Esperar(Function() Ctl(Of ListView)(b, "Tabla").Items.Count = 1)
+                                      Ctl(Of ListView)(b, "Tabla").Items(0).Selected = True
+                                      Pulsar(b, "btnAceptar")
+                                  End Sub)
+        Herramienta(f, "btnBuscarAlbaran")
+        Assert.Equal("A260002", Tabla.SelectedItems.Cast(Of ListViewItem).Single.SubItems(1).Text)
+        Assert.Equal("Reparaciones Archivados", f.Text)
+        Assert.True(CBool(Consulta("SELECT Archivado FROM Albaranes WHERE NAlbaran='R1'").Rows(0)(0)))
+        Assert.True(CBool(Consulta("SELECT Archivado FROM Reparaciones WHERE NReparacion='A260002'").Rows(0)(0)))
+    End Sub
+
+    ''' <summary>Job 93: Ver opens the chosen repair in its tab with its data; back in the list, the reloaded list
+    ''' selects it again.</summary>
+    <Fact>
+    Public Sub ReparacionVistaYElegidaAlVolver()
+        Ejecuta("INSERT INTO Reparaciones (NReparacion, FechaInicio, Estado, NCliente, Cliente, Descripcion) VALUES ('A260001', '01/12/2026', 'PENDIENTE', '000001', 'BAR PEPE', 'NO ENCIENDE')")
+        ConVentanaPrincipal()
+        Dim f As New frmReparaciones
+        ModuloComun.Principal.AbrirForm(f, "Reparaciones")
+        Dim Tabla = Ctl(Of ListView)(f, "Tabla")
+        Esperar(Function() Tabla.Items.Count = 1)
+        Tabla.Items(0).Selected = True
+        Herramienta(f, "btnVer")
+        Assert.Equal("NO ENCIENDE", Ctl(Of TextBox)(Abierta(Of frmDetalleReparacion)(), "txtDescripcion").Text)
+        Tabla.SelectedItems.Clear()
+        f.Activate()
+        Esperar(Function() Tabla.SelectedItems.Count = 1)
+        Assert.Equal("A260001", Tabla.SelectedItems(0).SubItems(1).Text)
+    End Sub
+
+    ''' <summary>Job 94: a new repair (Nuevo of frmReparaciones) with a material line and a labour line, filled in
+    ''' from the article and the operator, saved, and its report (Parte) and final report (Parte Final) shown.</summary>
+    <Fact>
+    Public Sub ReparacionConMaterialYManoDeObra()
+        ConVentanaPrincipal()
+        Using f As New frmReparaciones
+            f.Show()
+            Herramienta(f, "btnNuevo")
+        End Using
+        Dim r = Abierta(Of frmDetalleReparacion)()
+        Ctl(Of TextBox)(r, "txtNCliente").Text = "000001"
+        Llamar(r, "CargarDatosCliente")
+        Ctl(Of TextBox)(r, "txtDescripcion").Text = "NO IMPRIME"
+        Dim Materiales = Ctl(Of DataGridView)(r, "dgMateriales"), Trabajos = Ctl(Of DataGridView)(r, "dgTrabajos")
+        Materiales.Rows.Add()
+        Teclear(r, Materiales, 0, "cCantidadMaterial", "1")
+        Teclear(r, Materiales, 0, "cReferenciaMaterial", "MAR")
+        Assert.Equal("MARTILLO", Materiales.Rows(0).Cells("cConceptoMaterial").Value)
+        Trabajos.Rows.Add()
+        Teclear(r, Trabajos, 0, "cCantidadTrabajo", "2")
+        Teclear(r, Trabajos, 0, "cRefTrabajo", "1")
+        Herramienta(r, "btnGuardar")
+        Assert.Empty(Mensajes)
+        Dim Numero = CStr(Consulta("SELECT NReparacion FROM Reparaciones WHERE NCliente='000001' AND Descripcion='NO IMPRIME'").Rows(0)(0))
+        Assert.Equal("MAR", Consulta("SELECT Referencia FROM DetalleReparacion WHERE NReparacion='" & Numero & "'").Rows(0)(0))
+        Dim Trabajo = Consulta("SELECT Cantidad, Referencia, Operario FROM DetalleReparacion2 WHERE NReparacion='" & Numero & "'").Rows(0)
+        Assert.Equal({"2", "0001", "MANO DE OBRA"}, {CStr(CDbl(Trabajo(0))), Trabajo(1), Trabajo(2)})
+
+        Herramienta(r, "ImprimirParteInicioToolStripMenuItem")
+        Herramienta(r, "ImprimirParteFinalToolStripMenuItem")
+        Dim Partes = ModuloComun.Principal.MdiChildren.OfType(Of frmImprimir).Select(Function(v) Ctl(Of Control)(v, "Impresora").Text).ToArray
+        Assert.Equal(2, Partes.Length)
+        Assert.StartsWith("Reparacion" & vbCrLf, Partes(0))
+        Assert.Contains("NO IMPRIME", Partes(0))
+        Assert.StartsWith("ReparacionFinal", Partes(1))
+        Assert.Contains(Numero, Partes(1))
+        Assert.Contains("MARTILLO", Partes(1))
+    End Sub
+
+    ''' <summary>Job 95: the repair settings (series of the delivery notes, clauses) saved on closing.</summary>
+    <Fact>
+    Public Sub ConfiguracionDeReparacionesGuardada()
+        Ejecuta("DELETE FROM SeriesAlbaranes; INSERT INTO SeriesAlbaranes (Serie) VALUES ('A'); INSERT INTO SeriesAlbaranes (Serie) VALUES ('R')")
+        Using f As New dlgConfigReparaciones
+            f.Show()
+            Ctl(Of ComboBox)(f, "cmbSerie").SelectedIndex = 1
+            Ctl(Of TextBox)(f, "txtObservaciones").Text = "GARANTIA DE 3 MESES"
+            Pulsar(f, "btnCancelar")
+        End Using
+        Dim Config = Consulta("SELECT SerieAlbaranes, Clausulas FROM ConfiguracionReparaciones")
+        Assert.Equal(1, Config.Rows.Count)
+        Assert.Equal("R", Config.Rows(0)("SerieAlbaranes"))
+        Assert.Equal("GARANTIA DE 3 MESES", Config.Rows(0)("Clausulas"))
+    End Sub
+
+    ''' <summary>Jobs 97 and 96: in the hours grid, Introducir Horas opens frmIntroducirHorasCuadrante, where 8 hours
+    ''' of this Monday go to an order chosen with its button cell; the month's grid then shows them and its summary is
+    ''' printed.</summary>
+    <Fact>
+    Public Sub HorasIntroducidasEnElCuadranteEImpresas()
+        Ejecuta("INSERT INTO Ordenes (NOrden, NCliente, Cliente, Asunto, FechaEmision) VALUES ('26000001', '000001', 'BAR PEPE', 'REFORMA', '01/12/2026')")
+        Dim Lunes = Today.AddDays(-((Today.DayOfWeek + 6) Mod 7))
+        Using f As New frmCuadranteHoras
+            f.Show()
+            Responder(Of frmIntroducirHorasCuadrante)(Sub(d)
+                                                          Herramienta(d, "btnModificar")
+                                                          Dim Tabla = Ctl(Of DataGridView)(d, "Tabla")
+                                                          Tabla.Rows.Add()
+                                                          Tabla.CurrentCell = Nothing
+                                                          Assert.False(Tabla.Rows(0).Cells(3).ReadOnly)
+                                                          Tabla.Rows(0).Cells(0).Value = "ANA - 0001"
+                                                          Tabla.Rows(0).Cells(3).Value = "8"
+                                                          Responder(Of dlgBuscadorOrdenes)(Sub(b)
+                                                                                               Ctl(Of ListView)(b, "Tabla").Items(0).Selected = True
+                                                                                               Pulsar(b, "btnAceptar")
+                                                                                           End Sub)
+                                                          Llamar(d, "Tabla_CellClick", Tabla, New DataGridViewCellEventArgs(2, 0))
+                                                          Herramienta(d, "btnGuardar")
+                                                          d.Close()
+                                                      End Sub)
+            Herramienta(f, "btnIntroducirHoras")
+            Assert.Empty(Mensajes)
+            Assert.Equal(8.0, Valor("SELECT SUM(Cantidad) FROM HorasOperarios WHERE NOperario='0001' AND NOrden='26000001'"))
+            Assert.Equal(8.0, Valor("SELECT Cantidad FROM HorasOperarios WHERE Fecha='" & Lunes.ToShortDateString & "'"))
+
+            Pulsar(f, "btnVer")
+            If Lunes.Month = Today.Month Then Assert.Contains("LAB: 8 h.", Ctl(Of Label)(f, "lbResumen").Text)
+            VistaPrevia("ResumenHoras", "ANA - 0001", MonthName(Today.Month))
+            Herramienta(f, "btnImprimirResumen")
+        End Using
+    End Sub
+
+    ''' <summary>Job 96: in this month's grid, day 3 of an absence (stored with no hours) is marked, and its buttons
+    ''' show the absence as 8 hours (dlgMostrarAusencia) and the day's hours per order (dlgOrdenesOperarios); the
+    ''' month's salary is saved and printed in the operators' totals and in the breakdown with each day's orders.</summary>
+    <Fact>
+    Public Sub AusenciaOrdenesYSalarioDelMesEnElCuadrante()
+        Dim Mes = New Date(Today.Year, Today.Month, 1)
+        Ejecuta("INSERT INTO Ordenes (NOrden, NCliente, Cliente, Asunto, FechaEmision) VALUES ('26000001', '000001', 'BAR PEPE', 'REFORMA', '01/12/2026')")
+        Ejecuta("DELETE FROM TiposAusencias; INSERT INTO TiposAusencias (Codigo, Nombre) VALUES ('01', 'VACACIONES')")
+        Ejecuta("INSERT INTO DetalleBajasOperario (NOperario, Desde, Hasta, Horas, NAusencia) VALUES ('0001', '" & Mes.AddDays(2).ToShortDateString & "', '" & Mes.AddDays(3).ToShortDateString & "', 0, '01')")
+        Ejecuta("INSERT INTO HorasOperarios (NOperario, NOrden, Fecha, Cantidad, TipoHora) VALUES ('0001', '26000001', '" & Mes.AddDays(2).ToShortDateString & "', 5, 0)")
+        Using f As New frmCuadranteHoras
+            f.Show()
+            Pulsar(f, "btnVer")
+            Dim Celda = (CInt(Mes.DayOfWeek) + 6) Mod 7 + 3
+            Dim Ausencia = Ctl(Of Button)(f, "b" & Celda & "3")
+            Assert.Equal("3", Ausencia.Tag)
+            Assert.Equal(Drawing.Color.LightGreen, Ausencia.BackColor)
+            Responder(Of dlgMostrarAusencia)(Sub(d)
+                                                 Assert.Equal({"VACACIONES", "8"}, {Ctl(Of Label)(d, "lbAusencia").Text, Ctl(Of Label)(d, "lbHoras").Text})
+                                                 Pulsar(d, "btnCancelar")
+                                             End Sub)
+            Ausencia.PerformClick()
+            Responder(Of dlgOrdenesOperarios)(Sub(d)
+                                                  Dim Orden = Ctl(Of ListView)(d, "Tabla").Items(0)
+                                                  Assert.Equal({"5", "26000001", "REFORMA"}, {Orden.Text, Orden.SubItems(1).Text, Orden.SubItems(2).Text})
+                                                  Pulsar(d, "btnCerrar")
+                                              End Sub)
+            Ctl(Of Button)(f, "b" & Celda & "2").PerformClick()
+
+            Pulsar(f, "btnModSalario")
+            Ctl(Of TextBox)(f, "txtSalario").Text = "1200,5"
+            Pulsar(f, "btnGuardarSalario")
+            Assert.Equal(1200.5, Valor("SELECT Mensualidad FROM MensualidadesOperarios WHERE NOperario='0001' AND Mes=" & Today.Month))
+            VistaPrevia("lstMensualidadesOperarios", "ANA", "1200,5")
+            Herramienta(f, "TotalOperariosToolStripMenuItem")
+            VistaPrevia("DesgloseHorasOrdenes", "26000001", "1200,5")
+            Herramienta(f, "IncluyendoOrdenesToolStripMenuItem")
+        End Using
+    End Sub
+
+    ''' <summary>Job 96 with the hours taken from delivery notes: double-clicking a day of the grid lists the delivery
+    ''' notes of the operator's hours that day (dlgAlbaranesOperarios), a validated one in green.</summary>
+    <Fact>
+    Public Sub AlbaranesDeUnDiaEnElCuadrante()
+        HorasDeAlbaranes(True)
+        Dim Dia = New Date(Today.Year, Today.Month, 9)
+        Ejecuta("DELETE FROM Albaranes; INSERT INTO Albaranes (NAlbaran, Fecha, NCliente, Cliente, Validado) VALUES ('H1', '" & Dia.ToShortDateString & "', '000001', 'BAR PEPE', 1)")
+        Ejecuta("INSERT INTO HorasOperarios (NOperario, NAlbaran, Fecha, Cantidad, TipoHora) VALUES ('0001', 'H1', '" & Dia.ToShortDateString & "', 4, 0)")
+        Using f As New frmCuadranteHoras
+            f.Show()
+            Pulsar(f, "btnVer")
+            Dim Celda = Ctl(Of Label)(f, "t" & ((CInt(New Date(Today.Year, Today.Month, 1).DayOfWeek) + 6) Mod 7 + 9))
+            Assert.Equal("9", Celda.Tag)
+            Responder(Of dlgAlbaranesOperarios)(Sub(d)
+                                                    Dim Albaran = Ctl(Of ListView)(d, "Tabla").Items.Cast(Of ListViewItem).Single
+                                                    Assert.Equal({"H1", "BAR PEPE"}, {Albaran.Text, Albaran.SubItems(2).Text})
+                                                    Assert.Equal(Drawing.Color.PaleGreen, Albaran.BackColor)
+                                                    d.Close()
+                                                End Sub)
+            Llamar(f, "t1_DoubleClick", Celda, EventArgs.Empty)
+        End Using
+    End Sub
+
+    ''' <summary>Job 96, tabs Entre Fechas and Mensual: the month's hours of each operator are calculated and each tab's
+    ''' list printed with Imprimir.</summary>
+    <Fact>
+    Public Sub HorasEntreFechasYMensualesImpresas()
+        Dim Mes = New Date(Today.Year, Today.Month, 1)
+        Ejecuta("INSERT INTO HorasOperarios (NOperario, NOrden, Fecha, Cantidad, TipoHora) VALUES ('0001', '26000001', '" & Mes.AddDays(8).ToShortDateString & "', 6, 0)")
+        Using f As New frmCuadranteHoras
+            f.Show()
+            Ctl(Of TabControl)(f, "TabControl1").SelectedIndex = 1
+            Ctl(Of DateTimePicker)(f, "dtDesde").Value = Mes
+            Ctl(Of DateTimePicker)(f, "dtHasta").Value = Mes.AddMonths(1).AddDays(-1)
+            Pulsar(f, "btnCalcular")
+            Dim Fila = Ctl(Of ListView)(f, "Tabla").Items.Cast(Of ListViewItem).Single
+            Assert.Equal({"0001", "ANA", "6"}, {Fila.Text, Fila.SubItems(1).Text, Fila.SubItems(8).Text})
+            VistaPrevia("lstHoras", "ANA")
+            Herramienta(f, "btnImprimir")
+
+            Ctl(Of TabControl)(f, "TabControl1").SelectedIndex = 2
+            Pulsar(f, "Button1")
+            Fila = Ctl(Of ListView)(f, "Tabla2").Items.Cast(Of ListViewItem).Single
+            Assert.Equal({"6", "-6"}, {Fila.SubItems(9).Text, Fila.SubItems(10).Text})
+            VistaPrevia("lstHoras", "ANA", "-6")
+            Herramienta(f, "btnImprimir")
+        End Using
+    End Sub
+
+End Class
