@@ -22,7 +22,7 @@ Public Class ArticulosTests
         ModuloComun.VersionDemostrativa = True
         ModuloComun.calculoRespectoPvp = False
         ' The main window, unshown: the article forms ask it for its active child.
-        If ModuloComun.Principal Is Nothing Then ModuloComun.Principal = New frmPrincipal
+        If ModuloComun.Principal Is Nothing OrElse ModuloComun.Principal.IsDisposed Then ModuloComun.Principal = New frmPrincipal
         Dim Permisos As New DataTable
         Permisos.Columns.Add("ID")
         Permisos.Columns.Add("Nombre")
@@ -82,6 +82,23 @@ Public Class ArticulosTests
                                                                     End Sub
                                         End Sub)
     End Sub
+
+    ''' <summary>The window that Abrir opens in a tab of the main window (a main window of the test's own, with the column
+    ''' widths the program's start reads), closed with it.</summary>
+    Private Shared Function EnLaVentanaPrincipal(Of T As Form)(ByVal Abrir As Action) As T
+        ModuloComun.GenerarDatasetEstadoControles()
+        ModuloComun.Principal = New frmPrincipal
+        Try
+            Abrir()
+            Return ModuloComun.Principal.MdiChildren.OfType(Of T).Single
+        Finally
+            For Each Hija In ModuloComun.Principal.MdiChildren
+                Hija.Dispose()
+            Next
+            ModuloComun.Principal.Dispose()
+            ModuloComun.Principal = Nothing
+        End Try
+    End Function
 
     ''' <summary>frmArticulos as the menu opens it: its load opens the article finder, here closed empty.</summary>
     Private Function AbrirArticulos() As frmArticulos
@@ -314,17 +331,12 @@ Public Class ArticulosTests
             Ctl(Of CheckBox)(f, "chFechaAlbEntrada").Checked = False
             Assert.Equal({"E-1", "E-2"}, Lista.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
             Lista.Items(1).Selected = True
-            ' The column widths the main window keeps for its windows, as the program's start reads them.
-            ModuloComun.GenerarDatasetEstadoControles()
-            Pulsar(f, "btnVerAlbaranEntrada")
+            Assert.Equal("E-2", EnLaVentanaPrincipal(Of frmDetalleAlbaranEntrada)(Sub() Pulsar(f, "btnVerAlbaranEntrada")).NAlbaran)
         End Using
-        Dim Albaran = ModuloComun.Principal.MdiChildren.OfType(Of frmDetalleAlbaranEntrada).Single
-        Assert.Equal("E-2", Albaran.NAlbaran)
-        Albaran.Close()
     End Sub
 
-    ''' <summary>Job 42: an article's serial numbers (Numeros de Serie tab), filtered to those in stock, then by number
-    ''' (with its sale delivery note).</summary>
+    ''' <summary>Job 42: an article's serial numbers (Numeros de Serie tab), filtered to those in stock, then by number,
+    ''' and the sale delivery note of one opened from the list's menu in the main window.</summary>
     <Fact>
     Public Sub NumerosDeSerieDelArticulo()
         DosArticulos()
@@ -343,7 +355,8 @@ Public Class ArticulosTests
             Ctl(Of TextBox)(f, "txtNumSerie").Text = "001"
             Pulsar(f, "btnFiltrar")
             Assert.Equal({"SN-001"}, Lista.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("cNumSerie").Value)))
-            Assert.Equal("A-7", Lista.Rows(0).Cells("cNAlbaranS").Value)
+            Lista.Rows(0).Selected = True
+            Assert.Equal("A-7", EnLaVentanaPrincipal(Of frmDetalleAlbaran)(Sub() CType(Campo(f, "VerAlbaranToolStripMenuItem"), ToolStripItem).PerformClick()).NAlbaran)
         End Using
     End Sub
 
