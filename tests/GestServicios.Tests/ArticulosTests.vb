@@ -87,6 +87,7 @@ Public Class ArticulosTests
     ''' widths the program's start reads), closed with it.</summary>
     Private Shared Function EnLaVentanaPrincipal(Of T As Form)(ByVal Abrir As Action) As T
         ModuloComun.GenerarDatasetEstadoControles()
+        Dim Anterior = ModuloComun.Principal
         ModuloComun.Principal = New frmPrincipal
         Try
             Abrir()
@@ -96,7 +97,8 @@ Public Class ArticulosTests
                 Hija.Dispose()
             Next
             ModuloComun.Principal.Dispose()
-            ModuloComun.Principal = Nothing
+            ' Back to the test's main window: the windows of other tests still open ask it on their timers.
+            ModuloComun.Principal = Anterior
         End Try
     End Function
 
