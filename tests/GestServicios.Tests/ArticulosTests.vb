@@ -22,7 +22,7 @@ Public Class ArticulosTests
         ModuloComun.VersionDemostrativa = True
         ModuloComun.calculoRespectoPvp = False
         ' The main window, unshown: the article forms ask it for its active child.
-        If ModuloComun.Principal Is Nothing Then ModuloComun.Principal = New frmPrincipal
+        If ModuloComun.Principal Is Nothing OrElse ModuloComun.Principal.IsDisposed Then ModuloComun.Principal = New frmPrincipal
         Dim Permisos As New DataTable
         Permisos.Columns.Add("ID")
         Permisos.Columns.Add("Nombre")
@@ -82,6 +82,25 @@ Public Class ArticulosTests
                                                                     End Sub
                                         End Sub)
     End Sub
+
+    ''' <summary>The window that Abrir opens in a tab of the main window (a main window of the test's own, with the column
+    ''' widths the program's start reads), closed with it.</summary>
+    Private Shared Function EnLaVentanaPrincipal(Of T As Form)(ByVal Abrir As Action) As T
+        ModuloComun.GenerarDatasetEstadoControles()
+        Dim Anterior = ModuloComun.Principal
+        ModuloComun.Principal = New frmPrincipal
+        Try
+            Abrir()
+            Return ModuloComun.Principal.MdiChildren.OfType(Of T).Single
+        Finally
+            For Each Hija In ModuloComun.Principal.MdiChildren
+                Hija.Dispose()
+            Next
+            ModuloComun.Principal.Dispose()
+            ' Back to the test's main window: the windows of other tests still open ask it on their timers.
+            ModuloComun.Principal = Anterior
+        End Try
+    End Function
 
     ''' <summary>frmArticulos as the menu opens it: its load opens the article finder, here closed empty.</summary>
     Private Function AbrirArticulos() As frmArticulos
@@ -204,8 +223,122 @@ Public Class ArticulosTests
     End Sub
 
 
-    ''' <summary>Job 42: an article's serial numbers (Numeros de Serie tab), filtered to those in stock, then by number
-    ''' (with its sale delivery note).</summary>
+    ''' <summary>Job 42: an article duplicated (Duplicar) and saved under a new reference, first with the original's
+    ''' (refused); then the original deleted (Eliminar).</summary>
+    <Fact>
+    Public Sub ArticuloDuplicadoYElOriginalEliminado()
+        DosArticulos()
+        Using f = AbrirArticulos()
+            Llamar(f, "CargarArticulo", "1")
+            Barra(f, "btnDuplicar")
+            Barra(f, "btnGuardar")
+            Ctl(Of TextBox)(f, "txtReferencia").Text = "MAR-2"
+            Barra(f, "btnGuardar")
+            Llamar(f, "CargarArticulo", "1")
+            Contestar(DialogResult.Yes)
+            Barra(f, "btnEliminar")
+        End Using
+        Assert.Equal("Ya existe esta referencia para otro artículo", Mensajes(0))
+        Dim a = Consulta("SELECT NArticulo, Referencia, Nombre, NGrupo FROM Articulos ORDER BY NArticulo")
+        Assert.Equal({"2 TAL-1 TALADRO 010102", "3 MAR-2 MARTILLO 010101"}, a.Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray)))
+    End Sub
+
+    ''' <summary>Job 42: a fee of the fees table given to an article (Tasas y Cánones, chosen in the finder), chosen a
+    ''' second time (refused), kept with the article's price of it.</summary>
+    <Fact>
+    Public Sub TasaAsignadaAlArticulo()
+        DosArticulos()
+        Ejecuta("INSERT INTO Tasas (NTasa, Nombre, Precio) VALUES ('01', 'ECOTASA', 0.5)")
+        Using f = AbrirArticulos()
+            Llamar(f, "CargarArticulo", "1")
+            Barra(f, "btnModificar")
+            Dim Pestañas = Ctl(Of TabControl)(f, "TabControl1")
+            Pestañas.SelectedTab = Pestañas.TabPages("tTasas")
+            For i = 1 To 2
+                Responder(Of dlgBuscador)(Sub(b)
+                                              Ctl(Of ListView)(b, "Tabla").Items(0).Selected = True
+                                              Pulsar(b, "btnAceptar")
+                                          End Sub)
+                Pulsar(f, "btnAñadirAdjunto")
+            Next
+            Barra(f, "btnGuardar")
+        End Using
+        Assert.Equal({"La tasa ya está asignada al artículo"}, Mensajes)
+        Assert.Equal({"1 01 0,5"}, Consulta("SELECT NArticulo, NTasa, Precio FROM TasasArticulos").Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray)))
+    End Sub
+
+    ''' <summary>Job 42: a picture chosen for a new article (Cargar Imagen, first pressed while not editing, which does
+    ''' nothing) is kept by its path and shown again when the article is loaded.</summary>
+    <Fact>
+    Public Sub ImagenDelArticulo()
+        Dim Foto = Path.Combine(Path.GetTempPath(), "articulo-foto.png")
+        Using b As New Drawing.Bitmap(40, 30)
+            b.Save(Foto, Drawing.Imaging.ImageFormat.Png)
+        End Using
+        Using f = AbrirArticulos()
+            CType(Campo(f, "abrir"), OpenFileDialog).FileName = Foto
+            Pulsar(f, "Button3")
+            Nuevo(f, "MAR-1", "MARTILLO", "8")
+            Responder(Of Form)(Sub(g) g.Controls.OfType(Of Button).First(Function(x) x.Text = "Open").PerformClick())
+            Pulsar(f, "Button3")
+            Barra(f, "btnGuardar")
+            Llamar(f, "CargarArticulo", "1")
+            Llamar(f, "tmrImg_Tick", Nothing, EventArgs.Empty)
+            Assert.Equal(New Drawing.Size(40, 30), Ctl(Of PictureBox)(f, "imgWeb").Image.Size)
+        End Using
+        File.Delete(Foto)
+        Assert.Equal(Foto, Consulta("SELECT Url_Imagen FROM Articulos").Rows(0)(0))
+    End Sub
+
+    ''' <summary>Job 42: the articles found in the finder walked with ► and ◄ (► on the last one stays there).</summary>
+    <Fact>
+    Public Sub RecorridoDeLosArticulosEncontrados()
+        DosArticulos()
+        Using f = AbrirArticulos()
+            Buscador(Sub(d)
+                         Dim Arbol = Ctl(Of TreeView)(d, "Arbol")
+                         Arbol.SelectedNode = Arbol.Nodes(0)
+                         Pulsar(d, "btnBuscar")
+                         Ctl(Of ListView)(d, "Tabla").Items(0).Selected = True
+                         Pulsar(d, "btnAceptar")
+                     End Sub)
+            Barra(f, "btnBuscar")
+            Dim Vistos As New List(Of String) From {Texto(f, "txtReferencia")}
+            For Each b In {"btnSiguiente", "btnSiguiente", "btnAnterior"}
+                Pulsar(f, b)
+                Vistos.Add(Texto(f, "txtReferencia"))
+            Next
+            Assert.Equal({"MAR-1", "TAL-1", "TAL-1", "MAR-1"}, Vistos)
+        End Using
+    End Sub
+
+    ''' <summary>Job 42: the article's purchases (Alb. Entrada tab): this year's supplier delivery note, as the tab's date
+    ''' filter starts, then last year's too once the filter is off; the note opened in the main window (Ver albarán).</summary>
+    <Fact>
+    Public Sub AlbaranesDeEntradaDelArticulo()
+        DosArticulos()
+        Ejecuta("DELETE FROM AlbaranesEntrada; DELETE FROM DetalleAlbaranEntrada")
+        ModuloComun.DatosPermisos.Rows.Add("7", "ALBARANES PROVEEDORES", True)
+        For Each a In {({"E-1", "10/06/" & (Now.Year - 1), "2"}), ({"E-2", "01/01/" & Now.Year, "3"})}
+            Ejecuta("INSERT INTO AlbaranesEntrada (NAlbaran, AlbaranProveedor, Fecha, NProveedor) VALUES ('" & a(0) & "', 'P" & a(0) & "', '" & a(1) & "', '000001')")
+            Ejecuta("INSERT INTO DetalleAlbaranEntrada (NAlbaran, Linea, Referencia, Cantidad, Precio, Dto, Importe) VALUES ('" & a(0) & "', 1, 'MAR-1', " & a(2) & ", 8, 0, " & a(2) & " * 8)")
+        Next
+        Using f = AbrirArticulos()
+            Llamar(f, "CargarArticulo", "1")
+            Dim Pestañas = Ctl(Of TabControl)(f, "TabControl1")
+            Pestañas.SelectedTab = Pestañas.TabPages("tpAlbsEntrada")
+            Dim Lista = Ctl(Of ListView)(f, "TablaAlbEntrada")
+            Assert.Equal({"E-2"}, Lista.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+            Assert.Equal({"3", "24,00"}, {Texto(f, "lbTotalAlbEntrada"), Texto(f, "lbImporteAlbEntrada")})
+            Ctl(Of CheckBox)(f, "chFechaAlbEntrada").Checked = False
+            Assert.Equal({"E-1", "E-2"}, Lista.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+            Lista.Items(1).Selected = True
+            Assert.Equal("E-2", EnLaVentanaPrincipal(Of frmDetalleAlbaranEntrada)(Sub() Pulsar(f, "btnVerAlbaranEntrada")).NAlbaran)
+        End Using
+    End Sub
+
+    ''' <summary>Job 42: an article's serial numbers (Numeros de Serie tab), filtered to those in stock, then by number,
+    ''' and the sale delivery note of one opened from the list's menu in the main window.</summary>
     <Fact>
     Public Sub NumerosDeSerieDelArticulo()
         DosArticulos()
@@ -224,7 +357,8 @@ Public Class ArticulosTests
             Ctl(Of TextBox)(f, "txtNumSerie").Text = "001"
             Pulsar(f, "btnFiltrar")
             Assert.Equal({"SN-001"}, Lista.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("cNumSerie").Value)))
-            Assert.Equal("A-7", Lista.Rows(0).Cells("cNAlbaranS").Value)
+            Lista.Rows(0).Selected = True
+            Assert.Equal("A-7", EnLaVentanaPrincipal(Of frmDetalleAlbaran)(Sub() CType(Campo(f, "VerAlbaranToolStripMenuItem"), ToolStripItem).PerformClick()).NAlbaran)
         End Using
     End Sub
 
@@ -265,6 +399,37 @@ Public Class ArticulosTests
         Assert.Equal(True, Consulta("SELECT AExtinguir FROM Articulos WHERE NArticulo=2").Rows(0)(0))
     End Sub
 
+
+    ''' <summary>Job 44: in the finder, the serial numbers in stock of an article that has them (Ver S/N opens
+    ''' dlgBuscadorNumsSerie on it); for one with none nothing opens.</summary>
+    <Fact>
+    Public Sub NumerosDeSerieDesdeElBuscador()
+        DosArticulos()
+        Ejecuta("DELETE FROM NumerosSerie")
+        Ejecuta("INSERT INTO NumerosSerie (NArticulo, NumSerie) VALUES ('1', 'SN-001')")
+        Dim Abiertos As New List(Of String)
+        Using f = AbrirArticulos()
+            Buscador(Sub(d)
+                         Dim Arbol = Ctl(Of TreeView)(d, "Arbol")
+                         Arbol.SelectedNode = Arbol.Nodes(0)
+                         Pulsar(d, "btnBuscar")
+                         Responder(Of dlgBuscadorNumsSerie)(Sub(n)
+                                                                Abiertos.Add(n.NArticulo)
+                                                                n.Close()
+                                                            End Sub)
+                         Dim Tabla = Ctl(Of ListView)(d, "Tabla")
+                         Assert.Equal({"1", "0"}, Tabla.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(9).Text))
+                         For Each i As ListViewItem In Tabla.Items
+                             Tabla.SelectedItems.Clear()
+                             i.Selected = True
+                             Pulsar(d, "btnVerNumsSerie")
+                         Next
+                         Pulsar(d, "btnCancelar")
+                     End Sub)
+            Barra(f, "btnBuscar")
+        End Using
+        Assert.Equal({"1"}, Abiertos)
+    End Sub
 
     ''' <summary>Job 45: articles made from lines of unknown reference, each dialog opened as its document does: a sale
     ''' line (dlgAgregarArticulo2, first closed without a family, which is refused) keeps the customer's special price,
@@ -534,6 +699,33 @@ Public Class ArticulosTests
         Assert.Equal({7.0, 12.0, 45.0, 70.0}, {CDbl(a.Rows(0)(0)), CDbl(a.Rows(0)(1)), CDbl(a.Rows(1)(0)), CDbl(a.Rows(1)(1))})
     End Sub
 
+
+    ''' <summary>Job 48: in dlgFamiliasActPrecios a group's articles listed (Ver artículos), one given a fixed margin of
+    ''' 50 % in the list (Modificar, then Guardar): its price follows from its cost.</summary>
+    <Fact>
+    Public Sub MargenFijadoEnLaListaDeArticulos()
+        DosArticulos()
+        Using d As New dlgFamiliasActPrecios
+            d.Show()
+            Dim Arbol = Ctl(Of TreeView)(d, "Arbol")
+            Arbol.SelectedNode = Arbol.Nodes(0)
+            Arbol.SelectedNode = Arbol.Nodes(0).Nodes(0)
+            Arbol.SelectedNode = Arbol.Nodes(0).Nodes(0).Nodes(0)
+            Pulsar(d, "btnVerArticulos")
+            Dim Lista = Ctl(Of DataGridView)(d, "dgArticulos")
+            Assert.Equal(1, Lista.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+            Barra(d, "btnModificar")
+            For Each c In {({"cTipoAct", "Fijar Margen"}), ({"cMargenPorc", "50"})}
+                Lista.Rows(0).Cells(c(0)).Value = c(1)
+                Llamar(d, "dgArticulos_CellEndEdit", Lista, New DataGridViewCellEventArgs(Lista.Columns(c(0)).Index, 0))
+            Next
+            Contestar(DialogResult.Yes)
+            Barra(d, "btnGuardar")
+        End Using
+        Dim a = Consulta("SELECT Precio, Beneficio1, TipoActualizacion FROM Articulos WHERE NArticulo=1").Rows(0)
+        Assert.Equal({12.0, 50.0, 1.0}, a.ItemArray.Select(Function(v) CDbl(v)))
+        Assert.Equal(50.0, Valor("SELECT Precio FROM Articulos WHERE NArticulo=2"))
+    End Sub
 
     ''' <summary>Job 51: labels from a template with variables, sent to the label printer of PuertoImpresora (the Ezttnt
     ''' stand-in writes what port 1 is sent): two of an article from frmArticulos (first asked with a count that is not
