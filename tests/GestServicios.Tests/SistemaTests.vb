@@ -29,7 +29,6 @@ Public Class SistemaTests
     Private ReadOnly Abiertas As New Dictionary(Of Form, Date)
     Private ReadOnly Respuestas As New Timer With {.Interval = 100}
     Private Principal As frmPrincipal
-    Private Terminada As Boolean
 
     ''' <summary>The database as the installer (002) leaves it, and then the program's first start on this machine (no
     ''' edition in the registry), which writes the demo's users.</summary>
@@ -70,7 +69,6 @@ Public Class SistemaTests
             ' closes it again when it is gone and ends the run.
             GC.SuppressFinalize(Campo(Principal, "_NotifyIcon1"))
         End If
-        Terminada = True
         Respuestas.Dispose()
         For Each archivo In {"conexiones.xml", "ConfigTpv.xml", "ConfigEscaner.xml", "EstadoControles.xml", "datosTienda.xml", "ActuBD.sql"}
             File.Delete(Path.Combine(Application.StartupPath, archivo))
@@ -142,11 +140,6 @@ Public Class SistemaTests
     ''' <summary>Answers what the program asks while it runs: the demo in the licence dialog, the message boxes, and
     ''' the windows the test acts in (through the window's own queue, so that a dialog it opens is answered too).</summary>
     Private Sub Responder(ByVal sender As Object, ByVal e As EventArgs)
-        ' The test is over: the timer stops in its own thread, the only one where Mono can stop it.
-        If Terminada Then
-            Respuestas.Dispose()
-            Exit Sub
-        End If
         ' Only the newest dialog is answered: one that shows another from its Load is answered after it.
         Dim ultima = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Visible AndAlso x.Modal)
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
