@@ -52,12 +52,6 @@ Public Class SistemaTests
         ' As a new process of the program has it (another class's test may leave it set).
         sincroTPV = False
         AddHandler Respuestas.Tick, AddressOf Responder
-    End Sub
-
-    ''' <summary>Answers from now on, in the windows of the thread that runs the test (Mono's timer ticks only in the
-    ''' thread that starts it, and the test may run in another than its constructor).</summary>
-    Private Sub AtenderVentanas()
-        Respuestas.Stop()
         Respuestas.Start()
     End Sub
 
@@ -185,7 +179,6 @@ Public Class SistemaTests
     ''' <summary>The program's start: the login window, the demo (the licence is refused) and Aceptar with the
     ''' demo's user, which the demo fills in. Returns the main window.</summary>
     Private Function Entrar() As frmPrincipal
-        AtenderVentanas()
         ModuloComun.Principal = Nothing
         Dim splash As New frmSplash
         Dim login As New Timer With {.Interval = 200}
@@ -387,7 +380,6 @@ Public Class SistemaTests
         Dim anterior = WebRequest.DefaultWebProxy
         Botones("Hay una actualización") = "No"
         If Environment.GetEnvironmentVariable("TEMP") Is Nothing Then Environment.SetEnvironmentVariable("TEMP", Path.GetTempPath())
-        AtenderVentanas()
         Using proxy As New ServidorHttp(ficheros), splash As New frmSplash
             WebRequest.DefaultWebProxy = New WebProxy("127.0.0.1", proxy.Puerto)
             Try
