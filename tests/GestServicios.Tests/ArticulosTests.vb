@@ -781,27 +781,32 @@ Public Class ArticulosTests
         ModuloComun.sincroTPV = True
         Dim Fichero = Path.Combine(Path.GetTempPath(), "articulos-tpv.xml")
         File.Delete(Fichero)
-        Using f = AbrirArticulos()
-            Llamar(f, "CargarArticulo", "1")
-            For Each Envio In {"rbIntervalo", "rbTodos", "rbArticulosSueltos"}
-                Dim Tipo = Envio
-                Responder(Of dlgTipoEnvioTPV)(Sub(d)
-                                                  Ctl(Of TextBox)(d, "txtServidor").Text = "(local)"
-                                                  Ctl(Of TextBox)(d, "txtBaseDatos").Text = "TPVArticulos"
-                                                  Ctl(Of RadioButton)(d, Tipo).Checked = True
-                                                  Ctl(Of TextBox)(d, "txtSueltos").Text = "1,2"
-                                                  If Tipo = "rbArticulosSueltos" Then Ctl(Of ComboBox)(d, "cbDestino").SelectedIndex = 1
-                                                  Pulsar(d, "btnAceptar")
-                                                  If Tipo = "rbIntervalo" Then Pulsar(d, "btnCancelar")
-                                              End Sub)
-                Contestar(DialogResult.Yes)
-                If Tipo = "rbArticulosSueltos" Then
-                    CType(Campo(f, "save"), SaveFileDialog).FileName = Fichero
-                    Responder(Of Form)(Sub(g) g.Controls.OfType(Of Button).First(Function(b) b.Text = "Save").PerformClick())
-                End If
-                Barra(f, "btnEnviarTPV")
-            Next
-        End Using
+        Try
+            Using f = AbrirArticulos()
+                Llamar(f, "CargarArticulo", "1")
+                For Each Envio In {"rbIntervalo", "rbTodos", "rbArticulosSueltos"}
+                    Dim Tipo = Envio
+                    Responder(Of dlgTipoEnvioTPV)(Sub(d)
+                                                      Ctl(Of TextBox)(d, "txtServidor").Text = "(local)"
+                                                      Ctl(Of TextBox)(d, "txtBaseDatos").Text = "TPVArticulos"
+                                                      Ctl(Of RadioButton)(d, Tipo).Checked = True
+                                                      Ctl(Of TextBox)(d, "txtSueltos").Text = "1,2"
+                                                      If Tipo = "rbArticulosSueltos" Then Ctl(Of ComboBox)(d, "cbDestino").SelectedIndex = 1
+                                                      Pulsar(d, "btnAceptar")
+                                                      If Tipo = "rbIntervalo" Then Pulsar(d, "btnCancelar")
+                                                  End Sub)
+                    Contestar(DialogResult.Yes)
+                    If Tipo = "rbArticulosSueltos" Then
+                        CType(Campo(f, "save"), SaveFileDialog).FileName = Fichero
+                        Responder(Of Form)(Sub(g) g.Controls.OfType(Of Button).First(Function(b) b.Text = "Save").PerformClick())
+                    End If
+                    Barra(f, "btnEnviarTPV")
+                Next
+            End Using
+        Finally
+            ' Left on, it would send every later start of the program to the TPV's connection dialog.
+            ModuloComun.sincroTPV = False
+        End Try
         Assert.Equal("Debe indicar un articulo inicial para poder exportarlos.", Mensajes(0))
         Assert.Contains("Importación finalizada correctamente", Mensajes)
         Dim Tpv As New DataTable
