@@ -1010,6 +1010,8 @@ Friend Class ServidorDePrueba
     Private ReadOnly Escucha As New TcpListener(IPAddress.Loopback, 0)
     Private ReadOnly Respuestas As Dictionary(Of String, String)
     Private ReadOnly ProxyAnterior As IWebProxy = WebRequest.DefaultWebProxy
+    ''' <summary>The addresses asked for, in order.</summary>
+    Public ReadOnly Pedidos As New List(Of String)
 
     Public Sub New(ByVal Respuestas As Dictionary(Of String, String))
         Me.Respuestas = Respuestas
@@ -1025,6 +1027,7 @@ Friend Class ServidorDePrueba
                 Using Cliente = Escucha.AcceptTcpClient(), Flujo = Cliente.GetStream()
                     Dim Lector As New StreamReader(Flujo, Encoding.ASCII)
                     Dim Direccion As New Uri(Lector.ReadLine().Split(" "c)(1))
+                    Pedidos.Add(Direccion.OriginalString)
                     Do While Lector.ReadLine() <> ""
                     Loop
                     Dim Cuerpo As String = Nothing

@@ -376,24 +376,18 @@ Public Class SistemaTests
         ' Job 10, which the full editions run at the start (the demo skips it, as the code says): version.txt from the
         ' update server, here served on this machine and reached through the machine's proxy setting. A newer
         ' version is announced (the user says no), an older one is not, and a missing file is reported.
-        Dim ficheros As New Dictionary(Of String, Byte())
-        Dim anterior = WebRequest.DefaultWebProxy
+        Dim ficheros As New Dictionary(Of String, String)
         Botones("Hay una actualización") = "No"
         If Environment.GetEnvironmentVariable("TEMP") Is Nothing Then Environment.SetEnvironmentVariable("TEMP", Path.GetTempPath())
-        Using proxy As New ServidorHttp(ficheros), splash As New frmSplash
-            WebRequest.DefaultWebProxy = New WebProxy("127.0.0.1", proxy.Puerto)
-            Try
-                ficheros("/NORNELORUPD/version.txt") = Encoding.ASCII.GetBytes("99.0.0.0|Exe")
-                Invocar(splash, "ComprobarActualizaciones")
-                ' The version of this program: nothing to announce.
-                Dim esta = GetType(frmSplash).Assembly.GetName().Version
-                ficheros("/NORNELORUPD/version.txt") = Encoding.ASCII.GetBytes(String.Format("{0}.{1}.{2}.{3}|Installer", esta.Major, esta.Minor, esta.MajorRevision, esta.MinorRevision))
-                Invocar(splash, "ComprobarActualizaciones")
-                ficheros.Clear()
-                Invocar(splash, "ComprobarActualizaciones")
-            Finally
-                WebRequest.DefaultWebProxy = anterior
-            End Try
+        Using proxy As New ServidorDePrueba(ficheros), splash As New frmSplash
+            ficheros("www.actualizaciones.example/NORNELORUPD/version.txt") = "99.0.0.0|Exe"
+            Invocar(splash, "ComprobarActualizaciones")
+            ' The version of this program: nothing to announce.
+            Dim esta = GetType(frmSplash).Assembly.GetName().Version
+            ficheros("www.actualizaciones.example/NORNELORUPD/version.txt") = String.Format("{0}.{1}.{2}.{3}|Installer", esta.Major, esta.Minor, esta.MajorRevision, esta.MinorRevision)
+            Invocar(splash, "ComprobarActualizaciones")
+            ficheros.Clear()
+            Invocar(splash, "ComprobarActualizaciones")
             Assert.Equal(3, proxy.Pedidos.Where(Function(r) r = "http://www.actualizaciones.example/NORNELORUPD/version.txt").Count)
         End Using
         Dim avisos = Mensajes.Where(Function(m) m.StartsWith("Hay una actualización")).ToList()
@@ -585,56 +579,6 @@ Public Class SistemaTests
             End With
         End Try
     End Sub
-
-    ''' <summary>A plain HTTP proxy on this machine: answers GET http://host/path with the file of that path, or 404.</summary>
-    Private Class ServidorHttp
-        Implements IDisposable
-        Private ReadOnly Escucha As New TcpListener(IPAddress.Loopback, 0)
-        Private ReadOnly Ficheros As Dictionary(Of String, Byte())
-        Public ReadOnly Pedidos As New List(Of String)
-
-        Public Sub New(ByVal ficheros As Dictionary(Of String, Byte()))
-            Me.Ficheros = ficheros
-            Escucha.Start()
-            Dim hilo As New Threading.Thread(AddressOf Atender)
-            hilo.IsBackground = True
-            hilo.Start()
-        End Sub
-
-        Public ReadOnly Property Puerto As Integer
-            Get
-                Return CType(Escucha.LocalEndpoint, IPEndPoint).Port
-            End Get
-        End Property
-
-        Private Sub Atender()
-            Try
-                Do
-                    Using cliente = Escucha.AcceptTcpClient(), flujo = cliente.GetStream()
-                        Dim lector As New StreamReader(flujo, Encoding.ASCII)
-                        Dim url = lector.ReadLine().Split(" "c)(1)
-                        Do While lector.ReadLine() <> ""
-                        Loop
-                        Pedidos.Add(url)
-                        Dim cuerpo As Byte() = Nothing
-                        Dim cabecera = "HTTP/1.0 200 OK"
-                        If Not Ficheros.TryGetValue(New Uri(url).AbsolutePath, cuerpo) Then
-                            cabecera = "HTTP/1.0 404 Not Found"
-                            cuerpo = New Byte() {}
-                        End If
-                        Dim respuesta = Encoding.ASCII.GetBytes(cabecera & vbCrLf & "Content-Length: " & cuerpo.Length & vbCrLf & "Connection: close" & vbCrLf & vbCrLf)
-                        flujo.Write(respuesta, 0, respuesta.Length)
-                        flujo.Write(cuerpo, 0, cuerpo.Length)
-                    End Using
-                Loop
-            Catch ex As Exception
-            End Try
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            Escucha.Stop()
-        End Sub
-    End Class
 
     ''' <summary>A MariaDB server (Debian's mariadb-server) on this machine's usual MySQL port, with its data in a folder
     ''' of its own and the statements of inicio run at its start (one a line, as the server reads them).</summary>
