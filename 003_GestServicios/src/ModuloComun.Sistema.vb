@@ -74,22 +74,12 @@ Partial Module ModuloComun
     ''' ningún artículo lo tiene.
     ''' </summary>
     Public Function LeerCodigoBarrasArticulo(ByVal CodigoBarras As String) As String
-        Dim Datos As New DataSet
-        Dim Comando As New SqlCommand("SELECT NArticulo FROM CodigosBarras WHERE CodigoBarras=@CodigoBarras", Conexion)
-        Comando.Parameters.AddWithValue("@CodigoBarras", CodigoBarras)
+        Dim Tabla As DataTable
         SyncLock Conexion
-            Try
-                Dim Adaptador As New SqlDataAdapter(Comando)
-                Adaptador.Fill(Datos)
-            Catch ex As Exception
-                MsgBox("Error en la consulta a la base de datos:" & vbCrLf & ex.Message, MsgBoxStyle.Critical)
-                Return ""
-            Finally
-                Conexion.Close()
-            End Try
+            Tabla = ConsultaSQLParametros("SELECT NArticulo FROM CodigosBarras WHERE CodigoBarras=@p0", CodigoBarras)
         End SyncLock
-        If Datos.Tables(0).Rows.Count = 0 Then Return ""
-        Return ExtraeCampo(Datos.Tables(0).Rows(0).Item("NArticulo"), "")
+        If Tabla.Rows.Count = 0 Then Return ""
+        Return ExtraeCampo(Tabla.Rows(0).Item("NArticulo"), "")
     End Function
 
 End Module
