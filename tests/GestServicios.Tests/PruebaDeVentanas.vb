@@ -81,7 +81,8 @@ Public MustInherit Class PruebaDeVentanas
     Private Sub Reloj_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Reloj.Tick
         For Each f As Form In Application.OpenForms
             Vistas.Add(f)
-            If Not f.Visible OrElse Not f.Modal Then Continue For
+            ' A window that is still being made or closed has no handle to post to: it is seen at the next tick.
+            If Not f.Visible OrElse Not f.Modal OrElse Not f.IsHandleCreated Then Continue For
             If Respuestas.Count > 0 AndAlso Respuestas.Peek.Key(f) Then
                 ' Posted, not run here: Mono's timer does not tick again inside its own Tick, and the answer may
                 ' open the next modal window.

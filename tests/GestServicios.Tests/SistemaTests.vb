@@ -137,7 +137,7 @@ Public Class SistemaTests
         ' Only the newest dialog is answered: one that shows another from its Load is answered after it.
         Dim ultima = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Visible AndAlso x.Modal)
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If Not f.Visible OrElse Atendidas.Contains(f) OrElse (f.Modal AndAlso f IsNot ultima) Then Continue For
+            If Not f.Visible OrElse Not f.IsHandleCreated OrElse Atendidas.Contains(f) OrElse (f.Modal AndAlso f IsNot ultima) Then Continue For
             If TypeOf f Is dlgActivacionyDemo Then
                 Atendidas.Add(f)
                 Buscar(Of Button)(f, "btnDemo").PerformClick()
