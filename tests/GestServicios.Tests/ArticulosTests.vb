@@ -279,7 +279,7 @@ Public Class ArticulosTests
             CType(Campo(f, "abrir"), OpenFileDialog).FileName = Foto
             Pulsar(f, "Button3")
             Nuevo(f, "MAR-1", "MARTILLO", "8")
-            Responder(Of Form)(Sub(g) g.Controls.OfType(Of Button).First(Function(x) x.Text = "Open").PerformClick())
+            Responder(Of Form)(Sub(g) PulsarEnFichero(g, "Open"))
             Pulsar(f, "Button3")
             Barra(f, "btnGuardar")
             Llamar(f, "CargarArticulo", "1")
@@ -641,7 +641,7 @@ Public Class ArticulosTests
             Barra(d, "ToolStripButton1")
             CType(Campo(d, "guardarExcel"), SaveFileDialog).FileName = Fichero
             ' The file dialog opens on the file named: the user presses Save.
-            Responder(Of Form)(Sub(g) g.Controls.OfType(Of Button).First(Function(b) b.Text = "Save").PerformClick())
+            Responder(Of Form)(Sub(g) PulsarEnFichero(g, "Save"))
             Barra(d, "ToolStripButton2")
         End Using
         Assert.Equal({"No hay artículos seleccionados", "Listado exportado correctamente"}, Mensajes)
@@ -798,7 +798,7 @@ Public Class ArticulosTests
                     Contestar(DialogResult.Yes)
                     If Tipo = "rbArticulosSueltos" Then
                         CType(Campo(f, "save"), SaveFileDialog).FileName = Fichero
-                        Responder(Of Form)(Sub(g) g.Controls.OfType(Of Button).First(Function(b) b.Text = "Save").PerformClick())
+                        Responder(Of Form)(Sub(g) PulsarEnFichero(g, "Save"))
                     End If
                     Barra(f, "btnEnviarTPV")
                 Next
@@ -1150,7 +1150,7 @@ Public Class CatalogoTests
             Esperar(Function() Ctl(Of Label)(f, "lbEstado").Text = "Esperando...")
             Dim Abrir = CType(ArticulosTests.Campo(f, "Abrir"), OpenFileDialog)
             Abrir.FileName = Todo
-            Responder(Of Form)(Sub(g) g.Controls.OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick())
+            Responder(Of Form)(Sub(g) PulsarEnFichero(g, "Open"))
             Contestar(DialogResult.Yes)
             Pulsar(f, "Button1")
             Esperar(Function() Valor("SELECT COUNT(*) FROM FechasImportaciones") = 1)
@@ -1161,7 +1161,7 @@ Public Class CatalogoTests
                     ArticulosTests.Barra(f, "ToolStripButton2")
                 End If
                 Abrir.FileName = Cambios
-                Responder(Of Form)(Sub(g) g.Controls.OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick())
+                Responder(Of Form)(Sub(g) PulsarEnFichero(g, "Open"))
                 Pulsar(f, "Button3")
                 Threading.Thread.Sleep(1500)
                 Assert.Equal(If(Desbloquear, 1.0, 0.0), Valor("SELECT COUNT(*) FROM LogActualizaciones"))

@@ -331,7 +331,7 @@ Public Class ComprasTests
             For Each Leido In {Fichero, Reflection.Assembly.GetExecutingAssembly.Location}
                 Abrir.FileName = Leido
                 ' The file dialog opens on the file named: the user presses Open.
-                Responder(Of Form)(Sub(d) d.Controls.OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick())
+                Responder(Of Form)(Sub(d) PulsarEnFichero(d, "Open"))
                 Herramienta(Facturas, "ToolStripButton3")
             Next
         End Using

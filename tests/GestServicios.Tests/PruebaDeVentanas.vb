@@ -143,6 +143,26 @@ Public MustInherit Class PruebaDeVentanas
         Ctl(Of Button)(f, Boton).PerformClick()
     End Sub
 
+    ''' <summary>Presses Open or Save in Mono's file dialog once the thread that reads its folder has ended: pressed
+    ''' before, the dialog's window is gone when that thread posts the folder to it, and the process ends.</summary>
+    Protected Shared Sub PulsarEnFichero(ByVal g As Form, ByVal Boton As String)
+        Dim Privado = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim Vista = Descendientes(g).First(Function(c) c.GetType.Name = "MWFFileView")
+        Dim Carpeta = Vista.GetType.GetField("vfs", Privado).GetValue(Vista)
+        Dim Hilo = CType(Carpeta.GetType.GetField("worker", Privado).GetValue(Carpeta), Threading.Thread)
+        If Hilo IsNot Nothing Then Hilo.Join(TimeSpan.FromSeconds(30))
+        g.Controls.OfType(Of Button).First(Function(b) b.Text = Boton).PerformClick()
+    End Sub
+
+    Private Shared Iterator Function Descendientes(ByVal c As Control) As IEnumerable(Of Control)
+        For Each h As Control In c.Controls
+            Yield h
+            For Each n In Descendientes(h)
+                Yield n
+            Next
+        Next
+    End Function
+
     ''' <summary>A private routine of a form (a toolbar's action, say), called as its handler does.</summary>
     Protected Shared Sub Llamar(ByVal f As Object, ByVal Metodo As String, ByVal ParamArray Argumentos() As Object)
         f.GetType.GetMethod(Metodo, Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, If(Argumentos.Length = 0, Nothing, Argumentos))
