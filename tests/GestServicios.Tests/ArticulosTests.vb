@@ -1126,16 +1126,6 @@ Public Class CatalogoTests
         Return Fichero
     End Function
 
-    ''' <summary>Waits, pumping the windows' messages, for the background import to leave its mark.</summary>
-    Private Sub Esperar(ByVal Hecho As Func(Of Boolean))
-        For i = 1 To 300
-            If Hecho() Then Exit Sub
-            Application.DoEvents()
-            Threading.Thread.Sleep(100)
-        Next
-        Assert.True(Hecho())
-    End Sub
-
     ''' <summary>Job 55: frmImportacionICCAT: the whole catalogue from a file (Importar Fichero de Todo), then a file of
     ''' changes (Importar Fichero Manual) first while another computer holds the update lock (nothing is done), again
     ''' once unlocked (Desbloquear Actualizaciones); its log seen in dlgLogActualizaciones.</summary>
@@ -1147,13 +1137,13 @@ Public Class CatalogoTests
         Using f As New frmImportacionICCAT
             f.Show()
             ' The window reads itself idle from its status label, which its timer fills.
-            Esperar(Function() Ctl(Of Label)(f, "lbEstado").Text = "Esperando...")
+            Assert.True(Esperar(Function() Ctl(Of Label)(f, "lbEstado").Text = "Esperando...", 30))
             Dim Abrir = CType(ArticulosTests.Campo(f, "Abrir"), OpenFileDialog)
             Abrir.FileName = Todo
             Responder(Of Form)(Sub(g) PulsarEnFichero(g, "Open"))
             Contestar(DialogResult.Yes)
             Pulsar(f, "Button1")
-            Esperar(Function() Valor("SELECT COUNT(*) FROM FechasImportaciones") = 1)
+            Assert.True(Esperar(Function() Valor("SELECT COUNT(*) FROM FechasImportaciones") = 1, 30))
             Ejecuta("INSERT INTO BloqueoActu (Bloqueo, NomEquipo) VALUES (1, 'OTRO-PC')")
             For Each Desbloquear In {False, True}
                 If Desbloquear Then
@@ -1166,7 +1156,7 @@ Public Class CatalogoTests
                 Threading.Thread.Sleep(1500)
                 Assert.Equal(If(Desbloquear, 1.0, 0.0), Valor("SELECT COUNT(*) FROM LogActualizaciones"))
             Next
-            Esperar(Function() Equals(Consulta("SELECT Ok FROM LogActualizaciones").Rows(0)(0), True))
+            Assert.True(Esperar(Function() Equals(Consulta("SELECT Ok FROM LogActualizaciones").Rows(0)(0), True), 30))
             Responder(Of dlgLogActualizaciones)(Sub(d)
                                                     Ctl(Of ComboBox)(d, "cbActualizaciones").SelectedIndex = 1
                                                     Assert.Equal("Importación OK", Ctl(Of Label)(d, "lbMensaje").Text)

@@ -108,11 +108,7 @@ Public Class ComprasTests
         ' The list loads itself once shown, from its timer: the test lets that load end first, as a user does, so that
         ' it does not drop the selection while a dialog of the list is open.
         Dim Carga = CType(Lista.GetType.GetProperty("Timer1", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Lista), Timer)
-        Dim Fin = Now.AddSeconds(10)
-        Do While Carga.Enabled AndAlso Now < Fin
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        Loop
+        Esperar(Function() Not Carga.Enabled)
         Llamar(Lista, "Filtrar")
         Ctl(Of ListView)(Lista, "Tabla").Items(0).Selected = True
     End Sub

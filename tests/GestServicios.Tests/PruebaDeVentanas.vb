@@ -143,6 +143,17 @@ Public MustInherit Class PruebaDeVentanas
         Ctl(Of Button)(f, Boton).PerformClick()
     End Sub
 
+    ''' <summary>Lets the windows' timers and threads run until the condition holds or the seconds are up; says whether
+    ''' it holds.</summary>
+    Protected Shared Function Esperar(ByVal Condicion As Func(Of Boolean), Optional ByVal Segundos As Integer = 10) As Boolean
+        Dim Fin = Now.AddSeconds(Segundos)
+        Do Until Condicion() OrElse Now > Fin
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+        Return Condicion()
+    End Function
+
     ''' <summary>Presses Open or Save in Mono's file dialog once the thread that reads its folder has ended: pressed
     ''' before, the dialog's window is gone when that thread posts the folder to it, and the process ends.</summary>
     Protected Shared Sub PulsarEnFichero(ByVal g As Form, ByVal Boton As String)

@@ -65,15 +65,6 @@ Public Class ServiciosTests
                                   End Sub)
     End Sub
 
-    ''' <summary>Lets the windows' timers run until the condition holds.</summary>
-    Private Shared Sub Esperar(ByVal Condicion As Func(Of Boolean))
-        Dim Fin = Now.AddSeconds(10)
-        Do Until Condicion() OrElse Now > Fin
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        Loop
-    End Sub
-
     ''' <summary>The main window, for the windows that open in its tabs (its menu from the same database).</summary>
     Private Sub ConVentanaPrincipal()
         GenerarDatasetEstadoControles()

@@ -106,7 +106,7 @@ Public Class VentasTests
     End Sub
 
     ''' <summary>Lets the form's timers run (the lists reload from a timer once shown).</summary>
-    Private Shared Sub Esperar(Optional ByVal Milisegundos As Integer = 700)
+    Private Shared Overloads Sub Esperar(Optional ByVal Milisegundos As Integer = 700)
         Dim Fin = Now.AddMilliseconds(Milisegundos)
         Do While Now < Fin
             Application.DoEvents()
