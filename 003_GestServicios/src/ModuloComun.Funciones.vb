@@ -157,12 +157,16 @@ Partial Module ModuloComun
 
     ''' <summary>
     ''' El valor de un texto o campo numérico, o Defecto si no es un número (vacío, nulo o
-    ''' letras). La coma y el punto valen los dos como separador decimal: los textos llegan sin
-    ''' separador de miles, y algunos ya con la coma cambiada por un punto para el SQL.
+    ''' letras). Con coma, el texto es un número escrito a la española: la coma es la decimal y
+    ''' los puntos separan los miles ("1.498,49"). Sin coma, el punto es el decimal: así llegan
+    ''' los textos ya preparados para el SQL ("1498.49", "1.5"); el programa no escribe miles sin
+    ''' decimales (sus formatos son #,##0.00 y parecidos), así que "1.000" se lee como uno.
     ''' </summary>
     Public Function TextoNumerico(ByVal Valor As Object, ByVal Defecto As Object) As Double
         If IsNumeric(Valor) Then
-            Return Val(Replace(CStr(Valor), ",", "."))
+            Dim Texto As String = CStr(Valor)
+            If InStr(Texto, ",") > 0 Then Texto = Replace(Replace(Texto, ".", ""), ",", ".")
+            Return Val(Texto)
         End If
         Return CDbl(Defecto)
     End Function

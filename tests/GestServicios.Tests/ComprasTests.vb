@@ -411,7 +411,7 @@ Public Class ComprasTests
 
     ''' <summary>Job 83: a new supplier invoice from the invoice list, its supplier typed, the supplier's pending
     ''' goods-received notes brought in (dlgBuscarAlbaranesProveedor): the invoice takes their lines and marks them
-    ''' invoiced.</summary>
+    ''' invoiced. The hammers are invoiced at 120: a total over 1.000, and its due date the same.</summary>
     <Fact>
     Public Sub FacturaNuevaConLosAlbaranesDelProveedor()
         Using Lista As New frmPedidosEntrada
@@ -431,10 +431,14 @@ Public Class ComprasTests
                                                       Pulsar(d, "btnAñadir")
                                                   End Sub)
         Pulsar(Factura, "btnAlbaranes")
+        Dim Martillos = Ctl(Of DataGridView)(Factura, "dgConceptos").Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("cReferencia").Value) = "MAR")
+        Escribir(Factura, Martillos.Index, "cPrecio", "120")
+        Assert.Equal("1.464,10", Ctl(Of Label)(Factura, "lbTotal").Text)
         Ctl(Of TextBox)(Factura, "txtNFactura").Text = "F-78"
         Herramienta(Factura, "btnGuardar")
         Assert.Empty(Mensajes)
-        Assert.Equal(60.5, Valor("SELECT Total FROM FacturasProveedor WHERE FacturaProveedor='F-78'"))
+        Assert.Equal(1464.1, Valor("SELECT Total FROM FacturasProveedor WHERE FacturaProveedor='F-78'"), 2)
+        Assert.Equal(1464.1, Valor("SELECT Total FROM VencimientosFacturasProveedor"), 2)
         Assert.Equal(2, Consulta("SELECT * FROM DetalleFacturaProveedor WHERE NArticulo<>''").Rows.Count)
         Assert.Equal(Consulta("SELECT NFactura FROM FacturasProveedor").Rows(0)(0), Consulta("SELECT NFactura FROM AlbaranesEntrada").Rows(0)(0))
     End Sub

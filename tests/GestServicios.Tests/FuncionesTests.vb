@@ -43,6 +43,10 @@ Public Class FuncionesTests
     Public Sub NumerosDeTextosYCampos()
         Assert.Equal(1234.56, ModuloComun.TextoNumerico("1234,56", "0"))
         Assert.Equal(10.5, ModuloComun.TextoNumerico("10.5", "0"))
+        ' Amounts as the windows show them, with the thousands point, and as prepared for the SQL.
+        Assert.Equal(1498.49, ModuloComun.TextoNumerico("1.498,49", "0"))
+        Assert.Equal(-1498.49, ModuloComun.TextoNumerico("-1.498,49", "0"))
+        Assert.Equal(1498.49, ModuloComun.TextoNumerico("1498.49", "0"))
         Assert.Equal(-3.0, ModuloComun.TextoNumerico(-3D, "0"))
         Assert.Equal(0.0, ModuloComun.TextoNumerico("", "0"))
         Assert.Equal(0.0, ModuloComun.TextoNumerico("abc", "0"))
