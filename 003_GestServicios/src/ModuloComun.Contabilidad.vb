@@ -418,8 +418,8 @@ Partial Module ModuloComun
     ''' <summary>
     ''' Por ticket (número en la segunda columna): la caja (SubTicketE en efectivo, SubTicketT con
     ''' tarjeta) al debe, las ventas del TPV (NCuentaVentasTPV) y el IVA de cada tipo de sus líneas
-    ''' al haber. Con IncluirPartidaClienteTPV el ticket se carga al cliente (su código contable o
-    ''' SubClienteTPV) y el cobro pasa del cliente a la caja.
+    ''' al haber; una devolución (D...), al revés. Con IncluirPartidaClienteTPV el ticket se carga
+    ''' al cliente (su código contable o SubClienteTPV) y el cobro pasa del cliente a la caja.
     ''' </summary>
     Public Function ContabilizarTickets(ByVal TablaI As ListView, ByVal Ruta As String, ByVal RutaComentarios As String) As String
         Dim Apuntes As New List(Of ApunteContable)
@@ -450,8 +450,11 @@ Partial Module ModuloComun
                 Dim Total As Double = ExtraeCampo(Tic("Total"), 0)
                 Dim Ventas As Double = Total
                 Dim Impuestos As New List(Of ApunteContable)
+                ' Una devolución lleva el total en negativo y el IVA de sus líneas en positivo
+                ' (frmDevolucion): su IVA se resta, como en frmCierre.
+                Dim Signo As Integer = IIf(Left(NTicket, 1) = "D", -1, 1)
                 For Each Iva As DataRow In ConsultaSQLParametros("SELECT ValorIva, SUM(BaseImp) AS Base, SUM(CuotaIva) AS Cuota FROM Tickets WHERE NTicket=@p0 GROUP BY ValorIva", NTicket).Rows
-                    Dim Cuota As Double = Math.Round(ExtraeCampo(Iva("Cuota"), 0), 2)
+                    Dim Cuota As Double = Signo * Math.Round(ExtraeCampo(Iva("Cuota"), 0), 2)
                     If Cuota = 0 Then Continue For
                     Dim Tipo As DataRow = FilaConfiguracion("SELECT * FROM TiposIVA WHERE Valor=@p0", ExtraeCampo(Iva("ValorIva"), 0))
                     AñadirApunte(Impuestos, Asiento, Fecha, ExigirSubcuenta(Tipo("Subcuenta"), "el IVA del " & ExtraeCampo(Iva("ValorIva"), 0) & "%"), -Cuota, ConceptoContable(Tipo("Comentario"), NTicket, Cliente), NTicket, Cuenta, ExtraeCampo(Iva("Base"), 0), ExtraeCampo(Iva("ValorIva"), 0))

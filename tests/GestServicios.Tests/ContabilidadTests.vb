@@ -97,10 +97,15 @@ Public Class ContabilidadTests
         End Using
     End Sub
 
-    ''' <summary>Job 105, collections: the paid due date of an invoice, from the cash account to the customer's.</summary>
+    ''' <summary>Job 105, collections: the paid due date of an invoice, from the cash account to the customer's. Then
+    ''' the day's tickets, a sale and a return of half of it (its VAT stored positive, as frmDevolucion does): the
+    ''' return's entry is the sale's, turned round.</summary>
     <Fact>
-    Public Sub TraspasoDeCobros()
+    Public Sub TraspasoDeCobrosYTickets()
         DatosFacturas()
+        Ejecuta("DELETE FROM CabTicket; DELETE FROM Tickets; UPDATE Subcuentas SET SubTicketE='5700000', NCuentaVentasTPV='1'")
+        Ejecuta("INSERT INTO CabTicket (NTicket,Fecha_Hora,Total,Pago) VALUES ('T260100000001','" & Today.ToString("dd/MM/yyyy") & "',12.1,1),('D260100000001','" & Today.ToString("dd/MM/yyyy") & "',-6.05,1)")
+        Ejecuta("INSERT INTO Tickets (NTicket,Cantidad,BaseImp,CuotaIva,ValorIva) VALUES ('T260100000001',1,10,2.1,21),('D260100000001',1,5,1.05,21)")
         Dim diario = Path.Combine(Carpeta, "xDiario.txt")
         Using f As New frmContabilidad
             f.Show()
@@ -110,12 +115,22 @@ Public Class ContabilidadTests
             Assert.Equal(1, Ctl(Of ListView)(f, "Tabla2").Items.Count)
             Contestar(DialogResult.Yes)
             Pulsar(f, "btnAceptar")
+            Dim apuntes = File.ReadAllLines(diario)
+            Assert.Equal(2, apuntes.Length)
+            Assert.StartsWith("     1202403205700000     4300001               121.00Cobro A0001", apuntes(0))
+            Assert.StartsWith("     1202403204300001     5700000                 0.00Cobro A0001 Penas S.L.             121.00", apuntes(1))
+            Assert.Equal(True, Consulta("SELECT Contabilizado FROM VencimientosFacturas").Rows(0)(0))
+
+            Ctl(Of TabControl)(f, "TabControl1").SelectedTab = Ctl(Of TabPage)(f, "tpTickets")
+            diario = Path.Combine(Carpeta, "xTickets.txt")
+            Ctl(Of Label)(f, "lblRuta").Text = diario
+            Assert.Equal(2, Ctl(Of ListView)(f, "TablaTickets").Items.Count)
+            Contestar(DialogResult.Yes)
+            Pulsar(f, "btnAceptar")
         End Using
-        Dim apuntes = File.ReadAllLines(diario)
-        Assert.Equal(2, apuntes.Length)
-        Assert.StartsWith("     1202403205700000     4300001               121.00Cobro A0001", apuntes(0))
-        Assert.StartsWith("     1202403204300001     5700000                 0.00Cobro A0001 Penas S.L.             121.00", apuntes(1))
-        Assert.Equal(True, Consulta("SELECT Contabilizado FROM VencimientosFacturas").Rows(0)(0))
+        ' Subaccount, debit and credit of each entry: the return's first, then the sale's.
+        Assert.Equal({"5700000 0.00 6.05", "7000000 5.00 0.00", "4770021 1.05 0.00", "5700000 12.10 0.00", "7000000 0.00 10.00", "4770021 0.00 2.10"},
+                     File.ReadAllLines(diario).Select(Function(l) l.Substring(14, 12).Trim & " " & l.Substring(38, 16).Trim & " " & l.Substring(79, 16).Trim))
     End Sub
 
     ''' <summary>An invoice whose customer has no subaccount stops the export: nothing is marked.</summary>
