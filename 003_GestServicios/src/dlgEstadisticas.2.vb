@@ -117,9 +117,9 @@ Partial Public Class dlgEstadisticas
         ' The month and year controls start at today's date, so the first filter covers the
         ' current month.
         udMes.Text = Month(Now)
-        udMes2.Text = Month(Now)
+        udMes2.Value = Month(Now)
         udAño.Text = Year(Now)
-        udAño2.Text = Year(Now)
+        udAño2.Value = Year(Now)
 
     End Sub
     Private Sub dlgEstadisticas_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize

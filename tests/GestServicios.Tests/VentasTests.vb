@@ -1032,14 +1032,15 @@ Public Class VentasTests
             VerInforme()
             Boton(s, "btnImprimir")
 
-            ' The month's sales by customer (Ventas Mensuales Clientes) and the year's summary by month, printed.
+            ' The month's sales by customer (Ventas Mensuales Clientes) and the year's summary by month, printed, with the
+            ' month and year the tab starts at (today's): the invoice is dated today while they are filtered.
             AlFrente(Ctl(Of Button)(s, "btnFiltrar5"))
-            Ctl(Of NumericUpDown)(s, "udAño2").Value = 2026
-            Ctl(Of NumericUpDown)(s, "udMes2").Value = 3
+            Ejecuta("UPDATE Facturas SET Fecha='" & Format(Today, "dd/MM/yyyy") & "'")
             Pulsar(s, "btnFiltrar5")
+            Ejecuta("UPDATE Facturas SET Fecha='04/03/2026'")
             Dim Filas = Function(Lista As String) Ctl(Of ListView)(s, Lista).Items.Cast(Of ListViewItem).Select(Function(i) String.Join(" | ", i.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(c) c.Text))).ToArray
             Assert.Equal({"TALLERES SUR SL | 24,05 | 5,05 | 29,10"}, Filas("Tabla3"))
-            Assert.Equal({"MARZO | 24,05 | 5,05 | 29,10"}, Filas("TablaResumen2"))
+            Assert.Equal({UCase(MonthName(Today.Month)) & " | 24,05 | 5,05 | 29,10"}, Filas("TablaResumen2"))
             VerInforme()
             Pulsar(s, "Button3")
 
@@ -1063,7 +1064,7 @@ Public Class VentasTests
         Assert.Contains("Facturación de Artículos", Informes(0))
         Assert.Contains("1 | MAR | MARTILLO | 2,00 | 20,00", Informes(0))
         Assert.Contains("Resumen Ventas Mensuales Clientes", Informes(1))
-        Assert.Contains("MARZO | 0 | 29,1 | 24,05 | 5,05", Informes(1))
+        Assert.Contains(UCase(MonthName(Today.Month)) & " | 0 | 29,1 | 24,05 | 5,05", Informes(1))
     End Sub
 
     ''' <summary>Job 75: the day's TPV tickets imported as an invoice (Importar Ventas TPV): a ticket of two hammers becomes
