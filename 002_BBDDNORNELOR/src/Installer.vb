@@ -101,6 +101,8 @@ Public Class Installer
             Me.ExecuteSql(strDBName, sqlInsCTAEMP, sqlConnection1)
             sqlInsCTAEMP = "Insert into TiposGastos (Codigo,Nombre,Subcuenta,Comentario,ComentarioSuplido) values ('01','601.0 COMPRAS','600000000','Fra.&FP &P','Fra.&FP &P')"
             Me.ExecuteSql(strDBName, sqlInsCTAEMP, sqlConnection1)
+            sqlInsCTAEMP = "Insert into SubcuentasVentas (Codigo,Nombre,Subcuenta,Comentario) values ('1','VENTAS','700000000','Fra.&F &C')"
+            Me.ExecuteSql(strDBName, sqlInsCTAEMP, sqlConnection1)
 
             sqlInsCTAEMP = "Insert into TiposAusencias (Codigo,Nombre) values ('01','ENFERMEDAD')"
             Me.ExecuteSql(strDBName, sqlInsCTAEMP, sqlConnection1)

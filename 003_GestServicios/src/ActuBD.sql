@@ -1,5 +1,6 @@
 -- ActuBD.sql: brings a GestServicios database to the tables of this version. Safe to run again: each table
--- is created only where it is missing. GestServicios runs it statement by statement, split at the separator lines.
+-- is created only where it is missing, and the sales subaccount that invoices need only where there is none.
+-- GestServicios runs it statement by statement, split at the separator lines.
 IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = 'AdjuntosSeguimientoClientes')
 CREATE TABLE AdjuntosSeguimientoClientes (
     IndiceSeguimiento int,
@@ -1600,6 +1601,9 @@ CREATE TABLE SubcuentasVentas (
     Observaciones nvarchar(4000),
     Subcuenta nvarchar(255)
 )
+GO
+IF NOT EXISTS (SELECT * FROM SubcuentasVentas)
+INSERT INTO SubcuentasVentas (Codigo,Nombre,Subcuenta,Comentario) VALUES ('1','VENTAS','700000000','Fra.&F &C')
 GO
 IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = 'Subfamilias')
 CREATE TABLE Subfamilias (

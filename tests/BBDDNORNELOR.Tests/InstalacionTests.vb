@@ -60,6 +60,9 @@ Public Class InstalacionTests
         Assert.Equal("IVA 16%", iva.Rows(0)("Nombre"))
         Assert.Equal(16.0, CDbl(iva.Rows(0)("Valor")))
         Assert.Equal(True, iva.Rows(0)("Predefinido"))
+        ' The sales subaccount that a new invoice's lines need.
+        Dim ventas = Consulta("GestServicios", "SELECT Codigo, Nombre, Subcuenta FROM SubcuentasVentas")
+        Assert.Equal({"1", "VENTAS", "700000000"}, ventas.Rows.Cast(Of DataRow).Single().ItemArray.Select(Function(c) CStr(c)))
 
         ' The menu entry frmPrincipal.CargarMenu shows to a user granted permission 3 (CLIENTES).
         Dim menu = Consulta("GestServicios", "SELECT DISTINCT GruposMenu.Texto AS Grupo, Menu.Texto, Menu.Formulario, Menu.Dialogo FROM GruposMenu INNER JOIN Menu ON GruposMenu.IDGrupo = Menu.IDGrupo INNER JOIN PermisosMenu ON Menu.ID = PermisosMenu.IDMenu WHERE PermisosMenu.Permiso IN ('3')")
@@ -86,6 +89,7 @@ Public Class InstalacionTests
                 If celda <> "" Then Ejecuta(celda)
             Next
             Assert.Equal(1, Consulta("GestServicios", "SELECT Serie FROM SeriesFacturas").Rows.Count)
+            Assert.Equal(1, Consulta("GestServicios", "SELECT Codigo FROM SubcuentasVentas").Rows.Count)
         Finally
             InstallUtil("/u")
         End Try

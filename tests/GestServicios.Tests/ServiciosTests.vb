@@ -719,8 +719,6 @@ Public Class ServiciosTests
             Ejecuta("INSERT INTO DetalleReparacion2 (NConcepto, NReparacion, Cantidad, Dto, Facturar, Importe, Operario, Precio, Referencia, TipoHora) VALUES (0, '" & Numero & "', 2, 0, 1, 60, 'MANO DE OBRA', 30, '0001', 0)")
         Next
         Ejecuta("DELETE FROM Albaranes; DELETE FROM DetalleAlbaran; DELETE FROM DetalleAlbaran2; DELETE FROM Facturas; DELETE FROM DetalleFactura")
-        ' The invoice's lines take the first sales account.
-        Ejecuta("DELETE FROM SubcuentasVentas; INSERT INTO SubcuentasVentas (Codigo, Nombre, Subcuenta) VALUES ('1', 'VENTAS', '70000000')")
         ConVentanaPrincipal()
         Dim f As New frmReparaciones
         ModuloComun.Principal.AbrirForm(f, "Reparaciones")
@@ -757,6 +755,8 @@ Public Class ServiciosTests
         Dim NFactura = CStr(Consulta("SELECT NFactura FROM Reparaciones WHERE NReparacion='A260002'").Rows(0)(0))
         Assert.Equal(NFactura, Consulta("SELECT NFactura FROM Facturas").Rows(0)(0))
         Assert.Contains("MARTILLO", Consulta("SELECT Concepto FROM DetalleFactura").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
+        ' The invoice's lines take the first sales account: the database's starting one.
+        Assert.Equal("1", CStr(Consulta("SELECT NCuenta FROM DetalleFactura WHERE Concepto='MARTILLO'").Rows(0)(0)))
     End Sub
 
     ''' <summary>Job 92: from a service call (Ver of frmAvisos), Albaranes internos ▸ Nuevo opens a delivery note

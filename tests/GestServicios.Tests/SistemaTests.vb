@@ -324,8 +324,10 @@ Public Class SistemaTests
             Assert.Equal({"01", "02"}, Consulta("SELECT NEmpresa FROM Empresas ORDER BY NEmpresa").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))).ToArray())
             Assert.Equal("01", Empresa)
             Assert.Equal("GestServicios01", BaseConectada)
-            ' The new database has the tables of ActuBD.sql, and no rows of the master company.
+            ' The new database has the tables of ActuBD.sql, and no rows of the master company; only the starting sales
+            ' subaccount that its invoices need.
             Assert.Empty(Consulta("SELECT NCliente FROM Clientes", "GestServicios01").Rows)
+            Assert.Equal("VENTAS", Consulta("SELECT Nombre FROM SubcuentasVentas WHERE Codigo='1'", "GestServicios01").Rows.Cast(Of DataRow).Single()(0))
 
             Usuario(GetType(dlgEmpresas)) = Sub(f)
                                                 ' The active company can't be deleted.

@@ -58,7 +58,8 @@ Public Class VentasTests
         Assert.DoesNotContain(Mensajes, Function(m) m.StartsWith("Error"))
     End Sub
 
-    ''' <summary>A tax type, two customers, two articles, the series, a sales subaccount, the company and its bank.</summary>
+    ''' <summary>A tax type, two customers, two articles, the series, the company and its bank (the sales subaccount is
+    ''' ActuBD.sql's starting row).</summary>
     Private Sub Sembrar()
         Ejecuta("INSERT INTO TiposIVA (NIVA, Nombre, Valor, ValorRecargo, Predefinido, Ventas) VALUES ('01', 'IVA 21%', 21, 0, 1, 1)")
         Ejecuta("INSERT INTO Clientes (NCliente, Nombre, NIF, Direccion, CPostal, Poblacion, Provincia, NIVA) VALUES ('000001', 'BAR PEPE', '12345678Z', 'C/ Mayor 1', '28001', 'Madrid', 'Madrid', '01')")
@@ -67,7 +68,6 @@ Public Class VentasTests
         Ejecuta("INSERT INTO SeriesAlbaranes (Serie) VALUES ('A')")
         Ejecuta("INSERT INTO SeriesFacturas (Serie) VALUES ('A')")
         Ejecuta("INSERT INTO SeriesPedidos (Serie) VALUES ('A')")
-        Ejecuta("INSERT INTO SubcuentasVentas (Codigo, Nombre, Subcuenta) VALUES ('1', 'VENTAS', '70000000')")
         ' A customer who pays by bank receipts at 30 and 60 days, with a bank account; the company and its bank.
         Ejecuta("INSERT INTO FormasPago (CPago, Descripcion, Dias, Tipo, Clase) VALUES ('R3060', 'RECIBO 30-60', '30,60', 2, 2)")
         Ejecuta("INSERT INTO Clientes (NCliente, Nombre, NIF, Direccion, CPostal, Poblacion, Provincia, NIVA, FPago, CPago) VALUES ('000002', 'TALLERES SUR SL', 'B12345678', 'C/ Sol 2', '41001', 'Sevilla', 'Sevilla', '01', 1, 'R3060')")
@@ -636,6 +636,8 @@ Public Class VentasTests
         ' The note's lines, under its heading line.
         Assert.Equal(50.0, Valor("SELECT SUM(Importe) FROM DetalleFactura"), 2)
         Assert.StartsWith("ALBARAN N", CStr(Consulta("SELECT Concepto FROM DetalleFactura ORDER BY NConcepto").Rows(0)(0)))
+        ' The article's line takes the database's starting sales subaccount.
+        Assert.Equal("1", CStr(Consulta("SELECT NCuenta FROM DetalleFactura WHERE Referencia='MAR'").Rows(0)(0)))
     End Sub
 
     ''' <summary>Job 65: Asociar Factura joins a delivery note to an invoice of its customer picked in dlgAsociarFactura.</summary>
