@@ -58,7 +58,8 @@ Public Class VentasTests
         Assert.DoesNotContain(Mensajes, Function(m) m.StartsWith("Error"))
     End Sub
 
-    ''' <summary>A tax type, two customers, two articles, the series, a sales subaccount, the company and its bank.</summary>
+    ''' <summary>A tax type, two customers, two articles, the series, the company and its bank (the sales subaccount is
+    ''' ActuBD.sql's starting row).</summary>
     Private Sub Sembrar()
         Ejecuta("INSERT INTO TiposIVA (NIVA, Nombre, Valor, ValorRecargo, Predefinido, Ventas) VALUES ('01', 'IVA 21%', 21, 0, 1, 1)")
         Ejecuta("INSERT INTO Clientes (NCliente, Nombre, NIF, Direccion, CPostal, Poblacion, Provincia, NIVA) VALUES ('000001', 'BAR PEPE', '12345678Z', 'C/ Mayor 1', '28001', 'Madrid', 'Madrid', '01')")
@@ -67,7 +68,6 @@ Public Class VentasTests
         Ejecuta("INSERT INTO SeriesAlbaranes (Serie) VALUES ('A')")
         Ejecuta("INSERT INTO SeriesFacturas (Serie) VALUES ('A')")
         Ejecuta("INSERT INTO SeriesPedidos (Serie) VALUES ('A')")
-        Ejecuta("INSERT INTO SubcuentasVentas (Codigo, Nombre, Subcuenta) VALUES ('1', 'VENTAS', '70000000')")
         ' A customer who pays by bank receipts at 30 and 60 days, with a bank account; the company and its bank.
         Ejecuta("INSERT INTO FormasPago (CPago, Descripcion, Dias, Tipo, Clase) VALUES ('R3060', 'RECIBO 30-60', '30,60', 2, 2)")
         Ejecuta("INSERT INTO Clientes (NCliente, Nombre, NIF, Direccion, CPostal, Poblacion, Provincia, NIVA, FPago, CPago) VALUES ('000002', 'TALLERES SUR SL', 'B12345678', 'C/ Sol 2', '41001', 'Sevilla', 'Sevilla', '01', 1, 'R3060')")
@@ -636,6 +636,8 @@ Public Class VentasTests
         ' The note's lines, under its heading line.
         Assert.Equal(50.0, Valor("SELECT SUM(Importe) FROM DetalleFactura"), 2)
         Assert.StartsWith("ALBARAN N", CStr(Consulta("SELECT Concepto FROM DetalleFactura ORDER BY NConcepto").Rows(0)(0)))
+        ' The article's line takes the database's starting sales subaccount.
+        Assert.Equal("1", CStr(Consulta("SELECT NCuenta FROM DetalleFactura WHERE Referencia='MAR'").Rows(0)(0)))
     End Sub
 
     ''' <summary>Job 65: Asociar Factura joins a delivery note to an invoice of its customer picked in dlgAsociarFactura.</summary>
@@ -1032,14 +1034,15 @@ Public Class VentasTests
             VerInforme()
             Boton(s, "btnImprimir")
 
-            ' The month's sales by customer (Ventas Mensuales Clientes) and the year's summary by month, printed.
+            ' The month's sales by customer (Ventas Mensuales Clientes) and the year's summary by month, printed, with the
+            ' month and year the tab starts at (today's): the invoice is dated today while they are filtered.
             AlFrente(Ctl(Of Button)(s, "btnFiltrar5"))
-            Ctl(Of NumericUpDown)(s, "udAño2").Value = 2026
-            Ctl(Of NumericUpDown)(s, "udMes2").Value = 3
+            Ejecuta("UPDATE Facturas SET Fecha='" & Format(Today, "dd/MM/yyyy") & "'")
             Pulsar(s, "btnFiltrar5")
+            Ejecuta("UPDATE Facturas SET Fecha='04/03/2026'")
             Dim Filas = Function(Lista As String) Ctl(Of ListView)(s, Lista).Items.Cast(Of ListViewItem).Select(Function(i) String.Join(" | ", i.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(c) c.Text))).ToArray
             Assert.Equal({"TALLERES SUR SL | 24,05 | 5,05 | 29,10"}, Filas("Tabla3"))
-            Assert.Equal({"MARZO | 24,05 | 5,05 | 29,10"}, Filas("TablaResumen2"))
+            Assert.Equal({UCase(MonthName(Today.Month)) & " | 24,05 | 5,05 | 29,10"}, Filas("TablaResumen2"))
             VerInforme()
             Pulsar(s, "Button3")
 
@@ -1063,7 +1066,7 @@ Public Class VentasTests
         Assert.Contains("Facturación de Artículos", Informes(0))
         Assert.Contains("1 | MAR | MARTILLO | 2,00 | 20,00", Informes(0))
         Assert.Contains("Resumen Ventas Mensuales Clientes", Informes(1))
-        Assert.Contains("MARZO | 0 | 29,1 | 24,05 | 5,05", Informes(1))
+        Assert.Contains(UCase(MonthName(Today.Month)) & " | 0 | 29,1 | 24,05 | 5,05", Informes(1))
     End Sub
 
     ''' <summary>Job 75: the day's TPV tickets imported as an invoice (Importar Ventas TPV): a ticket of two hammers becomes
