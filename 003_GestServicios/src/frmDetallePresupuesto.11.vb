@@ -113,6 +113,9 @@ Partial Public Class frmDetallePresupuesto
         Next
       Next
       CargaComboPartidas(lbCodigo.Text)
+      CalcularTotalMateriales()
+      CalcularTotalOperarios()
+      CalculaResumen()
     End Sub
 
     Private Sub btnModificarDatos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnModificarDatos.Click
@@ -149,6 +152,8 @@ Partial Public Class frmDetallePresupuesto
       Next
       HabilitarDatosPartida(False)
       MuestraDatosPartida(NPar)
+      CalcularTotalMateriales()
+      CalcularTotalOperarios()
       CalculaResumen()
     End Sub
 

@@ -237,7 +237,7 @@ Public Class VentasTests
 
     ''' <summary>Job 60: a quote with a part (Agregar Partida, dlgAgregarPartida) whose material line is typed after
     ''' Modificar Datos and kept with Guardar Datos, and a predefined clause picked from the clauses' menu: all saved with
-    ''' the quote.</summary>
+    ''' the quote, whose totals take in the part.</summary>
     <Fact>
     Public Sub PresupuestoConPartidaYClausula()
         Ejecuta("DELETE FROM ClausulasPredefinidas; DELETE FROM DetallePartidaPresupuesto")
@@ -257,6 +257,18 @@ Public Class VentasTests
             Escribir(dg, 0, "cCantidadMaterial2", "3")
             Escribir(dg, 0, "cReferenciaMaterial2", "MAR")
             Pulsar(p, "btnGuardarDatos")
+            ' A second part with a line of its own, removed again: the quote's totals count the parts it keeps.
+            Responder(Of dlgAgregarPartida)(Sub(d)
+                                                Ctl(Of TextBox)(d, "txtTitulo").Text = "COCINA"
+                                                Pulsar(d, "Button1")
+                                            End Sub)
+            Pulsar(p, "btnAgregarPartida")
+            Pulsar(p, "btnModificarDatos")
+            Escribir(dg, 0, "cCantidadMaterial2", "1")
+            Escribir(dg, 0, "cReferenciaMaterial2", "TEN")
+            Pulsar(p, "btnGuardarDatos")
+            Contestar(DialogResult.Yes)
+            Pulsar(p, "btnEliminarPartida")
 
             Dim Clausulas = Ctl(Of DataGridView)(p, "dgClausulas")
             AlFrente(Clausulas)
@@ -267,6 +279,7 @@ Public Class VentasTests
             Boton(p, "btnGuardar")
         End Using
         Assert.Equal({"01", "BAÑO", "30"}, Consulta("SELECT NPartida, Titulo, Total FROM PartidasPresupuesto").Rows(0).ItemArray.Select(Function(c) CStr(c)).ToArray)
+        Assert.Equal({"30", "30"}, Consulta("SELECT BaseImponible, Total FROM Presupuestos").Rows(0).ItemArray.Select(Function(c) CStr(c)).ToArray)
         Assert.Equal({"01", "3", "MAR", "MARTILLO", "30"}, Consulta("SELECT NPartida, Cantidad, Referencia, Concepto, Importe FROM DetallePartidaPresupuesto").Rows(0).ItemArray.Select(Function(c) CStr(c)).ToArray)
         Assert.Equal("Validez de la oferta: 30 dias", Consulta("SELECT Clausula FROM ClausulasPresupuesto").Rows(0)(0))
     End Sub
