@@ -183,6 +183,8 @@ Partial Public Class frmDetalleAlbaran
         'Las fórmulas las calculo directamente el DataGridView
         Valoracion()
         Validar()
+        CalcularTotalMaterialesNeto()
+        CalcularTotalMateriales()
 
     End Sub
 

@@ -305,6 +305,7 @@ Partial Public Class frmDetalleAlbaranEntrada
             Bloqueo = False
         End If
         dgConceptos.AllowUserToAddRows = True
+        CalcularTotalMateriales()
         Habilitar(True)
         Bloquear(True)
 

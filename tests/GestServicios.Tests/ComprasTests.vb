@@ -119,6 +119,8 @@ Public Class ComprasTests
         Seleccionar(Lista)
         Herramienta(Lista, "TodoToolStripMenuItem")
         Dim Albaran = Abierta(Of frmDetalleAlbaranEntrada)()
+        ' The order's lines with their total: 10 hammers at 4, 4 pliers at 2,50.
+        Assert.Equal("50,00", Ctl(Of Label)(Albaran, "lbTotalMateriales").Text)
         Ctl(Of TextBox)(Albaran, "txtAlbaranProveedor").Text = "AP-1"
         Herramienta(Albaran, "btnGuardar")
         Return Albaran

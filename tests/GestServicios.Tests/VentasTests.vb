@@ -155,9 +155,9 @@ Public Class VentasTests
         If f.Controls.Find("cbTipoIVA", True).Length > 0 Then Ctl(Of ComboBox)(f, "cbTipoIVA").Text = "IVA 21%"
     End Sub
 
-    ''' <summary>A saved customer order of two hammers.</summary>
+    ''' <summary>A saved customer order of two hammers, valued at sale prices.</summary>
     Private Sub PedidoGuardado()
-        Ejecuta("INSERT INTO Pedidos (NPedido, Fecha, NCliente, Cliente, Valorado, Estado, BaseImponible) VALUES ('10001', '02/03/2026', '000001', 'BAR PEPE', 1, 'PENDIENTE', 20)")
+        Ejecuta("INSERT INTO Pedidos (NPedido, Fecha, NCliente, Cliente, Valorado, ValoradoPVP, Estado, BaseImponible) VALUES ('10001', '02/03/2026', '000001', 'BAR PEPE', 1, 1, 'PENDIENTE', 20)")
         Ejecuta("INSERT INTO DetallePedido (NPedido, NConcepto, NArticulo, Cantidad, CantidadServida, Referencia, Concepto, Dto, Precio, Importe) VALUES ('10001', 0, '1', 2, 0, 'MAR', 'MARTILLO', 0, 10, 20)")
     End Sub
 
@@ -399,8 +399,8 @@ Public Class VentasTests
         Assert.Contains("Cable de red | 10 | 1,5 | 4,05", Informes(0))
     End Sub
 
-    ''' <summary>Job 63: Albaranar makes a delivery note of the order's lines; saving it serves the order, deleting it
-    ''' (job 65) undoes that.</summary>
+    ''' <summary>Job 63: Albaranar makes a delivery note of the order's lines and totals; saving it serves the order,
+    ''' deleting it (job 65) undoes that.</summary>
     <Fact>
     Public Sub PedidoAlbaranado()
         PedidoGuardado()
@@ -419,6 +419,7 @@ Public Class VentasTests
         Assert.Equal("10001", lineas.Rows(1)("NPedido"))
         Assert.Equal(20.0, CDbl(lineas.Rows(1)("Importe")), 2)
         Assert.Equal("SERVIDO", Consulta("SELECT Estado FROM Pedidos").Rows(0)(0))
+        Assert.Equal({"20", "24,2"}, Consulta("SELECT BaseImponible, Total FROM Albaranes").Rows(0).ItemArray.Select(Function(c) CStr(c)).ToArray)
         Assert.Equal(8.0, Valor("SELECT Stock FROM Articulos WHERE NArticulo=1"))
 
         ' Deleted in the list of delivery notes, the order is pending again and the hammers back in stock.
