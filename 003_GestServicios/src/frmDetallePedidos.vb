@@ -8,8 +8,9 @@ Partial Public Class frmDetallePedido
 
 
     ''' <summary>
-    ''' El pedido guardado en el informe PedidoCli, o PedidoCliSinValorar si no es valorado: en
-    ''' frmImprimir con Previsualizar, si no en la impresora general.
+    ''' El pedido guardado en el informe PedidoCli, o PedidoCliSinValorar (sin precios ni importes) si
+    ''' no es valorado o se ocultan sus importes: en frmImprimir con Previsualizar, si no en la
+    ''' impresora general.
     ''' </summary>
     Private Sub Imprimir(ByVal Previsualizar As Boolean)
         Dim NumPedido As String = cbSerie.Text & lbNPedido.Text
@@ -17,18 +18,19 @@ Partial Public Class frmDetallePedido
         Dim Cabecera As Object() = CabeceraEmpresaInforme()
         Imp.Cabecera.AddCabeceraRow(Cabecera(0), Cabecera(1), Cabecera(2))
 
-        Dim Pedido As DataTable = ConsultaSQLParametros("SELECT Pedidos.NPedido, Pedidos.Fecha, Pedidos.Cliente AS Proveedor, Pedidos.Valorado, " & _
+        Dim Pedido As DataTable = ConsultaSQLParametros("SELECT Pedidos.NPedido, Pedidos.Fecha, Pedidos.Cliente AS Proveedor, Pedidos.Valorado, Pedidos.OcultarImporte, " & _
             "CASE WHEN Pedidos.ImprimirObservaciones=1 THEN Pedidos.Observaciones ELSE '' END AS Observaciones, " & _
             "Clientes.Direccion AS Domicilio, Clientes.Telefono, Clientes.Fax, Clientes.EMail FROM Pedidos LEFT OUTER JOIN Clientes ON Clientes.NCliente=Pedidos.NCliente WHERE Pedidos.NPedido=@p0", NumPedido)
         CargarTablaInforme(Imp.Pedido, Pedido)
         For Each Fila As DataRow In Imp.Pedido.Rows
             Fila("Operario") = OperarioActual
         Next
-        CargarTablaInforme(Imp.DetallePedido, ConsultaSQLParametros("SELECT Cantidad AS Pedida, CantidadServida AS Recibida, Referencia, Concepto AS Descripcion, Dto AS Descuento, Precio, Importe, NConcepto AS Linea " & _
+        Dim Valorado As Boolean = Pedido.Rows.Count > 0 AndAlso ExtraeCampo(Pedido.Rows(0)("Valorado"), False) AndAlso Not ExtraeCampo(Pedido.Rows(0)("OcultarImporte"), False)
+        CargarTablaInforme(Imp.DetallePedido, ConsultaSQLParametros("SELECT Cantidad AS Pedida, CantidadServida AS Recibida, Referencia, Concepto AS Descripcion, " & IIf(Valorado, "Dto AS Descuento, Precio, Importe, ", "") & "NConcepto AS Linea " & _
             "FROM DetallePedido WHERE NPedido=@p0 ORDER BY NConcepto", NumPedido))
 
         Dim Informe As ReportDocument
-        If Pedido.Rows.Count > 0 AndAlso ExtraeCampo(Pedido.Rows(0)("Valorado"), False) Then
+        If Valorado Then
             Informe = New PedidoCli
         Else
             Informe = New PedidoCliSinValorar

@@ -378,7 +378,8 @@ Public Class VentasTests
         Assert.Empty(Mensajes)
     End Sub
 
-    ''' <summary>Job 64: an order with two lines is saved PENDIENTE with its lines, and its preview shows them.</summary>
+    ''' <summary>Job 64: an order with two lines is saved PENDIENTE with its lines, and its preview shows them, with their
+    ''' prices and amounts only once "Ocultar importe al imprimir" is unticked.</summary>
     <Fact>
     Public Sub PedidoConDosLineasYSuVistaPrevia()
         Using p As New frmDetallePedido
@@ -389,14 +390,22 @@ Public Class VentasTests
             Boton(p, "btnGuardar")
             VerInforme()
             Boton(p, "btnPrevisualizar")
+            ' A new order hides its amounts in print ("Ocultar importe al imprimir"); unticked, they are shown.
+            Boton(p, "btnModificar")
+            Ctl(Of CheckBox)(p, "chOcultarImporte").Checked = False
+            Contestar(DialogResult.Yes)
+            Boton(p, "btnGuardar")
+            VerInforme()
+            Boton(p, "btnPrevisualizar")
         End Using
         Dim cab = Consulta("SELECT NPedido, Estado, BaseImponible FROM Pedidos")
         Assert.Equal("PENDIENTE", cab.Rows(0)("Estado"))
         Assert.Equal(24.05, CDbl(cab.Rows(0)("BaseImponible")), 2)
         Assert.Equal(2, Consulta("SELECT * FROM DetallePedido").Rows.Count)
-        Assert.Contains("PedidoCli", Informes(0))
-        Assert.Contains("MAR | MARTILLO", Informes(0))
-        Assert.Contains("Cable de red | 10 | 1,5 | 4,05", Informes(0))
+        Assert.Contains("PedidoCliSinValorar", Informes(0))
+        Assert.Contains("3 | 0 |  | Cable de red |  |  |  | 1", Informes(0))
+        Assert.Contains("MAR | MARTILLO", Informes(1))
+        Assert.Contains("Cable de red | 10 | 1,5 | 4,05", Informes(1))
     End Sub
 
     ''' <summary>Job 63: Albaranar makes a delivery note of the order's lines and totals; saving it serves the order,
