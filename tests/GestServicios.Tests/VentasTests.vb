@@ -155,9 +155,9 @@ Public Class VentasTests
         If f.Controls.Find("cbTipoIVA", True).Length > 0 Then Ctl(Of ComboBox)(f, "cbTipoIVA").Text = "IVA 21%"
     End Sub
 
-    ''' <summary>A saved customer order of two hammers.</summary>
+    ''' <summary>A saved customer order of two hammers, valued at sale prices.</summary>
     Private Sub PedidoGuardado()
-        Ejecuta("INSERT INTO Pedidos (NPedido, Fecha, NCliente, Cliente, Valorado, Estado, BaseImponible) VALUES ('10001', '02/03/2026', '000001', 'BAR PEPE', 1, 'PENDIENTE', 20)")
+        Ejecuta("INSERT INTO Pedidos (NPedido, Fecha, NCliente, Cliente, Valorado, ValoradoPVP, Estado, BaseImponible) VALUES ('10001', '02/03/2026', '000001', 'BAR PEPE', 1, 1, 'PENDIENTE', 20)")
         Ejecuta("INSERT INTO DetallePedido (NPedido, NConcepto, NArticulo, Cantidad, CantidadServida, Referencia, Concepto, Dto, Precio, Importe) VALUES ('10001', 0, '1', 2, 0, 'MAR', 'MARTILLO', 0, 10, 20)")
     End Sub
 
@@ -237,7 +237,7 @@ Public Class VentasTests
 
     ''' <summary>Job 60: a quote with a part (Agregar Partida, dlgAgregarPartida) whose material line is typed after
     ''' Modificar Datos and kept with Guardar Datos, and a predefined clause picked from the clauses' menu: all saved with
-    ''' the quote.</summary>
+    ''' the quote, whose totals take in the part.</summary>
     <Fact>
     Public Sub PresupuestoConPartidaYClausula()
         Ejecuta("DELETE FROM ClausulasPredefinidas; DELETE FROM DetallePartidaPresupuesto")
@@ -257,6 +257,18 @@ Public Class VentasTests
             Escribir(dg, 0, "cCantidadMaterial2", "3")
             Escribir(dg, 0, "cReferenciaMaterial2", "MAR")
             Pulsar(p, "btnGuardarDatos")
+            ' A second part with a line of its own, removed again: the quote's totals count the parts it keeps.
+            Responder(Of dlgAgregarPartida)(Sub(d)
+                                                Ctl(Of TextBox)(d, "txtTitulo").Text = "COCINA"
+                                                Pulsar(d, "Button1")
+                                            End Sub)
+            Pulsar(p, "btnAgregarPartida")
+            Pulsar(p, "btnModificarDatos")
+            Escribir(dg, 0, "cCantidadMaterial2", "1")
+            Escribir(dg, 0, "cReferenciaMaterial2", "TEN")
+            Pulsar(p, "btnGuardarDatos")
+            Contestar(DialogResult.Yes)
+            Pulsar(p, "btnEliminarPartida")
 
             Dim Clausulas = Ctl(Of DataGridView)(p, "dgClausulas")
             AlFrente(Clausulas)
@@ -267,6 +279,7 @@ Public Class VentasTests
             Boton(p, "btnGuardar")
         End Using
         Assert.Equal({"01", "BAÑO", "30"}, Consulta("SELECT NPartida, Titulo, Total FROM PartidasPresupuesto").Rows(0).ItemArray.Select(Function(c) CStr(c)).ToArray)
+        Assert.Equal({"30", "30"}, Consulta("SELECT BaseImponible, Total FROM Presupuestos").Rows(0).ItemArray.Select(Function(c) CStr(c)).ToArray)
         Assert.Equal({"01", "3", "MAR", "MARTILLO", "30"}, Consulta("SELECT NPartida, Cantidad, Referencia, Concepto, Importe FROM DetallePartidaPresupuesto").Rows(0).ItemArray.Select(Function(c) CStr(c)).ToArray)
         Assert.Equal("Validez de la oferta: 30 dias", Consulta("SELECT Clausula FROM ClausulasPresupuesto").Rows(0)(0))
     End Sub
@@ -365,7 +378,8 @@ Public Class VentasTests
         Assert.Empty(Mensajes)
     End Sub
 
-    ''' <summary>Job 64: an order with two lines is saved PENDIENTE with its lines, and its preview shows them.</summary>
+    ''' <summary>Job 64: an order with two lines is saved PENDIENTE with its lines, and its preview shows them, with their
+    ''' prices and amounts only once "Ocultar importe al imprimir" is unticked.</summary>
     <Fact>
     Public Sub PedidoConDosLineasYSuVistaPrevia()
         Using p As New frmDetallePedido
@@ -376,18 +390,26 @@ Public Class VentasTests
             Boton(p, "btnGuardar")
             VerInforme()
             Boton(p, "btnPrevisualizar")
+            ' A new order hides its amounts in print ("Ocultar importe al imprimir"); unticked, they are shown.
+            Boton(p, "btnModificar")
+            Ctl(Of CheckBox)(p, "chOcultarImporte").Checked = False
+            Contestar(DialogResult.Yes)
+            Boton(p, "btnGuardar")
+            VerInforme()
+            Boton(p, "btnPrevisualizar")
         End Using
         Dim cab = Consulta("SELECT NPedido, Estado, BaseImponible FROM Pedidos")
         Assert.Equal("PENDIENTE", cab.Rows(0)("Estado"))
         Assert.Equal(24.05, CDbl(cab.Rows(0)("BaseImponible")), 2)
         Assert.Equal(2, Consulta("SELECT * FROM DetallePedido").Rows.Count)
-        Assert.Contains("PedidoCli", Informes(0))
-        Assert.Contains("MAR | MARTILLO", Informes(0))
-        Assert.Contains("Cable de red | 10 | 1,5 | 4,05", Informes(0))
+        Assert.Contains("PedidoCliSinValorar", Informes(0))
+        Assert.Contains("3 | 0 |  | Cable de red |  |  |  | 1", Informes(0))
+        Assert.Contains("MAR | MARTILLO", Informes(1))
+        Assert.Contains("Cable de red | 10 | 1,5 | 4,05", Informes(1))
     End Sub
 
-    ''' <summary>Job 63: Albaranar makes a delivery note of the order's lines; saving it serves the order, deleting it
-    ''' (job 65) undoes that.</summary>
+    ''' <summary>Job 63: Albaranar makes a delivery note of the order's lines and totals; saving it serves the order,
+    ''' deleting it (job 65) undoes that.</summary>
     <Fact>
     Public Sub PedidoAlbaranado()
         PedidoGuardado()
@@ -406,6 +428,7 @@ Public Class VentasTests
         Assert.Equal("10001", lineas.Rows(1)("NPedido"))
         Assert.Equal(20.0, CDbl(lineas.Rows(1)("Importe")), 2)
         Assert.Equal("SERVIDO", Consulta("SELECT Estado FROM Pedidos").Rows(0)(0))
+        Assert.Equal({"20", "24,2"}, Consulta("SELECT BaseImponible, Total FROM Albaranes").Rows(0).ItemArray.Select(Function(c) CStr(c)).ToArray)
         Assert.Equal(8.0, Valor("SELECT Stock FROM Articulos WHERE NArticulo=1"))
 
         ' Deleted in the list of delivery notes, the order is pending again and the hammers back in stock.
