@@ -67,8 +67,8 @@ Public Class frmPrincipal
         sLocalPath = "GestServicios.exe"
 
         Dim sRemotePath As String = System.String.Join("/", d, l, sLocalPath)
-        Dim local As String = System.String.Join("\\", m, "GestServicios.upgrade.exe")
-        Dim eliminar As String = System.String.Join("\\", m, sLocalPath)
+        Dim local As String = Path.Combine(m, "GestServicios.upgrade.exe")
+        Dim eliminar As String = Path.Combine(m, sLocalPath)
 
         Try
             'con un try, por si falla poder responder en casos determinados

@@ -977,7 +977,7 @@ Public NotInheritable Class frmSplash
                         Dim AppDirectory As String = Windows.Forms.Application.StartupPath.ToString()
                         Dim appUpdate As String = "UPDATENORNELOR.exe"
 
-                        Dim path As String = String.Format("{0}\\{1}", AppDirectory, appUpdate)
+                        Dim path As String = IO.Path.Combine(AppDirectory, appUpdate)
 
                         If System.IO.File.Exists(path) Then
                             Dim processStartInfo As System.Diagnostics.ProcessStartInfo

@@ -375,7 +375,8 @@ Public Class SistemaTests
     Public Sub LaComprobacionDeVersionAnunciaUnaNueva()
         ' Job 10, which the full editions run at the start (the demo skips it, as the code says): version.txt from the
         ' update server, here served on this machine and reached through the machine's proxy setting. A newer
-        ' version is announced (the user says no), an older one is not, and a missing file is reported.
+        ' version is announced (the user says no), an older one is not, and a missing file is reported. Last, the user
+        ' says yes and the updater comes up.
         Dim ficheros As New Dictionary(Of String, String)
         Botones("Hay una actualización") = "No"
         If Environment.GetEnvironmentVariable("TEMP") Is Nothing Then Environment.SetEnvironmentVariable("TEMP", Path.GetTempPath())
@@ -394,7 +395,45 @@ Public Class SistemaTests
         Assert.Single(avisos)
         Assert.EndsWith(" a la 99.0.0.0 disponible!   ¿Actualizar ahora?", avisos(0))
         Assert.Contains(Mensajes, Function(m) m.StartsWith("Las actualizaciones de NORNELOR no están actualmente disponibles."))
+
+        ' Yes ends the program once it has started the updater from the program's folder: answered in a process of its
+        ' own, this assembly run as a program (Main below) from its folder, which holds UPDATENORNELOR.exe.
+        Dim carpeta = Path.GetDirectoryName(GetType(SistemaTests).Assembly.Location)
+        ' Its output is its own, so that the updater, which inherits it, does not hold the run's.
+        Using programa = Process.Start(New ProcessStartInfo("mono", "GestServicios.Tests.exe") With {.WorkingDirectory = carpeta, .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+            Assert.True(programa.WaitForExit(120000))
+        End Using
+        ' The updater (Installer: its window, until the user closes it) stays; started from another folder it dies at once.
+        Dim actualizador As Process = Nothing
+        Esperar(Function()
+                    actualizador = Process.GetProcesses().FirstOrDefault(Function(p) OrdenDe(p).Contains(Path.Combine(carpeta, "UPDATENORNELOR.exe") & vbNullChar))
+                    Return actualizador IsNot Nothing
+                End Function, 10)
+        Assert.NotNull(actualizador)
+        Threading.Thread.Sleep(3000)
+        Dim vivo = Not actualizador.HasExited
+        If vivo Then actualizador.Kill()
+        Assert.True(vivo, "el actualizador terminó")
     End Sub
+
+    ''' <summary>Run by LaComprobacionDeVersionAnunciaUnaNueva as a program: the check finds a newer version and the
+    ''' user says Yes (the default button).</summary>
+    Public Shared Sub Main()
+        ' Its timer answers the message boxes.
+        Dim prueba As New SistemaTests
+        Using proxy As New ServidorDePrueba(New Dictionary(Of String, String) From {{"www.actualizaciones.example/NORNELORUPD/version.txt", "99.0.0.0|Installer"}}), splash As New frmSplash
+            Invocar(splash, "ComprobarActualizaciones")
+        End Using
+    End Sub
+
+    ''' <summary>A process's command line, its arguments split by NUL (Linux), or "" once it has ended.</summary>
+    Private Shared Function OrdenDe(ByVal p As Process) As String
+        Try
+            Return File.ReadAllText("/proc/" & p.Id & "/cmdline")
+        Catch ex As IOException
+            Return ""
+        End Try
+    End Function
 
     <Fact>
     Public Sub SinElServidorDelDistribuidorElCatalogoNoSeActualizaYSeDesbloquea()

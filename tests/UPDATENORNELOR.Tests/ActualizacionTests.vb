@@ -5,10 +5,11 @@ Imports System.Text
 Imports System.Threading
 Imports Xunit
 
-''' <summary>Started by the updater as the new GestServicios.exe: leaves a mark in its folder.</summary>
+''' <summary>Started by the updater as the new GestServicios.exe: as that one needs its DLLs, it needs UPDATENORNELOR.exe
+''' beside it, found only in its own folder, and leaves there a mark naming the file it loaded.</summary>
 Public Module ArranqueFalso
     Public Sub Main()
-        File.WriteAllText(Path.Combine(Environment.CurrentDirectory, "arrancado.txt"), "arrancado")
+        File.WriteAllText(Path.Combine(Environment.CurrentDirectory, "arrancado.txt"), GetType(UPDATENORNELOR.frmPrincipal).Assembly.Location)
     End Sub
 End Module
 
@@ -114,7 +115,9 @@ Public Class ActualizacionTests
             Assert.Equal(nuevoExe, File.ReadAllBytes(Path.Combine(carpeta, "GestServicios.exe")))
             Assert.Equal(nuevoSql, File.ReadAllBytes(Path.Combine(carpeta, "ActuBD.sql")))
             Assert.False(File.Exists(Path.Combine(carpeta, "GestServicios.upgrade.exe")))
-            Assert.True(Esperar(Function() File.Exists(Path.Combine(carpeta, "arrancado.txt")), 30), "no arrancó el programa nuevo")
+            Dim marca = Path.Combine(carpeta, "arrancado.txt")
+            Assert.True(Esperar(Function() File.Exists(marca) AndAlso File.ReadAllText(marca) <> "", 30), "no arrancó el programa nuevo")
+            Assert.Equal(Path.Combine(carpeta, "UPDATENORNELOR.exe"), File.ReadAllText(marca))
         End Using
     End Sub
 
