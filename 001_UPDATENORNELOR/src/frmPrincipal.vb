@@ -99,8 +99,8 @@ Public Class frmPrincipal
                 bsLocalPath = "ActuBD.upgrade.sql"
 
                 bsRemotePath = System.String.Join("/", bd, bm, bl)
-                blocal = System.String.Join("\\", bdestino, bsLocalPath)
-                beliminar = System.String.Join("\\", bdestino, bl)
+                blocal = Path.Combine(bdestino, bsLocalPath)
+                beliminar = Path.Combine(bdestino, bl)
 
                 'Inicio la descarga normalmente
                 web.DownloadFile(bsRemotePath, blocal)
