@@ -15,7 +15,7 @@ Public Class dlgCorreo
     Private Cuentas As DataTable
 
     Private Sub dlgCorreo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Cuentas = ConsultaSQLParametros("SELECT Nombre, Servidor, Usuario, Password, Predefinido FROM CuentasCorreo WHERE NOperario=@p0 ORDER BY Indice", NOperarioActual)
+        Cuentas = ConsultaSQLParametros("SELECT Nombre, Servidor, Usuario, Password, Predefinido FROM CuentasCorreo WHERE NOperario=@p0 ORDER BY Indice", Format(CInt(NOperarioActual), "0000"))
         cbCuenta.Items.Clear()
         For Each Fila As DataRow In Cuentas.Rows
             cbCuenta.Items.Add(ExtraeCampo(Fila("Nombre"), ""))

@@ -196,7 +196,7 @@ Public Class MaestrosTests
     Public Sub SeguimientoYCorreoDelCliente()
         Ejecuta("DELETE FROM Clientes; DELETE FROM SeguimientoClientes; DELETE FROM AdjuntosSeguimientoClientes; DELETE FROM CuentasCorreo")
         Ejecuta("INSERT INTO Clientes (NCliente, Nombre, NIF) VALUES ('000008', 'BAR PEPE', '')")
-        Ejecuta("INSERT INTO CuentasCorreo (NOperario, Indice, Nombre, Servidor, Usuario, Password, Predefinido) VALUES ('1', 0, 'taller@example.com', '127.0.0.1', '', '', '1')")
+        Ejecuta("INSERT INTO CuentasCorreo (NOperario, Indice, Nombre, Servidor, Usuario, Password, Predefinido) VALUES ('0001', 0, 'taller@example.com', '127.0.0.1', '', '', '1')")
         Dim Correo As String = Nothing
         Using Smtp As New ServidorSmtp, f = AbrirClientes("000008")
             Pestaña(f, "Gest. Doc")
