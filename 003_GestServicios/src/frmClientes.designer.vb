@@ -2238,7 +2238,7 @@ Partial Class frmClientes
         Me.btnCargarGrupo.Name = "btnCargarGrupo"
         Me.btnCargarGrupo.Size = New System.Drawing.Size(110, 21)
         Me.btnCargarGrupo.TabIndex = 338
-        Me.btnCargarGrupo.Text = "Cargar grupo"
+        Me.btnCargarGrupo.Text = "Guardar en grupo"
         '
         'btnDescargarGrupo
         '
@@ -2247,7 +2247,7 @@ Partial Class frmClientes
         Me.btnDescargarGrupo.Name = "btnDescargarGrupo"
         Me.btnDescargarGrupo.Size = New System.Drawing.Size(130, 21)
         Me.btnDescargarGrupo.TabIndex = 339
-        Me.btnDescargarGrupo.Text = "Guardar en grupo"
+        Me.btnDescargarGrupo.Text = "Cargar grupo"
         '
         'TablaDescuentos
         '

@@ -119,7 +119,8 @@ Public Class MaestrosTests
     End Sub
 
     ''' <summary>Job 25: two family discounts (one refused first for its empty value) and an exception concept are
-    ''' saved with the customer; a discount group made in dlgGruposDescuentos is loaded with the customer's discounts.</summary>
+    ''' saved with the customer; they are saved in a discount group made in dlgGruposDescuentos with "Guardar en grupo",
+    ''' removed, and brought back from the group with "Cargar grupo" (the buttons found by their texts).</summary>
     <Fact>
     Public Sub DescuentosExcepcionesYGrupoDelCliente()
         Ejecuta("DELETE FROM Clientes; DELETE FROM DescuentosClientes; DELETE FROM ExcepcionesCliente; DELETE FROM GruposDescuentos; DELETE FROM DetalleGrupoDescuento; DELETE FROM Familias")
@@ -154,7 +155,13 @@ Public Class MaestrosTests
                                               End Sub)
             Pulsar(f, "btnGrupos")
             Ctl(Of ComboBox)(f, "cbGrupoDescuento").SelectedItem = "01 - TALLERES"
-            Pulsar(f, "btnCargarGrupo")
+            Dim Grupo = Ctl(Of GroupBox)(f, "GroupBox7").Controls.Cast(Of Control)
+            Pulsar(f, Grupo.First(Function(c) c.Text = "Guardar en grupo").Name)
+            For Each Fila As ListViewItem In Ctl(Of ListView)(f, "TablaDescuentos").Items
+                Fila.Selected = True
+            Next
+            Pulsar(f, "btnEliminarDto")
+            Pulsar(f, Grupo.First(Function(c) c.Text = "Cargar grupo").Name)
             Herramienta(f, "btnGuardar")
         End Using
         Assert.Contains("Debe establecer un valor para el descuento", Mensajes)
