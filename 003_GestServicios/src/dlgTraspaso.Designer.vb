@@ -22,6 +22,10 @@ Partial Class dlgTraspaso
         Me.components = New System.ComponentModel.Container()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
         Me.lbRuta = New System.Windows.Forms.Label()
+        Me.btnFamilia = New System.Windows.Forms.Button()
+        Me.lbFamilia = New System.Windows.Forms.Label()
+        Me.btnSubfamilia = New System.Windows.Forms.Button()
+        Me.lbSubfamilia = New System.Windows.Forms.Label()
         Me.btnGrupo = New System.Windows.Forms.Button()
         Me.lbGrupo = New System.Windows.Forms.Label()
         Me.Barra = New System.Windows.Forms.ProgressBar()
@@ -33,11 +37,15 @@ Partial Class dlgTraspaso
         'GroupBox1
         '
         Me.GroupBox1.Controls.Add(Me.lbRuta)
+        Me.GroupBox1.Controls.Add(Me.btnFamilia)
+        Me.GroupBox1.Controls.Add(Me.lbFamilia)
+        Me.GroupBox1.Controls.Add(Me.btnSubfamilia)
+        Me.GroupBox1.Controls.Add(Me.lbSubfamilia)
         Me.GroupBox1.Controls.Add(Me.btnGrupo)
         Me.GroupBox1.Controls.Add(Me.lbGrupo)
         Me.GroupBox1.Location = New System.Drawing.Point(9, 9)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(486, 80)
+        Me.GroupBox1.Size = New System.Drawing.Size(486, 142)
         Me.GroupBox1.TabIndex = 0
         Me.GroupBox1.TabStop = False
         Me.GroupBox1.Text = "Artículos del archivo de traspaso"
@@ -49,30 +57,60 @@ Partial Class dlgTraspaso
         Me.lbRuta.Size = New System.Drawing.Size(468, 18)
         Me.lbRuta.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         '
+        'btnFamilia
+        '
+        Me.btnFamilia.Location = New System.Drawing.Point(9, 44)
+        Me.btnFamilia.Name = "btnFamilia"
+        Me.btnFamilia.Size = New System.Drawing.Size(85, 25)
+        Me.btnFamilia.TabIndex = 0
+        Me.btnFamilia.Text = "Familia..."
+        '
+        'lbFamilia
+        '
+        Me.lbFamilia.Location = New System.Drawing.Point(100, 48)
+        Me.lbFamilia.Name = "lbFamilia"
+        Me.lbFamilia.Size = New System.Drawing.Size(377, 18)
+        Me.lbFamilia.Text = "<NINGUNA>"
+        '
+        'btnSubfamilia
+        '
+        Me.btnSubfamilia.Location = New System.Drawing.Point(9, 75)
+        Me.btnSubfamilia.Name = "btnSubfamilia"
+        Me.btnSubfamilia.Size = New System.Drawing.Size(85, 25)
+        Me.btnSubfamilia.TabIndex = 1
+        Me.btnSubfamilia.Text = "Subfamilia..."
+        '
+        'lbSubfamilia
+        '
+        Me.lbSubfamilia.Location = New System.Drawing.Point(100, 79)
+        Me.lbSubfamilia.Name = "lbSubfamilia"
+        Me.lbSubfamilia.Size = New System.Drawing.Size(377, 18)
+        Me.lbSubfamilia.Text = "<NINGUNA>"
+        '
         'btnGrupo
         '
-        Me.btnGrupo.Location = New System.Drawing.Point(9, 44)
+        Me.btnGrupo.Location = New System.Drawing.Point(9, 106)
         Me.btnGrupo.Name = "btnGrupo"
         Me.btnGrupo.Size = New System.Drawing.Size(85, 25)
-        Me.btnGrupo.TabIndex = 0
+        Me.btnGrupo.TabIndex = 2
         Me.btnGrupo.Text = "Grupo..."
         '
         'lbGrupo
         '
-        Me.lbGrupo.Location = New System.Drawing.Point(100, 48)
+        Me.lbGrupo.Location = New System.Drawing.Point(100, 110)
         Me.lbGrupo.Name = "lbGrupo"
         Me.lbGrupo.Size = New System.Drawing.Size(377, 18)
         Me.lbGrupo.Text = "<NINGUNO>"
         '
         'Barra
         '
-        Me.Barra.Location = New System.Drawing.Point(9, 94)
+        Me.Barra.Location = New System.Drawing.Point(9, 156)
         Me.Barra.Name = "Barra"
         Me.Barra.Size = New System.Drawing.Size(486, 12)
         '
         'btnAceptar
         '
-        Me.btnAceptar.Location = New System.Drawing.Point(410, 114)
+        Me.btnAceptar.Location = New System.Drawing.Point(410, 176)
         Me.btnAceptar.Name = "btnAceptar"
         Me.btnAceptar.Size = New System.Drawing.Size(85, 27)
         Me.btnAceptar.TabIndex = 1
@@ -80,7 +118,7 @@ Partial Class dlgTraspaso
         '
         'btnCancelar
         '
-        Me.btnCancelar.Location = New System.Drawing.Point(9, 114)
+        Me.btnCancelar.Location = New System.Drawing.Point(9, 176)
         Me.btnCancelar.Name = "btnCancelar"
         Me.btnCancelar.Size = New System.Drawing.Size(85, 27)
         Me.btnCancelar.TabIndex = 2
@@ -92,7 +130,7 @@ Partial Class dlgTraspaso
         Me.CancelButton = Me.btnCancelar
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(505, 150)
+        Me.ClientSize = New System.Drawing.Size(505, 212)
         Me.Controls.Add(Me.GroupBox1)
         Me.Controls.Add(Me.Barra)
         Me.Controls.Add(Me.btnAceptar)
@@ -111,6 +149,10 @@ Partial Class dlgTraspaso
     End Sub
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents lbRuta As System.Windows.Forms.Label
+    Friend WithEvents btnFamilia As System.Windows.Forms.Button
+    Friend WithEvents lbFamilia As System.Windows.Forms.Label
+    Friend WithEvents btnSubfamilia As System.Windows.Forms.Button
+    Friend WithEvents lbSubfamilia As System.Windows.Forms.Label
     Friend WithEvents btnGrupo As System.Windows.Forms.Button
     Friend WithEvents lbGrupo As System.Windows.Forms.Label
     Friend WithEvents Barra As System.Windows.Forms.ProgressBar

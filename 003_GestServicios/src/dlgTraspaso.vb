@@ -9,12 +9,45 @@ Public Class dlgTraspaso
 
     Private Sub dlgTraspaso_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         lbRuta.Text = RutaArchivoBaselec
+        lbFamilia.Tag = ""
+        lbSubfamilia.Tag = ""
         lbGrupo.Tag = ""
+    End Sub
+
+    Private Sub btnFamilia_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFamilia.Click
+        Dim buscador As New dlgBuscador
+        buscador.Owner = Me
+        buscador.TipoBuscador = 3
+        buscador.ShowDialog()
+        If buscador.Codigo <> "" Then
+            lbFamilia.Tag = buscador.Codigo
+            lbFamilia.Text = buscador.Codigo & " - " & buscador.Nombre
+            lbSubfamilia.Tag = ""
+            lbSubfamilia.Text = "<NINGUNA>"
+            lbGrupo.Tag = ""
+            lbGrupo.Text = "<NINGUNO>"
+        End If
+    End Sub
+
+    Private Sub btnSubfamilia_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubfamilia.Click
+        Dim buscador As New dlgBuscador
+        buscador.Owner = Me
+        buscador.NFamilia = lbFamilia.Tag
+        buscador.TipoBuscador = 4
+        buscador.ShowDialog()
+        If buscador.Codigo <> "" Then
+            lbSubfamilia.Tag = buscador.Codigo
+            lbSubfamilia.Text = buscador.Codigo & " - " & buscador.Nombre
+            lbGrupo.Tag = ""
+            lbGrupo.Text = "<NINGUNO>"
+        End If
     End Sub
 
     Private Sub btnGrupo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGrupo.Click
         Dim buscador As New dlgBuscador
         buscador.Owner = Me
+        buscador.NFamilia = lbFamilia.Tag
+        buscador.NSubfamilia = lbSubfamilia.Tag
         buscador.TipoBuscador = 5
         buscador.ShowDialog()
         If buscador.Codigo <> "" Then

@@ -974,12 +974,14 @@ Public Class ArticulosTests
 
     ''' <summary>Job 53: Baselec's catalogue (Agregar Artículos, shown with the ARTICULOS BASELEC permission): with no
     ''' catalogue file yet, dlgConfigTraspaso asks for it and its password and keeps them; then dlgTraspaso, asked to add
-    ''' with no group chosen, refuses. Reading the Access file itself needs the Jet provider, which Mono lacks.</summary>
+    ''' with no group chosen, refuses, and a group is chosen in the family and subfamily chosen first. Reading the Access
+    ''' file itself needs the Jet provider, which Mono lacks.</summary>
     <Fact>
     Public Sub CatalogoBaselecConfigurado()
         ModuloComun.DatosPermisos.Rows.Add("20", "ARTICULOS BASELEC", True)
         ModuloComun.RutaArchivoBaselec = ""
         Dim Catalogo = Path.Combine(Path.GetTempPath(), "baselec.mde")
+        Dim Grupo As String = Nothing
         Using f = AbrirArticulos()
             Responder(Of dlgConfigTraspaso)(Sub(c)
                                                 ' The file as the Examinar dialog leaves it chosen.
@@ -990,11 +992,21 @@ Public Class ArticulosTests
             Responder(Of dlgTraspaso)(Sub(t)
                                           Assert.Equal(Catalogo, Ctl(Of Label)(t, "lbRuta").Text)
                                           Pulsar(t, "btnAceptar")
+                                          For Each Eleccion In {"btnFamilia 01", "btnSubfamilia 0101", "btnGrupo 010102"}
+                                              Dim Codigo = Eleccion.Split(" "c)(1)
+                                              Responder(Of dlgBuscador)(Sub(b)
+                                                                            Ctl(Of ListView)(b, "Tabla").Items.Cast(Of ListViewItem).First(Function(i) i.Text = Codigo).Selected = True
+                                                                            Pulsar(b, "btnAceptar")
+                                                                        End Sub)
+                                              Pulsar(t, Eleccion.Split(" "c)(0))
+                                          Next
+                                          Grupo = Ctl(Of Label)(t, "lbGrupo").Text
                                           Pulsar(t, "btnCancelar")
                                       End Sub)
             Barra(f, "btnAgregarArticulos")
         End Using
         Assert.Equal({"Debe seleccionar el grupo de los artículos"}, Mensajes)
+        Assert.Equal("010102 - ELECTRICAS", Grupo)
         Assert.Equal({Catalogo, "clave"}, {ModuloComun.RutaArchivoBaselec, ModuloComun.ContraseñaBaselec})
         Dim Clave = If(Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\Quavoria Technology\GestServicios\Configuracion\RutaBaselec"), Microsoft.Win32.Registry.CurrentUser.OpenSubKey("SOFTWARE\Quavoria Technology\GestServicios\Configuracion\RutaBaselec"))
         Assert.Equal(Catalogo, Clave.GetValue("Ruta"))
