@@ -441,12 +441,14 @@ Public NotInheritable Class frmSplash
         End Try
 
         If Not llaveReg Is Nothing Then
+            sincroTPV = llaveReg.GetValue("SincroTPV", False)
             serverTPV = llaveReg.GetValue("ServidorTPV", "(local)")
             baseTPV = llaveReg.GetValue("baseTPV", DataBaseTPV)
             UsuarioTPV = llaveReg.GetValue("UsuarioTPV", "sa")
             ContraseñaTPV = llaveReg.GetValue("ContraseñaTPV", "1234")
         End If
         llaveReg.Close()
+        If Not sincroTPV Then Exit Sub
 
         Dim cadenaConexion2 As String
         cadenaConexion2 = "workstation id=" + serverTPV + ";packet size=4096" + ";data source=" + serverTPV + ";user id=" + UsuarioTPV + ";pwd=" + ContraseñaTPV + ";Connect Timeout=30" + ";initial catalog=" + baseTPV + ";"
@@ -803,10 +805,8 @@ Public NotInheritable Class frmSplash
             Me.txtLogin.Text = "demo"
         End If
 
-        'si esta activada la sincronizacion de tpv abrimos la conexion
-        If sincroTPV Then
-            ConexionSQLTPV()
-        End If
+        'si esta activada la sincronizacion de tpv (SincroTPV en el registro) abrimos la conexion
+        ConexionSQLTPV()
 
         NombreEmpresa = ObtenerNombreEmpresa()
         CargaConfiguracionMargenes()

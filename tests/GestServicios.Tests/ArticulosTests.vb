@@ -766,8 +766,8 @@ Public Class ArticulosTests
     End Sub
 
 
-    ''' <summary>Job 52: articles sent from frmArticulos (Enviar a TPV, shown when TPV sync is on) through
-    ''' dlgTipoEnvioTPV: first a range with no first article (refused), then all of them to the TPV's database
+    ''' <summary>Job 52: articles sent from frmArticulos (Enviar a TPV, shown when TPV sync is on in the registry)
+    ''' through dlgTipoEnvioTPV: first a range with no first article (refused), then all of them to the TPV's database
     ''' (dlgBarraProg), then two by number to an XML file.</summary>
     <Fact>
     Public Sub ArticulosEnviadosAlTPV()
@@ -778,12 +778,13 @@ Public Class ArticulosTests
         Ejecuta("CREATE TABLE CodigosBarras (CodArticulo nvarchar(50), CodigoBarras nvarchar(50))", "TPVArticulos")
         Ejecuta("CREATE TABLE Articulos (CodArticulo nvarchar(50), Nombre nvarchar(25), Descripcion nvarchar(255), CodigoFam nvarchar(50), Observaciones nvarchar(255), Coste float, PVP float, Beneficio float, Impuestos float, Precio float, Compuesto bit, LstCompuesto nvarchar(255), CodigoBarras nvarchar(50), CodigoMarca nvarchar(50), RefFab nvarchar(50), PVP1 float, PVP2 float, PVP3 float, PrecioActual float, Recargo float, ImpuestosR float, CosteR float, PedirCantidad bit, PedirPrecio bit, PedirDescripcion bit, Detalle nvarchar(255), GrupoTallas nvarchar(50), UsarTallas bit, ACocina bit, UsarEnvases bit, IAE nvarchar(50), RutaEtiq nvarchar(255), TipoEtiq nvarchar(50), PasarAWeb bit, FechaAlta datetime)", "TPVArticulos")
         DosArticulos()
-        ModuloComun.sincroTPV = True
+        SincronizarTPV("TPVArticulos")
         Dim Fichero = Path.Combine(Path.GetTempPath(), "articulos-tpv.xml")
         File.Delete(Fichero)
         Try
             Using f = AbrirArticulos()
                 Llamar(f, "CargarArticulo", "1")
+                Assert.True(CType(Campo(f, "btnEnviarTPV"), ToolStripItem).Available)
                 For Each Envio In {"rbIntervalo", "rbTodos", "rbArticulosSueltos"}
                     Dim Tipo = Envio
                     Responder(Of dlgTipoEnvioTPV)(Sub(d)
@@ -804,8 +805,8 @@ Public Class ArticulosTests
                 Next
             End Using
         Finally
-            ' Left on, it would send every later start of the program to the TPV's connection dialog.
-            ModuloComun.sincroTPV = False
+            ' Left on, every later start of the program would check the TPV's connection.
+            SincronizarTPV(Nothing)
         End Try
         Assert.Equal("Debe indicar un articulo inicial para poder exportarlos.", Mensajes(0))
         Assert.Contains("Importación finalizada correctamente", Mensajes)

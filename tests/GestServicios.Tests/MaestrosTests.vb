@@ -270,8 +270,8 @@ Public Class MaestrosTests
         End Sub
     End Class
 
-    ''' <summary>Job 30: the customer is copied to the point of sale's database (its Clientes table), by the last five
-    ''' digits of its code, after the user confirms.</summary>
+    ''' <summary>Job 30: with the TPV synchronization on in the registry, the customer is copied to the point of sale's
+    ''' database (its Clientes table), by the last five digits of its code, after the user confirms.</summary>
     <Fact>
     Public Sub ClienteEnviadoAlTPV()
         Ejecuta("DELETE FROM Clientes")
@@ -279,13 +279,16 @@ Public Class MaestrosTests
         Ejecuta("IF NOT EXISTS (SELECT name FROM master.dbo.sysdatabases WHERE name = 'MaestrosTPV') CREATE DATABASE MaestrosTPV", "master")
         Ejecuta("IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = 'Clientes') CREATE TABLE Clientes (NCliente nvarchar(50), Nombre nvarchar(255), Codigo nvarchar(50), Direccion nvarchar(255), CPostal nvarchar(50), CIF nvarchar(50), Poblacion nvarchar(255), Provincia nvarchar(255), Pais nvarchar(255), Telefono nvarchar(50), Fax nvarchar(50), EMail nvarchar(255), Web nvarchar(255), DireccionE nvarchar(255), PoblacionE nvarchar(255), ProvinciaE nvarchar(255), PaisE nvarchar(255), FPago int, CPago nvarchar(50), Entidad nvarchar(50), Oficina nvarchar(50), DC nvarchar(50), Cuenta nvarchar(50), ObsCliente nvarchar(255), Descuento float)", "MaestrosTPV")
         Ejecuta("DELETE FROM Clientes", "MaestrosTPV")
-        ModuloComun.sincroTPV = True
-        ModuloComun.ConexionTPV = New SqlClient.SqlConnection(Servidor & "initial catalog=MaestrosTPV;")
-        Using f = AbrirClientes("000009")
-            Contestar(DialogResult.Yes)
-            Herramienta(f, "btnEnviarTPV")
-        End Using
-        ModuloComun.sincroTPV = False
+        SincronizarTPV("MaestrosTPV")
+        Try
+            Using f = AbrirClientes("000009")
+                Assert.True(CType(ArticulosTests.Campo(f, "btnEnviarTPV"), ToolStripItem).Available)
+                Contestar(DialogResult.Yes)
+                Herramienta(f, "btnEnviarTPV")
+            End Using
+        Finally
+            SincronizarTPV(Nothing)
+        End Try
         Assert.Contains("Importación finalizada correctamente", Mensajes)
         Using Tpv As New SqlClient.SqlDataAdapter("SELECT NCliente, Nombre, CIF, Poblacion FROM Clientes", Servidor & "initial catalog=MaestrosTPV;")
             Dim Tabla As New DataTable

@@ -174,6 +174,24 @@ Public MustInherit Class PruebaDeVentanas
         Next
     End Function
 
+    ''' <summary>The TPV synchronization turned on with the TPV's database Base (off with Nothing) as a user does it, in
+    ''' the registry key where the program's start reads it (frmSplash.ConexionSQLTPV), then read as the start reads it.
+    ''' The key is named as the program names it: Mono keeps one copy a name, which the program's Close ends.</summary>
+    Protected Shared Sub SincronizarTPV(ByVal Base As String)
+        Using Clave = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("SOFTWARE\\Quavoria Technology\\GestServicios\\SQL")
+            If Base Is Nothing Then
+                Clave.DeleteValue("SincroTPV", False)
+            Else
+                Clave.SetValue("SincroTPV", 1)
+                Clave.SetValue("baseTPV", Base)
+            End If
+            Clave.Flush()
+        End Using
+        Using Inicio As New frmSplash
+            Llamar(Inicio, "ConexionSQLTPV")
+        End Using
+    End Sub
+
     ''' <summary>A private routine of a form (a toolbar's action, say), called as its handler does.</summary>
     Protected Shared Sub Llamar(ByVal f As Object, ByVal Metodo As String, ByVal ParamArray Argumentos() As Object)
         f.GetType.GetMethod(Metodo, Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, If(Argumentos.Length = 0, Nothing, Argumentos))

@@ -579,9 +579,9 @@ Public Class SistemaTests
 
     <Fact>
     Public Sub LaBaseDelTPVSincronizadoSePideSiNoSeAlcanza()
-        ' Job 23, the TPV's database: with the TPV synchronized, the start opens its connection window when the
-        ' database of the registry can't be reached, filled with what failed. The same data is refused again; the
-        ' right database is kept in the registry and is the TPV's from then on.
+        ' Job 23, the TPV's database: with the TPV synchronized (SincroTPV in the registry), the start opens its
+        ' connection window when the database of the registry can't be reached, filled with what failed. The same data
+        ' is refused again; the right database is kept in the registry and is the TPV's from then on.
         ' The key as the program names it, written at once: Mono keeps one copy a name, which the program's Close ends.
         Dim Clave = Function() Microsoft.Win32.Registry.LocalMachine.CreateSubKey("SOFTWARE\\Quavoria Technology\\GestServicios\\SQL")
         Dim antes As Dictionary(Of String, Object)
@@ -589,6 +589,7 @@ Public Class SistemaTests
             antes = .GetValueNames().ToDictionary(Function(n) n, Function(n) .GetValue(n))
             .SetValue("ServidorTPV", "(local)\QUAVORIA")
             .SetValue("baseTPV", "TPVTienda")
+            .SetValue("SincroTPV", 1)
             .Flush()
         End With
         Dim vistas As New List(Of String)
@@ -598,7 +599,6 @@ Public Class SistemaTests
                                                 Buscar(Of TextBox)(f, "txtBaseDatos").Text = "GestServicios"
                                                 Buscar(Of Button)(f, "btnAceptar").PerformClick()
                                             End Sub
-        sincroTPV = True
         Try
             Entrar()
             SinErrores()
@@ -610,7 +610,7 @@ Public Class SistemaTests
         Finally
             sincroTPV = False
             With Clave()
-                For Each nombre In {"ServidorTPV", "baseTPV", "UsuarioTPV", "ContraseñaTPV"}
+                For Each nombre In {"ServidorTPV", "baseTPV", "UsuarioTPV", "ContraseñaTPV", "SincroTPV"}
                     .DeleteValue(nombre, False)
                 Next
                 For Each valor In antes
