@@ -766,8 +766,8 @@ Public Class ArticulosTests
     End Sub
 
 
-    ''' <summary>Job 52: articles sent from frmArticulos (Enviar a TPV, shown when TPV sync is on) through
-    ''' dlgTipoEnvioTPV: first a range with no first article (refused), then all of them to the TPV's database
+    ''' <summary>Job 52: articles sent from frmArticulos (Enviar a TPV, shown when TPV sync is on in the registry)
+    ''' through dlgTipoEnvioTPV: first a range with no first article (refused), then all of them to the TPV's database
     ''' (dlgBarraProg), then two by number to an XML file.</summary>
     <Fact>
     Public Sub ArticulosEnviadosAlTPV()
@@ -778,12 +778,13 @@ Public Class ArticulosTests
         Ejecuta("CREATE TABLE CodigosBarras (CodArticulo nvarchar(50), CodigoBarras nvarchar(50))", "TPVArticulos")
         Ejecuta("CREATE TABLE Articulos (CodArticulo nvarchar(50), Nombre nvarchar(25), Descripcion nvarchar(255), CodigoFam nvarchar(50), Observaciones nvarchar(255), Coste float, PVP float, Beneficio float, Impuestos float, Precio float, Compuesto bit, LstCompuesto nvarchar(255), CodigoBarras nvarchar(50), CodigoMarca nvarchar(50), RefFab nvarchar(50), PVP1 float, PVP2 float, PVP3 float, PrecioActual float, Recargo float, ImpuestosR float, CosteR float, PedirCantidad bit, PedirPrecio bit, PedirDescripcion bit, Detalle nvarchar(255), GrupoTallas nvarchar(50), UsarTallas bit, ACocina bit, UsarEnvases bit, IAE nvarchar(50), RutaEtiq nvarchar(255), TipoEtiq nvarchar(50), PasarAWeb bit, FechaAlta datetime)", "TPVArticulos")
         DosArticulos()
-        ModuloComun.sincroTPV = True
+        SincronizarTPV("TPVArticulos")
         Dim Fichero = Path.Combine(Path.GetTempPath(), "articulos-tpv.xml")
         File.Delete(Fichero)
         Try
             Using f = AbrirArticulos()
                 Llamar(f, "CargarArticulo", "1")
+                Assert.True(CType(Campo(f, "btnEnviarTPV"), ToolStripItem).Available)
                 For Each Envio In {"rbIntervalo", "rbTodos", "rbArticulosSueltos"}
                     Dim Tipo = Envio
                     Responder(Of dlgTipoEnvioTPV)(Sub(d)
@@ -804,8 +805,8 @@ Public Class ArticulosTests
                 Next
             End Using
         Finally
-            ' Left on, it would send every later start of the program to the TPV's connection dialog.
-            ModuloComun.sincroTPV = False
+            ' Left on, every later start of the program would check the TPV's connection.
+            SincronizarTPV(Nothing)
         End Try
         Assert.Equal("Debe indicar un articulo inicial para poder exportarlos.", Mensajes(0))
         Assert.Contains("Importación finalizada correctamente", Mensajes)
@@ -974,12 +975,14 @@ Public Class ArticulosTests
 
     ''' <summary>Job 53: Baselec's catalogue (Agregar Artículos, shown with the ARTICULOS BASELEC permission): with no
     ''' catalogue file yet, dlgConfigTraspaso asks for it and its password and keeps them; then dlgTraspaso, asked to add
-    ''' with no group chosen, refuses. Reading the Access file itself needs the Jet provider, which Mono lacks.</summary>
+    ''' with no group chosen, refuses, and a group is chosen in the family and subfamily chosen first. Reading the Access
+    ''' file itself needs the Jet provider, which Mono lacks.</summary>
     <Fact>
     Public Sub CatalogoBaselecConfigurado()
         ModuloComun.DatosPermisos.Rows.Add("20", "ARTICULOS BASELEC", True)
         ModuloComun.RutaArchivoBaselec = ""
         Dim Catalogo = Path.Combine(Path.GetTempPath(), "baselec.mde")
+        Dim Grupo As String = Nothing
         Using f = AbrirArticulos()
             Responder(Of dlgConfigTraspaso)(Sub(c)
                                                 ' The file as the Examinar dialog leaves it chosen.
@@ -990,11 +993,21 @@ Public Class ArticulosTests
             Responder(Of dlgTraspaso)(Sub(t)
                                           Assert.Equal(Catalogo, Ctl(Of Label)(t, "lbRuta").Text)
                                           Pulsar(t, "btnAceptar")
+                                          For Each Eleccion In {"btnFamilia 01", "btnSubfamilia 0101", "btnGrupo 010102"}
+                                              Dim Codigo = Eleccion.Split(" "c)(1)
+                                              Responder(Of dlgBuscador)(Sub(b)
+                                                                            Ctl(Of ListView)(b, "Tabla").Items.Cast(Of ListViewItem).First(Function(i) i.Text = Codigo).Selected = True
+                                                                            Pulsar(b, "btnAceptar")
+                                                                        End Sub)
+                                              Pulsar(t, Eleccion.Split(" "c)(0))
+                                          Next
+                                          Grupo = Ctl(Of Label)(t, "lbGrupo").Text
                                           Pulsar(t, "btnCancelar")
                                       End Sub)
             Barra(f, "btnAgregarArticulos")
         End Using
         Assert.Equal({"Debe seleccionar el grupo de los artículos"}, Mensajes)
+        Assert.Equal("010102 - ELECTRICAS", Grupo)
         Assert.Equal({Catalogo, "clave"}, {ModuloComun.RutaArchivoBaselec, ModuloComun.ContraseñaBaselec})
         Dim Clave = If(Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\Quavoria Technology\GestServicios\Configuracion\RutaBaselec"), Microsoft.Win32.Registry.CurrentUser.OpenSubKey("SOFTWARE\Quavoria Technology\GestServicios\Configuracion\RutaBaselec"))
         Assert.Equal(Catalogo, Clave.GetValue("Ruta"))
