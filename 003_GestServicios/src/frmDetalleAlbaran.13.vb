@@ -67,6 +67,9 @@ Partial Public Class frmDetalleAlbaran
 
   End Sub
   Private Sub dgTrabajos_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgTrabajos.CellEndEdit
+    ' Mono ends an edit in the grid's new row while it is still the new row (its cells all read
+    ' Nothing) and only then makes it a real row, raising UserAddedRow: the edit is handled there.
+    If dgTrabajos.Rows(e.RowIndex).IsNewRow Then EdicionFilaNuevaTrabajos = e : Exit Sub
 
     ' The grid reuses one editing control for every cell, so both TextChanged handlers are
     ' detached here. Otherwise they pile up on each edit, and the numeric formatter would also run
@@ -139,6 +142,15 @@ Partial Public Class frmDetalleAlbaran
 
     End If
 
+  End Sub
+
+  ''' <summary>The edit that ended in the new row (see CellEndEdit), handled once it is a real row.</summary>
+  Private EdicionFilaNuevaTrabajos As DataGridViewCellEventArgs
+
+  Private Sub dgTrabajos_UserAddedRow(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowEventArgs) Handles dgTrabajos.UserAddedRow
+    Dim Editada As DataGridViewCellEventArgs = EdicionFilaNuevaTrabajos
+    EdicionFilaNuevaTrabajos = Nothing
+    If Editada IsNot Nothing Then dgTrabajos_CellEndEdit(sender, Editada)
   End Sub
 
   Private Sub dgTrabajos_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgTrabajos.EditingControlShowing

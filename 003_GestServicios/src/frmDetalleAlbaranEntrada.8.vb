@@ -11,6 +11,9 @@ Partial Public Class frmDetalleAlbaranEntrada
     End Function
 
     Private Sub dgConceptos_CellEndEdit(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgConceptos.CellEndEdit
+        ' Mono ends an edit in the grid's new row while it is still the new row (its cells all read
+        ' Nothing) and only then makes it a real row, raising UserAddedRow: the edit is handled there.
+        If dgConceptos.Rows(e.RowIndex).IsNewRow Then EdicionFilaNueva = e : Exit Sub
 
         If Not TextodgConceptos Is Nothing Then
             ' The grid reuses one editing TextBox for every text cell, so each handler added in
@@ -199,6 +202,15 @@ Partial Public Class frmDetalleAlbaranEntrada
             CalcularTotalMateriales()
         End If
 
+    End Sub
+
+    ''' <summary>The edit that ended in the new row (see CellEndEdit), handled once it is a real row.</summary>
+    Private EdicionFilaNueva As DataGridViewCellEventArgs
+
+    Private Sub dgConceptos_UserAddedRow(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowEventArgs) Handles dgConceptos.UserAddedRow
+        Dim Editada As DataGridViewCellEventArgs = EdicionFilaNueva
+        EdicionFilaNueva = Nothing
+        If Editada IsNot Nothing Then dgConceptos_CellEndEdit(sender, Editada)
     End Sub
 
     ''' <summary>

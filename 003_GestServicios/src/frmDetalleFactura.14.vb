@@ -5,6 +5,9 @@ Partial Public Class frmDetalleFactura
         ' While cbTipoIVA_SelectedIndexChanged_1 rewrites the VAT cell of every row, this flag
         ' makes the handler return at once. That loop recalculates rows and totals itself.
         If modificandoIva Then Exit Sub
+        ' Mono ends an edit in the grid's new row while it is still the new row (its cells all read
+        ' Nothing) and only then makes it a real row, raising UserAddedRow: the edit is handled there.
+        If dgConceptos.Rows(e.RowIndex).IsNewRow Then EdicionFilaNueva = e : Exit Sub
         ' The grid reuses one editing control across cells, so the handler added in
         ' EditingControlShowing must come off here. Otherwise handlers pile up and one column's
         ' text rule leaks into the next. Both are removed because either may be attached, and
@@ -143,6 +146,15 @@ Partial Public Class frmDetalleFactura
             Call CalcularTotal()
         End If
 
+    End Sub
+
+    ''' <summary>The edit that ended in the new row (see CellEndEdit), handled once it is a real row.</summary>
+    Private EdicionFilaNueva As DataGridViewCellEventArgs
+
+    Private Sub dgConceptos_UserAddedRow(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowEventArgs) Handles dgConceptos.UserAddedRow
+        Dim Editada As DataGridViewCellEventArgs = EdicionFilaNueva
+        EdicionFilaNueva = Nothing
+        If Editada IsNot Nothing Then dgConceptos_CellEndEdit(sender, Editada)
     End Sub
     Private Sub dgMateriales_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgConceptos.EditingControlShowing
         Dim row As DataRow

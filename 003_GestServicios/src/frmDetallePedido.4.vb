@@ -10,6 +10,9 @@ Partial Public Class frmDetallePedido
     ''' net cost, quantity, color and tooltip, then recalculates the line and the totals.
     ''' </summary>
     Private Sub dgMateriales_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgMateriales.CellEndEdit
+        ' Mono ends an edit in the grid's new row while it is still the new row (its cells all read
+        ' Nothing) and only then makes it a real row, raising UserAddedRow: the edit is handled there.
+        If dgMateriales.Rows(e.RowIndex).IsNewRow Then EdicionFilaNueva = e : Exit Sub
         If Not TextodgMateriales Is Nothing Then
             ' The grid reuses one editing TextBox, so both possible handlers are detached here;
             ' otherwise each edit would add another TextChanged handler. Removing a handler that
@@ -128,6 +131,15 @@ Partial Public Class frmDetallePedido
         End If
 
 
+    End Sub
+
+    ''' <summary>The edit that ended in the new row (see CellEndEdit), handled once it is a real row.</summary>
+    Private EdicionFilaNueva As DataGridViewCellEventArgs
+
+    Private Sub dgMateriales_UserAddedRow(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowEventArgs) Handles dgMateriales.UserAddedRow
+        Dim Editada As DataGridViewCellEventArgs = EdicionFilaNueva
+        EdicionFilaNueva = Nothing
+        If Editada IsNot Nothing Then dgMateriales_CellEndEdit(sender, Editada)
     End Sub
 
     ''' <summary>

@@ -10,6 +10,9 @@ Partial Public Class frmDetallePedidoEntrada
 #End If
 
     Private Sub dgConceptos_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgConceptos.CellEndEdit
+        ' Mono ends an edit in the grid's new row while it is still the new row (its cells all read
+        ' Nothing) and only then makes it a real row, raising UserAddedRow: the edit is handled there.
+        If dgConceptos.Rows(e.RowIndex).IsNewRow Then EdicionFilaNueva = e : Exit Sub
 
         ' The grid reuses one editing control for many cells, and EditingControlShowing adds a
         ' TextChanged handler each time. Both are removed here so they don't pile up, and the next
@@ -219,6 +222,15 @@ Partial Public Class frmDetallePedidoEntrada
             CalcularTotalMateriales()
         End If
 
+    End Sub
+
+    ''' <summary>The edit that ended in the new row (see CellEndEdit), handled once it is a real row.</summary>
+    Private EdicionFilaNueva As DataGridViewCellEventArgs
+
+    Private Sub dgConceptos_UserAddedRow(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowEventArgs) Handles dgConceptos.UserAddedRow
+        Dim Editada As DataGridViewCellEventArgs = EdicionFilaNueva
+        EdicionFilaNueva = Nothing
+        If Editada IsNot Nothing Then dgConceptos_CellEndEdit(sender, Editada)
     End Sub
 
 #Region "masked"

@@ -51,22 +51,23 @@ Public Class ComprasTests
         Return ModuloComun.Principal.MdiChildren.OfType(Of T).Last
     End Function
 
-    ''' <summary>A value typed into a cell of the lines grid, then the cell left.</summary>
+    ''' <summary>A value typed into a cell of the lines grid as a user does: the cell's editor opens, takes the text and
+    ''' closes (CellEndEdit).</summary>
     Private Shared Sub Escribir(ByVal f As Form, ByVal Fila As Integer, ByVal Columna As String, ByVal Valor As String)
         Dim Rejilla = Ctl(Of DataGridView)(f, "dgConceptos")
-        Rejilla.Rows(Fila).Cells(Columna).Value = Valor
-        Llamar(f, "dgConceptos_CellEndEdit", Rejilla, New DataGridViewCellEventArgs(Rejilla.Columns(Columna).Index, Fila))
+        Rejilla.CurrentCell = Rejilla.Rows(Fila).Cells(Columna)
+        Rejilla.BeginEdit(True)
+        Rejilla.EditingControl.Text = Valor
+        Rejilla.EndEdit()
     End Sub
 
-    ''' <summary>A new purchase order from the list: the supplier by its code, two lines by reference (10 hammers,
-    ''' 4 pliers), saved.</summary>
+    ''' <summary>A new purchase order from the list: the supplier by its code, two lines typed into the grid's new row
+    ''' by reference (10 hammers, 4 pliers), saved.</summary>
     Private Function PedidoDeDosLineas(ByVal Lista As frmPedidosEntrada) As frmDetallePedidoEntrada
         Herramienta(Lista, "btnNuevo")
         Dim Pedido = Abierta(Of frmDetallePedidoEntrada)()
         Ctl(Of TextBox)(Pedido, "txtNProveedor").Text = "1"
         Llamar(Pedido, "txtNProveedor_KeyDown", Nothing, New KeyEventArgs(Keys.Enter))
-        Pulsar(Pedido, "btnAñadirLinea")
-        Pulsar(Pedido, "btnAñadirLinea")
         Escribir(Pedido, 0, "cReferencia", "MAR")
         Escribir(Pedido, 0, "cCantidad", "10")
         Escribir(Pedido, 1, "cReferencia", "TEN")
@@ -250,8 +251,9 @@ Public Class ComprasTests
         Assert.Empty(Mensajes)
     End Sub
 
-    ''' <summary>Jobs 77, 81: part of an order received (Albaranar, Lineas: 6 of the 10 hammers): the stock goes up by
-    ''' 6, the order is INCOMPLETO and only what is missing is offered the next time.</summary>
+    ''' <summary>Jobs 77, 81: part of an order received (Albaranar, Lineas: 6 of the 10 hammers), and a pair of pliers not
+    ''' ordered typed into the note's new row: the stock goes up by both, the order is INCOMPLETO and only what is
+    ''' missing is offered the next time.</summary>
     <Fact>
     Public Sub PedidoRecibidoEnParte()
         Using Lista As New frmPedidosEntrada
@@ -265,9 +267,10 @@ Public Class ComprasTests
             Herramienta(Lista, "LineasToolStripMenuItem")
             Dim Albaran = Abierta(Of frmDetalleAlbaranEntrada)()
             Ctl(Of TextBox)(Albaran, "txtAlbaranProveedor").Text = "AP-2"
+            Escribir(Albaran, Ctl(Of DataGridView)(Albaran, "dgConceptos").NewRowIndex, "cReferencia", "TEN")
             Herramienta(Albaran, "btnGuardar")
             Assert.Equal(11.0, Valor("SELECT Stock FROM Articulos WHERE NArticulo=1"))
-            Assert.Equal(5.0, Valor("SELECT Stock FROM Articulos WHERE NArticulo=2"))
+            Assert.Equal(6.0, Valor("SELECT Stock FROM Articulos WHERE NArticulo=2"))
             Assert.Equal(1.0, Valor("SELECT Estado FROM PedidosEntrada"))
             Seleccionar(Lista)
             Responder(Of dlgAlbaranarLineasPedidos)(Sub(d)

@@ -139,14 +139,17 @@ Public Class VentasTests
         Ejecuta("INSERT INTO DetallePresupuesto (NPresupuesto, NConcepto, Cantidad, NArticulo, Referencia, Concepto, Dto, Precio, Importe) VALUES ('260001', 0, 2, '1', 'MAR', 'MARTILLO', 0, 10, 20)")
         Ejecuta("INSERT INTO DetallePresupuesto2 (NPresupuesto, NConcepto, Cantidad, Operario, Precio, Importe) VALUES ('260001', 0, 1, 'Montaje', 30, 30)")
     End Sub
-    ''' <summary>Two lines typed in the material grid of a sales document: two hammers by reference, and three metres
-    ''' of cable at 1,50 with a 10 % discount. The quantity goes first: Mono ends the edit of the grid's new row
-    ''' before it keeps the value, so a reference typed first into a new row is not looked up.</summary>
+    ''' <summary>Two lines typed in the material grid of a sales document: two hammers by reference, typed first into
+    ''' the grid's new row, and three metres of cable at 1,50 with a 10 % discount. In a quote the quantity goes
+    ''' first: Mono ends the edit of the grid's new row before it keeps the value, and the quote's grid does not
+    ''' look up a reference typed first into its new row.</summary>
     Private Shared Sub DosLineas(ByVal f As Form)
         Ctl(Of CheckBox)(f, "chValorado").Checked = True
         Dim dg = Ctl(Of DataGridView)(f, "dgMateriales")
-        Escribir(dg, 0, "cCantidadMaterial", "2")
+        If TypeOf f Is frmDetallePresupuesto Then Escribir(dg, 0, "cCantidadMaterial", "2")
         Escribir(dg, 0, "cReferenciaMaterial", "MAR")
+        Assert.Equal("MARTILLO", dg.Rows(0).Cells("cConceptoMaterial").Value)
+        Escribir(dg, 0, "cCantidadMaterial", "2")
         Escribir(dg, 1, "cCantidadMaterial", "3")
         Escribir(dg, 1, "cConceptoMaterial", "Cable de red")
         Escribir(dg, 1, "cPrecioMaterial", "1,5")
@@ -504,17 +507,19 @@ Public Class VentasTests
     End Sub
 
     ''' <summary>Job 66: a delivery note's supplements (Suplementos, dlgAñadirSuplemento): a day's allowance of the operator,
-    ''' priced at his group's rate, is saved with the note.</summary>
+    ''' priced at his group's rate, is saved with the note, and so is his labour line.</summary>
     <Fact>
     Public Sub AlbaranConSuplemento()
         Ejecuta("DELETE FROM GruposOperarios; DELETE FROM Operarios; DELETE FROM DetalleAlbaranSuplementos")
         Ejecuta("INSERT INTO GruposOperarios (Codigo, Nombre, Dieta, Km) VALUES ('01', 'OFICIALES', 15, 0.3)")
-        Ejecuta("INSERT INTO Operarios (NOperario, Nombre, NGrupo) VALUES ('0001', 'JUAN', '01')")
+        Ejecuta("INSERT INTO Operarios (NOperario, Nombre, NombreVenta, NGrupo) VALUES ('0001', 'JUAN', 'OFICIAL', '01')")
         Dim Precio As String = Nothing
         Using a As New frmDetalleAlbaran
             Abrir(a)
             Cliente(a, "000001")
             DosLineas(a)
+            ' His labour, typed by his code into the new row of the labour grid.
+            Escribir(Ctl(Of DataGridView)(a, "dgTrabajos"), 0, "cRefTrabajo", "0001")
             Responder(Of dlgSuplementos)(Sub(d)
                                              Responder(Of dlgAñadirSuplemento)(Sub(s)
                                                                                    Ctl(Of ComboBox)(s, "cbTipo").SelectedIndex = 4
@@ -532,6 +537,7 @@ Public Class VentasTests
         End Using
         Assert.Equal("15", Precio)
         Assert.Equal({"0001", "2", "4", "15"}, Consulta("SELECT NOperario, Cantidad, Tipo, Precio FROM DetalleAlbaranSuplementos").Rows(0).ItemArray.Select(Function(c) CStr(c)).ToArray)
+        Assert.Equal({"0001", "OFICIAL"}, Consulta("SELECT Referencia, Operario FROM DetalleAlbaran2").Rows(0).ItemArray.Select(Function(c) CStr(c)).ToArray)
     End Sub
 
     ''' <summary>Job 66: a line's options (dlgOpcionesArticulo): its net price taken from the last purchase (dlgUltimasCompras,
@@ -695,8 +701,8 @@ Public Class VentasTests
             Cliente(f, "000002")
             Ctl(Of CheckBox)(f, "chDescuento").Checked = True
             Dim dg = Ctl(Of DataGridView)(f, "dgConceptos")
-            Escribir(dg, 0, "cCantidad", "2")
             Escribir(dg, 0, "cReferencia", "MAR")
+            Escribir(dg, 0, "cCantidad", "2")
             Escribir(dg, 1, "cCantidad", "3")
             Escribir(dg, 1, "cConcepto", "Cable de red")
             Escribir(dg, 1, "cPrecio", "1,5")
