@@ -3,7 +3,9 @@
 ' separator (the forms read Text and calculate with it), so the formatting is: only the characters of
 ' a number can be typed (a minus sign only where the format takes one, "." or "," typed as the
 ' separator), and on leaving the box the value is written with Decimals decimals (two for
-' MONEY_DEC_2); a percentage stays between 0 and 100.
+' MONEY_DEC_2); a percentage stays between 0 and 100. A box whose own TextChanged takes the
+' separator out again (the codes of family, subfamily, group and brand, digits only) keeps the
+' text as typed on leaving.
 Imports System.Globalization
 
 Namespace TextBoxConFormatoVB
@@ -67,7 +69,10 @@ Namespace TextBoxConFormatoVB
             If Decimal.TryParse(Text.Replace(DecSeparator, "."c), NumberStyles.Number, CultureInfo.InvariantCulture, Valor) Then
                 If Format = tbFormats.Porcentaje Then Valor = Math.Min(Math.Max(Valor, 0D), 100D)
                 Dim Posiciones As Integer = If(Format = tbFormats.MONEY_DEC_2, 2, Decimals)
-                Text = Math.Round(Valor, Posiciones, MidpointRounding.AwayFromZero).ToString("F" & Posiciones, CultureInfo.InvariantCulture).Replace("."c, DecSeparator)
+                Dim Tecleado As String = Text
+                Dim Escrito As String = Math.Round(Valor, Posiciones, MidpointRounding.AwayFromZero).ToString("F" & Posiciones, CultureInfo.InvariantCulture).Replace("."c, DecSeparator)
+                Text = Escrito
+                If Text <> Escrito AndAlso Not Text.Contains(DecSeparator) Then Text = Tecleado
             End If
             MyBase.OnLeave(e)
         End Sub

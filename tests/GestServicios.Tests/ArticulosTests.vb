@@ -167,6 +167,19 @@ Public Class ArticulosTests
         Pulsar(f, "Button1")
     End Sub
 
+    ''' <summary>The family, subfamily and group codes typed in their boxes as a user does, each with Enter and the focus
+    ''' then moving on: leaving a code box keeps the code.</summary>
+    Private Shared Sub TeclearFamilia(ByVal f As Form)
+        Dim Cajas = {"lbNFamilia", "lbNSubfamilia", "lbNGrupo", "txtReferencia"}
+        Dim Codigos = {"01", "0101", "010101"}
+        For i = 0 To 2
+            Ctl(Of Control)(f, Cajas(i)).Focus()
+            Ctl(Of Control)(f, Cajas(i)).Text = Codigos(i)
+            Llamar(f, Cajas(i) & "_KeyDown", Nothing, New KeyEventArgs(Keys.Enter))
+            Ctl(Of Control)(f, Cajas(i + 1)).Focus()
+        Next
+    End Sub
+
     ''' <summary>A new article in frmArticulos: family tree, reference, name and cost; its price follows from the
     ''' group's margin.</summary>
     Private Sub Nuevo(ByVal f As frmArticulos, ByVal Referencia As String, ByVal Nombre As String, ByVal Coste As String)
@@ -431,16 +444,16 @@ Public Class ArticulosTests
         Assert.Equal({"1"}, Abiertos)
     End Sub
 
-    ''' <summary>Job 45: articles made from lines of unknown reference, each dialog opened as its document does: a sale
-    ''' line (dlgAgregarArticulo2, first closed without a family, which is refused) keeps the customer's special price,
-    ''' a purchase line (dlgAgregarArticulo) the supplier's reference.</summary>
+    ''' <summary>Job 45: articles made from lines of unknown reference, each dialog opened as its document does, the
+    ''' family codes typed in their boxes: a sale line (dlgAgregarArticulo2, first closed without a family, which is
+    ''' refused) keeps the customer's special price, a purchase line (dlgAgregarArticulo) the supplier's reference.</summary>
     <Fact>
     Public Sub ArticulosDesdeLineasDeDocumentos()
         Using v As New dlgAgregarArticulo2 With {.Referencia = "CIN-1", .Concepto = "CINTA AISLANTE", .NCliente = "000001", .Cliente = "BAR PEPE", .Precio = 2.5}
             Responder(Of dlgAgregarArticulo2)(Sub(d)
                                                   Contestar(DialogResult.Yes)
                                                   Barra(d, "btnCerrar")
-                                                  ElegirFamilia(d)
+                                                  TeclearFamilia(d)
                                                   Ctl(Of CheckBox)(d, "chActualizar").Checked = True
                                                   Contestar(DialogResult.Yes)
                                                   Barra(d, "btnCerrar")
@@ -451,7 +464,7 @@ Public Class ArticulosTests
         End Using
         Using c As New dlgAgregarArticulo With {.Referencia = "BRO-1", .RefFabricante = "SU-778", .Concepto = "BROCA 6MM", .NProveedor = "000001", .Precio = 1.2}
             Responder(Of dlgAgregarArticulo)(Sub(d)
-                                                 ElegirFamilia(d)
+                                                 TeclearFamilia(d)
                                                  Contestar(DialogResult.Yes)
                                                  Contestar(DialogResult.Yes)
                                                  Barra(d, "btnCerrar")
@@ -462,7 +475,7 @@ Public Class ArticulosTests
         Assert.Equal("Debe asignar una familia al artículo", Mensajes(1))
         Dim a = Consulta("SELECT Referencia, Nombre, NGrupo FROM Articulos ORDER BY NArticulo")
         Assert.Equal({"CIN-1", "CINTA AISLANTE", "010101"}, {a.Rows(0)(0), a.Rows(0)(1), a.Rows(0)(2)})
-        Assert.Equal({"BRO-1", "BROCA 6MM"}, {a.Rows(1)(0), a.Rows(1)(1)})
+        Assert.Equal({"BRO-1", "BROCA 6MM", "010101"}, {a.Rows(1)(0), a.Rows(1)(1), a.Rows(1)(2)})
         Assert.Equal(2.5, Valor("SELECT Neto FROM DescuentosClientes WHERE NCliente='000001' AND Codigo='1'"))
         Assert.Equal("SU-778", Consulta("SELECT Referencia FROM ReferenciasProveedores WHERE NArticulo=2 AND NProveedor='000001'").Rows(0)(0))
     End Sub
