@@ -135,6 +135,7 @@ Partial Public Class dlgAgregarArticulo
                 End If
             End If
         End If
+        NArticulo = lbCodigo.Text
         Referencia = txtReferencia.Text
         Concepto = txtNombre.Text
         Precio = txtPrecioCoste.Text

@@ -446,7 +446,8 @@ Public Class ArticulosTests
 
     ''' <summary>Job 45: articles made from lines of unknown reference, each dialog opened as its document does, the
     ''' family codes typed in their boxes: a sale line (dlgAgregarArticulo2, first closed without a family, which is
-    ''' refused) keeps the customer's special price, a purchase line (dlgAgregarArticulo) the supplier's reference.</summary>
+    ''' refused) keeps the customer's special price, a purchase line (dlgAgregarArticulo) the supplier's reference; each
+    ''' dialog hands its line the new article's number.</summary>
     <Fact>
     Public Sub ArticulosDesdeLineasDeDocumentos()
         Using v As New dlgAgregarArticulo2 With {.Referencia = "CIN-1", .Concepto = "CINTA AISLANTE", .NCliente = "000001", .Cliente = "BAR PEPE", .Precio = 2.5}
@@ -471,6 +472,7 @@ Public Class ArticulosTests
                                              End Sub)
             c.ShowDialog()
             Assert.True(c.guardado)
+            Assert.Equal("2", c.NArticulo)
         End Using
         Assert.Equal("Debe asignar una familia al artículo", Mensajes(1))
         Dim a = Consulta("SELECT Referencia, Nombre, NGrupo FROM Articulos ORDER BY NArticulo")
