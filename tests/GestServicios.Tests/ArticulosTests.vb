@@ -645,8 +645,8 @@ Public Class ArticulosTests
             Barra(d, "ToolStripButton2")
         End Using
         Assert.Equal({"No hay artículos seleccionados", "Listado exportado correctamente"}, Mensajes)
-        ' Under the header (written in the system's code page), a line an article.
-        Assert.Equal({"MAR-1	MARTILLO	10	FERRETERIA	HERRAMIENTAS	MANUALES	", "TAL-1	TALADRO	50	FERRETERIA	HERRAMIENTAS	ELECTRICAS	"}, File.ReadAllLines(Fichero).Skip(1))
+        ' Under the header (written in the system's encoding, UTF-8), a line an article.
+        Assert.Equal({"Referencia	Artículo	Precio	Familia	Subfamilia	Grupo	Marca", "MAR-1	MARTILLO	10	FERRETERIA	HERRAMIENTAS	MANUALES	", "TAL-1	TALADRO	50	FERRETERIA	HERRAMIENTAS	ELECTRICAS	"}, File.ReadAllLines(Fichero))
     End Sub
 
 

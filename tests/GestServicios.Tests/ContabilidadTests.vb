@@ -315,7 +315,7 @@ Public Class ContabilidadTests
         Using d As New dlgDatosEmpresa
             d.Show()
             Ctl(Of TextBox)(d, "txtNombre").Text = "Talleres Sur"
-            Ctl(Of TextBox)(d, "txtRazonSocial").Text = "Talleres Sur S.L."
+            Ctl(Of TextBox)(d, "txtRazonSocial").Text = "Talleres Pérez S.L."
             Ctl(Of TextBox)(d, "txtCif").Text = "B87654321"
             Ctl(Of TextBox)(d, "txtPoblacion").Text = "Sevilla"
             Pulsar(d, "btnAceptar")
@@ -328,6 +328,6 @@ Public Class ContabilidadTests
         Dim factura As New FacturaE("A0001", True, Carpeta)
         Dim xml = File.ReadAllText(Directory.GetFiles(Carpeta, "A0001*.xml")(0))
         Assert.Contains("B87654321", xml)
-        Assert.Contains("Talleres Sur S.L.", xml)
+        Assert.Contains("Talleres Pérez S.L.", xml)
     End Sub
 End Class
