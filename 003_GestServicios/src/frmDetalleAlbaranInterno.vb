@@ -537,6 +537,9 @@ Public Class frmDetalleAlbaranInterno
     End Sub
 
     Private Sub dgConceptos_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgConceptos.CellEndEdit
+        ' Mono ends an edit in the grid's new row while it is still the new row (its cells all read
+        ' Nothing) and only then makes it a real row, raising UserAddedRow: the edit is handled there.
+        If dgConceptos.Rows(e.RowIndex).IsNewRow Then EdicionFilaNueva = e : Exit Sub
         Dim dtDatos As DataSet
         Dim Precio As Double
 
@@ -618,6 +621,15 @@ Public Class frmDetalleAlbaranInterno
 
     End Sub
 
+
+    ''' <summary>The edit that ended in the new row (see CellEndEdit), handled once it is a real row.</summary>
+    Private EdicionFilaNueva As DataGridViewCellEventArgs
+
+    Private Sub dgConceptos_UserAddedRow(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowEventArgs) Handles dgConceptos.UserAddedRow
+        Dim Editada As DataGridViewCellEventArgs = EdicionFilaNueva
+        EdicionFilaNueva = Nothing
+        If Editada IsNot Nothing Then dgConceptos_CellEndEdit(sender, Editada)
+    End Sub
 
     Dim TextodgConceptos As System.Windows.Forms.DataGridViewTextBoxEditingControl
     Private Sub dgConceptos_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgConceptos.EditingControlShowing

@@ -190,6 +190,9 @@ Partial Public Class frmDetalleFacturaProveedor
     Private Sub dgConceptos_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgConceptos.CellEndEdit
         ' While modificandoIva is True, lookups and all recalculation are skipped.
         If modificandoIva Then Exit Sub
+        ' Mono ends an edit in the grid's new row while it is still the new row (its cells all read
+        ' Nothing) and only then makes it a real row, raising UserAddedRow: the edit is handled there.
+        If dgConceptos.Rows(e.RowIndex).IsNewRow Then EdicionFilaNueva = e : Exit Sub
         ' The grid reuses one editing control for every cell. Detaching both TextChanged handlers
         ' here stops them firing while another column is edited.
         If TextodgConceptos IsNot Nothing Then
@@ -289,6 +292,15 @@ Partial Public Class frmDetalleFacturaProveedor
         CalcularImporteFila(e.RowIndex)
         CalcularImporte()
         CalcularTotal()
+    End Sub
+
+    ''' <summary>The edit that ended in the new row (see CellEndEdit), handled once it is a real row.</summary>
+    Private EdicionFilaNueva As DataGridViewCellEventArgs
+
+    Private Sub dgConceptos_UserAddedRow(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowEventArgs) Handles dgConceptos.UserAddedRow
+        Dim Editada As DataGridViewCellEventArgs = EdicionFilaNueva
+        EdicionFilaNueva = Nothing
+        If Editada IsNot Nothing Then dgConceptos_CellEndEdit(sender, Editada)
     End Sub
 
 End Class

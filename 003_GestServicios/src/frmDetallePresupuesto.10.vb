@@ -9,6 +9,9 @@ Partial Public Class frmDetallePresupuesto
 
 
     Private Sub dgMateriales2_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgMateriales2.CellEndEdit
+        ' Mono ends an edit in the grid's new row while it is still the new row (its cells all read
+        ' Nothing) and only then makes it a real row, raising UserAddedRow: the edit is handled there.
+        If dgMateriales2.Rows(e.RowIndex).IsNewRow Then EdicionFilaNuevaMateriales2 = e : Exit Sub
         ' The grid reuses one editing control across cells, and each edit start adds a TextChanged
         ' handler to it. Both are removed here, since either may be attached, so they do not pile
         ' up on later edits.
@@ -139,6 +142,15 @@ Partial Public Class frmDetallePresupuesto
         End If
     End Sub
 
+    ''' <summary>The edit that ended in the new row (see CellEndEdit), handled once it is a real row.</summary>
+    Private EdicionFilaNuevaMateriales2 As DataGridViewCellEventArgs
+
+    Private Sub dgMateriales2_UserAddedRow(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowEventArgs) Handles dgMateriales2.UserAddedRow
+        Dim Editada As DataGridViewCellEventArgs = EdicionFilaNuevaMateriales2
+        EdicionFilaNuevaMateriales2 = Nothing
+        If Editada IsNot Nothing Then dgMateriales2_CellEndEdit(sender, Editada)
+    End Sub
+
     Private Sub CalcularTotalMaterialesPartida()
         Dim ImporteTot As Double = 0
         Dim NetoTot As Double = 0
@@ -212,6 +224,9 @@ Partial Public Class frmDetallePresupuesto
 
     End Sub
     Private Sub dgTrabajos2_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgTrabajos2.CellEndEdit
+        ' Mono ends an edit in the grid's new row while it is still the new row (its cells all read
+        ' Nothing) and only then makes it a real row, raising UserAddedRow: the edit is handled there.
+        If dgTrabajos2.Rows(e.RowIndex).IsNewRow Then EdicionFilaNuevaTrabajos2 = e : Exit Sub
         If Not TextodgTrabajos Is Nothing Then
             RemoveHandler TextodgTrabajos.TextChanged, AddressOf TextodgTextoTrabajos_TextChanged
             RemoveHandler TextodgTrabajos.TextChanged, AddressOf TextodgNumeroTrabajos_TextChanged
@@ -258,6 +273,15 @@ Partial Public Class frmDetallePresupuesto
             CalcularImporteNeto2Partida(e.RowIndex)
             CalcularTotalOperariosPartida()
         End If
+    End Sub
+
+    ''' <summary>The edit that ended in the new row (see CellEndEdit), handled once it is a real row.</summary>
+    Private EdicionFilaNuevaTrabajos2 As DataGridViewCellEventArgs
+
+    Private Sub dgTrabajos2_UserAddedRow(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowEventArgs) Handles dgTrabajos2.UserAddedRow
+        Dim Editada As DataGridViewCellEventArgs = EdicionFilaNuevaTrabajos2
+        EdicionFilaNuevaTrabajos2 = Nothing
+        If Editada IsNot Nothing Then dgTrabajos2_CellEndEdit(sender, Editada)
     End Sub
 
     ''' <summary>

@@ -238,6 +238,9 @@ Partial Public Class frmDetallePresupuesto
     ''' times per keystroke.
     ''' </summary>
     Private Sub dgTrabajos_CellEndEdit1(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgTrabajos.CellEndEdit
+        ' Mono ends an edit in the grid's new row while it is still the new row (its cells all read
+        ' Nothing) and only then makes it a real row, raising UserAddedRow: the edit is handled there.
+        If dgTrabajos.Rows(e.RowIndex).IsNewRow Then EdicionFilaNuevaTrabajos = e : Exit Sub
 
         If Not TextodgTrabajos Is Nothing Then
             RemoveHandler TextodgTrabajos.TextChanged, AddressOf TextodgTextoTrabajos_TextChanged
@@ -286,6 +289,15 @@ Partial Public Class frmDetallePresupuesto
             CalcularTotalOperarios()
         End If
 
+    End Sub
+
+    ''' <summary>The edit that ended in the new row (see CellEndEdit), handled once it is a real row.</summary>
+    Private EdicionFilaNuevaTrabajos As DataGridViewCellEventArgs
+
+    Private Sub dgTrabajos_UserAddedRow(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowEventArgs) Handles dgTrabajos.UserAddedRow
+        Dim Editada As DataGridViewCellEventArgs = EdicionFilaNuevaTrabajos
+        EdicionFilaNuevaTrabajos = Nothing
+        If Editada IsNot Nothing Then dgTrabajos_CellEndEdit1(sender, Editada)
     End Sub
 
     ''' <summary>

@@ -216,6 +216,9 @@ Partial Public Class frmDetalleReparacion
     End Sub
 
     Private Sub dgMateriales_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgMateriales.CellEndEdit
+        ' Mono ends an edit in the grid's new row while it is still the new row (its cells all read
+        ' Nothing) and only then makes it a real row, raising UserAddedRow: the edit is handled there.
+        If dgMateriales.Rows(e.RowIndex).IsNewRow Then EdicionFilaNuevaMateriales = e : Exit Sub
         If Not TextodgMateriales Is Nothing Then
 
 
@@ -332,5 +335,14 @@ Partial Public Class frmDetalleReparacion
             CalcularImporte(e.RowIndex)
             CalcularTotalMateriales()
         End If
+    End Sub
+
+    ''' <summary>The edit that ended in the new row (see CellEndEdit), handled once it is a real row.</summary>
+    Private EdicionFilaNuevaMateriales As DataGridViewCellEventArgs
+
+    Private Sub dgMateriales_UserAddedRow(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowEventArgs) Handles dgMateriales.UserAddedRow
+        Dim Editada As DataGridViewCellEventArgs = EdicionFilaNuevaMateriales
+        EdicionFilaNuevaMateriales = Nothing
+        If Editada IsNot Nothing Then dgMateriales_CellEndEdit(sender, Editada)
     End Sub
 End Class

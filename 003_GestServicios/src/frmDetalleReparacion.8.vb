@@ -11,6 +11,9 @@ Partial Public Class frmDetalleReparacion
     ''' labour total.
     ''' </summary>
     Private Sub dgTrabajos_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgTrabajos.CellEndEdit
+        ' Mono ends an edit in the grid's new row while it is still the new row (its cells all read
+        ' Nothing) and only then makes it a real row, raising UserAddedRow: the edit is handled there.
+        If dgTrabajos.Rows(e.RowIndex).IsNewRow Then EdicionFilaNuevaTrabajos = e : Exit Sub
         Dim DS As DataSet
         Dim col As Integer
         ' The grid may hand back the same editing control on the next edit. Both handlers are
@@ -73,6 +76,15 @@ Partial Public Class frmDetalleReparacion
 
     End Sub
 
+
+    ''' <summary>The edit that ended in the new row (see CellEndEdit), handled once it is a real row.</summary>
+    Private EdicionFilaNuevaTrabajos As DataGridViewCellEventArgs
+
+    Private Sub dgTrabajos_UserAddedRow(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowEventArgs) Handles dgTrabajos.UserAddedRow
+        Dim Editada As DataGridViewCellEventArgs = EdicionFilaNuevaTrabajos
+        EdicionFilaNuevaTrabajos = Nothing
+        If Editada IsNot Nothing Then dgTrabajos_CellEndEdit(sender, Editada)
+    End Sub
 
     ''' <summary>
     ''' Attaches per-column input formatting to the editor. Reference and concept cells get the text

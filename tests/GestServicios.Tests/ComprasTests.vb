@@ -348,8 +348,8 @@ Public Class ComprasTests
         Assert.Equal({"Error cargando la factura seleccionada."}, Mensajes)
     End Sub
 
-    ''' <summary>Job 86: an internal delivery note for a worker from its list, one line by reference: saved with its
-    ''' amount, and the internal article's stock goes down.</summary>
+    ''' <summary>Job 86: an internal delivery note for a worker from its list, one line by reference typed into the
+    ''' grid's new row: saved with its amount, and the internal article's stock goes down.</summary>
     <Fact>
     Public Sub AlbaranInternoDeUnOperario()
         Ejecuta("DELETE FROM AlbaranesInternos; DELETE FROM DetalleAlbaranInterno; UPDATE ArticulosInternos SET Stock=20")
@@ -358,7 +358,6 @@ Public Class ComprasTests
             Herramienta(Lista, "btnNuevo")
             Dim Albaran = Abierta(Of frmDetalleAlbaranInterno)()
             Ctl(Of TextBox)(Albaran, "txtNProveedor").Text = "0001"
-            Pulsar(Albaran, "btnAñadirLinea1")
             Escribir(Albaran, 0, "cReferencia", "GUA")
             Escribir(Albaran, 0, "cCantidad", "2")
             Herramienta(Albaran, "btnGuardar")
@@ -416,7 +415,8 @@ Public Class ComprasTests
 
     ''' <summary>Job 83: a new supplier invoice from the invoice list, its supplier typed, the supplier's pending
     ''' goods-received notes brought in (dlgBuscarAlbaranesProveedor): the invoice takes their lines and marks them
-    ''' invoiced. The hammers are invoiced at 120: a total over 1.000, and its due date the same.</summary>
+    ''' invoiced. The hammers are invoiced at 120, and two pliers more typed by reference into the grid's new row: a
+    ''' total over 1.000, and its due date the same.</summary>
     <Fact>
     Public Sub FacturaNuevaConLosAlbaranesDelProveedor()
         Using Lista As New frmPedidosEntrada
@@ -438,13 +438,16 @@ Public Class ComprasTests
         Pulsar(Factura, "btnAlbaranes")
         Dim Martillos = Ctl(Of DataGridView)(Factura, "dgConceptos").Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("cReferencia").Value) = "MAR")
         Escribir(Factura, Martillos.Index, "cPrecio", "120")
-        Assert.Equal("1.464,10", Ctl(Of Label)(Factura, "lbTotal").Text)
+        Dim Nueva = Ctl(Of DataGridView)(Factura, "dgConceptos").NewRowIndex
+        Escribir(Factura, Nueva, "cReferencia", "TEN")
+        Escribir(Factura, Nueva, "cCantidad", "2")
+        Assert.Equal("1.470,15", Ctl(Of Label)(Factura, "lbTotal").Text)
         Ctl(Of TextBox)(Factura, "txtNFactura").Text = "F-78"
         Herramienta(Factura, "btnGuardar")
         Assert.Empty(Mensajes)
-        Assert.Equal(1464.1, Valor("SELECT Total FROM FacturasProveedor WHERE FacturaProveedor='F-78'"), 2)
-        Assert.Equal(1464.1, Valor("SELECT Total FROM VencimientosFacturasProveedor"), 2)
-        Assert.Equal(2, Consulta("SELECT * FROM DetalleFacturaProveedor WHERE NArticulo<>''").Rows.Count)
+        Assert.Equal(1470.15, Valor("SELECT Total FROM FacturasProveedor WHERE FacturaProveedor='F-78'"), 2)
+        Assert.Equal(1470.15, Valor("SELECT Total FROM VencimientosFacturasProveedor"), 2)
+        Assert.Equal(3, Consulta("SELECT * FROM DetalleFacturaProveedor WHERE NArticulo<>''").Rows.Count)
         Assert.Equal(Consulta("SELECT NFactura FROM FacturasProveedor").Rows(0)(0), Consulta("SELECT NFactura FROM AlbaranesEntrada").Rows(0)(0))
     End Sub
 

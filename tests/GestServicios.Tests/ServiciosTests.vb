@@ -96,11 +96,13 @@ Public Class ServiciosTests
         Return ModuloComun.Principal.MdiChildren.OfType(Of T).Single
     End Function
 
-    ''' <summary>A value typed in a cell of a grid, ended as the grid ends an edit.</summary>
-    Private Shared Sub Teclear(ByVal f As Form, ByVal Rejilla As DataGridView, ByVal Fila As Integer, ByVal Columna As String, ByVal Texto As String)
-        Rejilla.CurrentCell = Nothing
-        Rejilla.Rows(Fila).Cells(Columna).Value = Texto
-        Llamar(f, Rejilla.Name & "_CellEndEdit", Rejilla, New DataGridViewCellEventArgs(Rejilla.Columns(Columna).Index, Fila))
+    ''' <summary>A value typed in a cell of a grid as a user does: the cell's editor opens, takes the text and closes
+    ''' (CellEndEdit).</summary>
+    Private Shared Sub Teclear(ByVal Rejilla As DataGridView, ByVal Fila As Integer, ByVal Columna As String, ByVal Texto As String)
+        Rejilla.CurrentCell = Rejilla.Rows(Fila).Cells(Columna)
+        Rejilla.BeginEdit(True)
+        Rejilla.EditingControl.Text = Texto
+        Rejilla.EndEdit()
     End Sub
 
     ''' <summary>Job 87: the stock of two articles seen, raised by 3 (minimum by 1) with dlgIncrementarStock, written
@@ -527,8 +529,9 @@ Public Class ServiciosTests
         Assert.Equal("A260001", Tabla.SelectedItems(0).SubItems(1).Text)
     End Sub
 
-    ''' <summary>Job 94: a new repair (Nuevo of frmReparaciones) with a material line and a labour line, filled in
-    ''' from the article and the operator, saved, and its report (Parte) and final report (Parte Final) shown.</summary>
+    ''' <summary>Job 94: a new repair (Nuevo of frmReparaciones) with a material line and a labour line typed into the
+    ''' grids' new rows, filled in from the article and the operator, saved, and its report (Parte) and final report
+    ''' (Parte Final) shown.</summary>
     <Fact>
     Public Sub ReparacionConMaterialYManoDeObra()
         ConVentanaPrincipal()
@@ -541,13 +544,11 @@ Public Class ServiciosTests
         Llamar(r, "CargarDatosCliente")
         Ctl(Of TextBox)(r, "txtDescripcion").Text = "NO IMPRIME"
         Dim Materiales = Ctl(Of DataGridView)(r, "dgMateriales"), Trabajos = Ctl(Of DataGridView)(r, "dgTrabajos")
-        Materiales.Rows.Add()
-        Teclear(r, Materiales, 0, "cCantidadMaterial", "1")
-        Teclear(r, Materiales, 0, "cReferenciaMaterial", "MAR")
+        Teclear(Materiales, 0, "cReferenciaMaterial", "MAR")
         Assert.Equal("MARTILLO", Materiales.Rows(0).Cells("cConceptoMaterial").Value)
-        Trabajos.Rows.Add()
-        Teclear(r, Trabajos, 0, "cCantidadTrabajo", "2")
-        Teclear(r, Trabajos, 0, "cRefTrabajo", "1")
+        Teclear(Materiales, 0, "cCantidadMaterial", "1")
+        Teclear(Trabajos, 0, "cRefTrabajo", "1")
+        Teclear(Trabajos, 0, "cCantidadTrabajo", "2")
         Herramienta(r, "btnGuardar")
         Assert.Empty(Mensajes)
         Dim Numero = CStr(Consulta("SELECT NReparacion FROM Reparaciones WHERE NCliente='000001' AND Descripcion='NO IMPRIME'").Rows(0)(0))

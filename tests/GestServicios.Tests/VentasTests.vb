@@ -58,13 +58,14 @@ Public Class VentasTests
         Assert.DoesNotContain(Mensajes, Function(m) m.StartsWith("Error"))
     End Sub
 
-    ''' <summary>A tax type, two customers, two articles, the series, the company and its bank (the sales subaccount is
-    ''' ActuBD.sql's starting row).</summary>
+    ''' <summary>A tax type, two customers, two articles, a worker, the series, the company and its bank (the sales
+    ''' subaccount is ActuBD.sql's starting row).</summary>
     Private Sub Sembrar()
         Ejecuta("INSERT INTO TiposIVA (NIVA, Nombre, Valor, ValorRecargo, Predefinido, Ventas) VALUES ('01', 'IVA 21%', 21, 0, 1, 1)")
         Ejecuta("INSERT INTO Clientes (NCliente, Nombre, NIF, Direccion, CPostal, Poblacion, Provincia, NIVA) VALUES ('000001', 'BAR PEPE', '12345678Z', 'C/ Mayor 1', '28001', 'Madrid', 'Madrid', '01')")
         Ejecuta("INSERT INTO Articulos (NArticulo, Nombre, Referencia, Precio, CosteSinIVA, NIVA, TipoIVAVenta, Stock, NFamilia, NSubfamilia, NGrupo) VALUES (1, 'MARTILLO', 'MAR', 10, 6, '01', '01', 10, '01', '0101', '010101')")
         Ejecuta("INSERT INTO Articulos (NArticulo, Nombre, Referencia, Precio, CosteSinIVA, NIVA, TipoIVAVenta, Stock) VALUES (2, 'TENAZAS', 'TEN', 5, 3, '01', '01', 10)")
+        Ejecuta("INSERT INTO Operarios (NOperario, Nombre, NombreVenta) VALUES ('0001', 'JUAN', 'OFICIAL')")
         Ejecuta("INSERT INTO SeriesAlbaranes (Serie) VALUES ('A')")
         Ejecuta("INSERT INTO SeriesFacturas (Serie) VALUES ('A')")
         Ejecuta("INSERT INTO SeriesPedidos (Serie) VALUES ('A')")
@@ -140,13 +141,10 @@ Public Class VentasTests
         Ejecuta("INSERT INTO DetallePresupuesto2 (NPresupuesto, NConcepto, Cantidad, Operario, Precio, Importe) VALUES ('260001', 0, 1, 'Montaje', 30, 30)")
     End Sub
     ''' <summary>Two lines typed in the material grid of a sales document: two hammers by reference, typed first into
-    ''' the grid's new row, and three metres of cable at 1,50 with a 10 % discount. In a quote the quantity goes
-    ''' first: Mono ends the edit of the grid's new row before it keeps the value, and the quote's grid does not
-    ''' look up a reference typed first into its new row.</summary>
+    ''' the grid's new row, and three metres of cable at 1,50 with a 10 % discount.</summary>
     Private Shared Sub DosLineas(ByVal f As Form)
         Ctl(Of CheckBox)(f, "chValorado").Checked = True
         Dim dg = Ctl(Of DataGridView)(f, "dgMateriales")
-        If TypeOf f Is frmDetallePresupuesto Then Escribir(dg, 0, "cCantidadMaterial", "2")
         Escribir(dg, 0, "cReferenciaMaterial", "MAR")
         Assert.Equal("MARTILLO", dg.Rows(0).Cells("cConceptoMaterial").Value)
         Escribir(dg, 0, "cCantidadMaterial", "2")
@@ -214,17 +212,20 @@ Public Class VentasTests
                                   End Sub)
     End Sub
 
-    ''' <summary>Job 60: a quote for the customer with two material lines (the second with a 10 % discount) and
-    ''' 21 % VAT is saved with its lines and totals.</summary>
+    ''' <summary>Job 60: a quote for the customer with two material lines (the second with a 10 % discount), a labour
+    ''' line typed by the worker's code into the labour grid's new row, and 21 % VAT is saved with its lines and
+    ''' totals.</summary>
     <Fact>
     Public Sub PresupuestoConDosLineas()
         Using p As New frmDetallePresupuesto
             Abrir(p)
             Cliente(p, "000001")
             DosLineas(p)
+            Escribir(Ctl(Of DataGridView)(p, "dgTrabajos"), 0, "cRefTrabajo", "0001")
             Contestar(DialogResult.Yes)
             Boton(p, "btnGuardar")
         End Using
+        Assert.Equal({"0001", "OFICIAL"}, Consulta("SELECT Referencia, Operario FROM DetallePresupuesto2").Rows(0).ItemArray.Select(Function(c) CStr(c)).ToArray)
         Dim cab = Consulta("SELECT NCliente, BaseImponible, ImporteIVA, Total, Estado FROM Presupuestos")
         Assert.Equal(1, cab.Rows.Count)
         Assert.Equal(24.05, CDbl(cab.Rows(0)("BaseImponible")), 2)
@@ -238,12 +239,12 @@ Public Class VentasTests
     End Sub
 
 
-    ''' <summary>Job 60: a quote with a part (Agregar Partida, dlgAgregarPartida) whose material line is typed after
-    ''' Modificar Datos and kept with Guardar Datos, and a predefined clause picked from the clauses' menu: all saved with
-    ''' the quote, whose totals take in the part.</summary>
+    ''' <summary>Job 60: a quote with a part (Agregar Partida, dlgAgregarPartida) whose material and labour lines are
+    ''' typed into the grids' new rows after Modificar Datos and kept with Guardar Datos, and a predefined clause picked
+    ''' from the clauses' menu: all saved with the quote, whose totals take in the part.</summary>
     <Fact>
     Public Sub PresupuestoConPartidaYClausula()
-        Ejecuta("DELETE FROM ClausulasPredefinidas; DELETE FROM DetallePartidaPresupuesto")
+        Ejecuta("DELETE FROM ClausulasPredefinidas; DELETE FROM DetallePartidaPresupuesto; DELETE FROM DetallePartidaPresupuesto2")
         Ejecuta("INSERT INTO ClausulasPredefinidas (Clausula) VALUES ('Validez de la oferta: 30 dias')")
         Using p As New frmDetallePresupuesto
             Abrir(p)
@@ -257,8 +258,9 @@ Public Class VentasTests
             Pulsar(p, "btnAgregarPartida")
             Pulsar(p, "btnModificarDatos")
             Dim dg = Ctl(Of DataGridView)(p, "dgMateriales2")
-            Escribir(dg, 0, "cCantidadMaterial2", "3")
             Escribir(dg, 0, "cReferenciaMaterial2", "MAR")
+            Escribir(dg, 0, "cCantidadMaterial2", "3")
+            Escribir(Ctl(Of DataGridView)(p, "dgTrabajos2"), 0, "CRefTrabajo2", "0001")
             Pulsar(p, "btnGuardarDatos")
             ' A second part with a line of its own, removed again: the quote's totals count the parts it keeps.
             Responder(Of dlgAgregarPartida)(Sub(d)
@@ -267,8 +269,8 @@ Public Class VentasTests
                                             End Sub)
             Pulsar(p, "btnAgregarPartida")
             Pulsar(p, "btnModificarDatos")
-            Escribir(dg, 0, "cCantidadMaterial2", "1")
             Escribir(dg, 0, "cReferenciaMaterial2", "TEN")
+            Escribir(dg, 0, "cCantidadMaterial2", "1")
             Pulsar(p, "btnGuardarDatos")
             Contestar(DialogResult.Yes)
             Pulsar(p, "btnEliminarPartida")
@@ -284,6 +286,7 @@ Public Class VentasTests
         Assert.Equal({"01", "BAÑO", "30"}, Consulta("SELECT NPartida, Titulo, Total FROM PartidasPresupuesto").Rows(0).ItemArray.Select(Function(c) CStr(c)).ToArray)
         Assert.Equal({"30", "30"}, Consulta("SELECT BaseImponible, Total FROM Presupuestos").Rows(0).ItemArray.Select(Function(c) CStr(c)).ToArray)
         Assert.Equal({"01", "3", "MAR", "MARTILLO", "30"}, Consulta("SELECT NPartida, Cantidad, Referencia, Concepto, Importe FROM DetallePartidaPresupuesto").Rows(0).ItemArray.Select(Function(c) CStr(c)).ToArray)
+        Assert.Equal({"01", "0001", "OFICIAL"}, Consulta("SELECT NPartida, Referencia, Operario FROM DetallePartidaPresupuesto2").Rows(0).ItemArray.Select(Function(c) CStr(c)).ToArray)
         Assert.Equal("Validez de la oferta: 30 dias", Consulta("SELECT Clausula FROM ClausulasPresupuesto").Rows(0)(0))
     End Sub
 
