@@ -51,14 +51,9 @@ Public Class ComprasTests
         Return ModuloComun.Principal.MdiChildren.OfType(Of T).Last
     End Function
 
-    ''' <summary>A value typed into a cell of the lines grid as a user does: the cell's editor opens, takes the text and
-    ''' closes (CellEndEdit).</summary>
-    Private Shared Sub Escribir(ByVal f As Form, ByVal Fila As Integer, ByVal Columna As String, ByVal Valor As String)
-        Dim Rejilla = Ctl(Of DataGridView)(f, "dgConceptos")
-        Rejilla.CurrentCell = Rejilla.Rows(Fila).Cells(Columna)
-        Rejilla.BeginEdit(True)
-        Rejilla.EditingControl.Text = Valor
-        Rejilla.EndEdit()
+    ''' <summary>A value typed into a cell of the lines grid as a user does.</summary>
+    Private Shared Overloads Sub Escribir(ByVal f As Form, ByVal Fila As Integer, ByVal Columna As String, ByVal Valor As String)
+        Escribir(Ctl(Of DataGridView)(f, "dgConceptos"), Fila, Columna, Valor)
     End Sub
 
     ''' <summary>A new purchase order from the list: the supplier by its code, two lines typed into the grid's new row

@@ -192,6 +192,24 @@ Public MustInherit Class PruebaDeVentanas
         End Using
     End Sub
 
+    ''' <summary>Types the text into a cell of the grid as a user does: the cell's editor opens, takes the text and
+    ''' closes (CellEndEdit).</summary>
+    Protected Shared Sub Escribir(ByVal dg As DataGridView, ByVal Fila As Integer, ByVal Columna As String, ByVal Texto As String)
+        AlFrente(dg)
+        dg.CurrentCell = dg.Rows(Fila).Cells(Columna)
+        dg.BeginEdit(True)
+        dg.EditingControl.Text = Texto
+        dg.EndEdit()
+    End Sub
+
+    ''' <summary>The tabs that hold the control brought to the front, as the user does to see it.</summary>
+    Protected Shared Sub AlFrente(ByVal c As Control)
+        Do Until c Is Nothing
+            If TypeOf c Is TabPage Then CType(c.Parent, TabControl).SelectedTab = c
+            c = c.Parent
+        Loop
+    End Sub
+
     ''' <summary>A private routine of a form (a toolbar's action, say), called as its handler does.</summary>
     Protected Shared Sub Llamar(ByVal f As Object, ByVal Metodo As String, ByVal ParamArray Argumentos() As Object)
         f.GetType.GetMethod(Metodo, Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, If(Argumentos.Length = 0, Nothing, Argumentos))

@@ -96,15 +96,6 @@ Public Class ServiciosTests
         Return ModuloComun.Principal.MdiChildren.OfType(Of T).Single
     End Function
 
-    ''' <summary>A value typed in a cell of a grid as a user does: the cell's editor opens, takes the text and closes
-    ''' (CellEndEdit).</summary>
-    Private Shared Sub Teclear(ByVal Rejilla As DataGridView, ByVal Fila As Integer, ByVal Columna As String, ByVal Texto As String)
-        Rejilla.CurrentCell = Rejilla.Rows(Fila).Cells(Columna)
-        Rejilla.BeginEdit(True)
-        Rejilla.EditingControl.Text = Texto
-        Rejilla.EndEdit()
-    End Sub
-
     ''' <summary>Job 87: the stock of two articles seen, raised by 3 (minimum by 1) with dlgIncrementarStock, written
     ''' with Regularizar Stock, and the list printed.</summary>
     <Fact>
@@ -544,11 +535,11 @@ Public Class ServiciosTests
         Llamar(r, "CargarDatosCliente")
         Ctl(Of TextBox)(r, "txtDescripcion").Text = "NO IMPRIME"
         Dim Materiales = Ctl(Of DataGridView)(r, "dgMateriales"), Trabajos = Ctl(Of DataGridView)(r, "dgTrabajos")
-        Teclear(Materiales, 0, "cReferenciaMaterial", "MAR")
+        Escribir(Materiales, 0, "cReferenciaMaterial", "MAR")
         Assert.Equal("MARTILLO", Materiales.Rows(0).Cells("cConceptoMaterial").Value)
-        Teclear(Materiales, 0, "cCantidadMaterial", "1")
-        Teclear(Trabajos, 0, "cRefTrabajo", "1")
-        Teclear(Trabajos, 0, "cCantidadTrabajo", "2")
+        Escribir(Materiales, 0, "cCantidadMaterial", "1")
+        Escribir(Trabajos, 0, "cRefTrabajo", "1")
+        Escribir(Trabajos, 0, "cCantidadTrabajo", "2")
         Herramienta(r, "btnGuardar")
         Assert.Empty(Mensajes)
         Dim Numero = CStr(Consulta("SELECT NReparacion FROM Reparaciones WHERE NCliente='000001' AND Descripcion='NO IMPRIME'").Rows(0)(0))

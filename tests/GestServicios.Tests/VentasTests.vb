@@ -77,24 +77,6 @@ Public Class VentasTests
         Ejecuta("INSERT INTO Entidades (Codigo, Nombre, Entidad, Oficina, DC, Cuenta, Sufijo, CodPlaza) VALUES ('01', 'BANCO LUNA', '0049', '0002', '34', '0987654321', '000', '46870')")
     End Sub
 
-    ''' <summary>Types the text into a cell of the grid as a user does: the cell's editor opens, takes the text and
-    ''' closes (CellEndEdit).</summary>
-    Private Shared Sub Escribir(ByVal dg As DataGridView, ByVal Fila As Integer, ByVal Columna As String, ByVal Texto As String)
-        AlFrente(dg)
-        dg.CurrentCell = dg.Rows(Fila).Cells(Columna)
-        dg.BeginEdit(True)
-        dg.EditingControl.Text = Texto
-        dg.EndEdit()
-    End Sub
-
-    ''' <summary>The tabs that hold the control brought to the front, as the user does to see it.</summary>
-    Private Shared Sub AlFrente(ByVal c As Control)
-        Do Until c Is Nothing
-            If TypeOf c Is TabPage Then CType(c.Parent, TabControl).SelectedTab = c
-            c = c.Parent
-        Loop
-    End Sub
-
     ''' <summary>The customer typed into txtNCliente and Enter pressed.</summary>
     Private Shared Sub Cliente(ByVal f As Form, ByVal Codigo As String)
         Dim txt = Ctl(Of TextBox)(f, "txtNCliente")
