@@ -116,9 +116,9 @@ Partial Public Class dlgEstadisticas
         tipo = 0
         ' The month and year controls start at today's date, so the first filter covers the
         ' current month.
-        udMes.Text = Month(Now)
+        udMes.Value = Month(Now)
         udMes2.Value = Month(Now)
-        udAño.Text = Year(Now)
+        udAño.Value = Year(Now)
         udAño2.Value = Year(Now)
 
     End Sub

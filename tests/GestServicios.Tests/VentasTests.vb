@@ -1066,17 +1066,17 @@ Public Class VentasTests
             Pulsar(s, "btnFiltrar")
             Assert.Equal({" | TALLERES SUR SL | ", "MAR | MARTILLO | 2,00"}, Filas("lstConsumos"))
 
-            ' The year's sales of each article by month (Ventas Artículos Mensuales) and their summary, printed.
+            ' The year's sales of each article by month (Ventas Artículos Mensuales) and their summary, printed, with the
+            ' month and year the tab starts at (today's).
             AlFrente(Ctl(Of Button)(s, "btnFiltrar2"))
-            Ctl(Of NumericUpDown)(s, "udAño").Value = 2026
-            Ctl(Of NumericUpDown)(s, "udMes").Value = 3
+            Ejecuta("UPDATE Facturas SET Fecha='" & Format(Today, "dd/MM/yyyy") & "'")
             Pulsar(s, "btnFiltrar2")
             Assert.Equal({"1 | MAR | MARTILLO | 2,00 | 20,00"}, Filas("Tabla2"))
-            Assert.Equal({"MARZO | 2,00 | 20,00"}, Filas("lstResumenMeses"))
+            Assert.Equal({UCase(MonthName(Today.Month)) & " | 2,00 | 20,00"}, Filas("lstResumenMeses"))
             VerInforme()
             Pulsar(s, "Button1")
         End Using
-        Assert.Contains("MARZO | 2 | 20", Informes(2))
+        Assert.Contains(UCase(MonthName(Today.Month)) & " | 2 | 20", Informes(2))
         Assert.Contains("Facturación de Artículos", Informes(0))
         Assert.Contains("1 | MAR | MARTILLO | 2,00 | 20,00", Informes(0))
         Assert.Contains("Resumen Ventas Mensuales Clientes", Informes(1))
