@@ -783,7 +783,8 @@ Public Class ArticulosTests
 
     ''' <summary>Job 52: articles sent from frmArticulos (Enviar a TPV, shown when TPV sync is on in the registry)
     ''' through dlgTipoEnvioTPV: first a range with no first article (refused), then all of them to the TPV's database
-    ''' (dlgBarraProg), then two by number to an XML file.</summary>
+    ''' (dlgBarraProg), then two by number to an XML file, then the range from the first one, with the TPV's families gone:
+    ''' the first article, already there, is sent again under a new code, and the send stops at the second.</summary>
     <Fact>
     Public Sub ArticulosEnviadosAlTPV()
         Ejecuta("IF EXISTS (SELECT name FROM master.dbo.sysdatabases WHERE name = 'TPVArticulos') DROP DATABASE TPVArticulos", "master")
@@ -800,18 +801,24 @@ Public Class ArticulosTests
             Using f = AbrirArticulos()
                 Llamar(f, "CargarArticulo", "1")
                 Assert.True(CType(Campo(f, "btnEnviarTPV"), ToolStripItem).Available)
-                For Each Envio In {"rbIntervalo", "rbTodos", "rbArticulosSueltos"}
+                For Each Envio In {"rbIntervalo", "rbTodos", "rbArticulosSueltos", "Desde1"}
                     Dim Tipo = Envio
+                    If Tipo = "Desde1" Then Ejecuta("DELETE FROM Familias", "TPVArticulos")
                     Responder(Of dlgTipoEnvioTPV)(Sub(d)
                                                       Ctl(Of TextBox)(d, "txtServidor").Text = "(local)"
                                                       Ctl(Of TextBox)(d, "txtBaseDatos").Text = "TPVArticulos"
-                                                      Ctl(Of RadioButton)(d, Tipo).Checked = True
+                                                      Ctl(Of RadioButton)(d, If(Tipo = "Desde1", "rbIntervalo", Tipo)).Checked = True
+                                                      If Tipo = "Desde1" Then Ctl(Of TextBox)(d, "lbCodigo").Text = "1"
                                                       Ctl(Of TextBox)(d, "txtSueltos").Text = "1,2"
                                                       If Tipo = "rbArticulosSueltos" Then Ctl(Of ComboBox)(d, "cbDestino").SelectedIndex = 1
                                                       Pulsar(d, "btnAceptar")
                                                       If Tipo = "rbIntervalo" Then Pulsar(d, "btnCancelar")
                                                   End Sub)
                     Contestar(DialogResult.Yes)
+                    If Tipo = "Desde1" Then
+                        Contestar(DialogResult.Yes)
+                        Contestar(DialogResult.No)
+                    End If
                     If Tipo = "rbArticulosSueltos" Then
                         CType(Campo(f, "save"), SaveFileDialog).FileName = Fichero
                         Responder(Of Form)(Sub(g) PulsarEnFichero(g, "Save"))
@@ -824,12 +831,12 @@ Public Class ArticulosTests
             SincronizarTPV(Nothing)
         End Try
         Assert.Equal("Debe indicar un articulo inicial para poder exportarlos.", Mensajes(0))
-        Assert.Contains("Importación finalizada correctamente", Mensajes)
+        Assert.Equal("Importación finalizada correctamente", Mensajes.Last)
         Dim Tpv As New DataTable
         Using da As New SqlClient.SqlDataAdapter("SELECT Articulos.CodArticulo, Nombre, Precio, PVP, CodigosBarras.CodigoBarras, Familia FROM Articulos INNER JOIN CodigosBarras ON CodigosBarras.CodArticulo=Articulos.CodArticulo INNER JOIN Familias ON Familias.Codigo=Articulos.CodigoFam ORDER BY Articulos.CodArticulo", Servidor & "initial catalog=TPVArticulos;")
             da.Fill(Tpv)
         End Using
-        Assert.Equal({"1 MARTILLO 10 12,1 MAR-1 FERRETERIA", "2 TALADRO 50 60,5 TAL-1 FERRETERIA"}, Tpv.Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray)))
+        Assert.Equal({"000003 MARTILLO 10 12,1 MAR-1 FERRETERIA", "2 TALADRO 50 60,5 TAL-1 FERRETERIA"}, Tpv.Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray)))
         Dim Exportado As New Exportacion
         Exportado.ReadXml(Fichero)
         Assert.Equal({"MAR-1", "TAL-1"}, Exportado.Articulos.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Referencia"))))
