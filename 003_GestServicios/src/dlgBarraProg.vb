@@ -3,7 +3,7 @@ Public Class dlgBarraProg
     Public artInicio As Integer
     Public artFin As Integer
     ' El artículo del intervalo que se está enviando, y el error del envío ("" si ha ido bien).
-    Private Articulo As DataRow, Resultado As String = ""
+    Private Articulo As DataRow, ResultadoEnvio As String = ""
     Private Sub dlgBarraProg_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If tipoEnvio = 0 Then
             EnviarATPVTodos()
@@ -36,14 +36,14 @@ Public Class dlgBarraProg
                     End If
                 End If
                 EnviarATPV(AsignarCodigoArticuloTPV)
-                If Resultado <> "" Then Exit For
+                If ResultadoEnvio <> "" Then Exit For
             End If
             Barra.Value = I
         Next
-        If Resultado = "" Then
+        If ResultadoEnvio = "" Then
             MsgBox("Importación finalizada correctamente", MsgBoxStyle.Information)
         Else
-            MsgBox("Error pasando articulos al tpv." & vbCrLf & "Detalle del error: " & Resultado, MsgBoxStyle.Information)
+            MsgBox("Error pasando articulos al tpv." & vbCrLf & "Detalle del error: " & ResultadoEnvio, MsgBoxStyle.Information)
         End If
         Me.Close()
     End Sub
@@ -67,9 +67,9 @@ Public Class dlgBarraProg
         Try
             ConexionTPV.Open()
             Comando.ExecuteNonQuery()
-            Resultado = InsertarArticuloTPV(Articulo, NArticulo, Nothing)
+            ResultadoEnvio = InsertarArticuloTPV(Articulo, NArticulo, Nothing)
         Catch ex As Exception
-            Resultado = ex.Message
+            ResultadoEnvio = ex.Message
         End Try
         ConexionTPV.Close()
     End Sub
@@ -119,7 +119,7 @@ Public Class dlgBarraProg
     ''' la hay. Devuelve "" si ha ido bien o el texto del error.
     ''' </summary>
     Private Function InsertarArticuloTPV(ByVal DR As DataRow, ByVal Codigo As String, ByVal Trans As SqlClient.SqlTransaction) As String
-        Dim Iva As Double, Temp As Double, TotalIva As Double, dsIva As DataSet, Resultado As String = ""
+        Dim Iva As Double, Temp As Double, TotalIva As Double, dsIva As DataSet, Resultado As String
         'buscamos el valor del iva:
         ConsultaSQL("Select valor from TiposIva Where NIva='" & ExtraeCampo(DR("NIVA"), "") & "'", dsIva)
         If dsIva.Tables(0).Rows.Count > 0 Then
@@ -136,7 +136,7 @@ Public Class dlgBarraProg
         Temp = ExtraeCampo(DR("Precio"), 0)
         'si en el tpv el precio no tiene iva, se lo sumamos
         TotalIva = Temp + ((Temp * Iva) / 100)
-        If Resultado = "" Then Resultado = EjecutaSQLTPVTransaccion("INSERT INTO Articulos(CodArticulo,Nombre,Descripcion,CodigoFam,Observaciones,Coste,PVP,Beneficio,Impuestos,Precio,Compuesto," _
+        Resultado = EjecutaSQLTPVTransaccion("INSERT INTO Articulos(CodArticulo,Nombre,Descripcion,CodigoFam,Observaciones,Coste,PVP,Beneficio,Impuestos,Precio,Compuesto," _
         + "LstCompuesto,CodigoBarras,CodigoMarca,RefFab,PVP1,PVP2,PVP3,PrecioActual,Recargo,ImpuestosR,CosteR," _
         + "PedirCantidad,PedirPrecio,PedirDescripcion,Detalle,GrupoTallas,UsarTallas,ACocina,UsarEnvases,IAE,RutaEtiq," _
         + "TipoEtiq,PasarAWeb,FechaAlta) VALUES('" & Codigo & "','" _
