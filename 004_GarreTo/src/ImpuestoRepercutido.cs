@@ -157,6 +157,8 @@ namespace GarreTo
 		public virtual void Calculate()
 		{
 			base.Calculate();
+			ImporteEspecial = null;
+			ImporteRecargo = null;
 
 			if (!IsBaseImponibleEspecialNull())
 			{
