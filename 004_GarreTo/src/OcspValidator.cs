@@ -12,6 +12,7 @@ using Org.BouncyCastle.Crypto;
 using Org.BouncyCastle.Math;
 using Org.BouncyCastle.Ocsp;
 using Org.BouncyCastle.Pkcs;
+using Org.BouncyCastle.Security;
 using Org.BouncyCastle.X509;
 using GarreTo;
 using X509Certificate = Org.BouncyCastle.X509.X509Certificate;
@@ -201,7 +202,7 @@ namespace GarreTo
             OcspReqGenerator gen = new OcspReqGenerator();
             gen.AddRequest(id);
 
-            BigInteger nonce = BigInteger.ValueOf(DateTime.Now.Ticks);
+            BigInteger nonce = new BigInteger(128, new SecureRandom());
             List<DerObjectIdentifier> oids = new List<DerObjectIdentifier>();
             oids.Add(OcspObjectIdentifiers.PkixOcspNonce);
             Dictionary<DerObjectIdentifier, X509Extension> values = new Dictionary<DerObjectIdentifier, X509Extension>();
@@ -311,6 +312,12 @@ namespace GarreTo
                         BasicOcspResp basicOcspResponse = (BasicOcspResp)httpResponseOCSP.GetResponseObject();
                         checkOCSP(basicOcspResponse);
 
+                        Asn1OctetString nonceRespuesta = basicOcspResponse.GetExtensionValue(OcspObjectIdentifiers.PkixOcspNonce);
+                        if (nonceRespuesta != null && !nonceRespuesta.Equals(request.GetExtensionValue(OcspObjectIdentifiers.PkixOcspNonce)))
+                        {
+                            throw new Exception("El nonce de la respuesta OCSP no coincide con el de la peticion.");
+                        }
+
                         bool certificadoEncontrado = false;
                         SingleResp[] responses = basicOcspResponse.Responses;
                         foreach (SingleResp response in responses)
@@ -318,6 +325,10 @@ namespace GarreTo
                             CertificateID responseCertId = response.GetCertID();
                             if (responseCertId.Equals(certID))
                             {
+                                if (response.NextUpdate != null && response.NextUpdate.Value < DateTime.UtcNow)
+                                {
+                                    throw new Exception("La respuesta OCSP no esta vigente.");
+                                }
                                 object status = response.GetCertStatus();
                                 if (status == CertificateStatus.Good)
                                 {
