@@ -76,7 +76,7 @@ namespace System.Security.Cryptography.Xml.Xades
             System.Xml.XmlElement signedSignatureProps = CreateNode("SignedSignatureProperties", signedProps);
             
             //signed signature properties - signing time
-            System.Xml.XmlElement signingTime = CreateNode("SigningTime", signedSignatureProps, t_signingTime.ToString("s") + "+02:00");
+            System.Xml.XmlElement signingTime = CreateNode("SigningTime", signedSignatureProps, new DateTimeOffset(t_signingTime).ToString("yyyy'-'MM'-'dd'T'HH':'mm':'sszzz", System.Globalization.CultureInfo.InvariantCulture));
             
             //signed signature properties - signing certificate
             System.Xml.XmlElement signingCertificate = CreateNode("SigningCertificate", signedSignatureProps);
