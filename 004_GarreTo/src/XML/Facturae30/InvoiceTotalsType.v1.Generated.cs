@@ -165,6 +165,8 @@ namespace GarreTo.XML.Facturae30
 						// acumulamos en totalizador
 						TotalDescGenerales += ImporteCuota;
 					}
+					else
+						TotalDescGenerales += (BaseDoubleDecimalType)item.DiscountAmount;
 				}
 			}
 		
@@ -190,6 +192,8 @@ namespace GarreTo.XML.Facturae30
 						// acumulamos en totalizador
 						TotalCargosGenerales += ImporteCuota;
 					}
+					else
+						TotalCargosGenerales += (BaseDoubleDecimalType)item.ChargeAmount;
 				}
 			}
 
