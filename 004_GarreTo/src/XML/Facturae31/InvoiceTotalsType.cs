@@ -172,6 +172,8 @@ namespace GarreTo.XML.Facturae31
                         }
                         dTotalDescuentos += dImporte;
                     }
+                    else
+                        dTotalDescuentos += (double)oDescuento.DiscountAmount;
                 }
             }
             if (GeneralSurcharges != null)
@@ -189,6 +191,8 @@ namespace GarreTo.XML.Facturae31
                         }
                         dTotalCargos += dImporte;
                     }
+                    else
+                        dTotalCargos += (double)oCargo.ChargeAmount;
                 }
             }
 
@@ -669,7 +673,8 @@ namespace GarreTo.XML.Facturae31
                         factura.AddSuplido(ReimbursableExpenses[i].ParseToSuplido());
                     }
 
-                factura.GastosFinancieros = TotalFinancialExpenses.Value;
+                if (TotalFinancialExpenses != null)
+                    factura.GastosFinancieros = TotalFinancialExpenses.Value;
 
                 if (AmountsWithheld != null)
                 {
