@@ -334,7 +334,8 @@ public class InvoiceTotalsType : IValidateData
                     factura.AddSuplido(ReimbursableExpenses[i].ParseToSuplido());
             }
 
-            factura.GastosFinancieros = TotalFinancialExpenses.Value;
+            if (TotalFinancialExpenses != null)
+                factura.GastosFinancieros = TotalFinancialExpenses.Value;
             if (AmountsWithheld != null)
                 factura.Retencion = AmountsWithheld.ParseToRetenciones();
 
