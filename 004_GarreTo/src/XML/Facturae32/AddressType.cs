@@ -95,7 +95,7 @@ namespace GarreTo.XML.Facturae32
         public void Validate()
         {
 
-            if (this.CountryCode.Equals("ESP"))
+            if (this.CountryCode != CountryType.SPAIN)
             {
                 Util.LanzaExcepcion("El código del pais de una dirección nacional debe ser ESP");
             }
