@@ -502,6 +502,8 @@ public class InvoiceTotalsType : IValidateData
 
                     totalDescuentos += calculo;
                 }
+                else
+                    totalDescuentos += (double)disc.DiscountAmount;
             }
         }
         if (GeneralSurcharges != null)
@@ -521,6 +523,8 @@ public class InvoiceTotalsType : IValidateData
 
                     TotalCargos += calculo;
                 }
+                else
+                    TotalCargos += (double)chart.ChargeAmount;
             }
         }
 
