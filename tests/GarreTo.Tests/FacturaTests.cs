@@ -46,6 +46,12 @@ namespace GarreTo.Tests
             Assert.Equal(CountryType.SPAIN, ((InterlocutorJuridico)cargada.Comprador).Direccion.Pais);
             Assert.Equal(46.8, factura.TotalFactura, 6);
             Assert.Equal("ES7620770024003102575766", ((Vencimiento)factura.Vencimientos[0]).CuentaCredito.IBAN);
+
+            // La tasa del descuento general y los gastos financieros son opcionales: sin ellos carga igual.
+            File.WriteAllText(ruta, File.ReadAllText(ruta).Replace("<DiscountRate>2.0000</DiscountRate>", "").Replace("<TotalFinancialExpenses>0.00</TotalFinancialExpenses>", ""));
+            cargada = new Facturae();
+            cargada.CargaFactura(ruta);
+            Assert.Equal("A0001", ((Factura)cargada.Facturas[0]).NumeroFactura);
         }
     
         [Fact]

@@ -1,5 +1,6 @@
 using System;
 using System.IO;
+using System.Text.RegularExpressions;
 using GarreTo;
 using Xunit;
 
@@ -25,6 +26,9 @@ namespace GarreTo.Tests
             string ruta = FacturaFirmada(out carpeta);
             Assert.Contains("<ds:Signature", File.ReadAllText(ruta));
             Assert.True(Facturae.VerificarFirma(ruta));
+            // La hora de la firma lleva la zona de la máquina, no una fija.
+            string hora = Regex.Match(File.ReadAllText(ruta), "SigningTime>([^<]+)<").Groups[1].Value;
+            Assert.InRange(DateTimeOffset.Parse(hora).UtcDateTime, DateTime.UtcNow.AddMinutes(-5), DateTime.UtcNow);
 
             // Firmar un fichero ya guardado añade la firma igual.
             string otra = Path.Combine(carpeta, "A0002.xml");
