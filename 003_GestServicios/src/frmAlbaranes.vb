@@ -16,7 +16,7 @@ Public Class frmAlbaranes
     Private Sub Buscar()
         Dim formulario As New dlgBuscador
         Dim i As Integer
-        Dim selezionar As Boolean
+        Dim EstaArchivado As Boolean
         Dim data As DataSet
 
         formulario.Owner = Me
@@ -32,8 +32,8 @@ Public Class frmAlbaranes
             ' Rows(0) expects the chosen code to exist in Albaranes. In archived mode
             ' VerArchivados does not query, so Filtrar is called here; VerNoArchivados filters by
             ' itself.
-            selezionar = ExtraeCampo(data.Tables(0).Rows(0).Item("Archivado"), False)
-            If selezionar = True Then
+            EstaArchivado = ExtraeCampo(data.Tables(0).Rows(0).Item("Archivado"), False)
+            If EstaArchivado = True Then
                 VerArchivados()
                 Filtrar()
             Else
