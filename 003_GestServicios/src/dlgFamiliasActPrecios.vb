@@ -637,7 +637,7 @@ Public Class dlgFamiliasActPrecios
     Private Sub GuardarCambios()
         If Not MsgBox("Va a guardar los cambios realizados,¿Desea Continuar?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then Exit Sub
         Dim tipo As Integer
-        Dim hered As Integer
+        Dim CalculoMargen As Integer
         Barra.Value = 0
         Barra.Maximum = dgArticulos.Rows.Count
         dgArticulos.EndEdit()
@@ -655,14 +655,14 @@ Public Class dlgFamiliasActPrecios
 
                 ' Any value other than "Rspcto. Neto" is stored as 1.
                 If Fila.Cells(cTipoCalculo.Name).Value = "Rspcto. Neto" Then
-                    hered = 0
+                    CalculoMargen = 0
                 Else
-                    hered = 1
+                    CalculoMargen = 1
                 End If
 
                 ' Decimal commas become points and single quotes are doubled before the cell
                 ' values go into the SQL string.
-                EjecutaSQL("UPDATE Articulos SET CosteSinIVA='" & Replace(Replace(Fila.Cells(cPrecioNeto.Name).Value, ",", "."), "'", "''") & "', Beneficio1='" & Replace(Replace(Fila.Cells(cMargenPorc.Name).Value, ",", "."), "'", "''") & "', Beneficio='" & Replace(Replace(Fila.Cells(cMargenEur.Name).Value, ",", "."), "'", "''") & "', Precio='" & Replace(Replace(Fila.Cells(cPrecio.Name).Value, ",", "."), "'", "''") & "', TipoActualizacion='" & tipo & "', CalculoMargenPvp='" & hered & "'  WHERE NArticulo='" & Replace(CStr(Fila.Cells(cNArticulo.Name).Value), "'", "''") & "'")
+                EjecutaSQL("UPDATE Articulos SET CosteSinIVA='" & Replace(Replace(Fila.Cells(cPrecioNeto.Name).Value, ",", "."), "'", "''") & "', Beneficio1='" & Replace(Replace(Fila.Cells(cMargenPorc.Name).Value, ",", "."), "'", "''") & "', Beneficio='" & Replace(Replace(Fila.Cells(cMargenEur.Name).Value, ",", "."), "'", "''") & "', Precio='" & Replace(Replace(Fila.Cells(cPrecio.Name).Value, ",", "."), "'", "''") & "', TipoActualizacion='" & tipo & "', CalculoMargenPvp='" & CalculoMargen & "'  WHERE NArticulo='" & Replace(CStr(Fila.Cells(cNArticulo.Name).Value), "'", "''") & "'")
 
 
             End If
