@@ -1233,12 +1233,12 @@ Public Class dlgBuscarNumsSerie
                 ' The sheet opens only for articles with an external code; otherwise nothing
                 ' happens.
                 If CStr(ExtraeCampo(ds1.Tables(0).Rows(0)("CodExterno"), "")) <> "" Then
-                    Dim fAfric As New dlgFichaArticulo
-                    fAfric.Owner = Me
-                    fAfric.NArticuloOnline = ExtraeCampo(ds1.Tables(0).Rows(0)("CodExterno"), "")
-                    fAfric.NMarcaOnline = ExtraeCampo(ds1.Tables(0).Rows(0)("IdMarcaExt"), "")
-                    fAfric.urlOnline = ExtraeCampo(ds1.Tables(0).Rows(0)("Url_Imagen"), "")
-                    fAfric.ShowDialog()
+                    Dim Ficha As New dlgFichaArticulo
+                    Ficha.Owner = Me
+                    Ficha.NArticuloOnline = ExtraeCampo(ds1.Tables(0).Rows(0)("CodExterno"), "")
+                    Ficha.NMarcaOnline = ExtraeCampo(ds1.Tables(0).Rows(0)("IdMarcaExt"), "")
+                    Ficha.urlOnline = ExtraeCampo(ds1.Tables(0).Rows(0)("Url_Imagen"), "")
+                    Ficha.ShowDialog()
                 End If
             End If
         End If
