@@ -467,22 +467,22 @@ Public Class frmVenta
 
     Private Sub btnDto_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDto.Click
         If lstPendientes.Items.Count = 0 Then Exit Sub
-        Dim Lnx As New dlgModificarDto, DsCabTick As DataSet, Cobrado As Double, Estado As String, DtoPrec As Double, Dto As Double, Total As Double, IndiceNuevo As String
-        Lnx.Owner = Me
-        Lnx.Label2.Visible = False
-        Lnx.txtTotal.Visible = False
-        Lnx.Descuento = 0
-        Lnx.ShowDialog()
-        If Lnx.DialogResult = Windows.Forms.DialogResult.OK Then
+        Dim frm As New dlgModificarDto, DsCabTick As DataSet, Cobrado As Double, Estado As String, DtoPrec As Double, Dto As Double, Total As Double, IndiceNuevo As String
+        frm.Owner = Me
+        frm.Label2.Visible = False
+        frm.txtTotal.Visible = False
+        frm.Descuento = 0
+        frm.ShowDialog()
+        If frm.DialogResult = Windows.Forms.DialogResult.OK Then
             For i = 0 To lstPendientes.Items.Count - 1
                 ConsultaSQL("SELECT * FROM CabTicket WHERE NTicket='" + Replace(lstPendientes.Items(i).Text, "'", "''") + "'", DsCabTick)
                 Cobrado = ExtraeCampo(DsCabTick.Tables(0).Rows(0).Item("Cobrado"), 0)
                 Estado = ExtraeCampo(DsCabTick.Tables(0).Rows(0).Item("Estado"), "")
                 Total = ExtraeCampo(DsCabTick.Tables(0).Rows(0).Item("Total"), "")
-                Dto = Format(Lnx.Descuento, "0.00")
+                Dto = Format(frm.Descuento, "0.00")
                 ' The discount is applied to each pending ticket's stored total. A total of 50 at
                 ' 10% becomes 45, and with 20 already charged the pending amount becomes 25.
-                Total -= Total * Lnx.Descuento / 100
+                Total -= Total * frm.Descuento / 100
                 ' Tickets already marked "C" get Cobrado raised to the new total, so they stay at
                 ' zero pending.
                 If Estado = "C" Then Cobrado = Total
