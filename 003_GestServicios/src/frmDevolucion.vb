@@ -791,8 +791,6 @@ Public Class frmDevolucion
                     End If
                     Dim strConcepto As String = ""
 
-                    Dim trias As New DataSet
-
                     If lbArticulo.Text = "" Then
                         MsgBox("Seleciona el artículo del que va a ser descontado.", MsgBoxStyle.Exclamation)
                         Exit Sub
