@@ -455,8 +455,7 @@ Public Class dlgGrupos
     End Sub
 
     Private Sub Tabla_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Tabla.KeyDown
-        ' Key code 13 is Enter.
-        If (e.KeyCode = 13) Then Validar()
+        If e.KeyCode = Keys.Enter Then Validar()
     End Sub
 #End Region
 
