@@ -302,7 +302,7 @@ Partial Public Class frmDetalleAlbaran
             If txtNCliente.Text = "" Then
                 Dim f As New dlgBuscador
                 f.Owner = Me
-                f.TipoBuscador = 1
+                f.TipoBuscador = TipoBuscador.Clientes
 
                 f.ShowDialog()
                 ' An empty code leaves the client fields untouched.

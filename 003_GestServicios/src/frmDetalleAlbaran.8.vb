@@ -10,7 +10,7 @@ Partial Public Class frmDetalleAlbaran
     Private Sub btnBuscar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscar.Click
         Dim buscador As New dlgBuscador
         buscador.Owner = Me
-        buscador.TipoBuscador = 1
+        buscador.TipoBuscador = TipoBuscador.Clientes
         buscador.ShowDialog()
         ' An empty code leaves the current client and all prices unchanged.
         If buscador.Codigo <> "" Then
