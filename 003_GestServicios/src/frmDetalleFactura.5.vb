@@ -78,13 +78,13 @@ Partial Public Class frmDetalleFactura
         'BuscarConceptos
         ConsultaSQL("Select * from ConceptosMantenimientos Where NCliente='" & Replace(NCliente, "'", "''") & "' and NMantenimiento='" & Replace(NMantenimiento, "'", "''") & "' ORDER BY NConcepto ", rsAux)
 
-        Dim xx As Integer
+        Dim NFila As Integer
         For Each rowConce As DataRow In rsAux.Tables(0).Rows
-            xx = dgConceptos.Rows.Add
-            dgConceptos.Rows(xx).Cells(cReferencia.Name).Value = ""
-            dgConceptos.Rows(xx).Cells(cTipo.Name).Value = 0
-            dgConceptos.Rows(xx).Cells(cConcepto.Name).Value = ExtraeCampo(rowConce!Concepto, "")
-            dgConceptos.Rows(xx).Cells(cCantidad.Name).Value = ExtraeCampo(rowConce!Cantidad, "")
+            NFila = dgConceptos.Rows.Add
+            dgConceptos.Rows(NFila).Cells(cReferencia.Name).Value = ""
+            dgConceptos.Rows(NFila).Cells(cTipo.Name).Value = 0
+            dgConceptos.Rows(NFila).Cells(cConcepto.Name).Value = ExtraeCampo(rowConce!Concepto, "")
+            dgConceptos.Rows(NFila).Cells(cCantidad.Name).Value = ExtraeCampo(rowConce!Cantidad, "")
 
             Precio = ExtraeCampo(rowConce!Precio, 0)
             ' The discount is fixed at 0 here, so fixed concepts never tick chDescuento.
@@ -99,15 +99,15 @@ Partial Public Class frmDetalleFactura
             ' times price. For example, 2 × 30 gives 60.00.
             DtoConcepto = (Cantidad - Abono) * (Precio - Precio * vDto / 100)
 
-            dgConceptos.Rows(xx).Cells(cPrecio.Name).Value = Format(Precio, "0.0000")
-            dgConceptos.Rows(xx).Cells(cDto.Name).Value = IIf(vDto = 0, "", Format(CDbl(vDto), "0.00"))
-            dgConceptos.Rows(xx).Cells(cImporte.Name).Value = Format(DtoConcepto, "0.00")
+            dgConceptos.Rows(NFila).Cells(cPrecio.Name).Value = Format(Precio, "0.0000")
+            dgConceptos.Rows(NFila).Cells(cDto.Name).Value = IIf(vDto = 0, "", Format(CDbl(vDto), "0.00"))
+            dgConceptos.Rows(NFila).Cells(cImporte.Name).Value = Format(DtoConcepto, "0.00")
 
 
-            dgConceptos.Rows(xx).Cells(cPrecioNeto.Name).Value = 0
-            dgConceptos.Rows(xx).Cells(cDtoNeto.Name).Value = 0
-            dgConceptos.Rows(xx).Cells(cImporteNeto.Name).Value = 0
-            dgConceptos.Rows(xx).Cells(cNArticulo.Name).Value = ""
+            dgConceptos.Rows(NFila).Cells(cPrecioNeto.Name).Value = 0
+            dgConceptos.Rows(NFila).Cells(cDtoNeto.Name).Value = 0
+            dgConceptos.Rows(NFila).Cells(cImporteNeto.Name).Value = 0
+            dgConceptos.Rows(NFila).Cells(cNArticulo.Name).Value = ""
         Next
 
         Dim SubConceptos As Integer
@@ -130,8 +130,8 @@ Partial Public Class frmDetalleFactura
 
         Dim fila As Integer
         Dim NAlbPoner As String
-        Dim pepita As String
-        Dim uda As Integer
+        Dim NManual As String
+        Dim FilaAlbaran As Integer
         'PASO 2: AÑADIMOS LOS ALBARANES SELECCIONABLES
         ConsultaSQL("SELECT * FROM Albaranes WHERE ISnuLL(NFactura,'')='' and ISnuLL(Archivado,'False')='False' and NOrden<>'' and NOrden IN (" & Lista & ") and Fecha Between '" & fechaInicioMant.ToShortDateString & " 00:00:00' and '" & fechaFinMant.ToShortDateString & " 23:59:59' ORDER BY Fecha,NAlbaran", rsAux4)
         Dim Fecha As String
@@ -142,28 +142,28 @@ Partial Public Class frmDetalleFactura
         For fila = 0 To rsAux4.Tables(0).Rows.Count - 1
             ' Fecha is never null here, because a null date does not satisfy the Between filter.
             Fecha = Format(CDate(ExtraeCampo(rsAux4.Tables(0).Rows(fila)("Fecha"), "")), "dd/MM/yy")
-            pepita = ExtraeCampo(rsAux4.Tables(0).Rows(fila)("NManual"), "")
+            NManual = ExtraeCampo(rsAux4.Tables(0).Rows(fila)("NManual"), "")
             ' The manual number, when present, is shown in place of NAlbaran.
-            If pepita <> "" Then
-                NAlbPoner = pepita
+            If NManual <> "" Then
+                NAlbPoner = NManual
             Else
                 NAlbPoner = rsAux4.Tables(0).Rows(fila)("NAlbaran")
             End If
             ' Header row for the note; its concept text carries the number and the date as
             ' dd/MM/yy.
-            uda = dgConceptos.Rows.Add
-            dgConceptos.Rows(uda).Cells(cReferencia.Name).Value = ""
-            dgConceptos.Rows(uda).Cells(cTipo.Name).Value = 0
-            dgConceptos.Rows(uda).Cells(cConcepto.Name).Value = "ALBARAN Nº " & NAlbPoner & " **************** Fecha: " & Fecha
-            dgConceptos.Rows(uda).Cells(cCantidad.Name).Value = ""
-            dgConceptos.Rows(uda).Cells(cPrecio.Name).Value = ""
-            dgConceptos.Rows(uda).Cells(cDto.Name).Value = ""
-            dgConceptos.Rows(uda).Cells(cImporte.Name).Value = ""
+            FilaAlbaran = dgConceptos.Rows.Add
+            dgConceptos.Rows(FilaAlbaran).Cells(cReferencia.Name).Value = ""
+            dgConceptos.Rows(FilaAlbaran).Cells(cTipo.Name).Value = 0
+            dgConceptos.Rows(FilaAlbaran).Cells(cConcepto.Name).Value = "ALBARAN Nº " & NAlbPoner & " **************** Fecha: " & Fecha
+            dgConceptos.Rows(FilaAlbaran).Cells(cCantidad.Name).Value = ""
+            dgConceptos.Rows(FilaAlbaran).Cells(cPrecio.Name).Value = ""
+            dgConceptos.Rows(FilaAlbaran).Cells(cDto.Name).Value = ""
+            dgConceptos.Rows(FilaAlbaran).Cells(cImporte.Name).Value = ""
 
 
-            dgConceptos.Rows(uda).Cells(cPrecioNeto.Name).Value = ""
-            dgConceptos.Rows(uda).Cells(cDtoNeto.Name).Value = ""
-            dgConceptos.Rows(uda).Cells(cImporteNeto.Name).Value = ""
+            dgConceptos.Rows(FilaAlbaran).Cells(cPrecioNeto.Name).Value = ""
+            dgConceptos.Rows(FilaAlbaran).Cells(cDtoNeto.Name).Value = ""
+            dgConceptos.Rows(FilaAlbaran).Cells(cImporteNeto.Name).Value = ""
 
             '///// PRIMERO COJEMOS LOS MOVIMIENTOS CON STOCK
             ConsultaSQL("SELECT DetalleAlbaran.*,SubcuentasVentas.Nombre As Subcuenta,Articulos.ObligarNumSerie,Articulos.AExtinguir as AExtinguir,Articulos.Nombre as NombreArt,Articulos.NArticulo as NArticuloArt,Articulos.StockMinimo,Articulos.Stock, Albaranes.ValoradoPVP as ValoradoPVP FROM DetalleAlbaran LEFT OUTER JOIN Articulos ON DetalleAlbaran.Referencia=Articulos.Referencia " & _
@@ -180,15 +180,15 @@ Partial Public Class frmDetalleFactura
                 ' example, 5 delivered and 5 returned gives 0 and the line is dropped. Lines
                 ' without a reference go to the Else branch and are kept even at zero.
                 If Cantidad - Abono <> 0 And rowConce("Referencia") <> "" And Facturar = True Then
-                    xx = dgConceptos.Rows.Add
-                    dgConceptos.Rows(xx).Cells(cReferencia.Name).Value = rowConce!Referencia
+                    NFila = dgConceptos.Rows.Add
+                    dgConceptos.Rows(NFila).Cells(cReferencia.Name).Value = rowConce!Referencia
                     ' Type 1 marks a stock line with a reference. Fixed and free-text lines are
                     ' type 0, and labour with a reference is type 2.
-                    dgConceptos.Rows(xx).Cells(cTipo.Name).Value = 1
-                    dgConceptos.Rows(xx).Cells(cConcepto.Name).Value = ExtraeCampo(rowConce!Concepto, "")
+                    dgConceptos.Rows(NFila).Cells(cTipo.Name).Value = 1
+                    dgConceptos.Rows(NFila).Cells(cConcepto.Name).Value = ExtraeCampo(rowConce!Concepto, "")
 
 
-                    dgConceptos.Rows(xx).Cells(cCantidad.Name).Value = Cantidad - Abono
+                    dgConceptos.Rows(NFila).Cells(cCantidad.Name).Value = Cantidad - Abono
 
 
                     Precio = ExtraeCampo(rowConce!Precio, 0)
@@ -205,38 +205,38 @@ Partial Public Class frmDetalleFactura
                     ' when the article has none.
                     If subcuentaSerie = False Then
                         If ExtraeCampo(rowConce!Subcuenta, "") <> "" Then
-                            dgConceptos.Rows(xx).Cells(cSubcuenta.Name).Value = ExtraeCampo(rowConce!Subcuenta, "")
+                            dgConceptos.Rows(NFila).Cells(cSubcuenta.Name).Value = ExtraeCampo(rowConce!Subcuenta, "")
                         Else
-                            dgConceptos.Rows(xx).Cells(cSubcuenta.Name).Value = CStr(cSubcuenta.Items(0))
+                            dgConceptos.Rows(NFila).Cells(cSubcuenta.Name).Value = CStr(cSubcuenta.Items(0))
                         End If
                     Else
-                        dgConceptos.Rows(xx).Cells(cSubcuenta.Name).Value = CStr(cSubcuenta.Tag)
+                        dgConceptos.Rows(NFila).Cells(cSubcuenta.Name).Value = CStr(cSubcuenta.Tag)
                     End If
 
                     ' Net quantity times the discounted price. For example, 5 delivered, 2
                     ' returned, price 10 and 15% give 3 × 8.50 = 25.50.
                     DtoConcepto = (Cantidad - Abono) * (Precio - Precio * vDto / 100)
-                    dgConceptos.Rows(xx).Cells(cPrecio.Name).Value = Format(Precio, "0.0000")
-                    dgConceptos.Rows(xx).Cells(cDto.Name).Value = IIf(vDto = 0, "", Format(CDbl(vDto), "0.00"))
-                    dgConceptos.Rows(xx).Cells(cImporte.Name).Value = Format(DtoConcepto, "0.00")
+                    dgConceptos.Rows(NFila).Cells(cPrecio.Name).Value = Format(Precio, "0.0000")
+                    dgConceptos.Rows(NFila).Cells(cDto.Name).Value = IIf(vDto = 0, "", Format(CDbl(vDto), "0.00"))
+                    dgConceptos.Rows(NFila).Cells(cImporte.Name).Value = Format(DtoConcepto, "0.00")
 
                     ' The net cost columns are copied from the note line as stored, not
                     ' recalculated.
-                    dgConceptos.Rows(xx).Cells(cPrecioNeto.Name).Value = ExtraeCampo(rowConce!Neto, "")
-                    dgConceptos.Rows(xx).Cells(cDtoNeto.Name).Value = ExtraeCampo(rowConce!DtoNeto, "")
-                    dgConceptos.Rows(xx).Cells(cImporteNeto.Name).Value = ExtraeCampo(rowConce!ImporteNeto, "")
-                    dgConceptos.Rows(xx).Cells(cNArticulo.Name).Value = ExtraeCampo(rowConce!NArticulo, "")
+                    dgConceptos.Rows(NFila).Cells(cPrecioNeto.Name).Value = ExtraeCampo(rowConce!Neto, "")
+                    dgConceptos.Rows(NFila).Cells(cDtoNeto.Name).Value = ExtraeCampo(rowConce!DtoNeto, "")
+                    dgConceptos.Rows(NFila).Cells(cImporteNeto.Name).Value = ExtraeCampo(rowConce!ImporteNeto, "")
+                    dgConceptos.Rows(NFila).Cells(cNArticulo.Name).Value = ExtraeCampo(rowConce!NArticulo, "")
 
                     If CBool(ExtraeCampo(rowConce!AExtinguir, False)) Then
-                        dgConceptos.Rows(xx).DefaultCellStyle.ForeColor = Color.Red
+                        dgConceptos.Rows(NFila).DefaultCellStyle.ForeColor = Color.Red
                     End If
 
                     ' "1" when the article requires serial numbers, else "0".
-                    dgConceptos.Rows(xx).Cells(cNumsSerie.Name).Tag = IIf(ExtraeCampo(rowConce!ObligarNumSerie, False), "1", "0")
+                    dgConceptos.Rows(NFila).Cells(cNumsSerie.Name).Tag = IIf(ExtraeCampo(rowConce!ObligarNumSerie, False), "1", "0")
 
                     If ExtraeCampo(rowConce!NombreArt, "") <> "" Then
-                        Dim poperty As String = ExtraeCampo(rowConce!NombreArt, "")
-                        Dim property2 As String = ExtraeCampo(rowConce!Referencia, "")
+                        Dim NombreArt As String = ExtraeCampo(rowConce!NombreArt, "")
+                        Dim RefArt As String = ExtraeCampo(rowConce!Referencia, "")
                         Dim stock, stockmin As Decimal
                         Dim strToolTipText As String
                         ' Precio is reused for the tooltip's current sale price only after this
@@ -245,9 +245,9 @@ Partial Public Class frmDetalleFactura
                         Precio = Format(ExtraerPrecio(CStr(rowConce!NArticuloArt)), "0.0000")
                         stockmin = ExtraeCampo(rowConce!StockMinimo, 0)
                         stock = ExtraeCampo(rowConce!Stock, 0)
-                        strToolTipText = "Referencia:" & vbNewLine & property2 & vbNewLine & vbNewLine & "Nombre:" & vbNewLine & poperty & vbNewLine & vbNewLine & "PVP: " & Format(Precio, "#,##0.0000") & vbNewLine & "Stock Actual: " & Format(stock, "#,##0.00") & "   Stock Mínimo: " & Format(stockmin, "#,##0.00")
-                        dgConceptos(Me.cReferencia.Name, xx).ToolTipText = strToolTipText
-                        dgConceptos(Me.cConcepto.Name, xx).ToolTipText = strToolTipText
+                        strToolTipText = "Referencia:" & vbNewLine & RefArt & vbNewLine & vbNewLine & "Nombre:" & vbNewLine & NombreArt & vbNewLine & vbNewLine & "PVP: " & Format(Precio, "#,##0.0000") & vbNewLine & "Stock Actual: " & Format(stock, "#,##0.00") & "   Stock Mínimo: " & Format(stockmin, "#,##0.00")
+                        dgConceptos(Me.cReferencia.Name, NFila).ToolTipText = strToolTipText
+                        dgConceptos(Me.cConcepto.Name, NFila).ToolTipText = strToolTipText
 
                     End If
 
@@ -255,14 +255,14 @@ Partial Public Class frmDetalleFactura
                     ' Reaching here with a reference means a zero net quantity, and such lines are
                     ' skipped. Only lines without a reference are added.
                     If rowConce("Referencia") = "" And Facturar = True Then
-                        xx = dgConceptos.Rows.Add
-                        dgConceptos.Rows(xx).Cells(cReferencia.Name).Value = ""
-                        dgConceptos.Rows(xx).Cells(cTipo.Name).Value = 0
-                        dgConceptos.Rows(xx).Cells(cConcepto.Name).Value = ExtraeCampo(rowConce!Concepto, "")
+                        NFila = dgConceptos.Rows.Add
+                        dgConceptos.Rows(NFila).Cells(cReferencia.Name).Value = ""
+                        dgConceptos.Rows(NFila).Cells(cTipo.Name).Value = 0
+                        dgConceptos.Rows(NFila).Cells(cConcepto.Name).Value = ExtraeCampo(rowConce!Concepto, "")
                         ' A zero net quantity is shown blank rather than as 0.
-                        dgConceptos.Rows(xx).Cells(cCantidad.Name).Value = IIf(Cantidad - Abono = 0, "", Cantidad - Abono)
+                        dgConceptos.Rows(NFila).Cells(cCantidad.Name).Value = IIf(Cantidad - Abono = 0, "", Cantidad - Abono)
 
-                        dgConceptos.Rows(xx).Cells(cNumsSerie.Name).Tag = IIf(ExtraeCampo(rowConce!ObligarNumSerie, False), "1", "0")
+                        dgConceptos.Rows(NFila).Cells(cNumsSerie.Name).Tag = IIf(ExtraeCampo(rowConce!ObligarNumSerie, False), "1", "0")
 
 
                         Precio = ExtraeCampo(rowConce!Precio, 0)
@@ -274,27 +274,27 @@ Partial Public Class frmDetalleFactura
 
                         If subcuentaSerie = False Then
                             If ExtraeCampo(rowConce!Subcuenta, "") <> "" Then
-                                dgConceptos.Rows(xx).Cells(cSubcuenta.Name).Value = ExtraeCampo(rowConce!Subcuenta, "")
+                                dgConceptos.Rows(NFila).Cells(cSubcuenta.Name).Value = ExtraeCampo(rowConce!Subcuenta, "")
                             Else
-                                dgConceptos.Rows(xx).Cells(cSubcuenta.Name).Value = CStr(cSubcuenta.Items(0))
+                                dgConceptos.Rows(NFila).Cells(cSubcuenta.Name).Value = CStr(cSubcuenta.Items(0))
                             End If
                         Else
-                            dgConceptos.Rows(xx).Cells(cSubcuenta.Name).Value = CStr(cSubcuenta.Tag)
+                            dgConceptos.Rows(NFila).Cells(cSubcuenta.Name).Value = CStr(cSubcuenta.Tag)
                         End If
 
                         DtoConcepto = (Cantidad - Abono) * (Precio - Precio * vDto / 100)
 
                         ' A zero price is shown blank on lines without a reference.
-                        dgConceptos.Rows(xx).Cells(cPrecio.Name).Value = IIf(Precio = 0, "", Format(Precio, "0.0000"))
-                        dgConceptos.Rows(xx).Cells(cDto.Name).Value = IIf(vDto = 0, "", Format(CDbl(vDto), "0.00"))
-                        dgConceptos.Rows(xx).Cells(cImporte.Name).Value = Format(DtoConcepto, "0.00")
+                        dgConceptos.Rows(NFila).Cells(cPrecio.Name).Value = IIf(Precio = 0, "", Format(Precio, "0.0000"))
+                        dgConceptos.Rows(NFila).Cells(cDto.Name).Value = IIf(vDto = 0, "", Format(CDbl(vDto), "0.00"))
+                        dgConceptos.Rows(NFila).Cells(cImporte.Name).Value = Format(DtoConcepto, "0.00")
 
-                        dgConceptos.Rows(xx).Cells(cPrecioNeto.Name).Value = ""
-                        dgConceptos.Rows(xx).Cells(cDtoNeto.Name).Value = ""
-                        dgConceptos.Rows(xx).Cells(cImporteNeto.Name).Value = ""
+                        dgConceptos.Rows(NFila).Cells(cPrecioNeto.Name).Value = ""
+                        dgConceptos.Rows(NFila).Cells(cDtoNeto.Name).Value = ""
+                        dgConceptos.Rows(NFila).Cells(cImporteNeto.Name).Value = ""
 
                         If CBool(ExtraeCampo(rowConce!AExtinguir, False)) Then
-                            dgConceptos.Rows(xx).DefaultCellStyle.ForeColor = Color.Red
+                            dgConceptos.Rows(NFila).DefaultCellStyle.ForeColor = Color.Red
                         End If
 
 
@@ -313,11 +313,11 @@ Partial Public Class frmDetalleFactura
                 Facturar = ExtraeCampo(rowConce!Facturar, True)
                 'Precio y dto pasan a ser el valor y la cantidad que tiene de abono
                 If rowConce("Referencia") <> "" And Facturar = True Then
-                    xx = dgConceptos.Rows.Add
-                    dgConceptos.Rows(xx).Cells(cReferencia.Name).Value = rowConce!Referencia
-                    dgConceptos.Rows(xx).Cells(cTipo.Name).Value = 2
-                    dgConceptos.Rows(xx).Cells(cConcepto.Name).Value = ExtraeCampo(rowConce!Operario, "")
-                    dgConceptos.Rows(xx).Cells(cCantidad.Name).Value = ExtraeCampo(rowConce!Cantidad, "")
+                    NFila = dgConceptos.Rows.Add
+                    dgConceptos.Rows(NFila).Cells(cReferencia.Name).Value = rowConce!Referencia
+                    dgConceptos.Rows(NFila).Cells(cTipo.Name).Value = 2
+                    dgConceptos.Rows(NFila).Cells(cConcepto.Name).Value = ExtraeCampo(rowConce!Operario, "")
+                    dgConceptos.Rows(NFila).Cells(cCantidad.Name).Value = ExtraeCampo(rowConce!Cantidad, "")
                     vDto = ExtraeCampo(rowConce!Dto, 0)
 
                     If vDto > 0 Then
@@ -331,22 +331,22 @@ Partial Public Class frmDetalleFactura
                     Precio = ExtraeCampo(rowConce!Precio, 0)
                     ' Labour is listed with price and amount 0. Precio and the discount are read
                     ' but not shown, and hours beyond the contract are billed only in the summary.
-                    dgConceptos.Rows(xx).Cells(cPrecio.Name).Value = Format(0, "0.0000")
-                    dgConceptos.Rows(xx).Cells(cDto.Name).Value = "0.00"
-                    dgConceptos.Rows(xx).Cells(cImporte.Name).Value = Format(0, "0.0000")
-                    dgConceptos.Rows(xx).Cells(cPrecioNeto.Name).Value = ""
-                    dgConceptos.Rows(xx).Cells(cDtoNeto.Name).Value = ""
-                    dgConceptos.Rows(xx).Cells(cImporteNeto.Name).Value = ""
+                    dgConceptos.Rows(NFila).Cells(cPrecio.Name).Value = Format(0, "0.0000")
+                    dgConceptos.Rows(NFila).Cells(cDto.Name).Value = "0.00"
+                    dgConceptos.Rows(NFila).Cells(cImporte.Name).Value = Format(0, "0.0000")
+                    dgConceptos.Rows(NFila).Cells(cPrecioNeto.Name).Value = ""
+                    dgConceptos.Rows(NFila).Cells(cDtoNeto.Name).Value = ""
+                    dgConceptos.Rows(NFila).Cells(cImporteNeto.Name).Value = ""
 
                 Else
                     If Facturar = True Then
 
-                        xx = dgConceptos.Rows.Add
-                        dgConceptos.Rows(xx).Cells(cReferencia.Name).Value = ""
-                        dgConceptos.Rows(xx).Cells(cTipo.Name).Value = 0
-                        dgConceptos.Rows(xx).Cells(cConcepto.Name).Value = ExtraeCampo(rowConce!Operario, "")
+                        NFila = dgConceptos.Rows.Add
+                        dgConceptos.Rows(NFila).Cells(cReferencia.Name).Value = ""
+                        dgConceptos.Rows(NFila).Cells(cTipo.Name).Value = 0
+                        dgConceptos.Rows(NFila).Cells(cConcepto.Name).Value = ExtraeCampo(rowConce!Operario, "")
                         ' A zero quantity is shown blank.
-                        dgConceptos.Rows(xx).Cells(cCantidad.Name).Value = IIf(Cantidad = 0, "", Cantidad)
+                        dgConceptos.Rows(NFila).Cells(cCantidad.Name).Value = IIf(Cantidad = 0, "", Cantidad)
 
                         vDto = ExtraeCampo(rowConce!Dto, 0)
 
@@ -359,12 +359,12 @@ Partial Public Class frmDetalleFactura
                             vDto = 0
                         End If
                         Precio = ExtraeCampo(rowConce!Precio, 0)
-                        dgConceptos.Rows(xx).Cells(cPrecio.Name).Value = Format(0, "0.0000")
-                        dgConceptos.Rows(xx).Cells(cDto.Name).Value = "0.00"
-                        dgConceptos.Rows(xx).Cells(cImporte.Name).Value = Format(0, "0.0000")
-                        dgConceptos.Rows(xx).Cells(cPrecioNeto.Name).Value = ""
-                        dgConceptos.Rows(xx).Cells(cDtoNeto.Name).Value = ""
-                        dgConceptos.Rows(xx).Cells(cImporteNeto.Name).Value = ""
+                        dgConceptos.Rows(NFila).Cells(cPrecio.Name).Value = Format(0, "0.0000")
+                        dgConceptos.Rows(NFila).Cells(cDto.Name).Value = "0.00"
+                        dgConceptos.Rows(NFila).Cells(cImporte.Name).Value = Format(0, "0.0000")
+                        dgConceptos.Rows(NFila).Cells(cPrecioNeto.Name).Value = ""
+                        dgConceptos.Rows(NFila).Cells(cDtoNeto.Name).Value = ""
+                        dgConceptos.Rows(NFila).Cells(cImporteNeto.Name).Value = ""
 
                     End If
                 End If
@@ -372,19 +372,19 @@ Partial Public Class frmDetalleFactura
             Next
 
             'Ponemos un espacio
-            xx = dgConceptos.Rows.Add
+            NFila = dgConceptos.Rows.Add
             ' Blank row closing each note.
-            dgConceptos.Rows(xx).Cells(cReferencia.Name).Value = ""
-            dgConceptos.Rows(xx).Cells(cTipo.Name).Value = 0
-            dgConceptos.Rows(xx).Cells(cConcepto.Name).Value = ""
-            dgConceptos.Rows(xx).Cells(cCantidad.Name).Value = ""
-            dgConceptos.Rows(xx).Cells(cPrecio.Name).Value = ""
-            dgConceptos.Rows(xx).Cells(cDto.Name).Value = ""
-            dgConceptos.Rows(xx).Cells(cImporte.Name).Value = ""
+            dgConceptos.Rows(NFila).Cells(cReferencia.Name).Value = ""
+            dgConceptos.Rows(NFila).Cells(cTipo.Name).Value = 0
+            dgConceptos.Rows(NFila).Cells(cConcepto.Name).Value = ""
+            dgConceptos.Rows(NFila).Cells(cCantidad.Name).Value = ""
+            dgConceptos.Rows(NFila).Cells(cPrecio.Name).Value = ""
+            dgConceptos.Rows(NFila).Cells(cDto.Name).Value = ""
+            dgConceptos.Rows(NFila).Cells(cImporte.Name).Value = ""
 
-            dgConceptos.Rows(xx).Cells(cPrecioNeto.Name).Value = ""
-            dgConceptos.Rows(xx).Cells(cDtoNeto.Name).Value = ""
-            dgConceptos.Rows(xx).Cells(cImporteNeto.Name).Value = ""
+            dgConceptos.Rows(NFila).Cells(cPrecioNeto.Name).Value = ""
+            dgConceptos.Rows(NFila).Cells(cDtoNeto.Name).Value = ""
+            dgConceptos.Rows(NFila).Cells(cImporteNeto.Name).Value = ""
 
 
         Next
@@ -405,25 +405,25 @@ Partial Public Class frmDetalleFactura
                     ' Fecha is never null here, because a null date does not satisfy the date
                     ' filter.
                     Fecha = Format(CDate(ExtraeCampo(rsAux4.Tables(0).Rows(fila)("Fecha"), "")), "dd/MM/yy")
-                    pepita = ExtraeCampo(rsAux4.Tables(0).Rows(fila)("NManual"), "")
-                    If pepita <> "" Then
-                        NAlbPoner = pepita
+                    NManual = ExtraeCampo(rsAux4.Tables(0).Rows(fila)("NManual"), "")
+                    If NManual <> "" Then
+                        NAlbPoner = NManual
                     Else
                         NAlbPoner = rsAux4.Tables(0).Rows(fila)("NAlbaran")
                     End If
-                    xx = dgConceptos.Rows.Add
-                    dgConceptos.Rows(xx).Cells(cReferencia.Name).Value = ""
-                    dgConceptos.Rows(xx).Cells(cTipo.Name).Value = 0
-                    dgConceptos.Rows(xx).Cells(cConcepto.Name).Value = "ALBARAN Nº " & NAlbPoner & " **************** Fecha: " & Fecha
-                    dgConceptos.Rows(xx).Cells(cCantidad.Name).Value = ""
-                    dgConceptos.Rows(xx).Cells(cPrecio.Name).Value = ""
-                    dgConceptos.Rows(xx).Cells(cDto.Name).Value = ""
-                    dgConceptos.Rows(xx).Cells(cImporte.Name).Value = ""
+                    NFila = dgConceptos.Rows.Add
+                    dgConceptos.Rows(NFila).Cells(cReferencia.Name).Value = ""
+                    dgConceptos.Rows(NFila).Cells(cTipo.Name).Value = 0
+                    dgConceptos.Rows(NFila).Cells(cConcepto.Name).Value = "ALBARAN Nº " & NAlbPoner & " **************** Fecha: " & Fecha
+                    dgConceptos.Rows(NFila).Cells(cCantidad.Name).Value = ""
+                    dgConceptos.Rows(NFila).Cells(cPrecio.Name).Value = ""
+                    dgConceptos.Rows(NFila).Cells(cDto.Name).Value = ""
+                    dgConceptos.Rows(NFila).Cells(cImporte.Name).Value = ""
 
 
-                    dgConceptos.Rows(xx).Cells(cPrecioNeto.Name).Value = ""
-                    dgConceptos.Rows(xx).Cells(cDtoNeto.Name).Value = ""
-                    dgConceptos.Rows(xx).Cells(cImporteNeto.Name).Value = ""
+                    dgConceptos.Rows(NFila).Cells(cPrecioNeto.Name).Value = ""
+                    dgConceptos.Rows(NFila).Cells(cDtoNeto.Name).Value = ""
+                    dgConceptos.Rows(NFila).Cells(cImporteNeto.Name).Value = ""
 
 
                     '/// PRIMERO COJEMOS LOS MOVIMIENTOS CON STOCK
@@ -437,13 +437,13 @@ Partial Public Class frmDetalleFactura
 
                         If Cantidad - Abono <> 0 And rowConce("Referencia") <> "" And Facturar = True Then
 
-                            xx = dgConceptos.Rows.Add
-                            dgConceptos.Rows(xx).Cells(cReferencia.Name).Value = rowConce!Referencia
-                            dgConceptos.Rows(xx).Cells(cTipo.Name).Value = 1
-                            dgConceptos.Rows(xx).Cells(cConcepto.Name).Value = ExtraeCampo(rowConce!Concepto, "")
+                            NFila = dgConceptos.Rows.Add
+                            dgConceptos.Rows(NFila).Cells(cReferencia.Name).Value = rowConce!Referencia
+                            dgConceptos.Rows(NFila).Cells(cTipo.Name).Value = 1
+                            dgConceptos.Rows(NFila).Cells(cConcepto.Name).Value = ExtraeCampo(rowConce!Concepto, "")
 
 
-                            dgConceptos.Rows(xx).Cells(cCantidad.Name).Value = Cantidad - Abono
+                            dgConceptos.Rows(NFila).Cells(cCantidad.Name).Value = Cantidad - Abono
 
 
                             Precio = ExtraeCampo(rowConce!Precio, 0)
@@ -457,51 +457,51 @@ Partial Public Class frmDetalleFactura
 
                             If subcuentaSerie = False Then
                                 If ExtraeCampo(rowConce!Subcuenta, "") <> "" Then
-                                    dgConceptos.Rows(xx).Cells(cSubcuenta.Name).Value = ExtraeCampo(rowConce!Subcuenta, "")
+                                    dgConceptos.Rows(NFila).Cells(cSubcuenta.Name).Value = ExtraeCampo(rowConce!Subcuenta, "")
                                 Else
-                                    dgConceptos.Rows(xx).Cells(cSubcuenta.Name).Value = CStr(cSubcuenta.Items(0))
+                                    dgConceptos.Rows(NFila).Cells(cSubcuenta.Name).Value = CStr(cSubcuenta.Items(0))
                                 End If
                             Else
-                                dgConceptos.Rows(xx).Cells(cSubcuenta.Name).Value = CStr(cSubcuenta.Tag)
+                                dgConceptos.Rows(NFila).Cells(cSubcuenta.Name).Value = CStr(cSubcuenta.Tag)
                             End If
 
-                            dgConceptos.Rows(xx).Cells(cPrecio.Name).Value = Format(Precio, "0.0000")
-                            dgConceptos.Rows(xx).Cells(cDto.Name).Value = IIf(vDto = 0, "", Format(CDbl(vDto), "0.00"))
-                            dgConceptos.Rows(xx).Cells(cImporte.Name).Value = Format(DtoConcepto, "0.00")
+                            dgConceptos.Rows(NFila).Cells(cPrecio.Name).Value = Format(Precio, "0.0000")
+                            dgConceptos.Rows(NFila).Cells(cDto.Name).Value = IIf(vDto = 0, "", Format(CDbl(vDto), "0.00"))
+                            dgConceptos.Rows(NFila).Cells(cImporte.Name).Value = Format(DtoConcepto, "0.00")
 
-                            dgConceptos.Rows(xx).Cells(cPrecioNeto.Name).Value = ExtraeCampo(rowConce!Neto, "")
-                            dgConceptos.Rows(xx).Cells(cDtoNeto.Name).Value = ExtraeCampo(rowConce!DtoNeto, "")
-                            dgConceptos.Rows(xx).Cells(cImporteNeto.Name).Value = ExtraeCampo(rowConce!ImporteNeto, "")
-                            dgConceptos.Rows(xx).Cells(cNArticulo.Name).Value = ExtraeCampo(rowConce!NArticulo, "")
+                            dgConceptos.Rows(NFila).Cells(cPrecioNeto.Name).Value = ExtraeCampo(rowConce!Neto, "")
+                            dgConceptos.Rows(NFila).Cells(cDtoNeto.Name).Value = ExtraeCampo(rowConce!DtoNeto, "")
+                            dgConceptos.Rows(NFila).Cells(cImporteNeto.Name).Value = ExtraeCampo(rowConce!ImporteNeto, "")
+                            dgConceptos.Rows(NFila).Cells(cNArticulo.Name).Value = ExtraeCampo(rowConce!NArticulo, "")
 
                             If CBool(ExtraeCampo(rowConce!AExtinguir, False)) Then
-                                dgConceptos.Rows(xx).DefaultCellStyle.ForeColor = Color.Red
+                                dgConceptos.Rows(NFila).DefaultCellStyle.ForeColor = Color.Red
                             End If
 
                             If ExtraeCampo(rowConce!NombreArt, "") <> "" Then
-                                Dim poperty As String = ExtraeCampo(rowConce!NombreArt, "")
-                                Dim property2 As String = ExtraeCampo(rowConce!Referencia, "")
+                                Dim NombreArt As String = ExtraeCampo(rowConce!NombreArt, "")
+                                Dim RefArt As String = ExtraeCampo(rowConce!Referencia, "")
                                 Dim stock, stockmin As Decimal
                                 Dim strToolTipText As String
                                 Precio = Format(ExtraerPrecio(CStr(rowConce!NArticuloArt)), "0.0000")
                                 stockmin = ExtraeCampo(rowConce!StockMinimo, 0)
                                 stock = ExtraeCampo(rowConce!Stock, 0)
-                                strToolTipText = "Referencia:" & vbNewLine & property2 & vbNewLine & vbNewLine & "Nombre:" & vbNewLine & poperty & vbNewLine & vbNewLine & "PVP: " & Format(Precio, "#,##0.0000") & vbNewLine & "Stock Actual: " & Format(stock, "#,##0.00") & "   Stock Mínimo: " & Format(stockmin, "#,##0.00")
-                                dgConceptos(Me.cReferencia.Name, xx).ToolTipText = strToolTipText
-                                dgConceptos(Me.cConcepto.Name, xx).ToolTipText = strToolTipText
+                                strToolTipText = "Referencia:" & vbNewLine & RefArt & vbNewLine & vbNewLine & "Nombre:" & vbNewLine & NombreArt & vbNewLine & vbNewLine & "PVP: " & Format(Precio, "#,##0.0000") & vbNewLine & "Stock Actual: " & Format(stock, "#,##0.00") & "   Stock Mínimo: " & Format(stockmin, "#,##0.00")
+                                dgConceptos(Me.cReferencia.Name, NFila).ToolTipText = strToolTipText
+                                dgConceptos(Me.cConcepto.Name, NFila).ToolTipText = strToolTipText
 
                             End If
 
                         Else
                             If rowConce("Referencia") = "" And Facturar = True Then
-                                xx = dgConceptos.Rows.Add
+                                NFila = dgConceptos.Rows.Add
 
-                                dgConceptos.Rows(xx).Cells(cReferencia.Name).Value = ""
-                                dgConceptos.Rows(xx).Cells(cTipo.Name).Value = 0
-                                dgConceptos.Rows(xx).Cells(cConcepto.Name).Value = ExtraeCampo(rowConce!Concepto, "")
-                                dgConceptos.Rows(xx).Cells(cCantidad.Name).Value = IIf(Cantidad - Abono = 0, "", Cantidad - Abono)
+                                dgConceptos.Rows(NFila).Cells(cReferencia.Name).Value = ""
+                                dgConceptos.Rows(NFila).Cells(cTipo.Name).Value = 0
+                                dgConceptos.Rows(NFila).Cells(cConcepto.Name).Value = ExtraeCampo(rowConce!Concepto, "")
+                                dgConceptos.Rows(NFila).Cells(cCantidad.Name).Value = IIf(Cantidad - Abono = 0, "", Cantidad - Abono)
                                 If subcuentaSerie = False Then
-                                    dgConceptos.Rows(xx).Cells(cSubcuenta.Name).Value = ExtraeCampo(rowConce!Subcuenta, "")
+                                    dgConceptos.Rows(NFila).Cells(cSubcuenta.Name).Value = ExtraeCampo(rowConce!Subcuenta, "")
                                 End If
                                 Precio = ExtraeCampo(rowConce!Precio, 0)
                                 vDto = ExtraeCampo(rowConce!Dto, 0)
@@ -512,15 +512,15 @@ Partial Public Class frmDetalleFactura
 
                                 DtoConcepto = (Cantidad - Abono) * (Precio - Precio * vDto / 100)
 
-                                dgConceptos.Rows(xx).Cells(cPrecio.Name).Value = IIf(Precio = 0, "", Format(Precio, "0.0000"))
-                                dgConceptos.Rows(xx).Cells(cDto.Name).Value = IIf(vDto = 0, "", Format(CDbl(vDto), "0.00"))
-                                dgConceptos.Rows(xx).Cells(cImporte.Name).Value = Format(DtoConcepto, "0.00")
+                                dgConceptos.Rows(NFila).Cells(cPrecio.Name).Value = IIf(Precio = 0, "", Format(Precio, "0.0000"))
+                                dgConceptos.Rows(NFila).Cells(cDto.Name).Value = IIf(vDto = 0, "", Format(CDbl(vDto), "0.00"))
+                                dgConceptos.Rows(NFila).Cells(cImporte.Name).Value = Format(DtoConcepto, "0.00")
 
-                                dgConceptos.Rows(xx).Cells(cPrecioNeto.Name).Value = ""
-                                dgConceptos.Rows(xx).Cells(cDtoNeto.Name).Value = ""
-                                dgConceptos.Rows(xx).Cells(cImporteNeto.Name).Value = ""
+                                dgConceptos.Rows(NFila).Cells(cPrecioNeto.Name).Value = ""
+                                dgConceptos.Rows(NFila).Cells(cDtoNeto.Name).Value = ""
+                                dgConceptos.Rows(NFila).Cells(cImporteNeto.Name).Value = ""
                                 If CBool(ExtraeCampo(rowConce!AExtinguir, False)) Then
-                                    dgConceptos.Rows(xx).DefaultCellStyle.ForeColor = Color.Red
+                                    dgConceptos.Rows(NFila).DefaultCellStyle.ForeColor = Color.Red
                                 End If
 
 
@@ -541,11 +541,11 @@ Partial Public Class frmDetalleFactura
                         Facturar = ExtraeCampo(rowConce!Facturar, True)
                         'Precio y dto pasan a ser el valor y la cantidad que tiene de abono
                         If rowConce("Referencia") <> "" And Facturar = True Then
-                            xx = dgConceptos.Rows.Add
-                            dgConceptos.Rows(xx).Cells(cReferencia.Name).Value = rowConce!Referencia
-                            dgConceptos.Rows(xx).Cells(cTipo.Name).Value = 2
-                            dgConceptos.Rows(xx).Cells(cConcepto.Name).Value = ExtraeCampo(rowConce!Operario, "")
-                            dgConceptos.Rows(xx).Cells(cCantidad.Name).Value = ExtraeCampo(rowConce!Cantidad, "")
+                            NFila = dgConceptos.Rows.Add
+                            dgConceptos.Rows(NFila).Cells(cReferencia.Name).Value = rowConce!Referencia
+                            dgConceptos.Rows(NFila).Cells(cTipo.Name).Value = 2
+                            dgConceptos.Rows(NFila).Cells(cConcepto.Name).Value = ExtraeCampo(rowConce!Operario, "")
+                            dgConceptos.Rows(NFila).Cells(cCantidad.Name).Value = ExtraeCampo(rowConce!Cantidad, "")
                             vDto = ExtraeCampo(rowConce!Dto, 0)
                             If vDto > 0 Then
                                 chDescuento.Checked = True
@@ -555,20 +555,20 @@ Partial Public Class frmDetalleFactura
                                 vDto = 0
                             End If
                             Precio = ExtraeCampo(rowConce!Precio, 0)
-                            dgConceptos.Rows(xx).Cells(cPrecio.Name).Value = Format(0, "0.0000")
-                            dgConceptos.Rows(xx).Cells(cDto.Name).Value = "0.00"
-                            dgConceptos.Rows(xx).Cells(cImporte.Name).Value = Format(0, "0.0000")
-                            dgConceptos.Rows(xx).Cells(cPrecioNeto.Name).Value = ""
-                            dgConceptos.Rows(xx).Cells(cDtoNeto.Name).Value = ""
-                            dgConceptos.Rows(xx).Cells(cImporteNeto.Name).Value = ""
+                            dgConceptos.Rows(NFila).Cells(cPrecio.Name).Value = Format(0, "0.0000")
+                            dgConceptos.Rows(NFila).Cells(cDto.Name).Value = "0.00"
+                            dgConceptos.Rows(NFila).Cells(cImporte.Name).Value = Format(0, "0.0000")
+                            dgConceptos.Rows(NFila).Cells(cPrecioNeto.Name).Value = ""
+                            dgConceptos.Rows(NFila).Cells(cDtoNeto.Name).Value = ""
+                            dgConceptos.Rows(NFila).Cells(cImporteNeto.Name).Value = ""
 
                         Else
                             If Facturar = True Then
-                                xx = dgConceptos.Rows.Add
-                                dgConceptos.Rows(xx).Cells(cReferencia.Name).Value = ""
-                                dgConceptos.Rows(xx).Cells(cTipo.Name).Value = 0
-                                dgConceptos.Rows(xx).Cells(cConcepto.Name).Value = ExtraeCampo(rowConce!Operario, "")
-                                dgConceptos.Rows(xx).Cells(cCantidad.Name).Value = IIf(Cantidad = 0, "", Cantidad)
+                                NFila = dgConceptos.Rows.Add
+                                dgConceptos.Rows(NFila).Cells(cReferencia.Name).Value = ""
+                                dgConceptos.Rows(NFila).Cells(cTipo.Name).Value = 0
+                                dgConceptos.Rows(NFila).Cells(cConcepto.Name).Value = ExtraeCampo(rowConce!Operario, "")
+                                dgConceptos.Rows(NFila).Cells(cCantidad.Name).Value = IIf(Cantidad = 0, "", Cantidad)
                                 vDto = ExtraeCampo(rowConce!Dto, 0)
                                 If vDto > 0 Then
                                     chDescuento.Checked = True
@@ -577,29 +577,29 @@ Partial Public Class frmDetalleFactura
                                     vDto = 0
                                 End If
                                 Precio = ExtraeCampo(rowConce!Precio, 0)
-                                dgConceptos.Rows(xx).Cells(cPrecio.Name).Value = Format(0, "0.0000")
-                                dgConceptos.Rows(xx).Cells(cDto.Name).Value = "0.00"
-                                dgConceptos.Rows(xx).Cells(cImporte.Name).Value = Format(0, "0.0000")
-                                dgConceptos.Rows(xx).Cells(cPrecioNeto.Name).Value = ""
-                                dgConceptos.Rows(xx).Cells(cDtoNeto.Name).Value = ""
-                                dgConceptos.Rows(xx).Cells(cImporteNeto.Name).Value = ""
+                                dgConceptos.Rows(NFila).Cells(cPrecio.Name).Value = Format(0, "0.0000")
+                                dgConceptos.Rows(NFila).Cells(cDto.Name).Value = "0.00"
+                                dgConceptos.Rows(NFila).Cells(cImporte.Name).Value = Format(0, "0.0000")
+                                dgConceptos.Rows(NFila).Cells(cPrecioNeto.Name).Value = ""
+                                dgConceptos.Rows(NFila).Cells(cDtoNeto.Name).Value = ""
+                                dgConceptos.Rows(NFila).Cells(cImporteNeto.Name).Value = ""
                             End If
                         End If
 
                     Next
 
                     'Ponemos un espacio
-                    xx = dgConceptos.Rows.Add
-                    dgConceptos.Rows(xx).Cells(cReferencia.Name).Value = ""
-                    dgConceptos.Rows(xx).Cells(cTipo.Name).Value = 0
-                    dgConceptos.Rows(xx).Cells(cConcepto.Name).Value = ""
-                    dgConceptos.Rows(xx).Cells(cCantidad.Name).Value = ""
-                    dgConceptos.Rows(xx).Cells(cPrecio.Name).Value = ""
-                    dgConceptos.Rows(xx).Cells(cDto.Name).Value = ""
-                    dgConceptos.Rows(xx).Cells(cImporte.Name).Value = ""
-                    dgConceptos.Rows(xx).Cells(cPrecioNeto.Name).Value = ""
-                    dgConceptos.Rows(xx).Cells(cDtoNeto.Name).Value = ""
-                    dgConceptos.Rows(xx).Cells(cImporteNeto.Name).Value = ""
+                    NFila = dgConceptos.Rows.Add
+                    dgConceptos.Rows(NFila).Cells(cReferencia.Name).Value = ""
+                    dgConceptos.Rows(NFila).Cells(cTipo.Name).Value = 0
+                    dgConceptos.Rows(NFila).Cells(cConcepto.Name).Value = ""
+                    dgConceptos.Rows(NFila).Cells(cCantidad.Name).Value = ""
+                    dgConceptos.Rows(NFila).Cells(cPrecio.Name).Value = ""
+                    dgConceptos.Rows(NFila).Cells(cDto.Name).Value = ""
+                    dgConceptos.Rows(NFila).Cells(cImporte.Name).Value = ""
+                    dgConceptos.Rows(NFila).Cells(cPrecioNeto.Name).Value = ""
+                    dgConceptos.Rows(NFila).Cells(cDtoNeto.Name).Value = ""
+                    dgConceptos.Rows(NFila).Cells(cImporteNeto.Name).Value = ""
 
                 Next
 
@@ -610,78 +610,78 @@ Partial Public Class frmDetalleFactura
 
         If SinCuotaFija Then
             'Mostramos un resumen compensando las horas 
-            xx = dgConceptos.Rows.Add
+            NFila = dgConceptos.Rows.Add
             ' Summary rows leave Type blank, unlike concept lines.
-            dgConceptos.Rows(xx).Cells(cReferencia.Name).Value = ""
-            dgConceptos.Rows(xx).Cells(cTipo.Name).Value = ""
-            dgConceptos.Rows(xx).Cells(cConcepto.Name).Value = "HORAS CONSUMIDAS EN EL PERIODO"
-            dgConceptos.Rows(xx).Cells(cCantidad.Name).Value = Format(horasUsadas, "0.00")
-            dgConceptos.Rows(xx).Cells(cPrecio.Name).Value = Format(0, "0.0000")
-            dgConceptos.Rows(xx).Cells(cDto.Name).Value = ""
-            dgConceptos.Rows(xx).Cells(cImporte.Name).Value = Format(0, "0.0000")
-            dgConceptos.Rows(xx).Cells(cPrecioNeto.Name).Value = ""
-            dgConceptos.Rows(xx).Cells(cDtoNeto.Name).Value = ""
-            dgConceptos.Rows(xx).Cells(cImporteNeto.Name).Value = ""
+            dgConceptos.Rows(NFila).Cells(cReferencia.Name).Value = ""
+            dgConceptos.Rows(NFila).Cells(cTipo.Name).Value = ""
+            dgConceptos.Rows(NFila).Cells(cConcepto.Name).Value = "HORAS CONSUMIDAS EN EL PERIODO"
+            dgConceptos.Rows(NFila).Cells(cCantidad.Name).Value = Format(horasUsadas, "0.00")
+            dgConceptos.Rows(NFila).Cells(cPrecio.Name).Value = Format(0, "0.0000")
+            dgConceptos.Rows(NFila).Cells(cDto.Name).Value = ""
+            dgConceptos.Rows(NFila).Cells(cImporte.Name).Value = Format(0, "0.0000")
+            dgConceptos.Rows(NFila).Cells(cPrecioNeto.Name).Value = ""
+            dgConceptos.Rows(NFila).Cells(cDtoNeto.Name).Value = ""
+            dgConceptos.Rows(NFila).Cells(cImporteNeto.Name).Value = ""
 
-            xx = dgConceptos.Rows.Add
-            dgConceptos.Rows(xx).Cells(cReferencia.Name).Value = ""
-            dgConceptos.Rows(xx).Cells(cTipo.Name).Value = ""
-            dgConceptos.Rows(xx).Cells(cConcepto.Name).Value = "HORAS INCLUIDAS EN EL MANTENIMIENTO"
+            NFila = dgConceptos.Rows.Add
+            dgConceptos.Rows(NFila).Cells(cReferencia.Name).Value = ""
+            dgConceptos.Rows(NFila).Cells(cTipo.Name).Value = ""
+            dgConceptos.Rows(NFila).Cells(cConcepto.Name).Value = "HORAS INCLUIDAS EN EL MANTENIMIENTO"
             ' Included hours shown are capped by hours used. For example, 12 used of 10 included
             ' shows 10.00, and 6 used shows 6.00.
-            dgConceptos.Rows(xx).Cells(cCantidad.Name).Value = Format(IIf(horasUsadas > horasincluidas, horasincluidas, horasUsadas), "0.00")
-            dgConceptos.Rows(xx).Cells(cPrecio.Name).Value = Format(0, "0.0000")
-            dgConceptos.Rows(xx).Cells(cDto.Name).Value = ""
-            dgConceptos.Rows(xx).Cells(cImporte.Name).Value = Format(0, "0.0000")
-            dgConceptos.Rows(xx).Cells(cPrecioNeto.Name).Value = ""
-            dgConceptos.Rows(xx).Cells(cDtoNeto.Name).Value = ""
-            dgConceptos.Rows(xx).Cells(cImporteNeto.Name).Value = ""
+            dgConceptos.Rows(NFila).Cells(cCantidad.Name).Value = Format(IIf(horasUsadas > horasincluidas, horasincluidas, horasUsadas), "0.00")
+            dgConceptos.Rows(NFila).Cells(cPrecio.Name).Value = Format(0, "0.0000")
+            dgConceptos.Rows(NFila).Cells(cDto.Name).Value = ""
+            dgConceptos.Rows(NFila).Cells(cImporte.Name).Value = Format(0, "0.0000")
+            dgConceptos.Rows(NFila).Cells(cPrecioNeto.Name).Value = ""
+            dgConceptos.Rows(NFila).Cells(cDtoNeto.Name).Value = ""
+            dgConceptos.Rows(NFila).Cells(cImporteNeto.Name).Value = ""
 
-            xx = dgConceptos.Rows.Add
-            dgConceptos.Rows(xx).Cells(cReferencia.Name).Value = ""
-            dgConceptos.Rows(xx).Cells(cTipo.Name).Value = ""
-            dgConceptos.Rows(xx).Cells(cConcepto.Name).Value = "HORAS RESTANTES"
+            NFila = dgConceptos.Rows.Add
+            dgConceptos.Rows(NFila).Cells(cReferencia.Name).Value = ""
+            dgConceptos.Rows(NFila).Cells(cTipo.Name).Value = ""
+            dgConceptos.Rows(NFila).Cells(cConcepto.Name).Value = "HORAS RESTANTES"
             ' Signed difference of used minus included hours. For example, 12 − 10 = 2.00 and 6 −
             ' 10 = −4.00.
-            dgConceptos.Rows(xx).Cells(cCantidad.Name).Value = Format(horasUsadas - horasincluidas, "0.00")
-            dgConceptos.Rows(xx).Cells(cPrecio.Name).Value = Format(0, "0.0000")
-            dgConceptos.Rows(xx).Cells(cDto.Name).Value = ""
-            dgConceptos.Rows(xx).Cells(cImporte.Name).Value = Format(0, "0.0000")
-            dgConceptos.Rows(xx).Cells(cPrecioNeto.Name).Value = ""
-            dgConceptos.Rows(xx).Cells(cDtoNeto.Name).Value = ""
-            dgConceptos.Rows(xx).Cells(cImporteNeto.Name).Value = ""
+            dgConceptos.Rows(NFila).Cells(cCantidad.Name).Value = Format(horasUsadas - horasincluidas, "0.00")
+            dgConceptos.Rows(NFila).Cells(cPrecio.Name).Value = Format(0, "0.0000")
+            dgConceptos.Rows(NFila).Cells(cDto.Name).Value = ""
+            dgConceptos.Rows(NFila).Cells(cImporte.Name).Value = Format(0, "0.0000")
+            dgConceptos.Rows(NFila).Cells(cPrecioNeto.Name).Value = ""
+            dgConceptos.Rows(NFila).Cells(cDtoNeto.Name).Value = ""
+            dgConceptos.Rows(NFila).Cells(cImporteNeto.Name).Value = ""
 
             ' Only a non-compensable contract bills the excess, at the contract's hourly price.
             ' For example, 12 hours used of 10 included at 25 gives 2 × 25 = 50.0000. A
             ' compensable contract carries the difference over instead.
             If compensable = False And horasUsadas > horasincluidas Then
-                xx = dgConceptos.Rows.Add
-                dgConceptos.Rows(xx).Cells(cReferencia.Name).Value = ""
-                dgConceptos.Rows(xx).Cells(cTipo.Name).Value = ""
-                dgConceptos.Rows(xx).Cells(cConcepto.Name).Value = "HORAS EXCEDIDAS EN EL PERIODO"
-                dgConceptos.Rows(xx).Cells(cCantidad.Name).Value = Format(horasUsadas - horasincluidas, "0.00")
-                dgConceptos.Rows(xx).Cells(cPrecio.Name).Value = Format(preciohora, "0.0000") 'Se pone siempre el P.V.P
-                dgConceptos.Rows(xx).Cells(cDto.Name).Value = ""
-                dgConceptos.Rows(xx).Cells(cImporte.Name).Value = Format((horasUsadas - horasincluidas) * preciohora, "0.0000")
-                dgConceptos.Rows(xx).Cells(cPrecioNeto.Name).Value = ""
-                dgConceptos.Rows(xx).Cells(cDtoNeto.Name).Value = ""
-                dgConceptos.Rows(xx).Cells(cImporteNeto.Name).Value = ""
+                NFila = dgConceptos.Rows.Add
+                dgConceptos.Rows(NFila).Cells(cReferencia.Name).Value = ""
+                dgConceptos.Rows(NFila).Cells(cTipo.Name).Value = ""
+                dgConceptos.Rows(NFila).Cells(cConcepto.Name).Value = "HORAS EXCEDIDAS EN EL PERIODO"
+                dgConceptos.Rows(NFila).Cells(cCantidad.Name).Value = Format(horasUsadas - horasincluidas, "0.00")
+                dgConceptos.Rows(NFila).Cells(cPrecio.Name).Value = Format(preciohora, "0.0000") 'Se pone siempre el P.V.P
+                dgConceptos.Rows(NFila).Cells(cDto.Name).Value = ""
+                dgConceptos.Rows(NFila).Cells(cImporte.Name).Value = Format((horasUsadas - horasincluidas) * preciohora, "0.0000")
+                dgConceptos.Rows(NFila).Cells(cPrecioNeto.Name).Value = ""
+                dgConceptos.Rows(NFila).Cells(cDtoNeto.Name).Value = ""
+                dgConceptos.Rows(NFila).Cells(cImporteNeto.Name).Value = ""
             End If
 
             ' Balance = included + carried − used. For example, 10 + 3 − 15 = −2 shows 2.00 in our
             ' favour. A zero or positive balance is shown in the customer's favour.
             If compensable = True Then
-                xx = dgConceptos.Rows.Add
-                dgConceptos.Rows(xx).Cells(cReferencia.Name).Value = ""
-                dgConceptos.Rows(xx).Cells(cTipo.Name).Value = ""
-                dgConceptos.Rows(xx).Cells(cConcepto.Name).Value = IIf(((horasincluidas + acumuladas) - horasUsadas) < 0, "HORAS ACUMULABLES A NUESTRO FAVOR", "HORAS ACUMULABLES A SU FAVOR")
-                dgConceptos.Rows(xx).Cells(cCantidad.Name).Value = Format(Math.Abs((horasincluidas + acumuladas) - horasUsadas), "0.00")
-                dgConceptos.Rows(xx).Cells(cPrecio.Name).Value = Format(0, "0.0000")
-                dgConceptos.Rows(xx).Cells(cDto.Name).Value = ""
-                dgConceptos.Rows(xx).Cells(cImporte.Name).Value = Format(0, "0.0000")
-                dgConceptos.Rows(xx).Cells(cPrecioNeto.Name).Value = ""
-                dgConceptos.Rows(xx).Cells(cDtoNeto.Name).Value = ""
-                dgConceptos.Rows(xx).Cells(cImporteNeto.Name).Value = ""
+                NFila = dgConceptos.Rows.Add
+                dgConceptos.Rows(NFila).Cells(cReferencia.Name).Value = ""
+                dgConceptos.Rows(NFila).Cells(cTipo.Name).Value = ""
+                dgConceptos.Rows(NFila).Cells(cConcepto.Name).Value = IIf(((horasincluidas + acumuladas) - horasUsadas) < 0, "HORAS ACUMULABLES A NUESTRO FAVOR", "HORAS ACUMULABLES A SU FAVOR")
+                dgConceptos.Rows(NFila).Cells(cCantidad.Name).Value = Format(Math.Abs((horasincluidas + acumuladas) - horasUsadas), "0.00")
+                dgConceptos.Rows(NFila).Cells(cPrecio.Name).Value = Format(0, "0.0000")
+                dgConceptos.Rows(NFila).Cells(cDto.Name).Value = ""
+                dgConceptos.Rows(NFila).Cells(cImporte.Name).Value = Format(0, "0.0000")
+                dgConceptos.Rows(NFila).Cells(cPrecioNeto.Name).Value = ""
+                dgConceptos.Rows(NFila).Cells(cDtoNeto.Name).Value = ""
+                dgConceptos.Rows(NFila).Cells(cImporteNeto.Name).Value = ""
             End If
 
         End If
