@@ -13,7 +13,7 @@ Partial Public Class frmDetalleFactura
         Dim num As Integer
         Dim nom, nart As String
         Dim pre, stock, stmin As Decimal
-        Dim rjas As dsTasas.TasasDataTable
+        Dim TablaTasas As dsTasas.TasasDataTable
 
         ' The grid is cleared first so that reloading does not add the lines twice.
         dgConceptos.Rows.Clear()
@@ -146,11 +146,11 @@ Partial Public Class frmDetalleFactura
 
             ' The Tag is set only when the line has fees. Lines without fees leave it unset.
             If datos.Tables(0).Rows.Count > 0 Then
-                rjas = New dsTasas.TasasDataTable
+                TablaTasas = New dsTasas.TasasDataTable
                 For Each i In datos.Tables(0).Rows
-                    rjas.AddTasasRow(ExtraeCampo(i("NArticulo"), ""), ExtraeCampo(i("NTasa"), ""), ExtraeCampo(i("Nombre"), ""), ExtraeCampo(i("Precio"), ""))
+                    TablaTasas.AddTasasRow(ExtraeCampo(i("NArticulo"), ""), ExtraeCampo(i("NTasa"), ""), ExtraeCampo(i("Nombre"), ""), ExtraeCampo(i("Precio"), ""))
                 Next
-                dgConceptos.Rows(num).Cells(cTasas.Name).Tag = rjas
+                dgConceptos.Rows(num).Cells(cTasas.Name).Tag = TablaTasas
             End If
 
         Next
