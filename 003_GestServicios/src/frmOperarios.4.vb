@@ -147,22 +147,22 @@ Partial Public Class frmOperarios
     End Sub
     Private Function AsignarCodigo() As String
 
-        Dim odds As DataSet
-        ConsultaSQL("SELECT MAX(NOperario) as Maximo FROM Operarios", odds)
+        Dim DsMaximo As DataSet
+        ConsultaSQL("SELECT MAX(NOperario) as Maximo FROM Operarios", DsMaximo)
 
         ' An empty result (no rows, so MAX is null) starts numbering at "0001".
-        If ExtraeCampo(odds.Tables(0).Rows(0).Item(0), "") = "" Then
+        If ExtraeCampo(DsMaximo.Tables(0).Rows(0).Item(0), "") = "" Then
             Return "0001"
         Else
             ' The maximum plus one is padded to four digits, e.g. "0041" gives 42, which gives
             ' "0042". Past 9999 the result has five digits. A non-numeric maximum makes the
             ' conversion throw.
-            Return Format(ExtraeCampo(odds.Tables(0).Rows(0).Item(0), "") + 1, "0000")
+            Return Format(ExtraeCampo(DsMaximo.Tables(0).Rows(0).Item(0), "") + 1, "0000")
         End If
     End Function
     Private Sub CargarOperario(ByVal NOperario As String)
         Dim ods As DataSet
-        Dim odsnuc As DataSet
+        Dim DsAux As DataSet
         ' Quotes are doubled so the code can sit inside the SQL string literal.
         ConsultaSQL("SELECT Operarios.*,GruposOperarios.Nombre as Grupo, GruposPermisos.Nombre AS GrupoPermisos FROM Operarios LEFT OUTER JOIN  GruposOperarios ON GruposOperarios.Codigo = Operarios.NGrupo LEFT OUTER JOIN  GruposPermisos ON Operarios.NGrupoPermisos = GruposPermisos.NGrupoPermisos WHERE NOperario='" & Replace(NOperario, "'", "''") & "'", ods)
 
@@ -230,9 +230,9 @@ Partial Public Class frmOperarios
             ' The user is shown as "Name - Code". If no UsuariosSistema row matches, cbUsuarios
             ' keeps whatever text it already had.
             If CStr(ExtraeCampo(ods.Tables(0).Rows(0).Item("NUsuario"), "")) <> "" Then
-                ConsultaSQLPrincipal("Select NOperario,Nombre from UsuariosSistema Where NOperario='" & Replace(CStr(ExtraeCampo(ods.Tables(0).Rows(0).Item("NUsuario"), "")), "'", "''") & "'", odsnuc)
-                If odsnuc.Tables(0).Rows.Count > 0 Then
-                    cbUsuarios.Text = ExtraeCampo(odsnuc.Tables(0).Rows(0).Item("Nombre"), "") & " - " & ExtraeCampo(odsnuc.Tables(0).Rows(0).Item("NOperario"), "")
+                ConsultaSQLPrincipal("Select NOperario,Nombre from UsuariosSistema Where NOperario='" & Replace(CStr(ExtraeCampo(ods.Tables(0).Rows(0).Item("NUsuario"), "")), "'", "''") & "'", DsAux)
+                If DsAux.Tables(0).Rows.Count > 0 Then
+                    cbUsuarios.Text = ExtraeCampo(DsAux.Tables(0).Rows(0).Item("Nombre"), "") & " - " & ExtraeCampo(DsAux.Tables(0).Rows(0).Item("NOperario"), "")
                 End If
             Else
 
@@ -245,12 +245,12 @@ Partial Public Class frmOperarios
             CargarTablaBajas()
             CargaTablaHoras(lbNOperario.Text)
 
-            ConsultaSQL("SELECT * FROM CuentasCorreo WHERE NOperario='" & Replace(NOperario, "'", "''") & "' ORDER BY Indice", odsnuc)
+            ConsultaSQL("SELECT * FROM CuentasCorreo WHERE NOperario='" & Replace(NOperario, "'", "''") & "' ORDER BY Indice", DsAux)
             Dim r As DataRow
 
             ListaCorreos.Items.Clear()
 
-            For Each r In odsnuc.Tables(0).Rows
+            For Each r In DsAux.Tables(0).Rows
                 ListaCorreos.Items.Add(ExtraeCampo(r.Item("Nombre"), ""))
                 ListaCorreos.Items(ListaCorreos.Items.Count - 1).SubItems.Add(ExtraeCampo(r.Item("Servidor"), ""))
                 ListaCorreos.Items(ListaCorreos.Items.Count - 1).SubItems.Add(ExtraeCampo(r.Item("Usuario"), ""))
