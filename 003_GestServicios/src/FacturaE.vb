@@ -247,8 +247,8 @@ Public Class FacturaE
         Dim DatosFacturasSQL As DataSet
         ' The file is read and written with the same Default encoding, so characters come through
         ' unchanged.
-        Dim sw As New System.IO.StreamReader(Ruta & "\" & NFactura & "_aux.xml", System.Text.Encoding.Default)
-        Dim swe As StreamWriter
+        Dim sr As New System.IO.StreamReader(Ruta & "\" & NFactura & "_aux.xml", System.Text.Encoding.Default)
+        Dim sw As StreamWriter
         Dim cadena As String = ""
 
         ' This returns one row per invoice, with all its VAT quotas summed. The LEFT JOIN keeps
@@ -257,7 +257,7 @@ Public Class FacturaE
 
         'OBTENER LA SUMA DEL IVA PARA CUADRAR LAS DIFERENCIAS POR DECIMALES
         Dim Vdto As Double
-        Dim pi As Double
+        Dim PorcentajeIva As Double
         Dim tot As Object = 0
         Dim tBase As Object = 0
         Dim tRet As Object = 0
@@ -275,7 +275,7 @@ Public Class FacturaE
 
         ' The final file takes the invoice number without the _aux suffix. Any existing file with
         ' that name is overwritten.
-        swe = New StreamWriter(Ruta & "\" & NFactura & ".xml", False, System.Text.Encoding.Default, 10000)
+        sw = New StreamWriter(Ruta & "\" & NFactura & ".xml", False, System.Text.Encoding.Default, 10000)
         Dim nLote As Object = 0
         Dim nImpRep As Object = 0
         Dim nBase As Object = 0
@@ -291,7 +291,7 @@ Public Class FacturaE
         ' inside that element.
         Do
 
-            cadena = sw.ReadLine()
+            cadena = sr.ReadLine()
 
             If cadena.Contains("<Batch>") Then
                 nLote = 1
@@ -354,16 +354,16 @@ Public Class FacturaE
                 'BASE 
                 If cadena.Contains("<TaxRate>") Then
                     ' The dot is turned into a comma before the text is assigned to a Double, so
-                    ' the conversion expects a comma-decimal culture. The same value of pi is
+                    ' the conversion expects a comma-decimal culture. The same value of PorcentajeIva is
                     ' later compared as text with TiposIva.Valor in the query.
-                    pi = Replace(cadena.Split(">")(1).Split("<")(0), ".", ",")
+                    PorcentajeIva = Replace(cadena.Split(">")(1).Split("<")(0), ".", ",")
                 End If
                 ' TaxableBase and TaxAmount each contain a TotalAmount. The nBase and nCuota flags
                 ' tell which of the two is being read.
                 If nBase = 1 And cadena.Contains("<TotalAmount>") Then
                     'base 
                     Dim consulta As String = "Select Sum(CuotaIva) As CuotaIva,Sum(BaseImponible) AS BaseImponible, IvaFactura.TipoIva, TiposIva.Valor AS ValorIva " & _
-                                             "From IvaFactura LEFT OUTER JOIN TiposIva ON TiposIva.NIva=IvaFactura.TipoIva Where NFactura='" & TextoSQL(NFactura) & "' and TiposIva.Valor='" & pi & "' GROUP BY IvaFactura.TipoIva,TiposIva.Valor "
+                                             "From IvaFactura LEFT OUTER JOIN TiposIva ON TiposIva.NIva=IvaFactura.TipoIva Where NFactura='" & TextoSQL(NFactura) & "' and TiposIva.Valor='" & PorcentajeIva & "' GROUP BY IvaFactura.TipoIva,TiposIva.Valor "
                     ConsultaSQL(consulta, DatosFacturasSQL)
                     ' If no stored row matches the rate, the generated value is kept as is.
                     If DatosFacturasSQL.Tables(0).Rows.Count > 0 Then
@@ -373,7 +373,7 @@ Public Class FacturaE
                 If nCuota = 1 And cadena.Contains("<TotalAmount>") Then
                     'cuota 
                     Dim consulta As String = "Select Sum(CuotaIva) As CuotaIva,Sum(BaseImponible) AS BaseImponible, IvaFactura.TipoIva, TiposIva.Valor AS ValorIv " & _
-                                             "From IvaFactura LEFT OUTER JOIN TiposIva ON TiposIva.NIva=IvaFactura.TipoIva Where NFactura='" & TextoSQL(NFactura) & "' and TiposIva.Valor='" & pi & "' GROUP BY IvaFactura.TipoIva,TiposIva.Valor "
+                                             "From IvaFactura LEFT OUTER JOIN TiposIva ON TiposIva.NIva=IvaFactura.TipoIva Where NFactura='" & TextoSQL(NFactura) & "' and TiposIva.Valor='" & PorcentajeIva & "' GROUP BY IvaFactura.TipoIva,TiposIva.Valor "
                     ConsultaSQL(consulta, DatosFacturasSQL)
                     If DatosFacturasSQL.Tables(0).Rows.Count > 0 Then
                         cadena = Mid(cadena, 1, cadena.IndexOf(">") + 1) & Replace(Format(CDbl(ExtraeCampo(DatosFacturasSQL.Tables(0).Rows(0)("CuotaIva"), 0)), "0.00"), ",", ".") & Mid(cadena, cadena.LastIndexOf("<") + 1, cadena.Length)
@@ -409,10 +409,10 @@ Public Class FacturaE
                 End If
 
                 If cadena.Contains("<TaxRate>") Then
-                    pi = Replace(cadena.Split(">")(1).Split("<")(0), ".", ",")
+                    PorcentajeIva = Replace(cadena.Split(">")(1).Split("<")(0), ".", ",")
                 End If
                 If cadena.Contains("<TaxRate>") Then
-                    pi = Replace(cadena.Split(">")(1).Split("<")(0), ".", ",")
+                    PorcentajeIva = Replace(cadena.Split(">")(1).Split("<")(0), ".", ",")
                 End If
 
                 If cadena.Contains("<GrossAmount>") Then
@@ -423,7 +423,7 @@ Public Class FacturaE
                 End If
                 If nCuota = 1 And cadena.Contains("<TotalAmount>") Then
                     ' For example, at a 21% rate on a base of 180, the quota is 37.80.
-                    IvaAdic = pi * (baseL - vDto1) / 100
+                    IvaAdic = PorcentajeIva * (baseL - vDto1) / 100
                     cadena = Mid(cadena, 1, cadena.IndexOf(">") + 1) & Replace(Format((IvaAdic), "0.00"), ",", ".") & Mid(cadena, cadena.LastIndexOf("<") + 1, cadena.Length)
                 End If
 
@@ -455,13 +455,13 @@ Public Class FacturaE
                 cadena = Mid(cadena, 1, cadena.IndexOf(">") + 1) & Replace(Format((tot), "0.00"), ",", ".") & Mid(cadena, cadena.LastIndexOf("<") + 1, cadena.Length)
             End If
 
-            swe.WriteLine(cadena)
+            sw.WriteLine(cadena)
 
-        Loop While Not sw.EndOfStream
+        Loop While Not sr.EndOfStream
 
-        swe.Flush()
-        swe.Close()
+        sw.Flush()
         sw.Close()
+        sr.Close()
 
         ' The temporary file is removed only after the final file has been written and closed.
         System.IO.File.Delete(Ruta & "\" & NFactura & "_aux.xml")
