@@ -32,21 +32,21 @@ Partial Public Class frmDetallePresupuesto
         Dim i As Integer
         For i = 0 To DatosAlbaran.Tables(0).Rows.Count - 1
 
-            Dim kk As Integer
-            kk = dgMateriales.Rows.Add()
+            Dim NFila As Integer
+            NFila = dgMateriales.Rows.Add()
 
-            dgMateriales.Rows(kk).Cells(cCantidadMaterial.Name).Value = ExtraeCampo(DatosAlbaran.Tables(0).Rows(i)("Cantidad"), "")
-            dgMateriales.Rows(kk).Cells(cReferenciaMaterial.Name).Value = ExtraeCampo(DatosAlbaran.Tables(0).Rows(i)("Referencia"), "")
-            dgMateriales.Rows(kk).Cells(cConceptoMaterial.Name).Value = ExtraeCampo(DatosAlbaran.Tables(0).Rows(i)("Concepto"), "")
-            dgMateriales.Rows(kk).Cells(cDtoMaterial.Name).Value = ExtraeCampo(DatosAlbaran.Tables(0).Rows(i)("Dto"), "")
+            dgMateriales.Rows(NFila).Cells(cCantidadMaterial.Name).Value = ExtraeCampo(DatosAlbaran.Tables(0).Rows(i)("Cantidad"), "")
+            dgMateriales.Rows(NFila).Cells(cReferenciaMaterial.Name).Value = ExtraeCampo(DatosAlbaran.Tables(0).Rows(i)("Referencia"), "")
+            dgMateriales.Rows(NFila).Cells(cConceptoMaterial.Name).Value = ExtraeCampo(DatosAlbaran.Tables(0).Rows(i)("Concepto"), "")
+            dgMateriales.Rows(NFila).Cells(cDtoMaterial.Name).Value = ExtraeCampo(DatosAlbaran.Tables(0).Rows(i)("Dto"), "")
             ' Unit prices are shown with four decimals and amounts with two. A null becomes 0, so
             ' an empty price reads "0.0000" and an empty amount "0.00".
-            dgMateriales.Rows(kk).Cells(cPrecioMaterial.Name).Value = Format(ExtraeCampo(DatosAlbaran.Tables(0).Rows(i)("Precio"), 0), "0.0000")
-            dgMateriales.Rows(kk).Cells(cImporteMaterial.Name).Value = Format(ExtraeCampo(DatosAlbaran.Tables(0).Rows(i)("Importe"), 0), "0.00")
-            dgMateriales.Rows(kk).Cells(cPrecioNetoMaterial.Name).Value = Format(ExtraeCampo(DatosAlbaran.Tables(0).Rows(i)("Neto"), 0), "0.0000")
-            dgMateriales.Rows(kk).Cells(cImporteNetoMaterial.Name).Value = Format(ExtraeCampo(DatosAlbaran.Tables(0).Rows(i)("ImporteNeto"), 0), "0.00")
+            dgMateriales.Rows(NFila).Cells(cPrecioMaterial.Name).Value = Format(ExtraeCampo(DatosAlbaran.Tables(0).Rows(i)("Precio"), 0), "0.0000")
+            dgMateriales.Rows(NFila).Cells(cImporteMaterial.Name).Value = Format(ExtraeCampo(DatosAlbaran.Tables(0).Rows(i)("Importe"), 0), "0.00")
+            dgMateriales.Rows(NFila).Cells(cPrecioNetoMaterial.Name).Value = Format(ExtraeCampo(DatosAlbaran.Tables(0).Rows(i)("Neto"), 0), "0.0000")
+            dgMateriales.Rows(NFila).Cells(cImporteNetoMaterial.Name).Value = Format(ExtraeCampo(DatosAlbaran.Tables(0).Rows(i)("ImporteNeto"), 0), "0.00")
 
-            dgMateriales.Rows(kk).Cells(cNArticulo.Name).Value = ExtraeCampo(DatosAlbaran.Tables(0).Rows(i)("NArticulo"), "")
+            dgMateriales.Rows(NFila).Cells(cNArticulo.Name).Value = ExtraeCampo(DatosAlbaran.Tables(0).Rows(i)("NArticulo"), "")
 
             'COLOREAMOS DE ROJO LOS ARTICULOS A EXTINGUIR
             Dim AExtinguir As Boolean
@@ -54,11 +54,11 @@ Partial Public Class frmDetallePresupuesto
             ' line stays black.
             AExtinguir = ExtraeCampo(DatosAlbaran.Tables(0).Rows(i)("AExtinguir"), False)
             If AExtinguir = True Then
-                dgMateriales.Rows(kk).Cells(cReferenciaMaterial.Name).Style.ForeColor = Color.Red
-                dgMateriales.Rows(kk).Cells(cConceptoMaterial.Name).Style.ForeColor = Color.Red
+                dgMateriales.Rows(NFila).Cells(cReferenciaMaterial.Name).Style.ForeColor = Color.Red
+                dgMateriales.Rows(NFila).Cells(cConceptoMaterial.Name).Style.ForeColor = Color.Red
             Else
-                dgMateriales.Rows(kk).Cells(cReferenciaMaterial.Name).Style.ForeColor = Color.Black
-                dgMateriales.Rows(kk).Cells(cConceptoMaterial.Name).Style.ForeColor = Color.Black
+                dgMateriales.Rows(NFila).Cells(cReferenciaMaterial.Name).Style.ForeColor = Color.Black
+                dgMateriales.Rows(NFila).Cells(cConceptoMaterial.Name).Style.ForeColor = Color.Black
             End If
 
 
@@ -89,8 +89,8 @@ Partial Public Class frmDetallePresupuesto
                         Format(Precio, "#,##0.0000") & vbNewLine & "Stock Actual: " & Format(Stock, "#,##0.00") & "   Stock Mínimo: " & Format(StockMinimo, "#,##0.00")
 
 
-                dgMateriales.Item(cReferenciaMaterial.Name, kk).ToolTipText = Texto
-                dgMateriales.Item(cConceptoMaterial.Name, kk).ToolTipText = Texto
+                dgMateriales.Item(cReferenciaMaterial.Name, NFila).ToolTipText = Texto
+                dgMateriales.Item(cConceptoMaterial.Name, NFila).ToolTipText = Texto
 
             End If
 
@@ -105,16 +105,16 @@ Partial Public Class frmDetallePresupuesto
 
         For Each Datos As DataRow In DatosMaterial.Tables(0).Rows
 
-            Dim kk As Integer
-            kk = dgTrabajos.Rows.Add()
+            Dim NFila As Integer
+            NFila = dgTrabajos.Rows.Add()
 
-            dgTrabajos.Rows(kk).Cells(cCantidadTrabajo.Name).Value = ExtraeCampo(Datos("Cantidad"), "")
-            dgTrabajos.Rows(kk).Cells(cRefTrabajo.Name).Value = ExtraeCampo(Datos("Referencia"), "")
-            dgTrabajos.Rows(kk).Cells(cConceptoTrabajo.Name).Value = ExtraeCampo(Datos("Operario"), "")
-            dgTrabajos.Rows(kk).Cells(cPrecioTrabajo.Name).Value = Format(ExtraeCampo(Datos("Precio"), 0), "0.0000")
-            dgTrabajos.Rows(kk).Cells(cPrecioNetoTrabajo.Name).Value = Format(ExtraeCampo(Datos("Neto"), 0), "0.0000")
-            dgTrabajos.Rows(kk).Cells(cImporteTrabajo.Name).Value = Format(ExtraeCampo(Datos("Importe"), 0), "0.00")
-            dgTrabajos.Rows(kk).Cells(cImpNetoTrabajo.Name).Value = Format(ExtraeCampo(Datos("ImporteNeto"), 0), "0.00")
+            dgTrabajos.Rows(NFila).Cells(cCantidadTrabajo.Name).Value = ExtraeCampo(Datos("Cantidad"), "")
+            dgTrabajos.Rows(NFila).Cells(cRefTrabajo.Name).Value = ExtraeCampo(Datos("Referencia"), "")
+            dgTrabajos.Rows(NFila).Cells(cConceptoTrabajo.Name).Value = ExtraeCampo(Datos("Operario"), "")
+            dgTrabajos.Rows(NFila).Cells(cPrecioTrabajo.Name).Value = Format(ExtraeCampo(Datos("Precio"), 0), "0.0000")
+            dgTrabajos.Rows(NFila).Cells(cPrecioNetoTrabajo.Name).Value = Format(ExtraeCampo(Datos("Neto"), 0), "0.0000")
+            dgTrabajos.Rows(NFila).Cells(cImporteTrabajo.Name).Value = Format(ExtraeCampo(Datos("Importe"), 0), "0.00")
+            dgTrabajos.Rows(NFila).Cells(cImpNetoTrabajo.Name).Value = Format(ExtraeCampo(Datos("ImporteNeto"), 0), "0.00")
 
         Next
 
