@@ -537,21 +537,21 @@ Public Class dlgConfigContabilidad2
             Case 0 'Familia
                 ConsultaSQL("Select NFamilia,Nombre from Familias order by NFamilia", rsTipos)
 
-                For Each drrr As DataRow In rsTipos.Tables(0).Rows
-                    subcuenta = txtPrefijo.Text & ExtraeCampo(drrr("NFamilia"), "")
+                For Each Familia As DataRow In rsTipos.Tables(0).Rows
+                    subcuenta = txtPrefijo.Text & ExtraeCampo(Familia("NFamilia"), "")
                     ' An existing sales account with the same subaccount is reused, so running
                     ' this again creates no duplicates.
                     ConsultaSQL("Select * from SubcuentasVentas Where Subcuenta='" & Comillas(subcuenta) & "'", dsTipo)
                     If dsTipo.Tables(0).Rows.Count > 0 Then
-                        EjecutaSQL("Update Articulos set NCuenta='" & Comillas(ExtraeCampo(dsTipo.Tables(0).Rows(0)("Codigo"), "")) & "' Where NFamilia='" & Comillas(ExtraeCampo(drrr("NFamilia"), "")) & "'")
+                        EjecutaSQL("Update Articulos set NCuenta='" & Comillas(ExtraeCampo(dsTipo.Tables(0).Rows(0)("Codigo"), "")) & "' Where NFamilia='" & Comillas(ExtraeCampo(Familia("NFamilia"), "")) & "'")
                     Else
                         codigo = AsignarCodigoCuenta()
                         ' New accounts get the comment Fra.&F &C, where &F is the invoice number
                         ' and &C the client.
-                        EjecutaSQL("Insert into SubcuentasVentas (Codigo,Nombre,Subcuenta,Comentario) values ('" & Comillas(codigo) & "','" & "VENTAS " & Comillas(ExtraeCampo(drrr("Nombre"), "")) & "','" & Comillas(subcuenta) & "','Fra.&F &C')")
+                        EjecutaSQL("Insert into SubcuentasVentas (Codigo,Nombre,Subcuenta,Comentario) values ('" & Comillas(codigo) & "','" & "VENTAS " & Comillas(ExtraeCampo(Familia("Nombre"), "")) & "','" & Comillas(subcuenta) & "','Fra.&F &C')")
                         ' Every article in the family is given the account, replacing any account
                         ' it had before.
-                        EjecutaSQL("Update Articulos set NCuenta='" & Comillas(codigo) & "' Where NFamilia='" & Comillas(ExtraeCampo(drrr("NFamilia"), "")) & "'")
+                        EjecutaSQL("Update Articulos set NCuenta='" & Comillas(codigo) & "' Where NFamilia='" & Comillas(ExtraeCampo(Familia("NFamilia"), "")) & "'")
                     End If
                 Next
 
@@ -560,15 +560,15 @@ Public Class dlgConfigContabilidad2
 
                 ConsultaSQL("Select NSubfamilia,Nombre from SubFamilias order by NSubfamilia", rsTipos)
 
-                For Each drrr As DataRow In rsTipos.Tables(0).Rows
-                    subcuenta = txtPrefijo.Text & ExtraeCampo(drrr("NSubfamilia"), "")
+                For Each Subfamilia As DataRow In rsTipos.Tables(0).Rows
+                    subcuenta = txtPrefijo.Text & ExtraeCampo(Subfamilia("NSubfamilia"), "")
                     ConsultaSQL("Select * from SubcuentasVentas Where Subcuenta='" & Comillas(subcuenta) & "'", dsTipo)
                     If dsTipo.Tables(0).Rows.Count > 0 Then
-                        EjecutaSQL("Update Articulos set NCuenta='" & Comillas(ExtraeCampo(dsTipo.Tables(0).Rows(0)("Codigo"), "")) & "' Where NSubfamilia='" & Comillas(ExtraeCampo(drrr("NSubfamilia"), "")) & "'")
+                        EjecutaSQL("Update Articulos set NCuenta='" & Comillas(ExtraeCampo(dsTipo.Tables(0).Rows(0)("Codigo"), "")) & "' Where NSubfamilia='" & Comillas(ExtraeCampo(Subfamilia("NSubfamilia"), "")) & "'")
                     Else
                         codigo = AsignarCodigoCuenta()
-                        EjecutaSQL("Insert into SubcuentasVentas (Codigo,Nombre,Subcuenta,Comentario) values ('" & Comillas(codigo) & "','" & "VENTAS " & Comillas(ExtraeCampo(drrr("Nombre"), "")) & "','" & Comillas(subcuenta) & "','Fra.&F &C')")
-                        EjecutaSQL("Update Articulos set NCuenta='" & Comillas(codigo) & "' Where NSubfamilia='" & Comillas(ExtraeCampo(drrr("NSubfamilia"), "")) & "'")
+                        EjecutaSQL("Insert into SubcuentasVentas (Codigo,Nombre,Subcuenta,Comentario) values ('" & Comillas(codigo) & "','" & "VENTAS " & Comillas(ExtraeCampo(Subfamilia("Nombre"), "")) & "','" & Comillas(subcuenta) & "','Fra.&F &C')")
+                        EjecutaSQL("Update Articulos set NCuenta='" & Comillas(codigo) & "' Where NSubfamilia='" & Comillas(ExtraeCampo(Subfamilia("NSubfamilia"), "")) & "'")
                     End If
                 Next
 
@@ -577,15 +577,15 @@ Public Class dlgConfigContabilidad2
 
                 ConsultaSQL("Select NGrupo,Nombre from Grupos order by NGrupo", rsTipos)
 
-                For Each drrr As DataRow In rsTipos.Tables(0).Rows
-                    subcuenta = txtPrefijo.Text & ExtraeCampo(drrr("NGrupo"), "")
+                For Each Grupo As DataRow In rsTipos.Tables(0).Rows
+                    subcuenta = txtPrefijo.Text & ExtraeCampo(Grupo("NGrupo"), "")
                     ConsultaSQL("Select * from SubcuentasVentas Where Subcuenta='" & Comillas(subcuenta) & "'", dsTipo)
                     If dsTipo.Tables(0).Rows.Count > 0 Then
-                        EjecutaSQL("Update Articulos set NCuenta='" & Comillas(ExtraeCampo(dsTipo.Tables(0).Rows(0)("Codigo"), "")) & "' Where NGrupo='" & Comillas(ExtraeCampo(drrr("NGrupo"), "")) & "'")
+                        EjecutaSQL("Update Articulos set NCuenta='" & Comillas(ExtraeCampo(dsTipo.Tables(0).Rows(0)("Codigo"), "")) & "' Where NGrupo='" & Comillas(ExtraeCampo(Grupo("NGrupo"), "")) & "'")
                     Else
                         codigo = AsignarCodigoCuenta()
-                        EjecutaSQL("Insert into SubcuentasVentas (Codigo,Nombre,Subcuenta,Comentario) values ('" & Comillas(codigo) & "','" & "VENTAS " & Comillas(ExtraeCampo(drrr("Nombre"), "")) & "','" & Comillas(subcuenta) & "','Fra.&F &C')")
-                        EjecutaSQL("Update Articulos set NCuenta='" & Comillas(codigo) & "' Where NGrupo='" & Comillas(ExtraeCampo(drrr("NGrupo"), "")) & "'")
+                        EjecutaSQL("Insert into SubcuentasVentas (Codigo,Nombre,Subcuenta,Comentario) values ('" & Comillas(codigo) & "','" & "VENTAS " & Comillas(ExtraeCampo(Grupo("Nombre"), "")) & "','" & Comillas(subcuenta) & "','Fra.&F &C')")
+                        EjecutaSQL("Update Articulos set NCuenta='" & Comillas(codigo) & "' Where NGrupo='" & Comillas(ExtraeCampo(Grupo("NGrupo"), "")) & "'")
                     End If
                 Next
 
