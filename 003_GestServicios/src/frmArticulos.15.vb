@@ -177,10 +177,10 @@ Partial Public Class frmArticulos
         Try
             Dim datas As New DataSet
             Dim Credentials As New NetworkCredential
-            Dim Backcrede As New CredentialCache
-            Backcrede.Add(New System.Uri("http://newintouch.techdata.com/xml/xmlonl.asp?custid=" & Usuario & "&vp=" & Referencia & "&Country=40"), "Basic", Credentials)
+            Dim Credenciales As New CredentialCache
+            Credenciales.Add(New System.Uri("http://newintouch.techdata.com/xml/xmlonl.asp?custid=" & Usuario & "&vp=" & Referencia & "&Country=40"), "Basic", Credentials)
             Dim request2 As HttpWebRequest = DirectCast(WebRequest.Create("http://newintouch.techdata.com/xml/xmlonl.asp?custid=" & Usuario & "&vp=" & Referencia & "&Country=40"), HttpWebRequest)
-            request2.Credentials = Backcrede
+            request2.Credentials = Credenciales
 
             Dim response As HttpWebResponse = DirectCast(request2.GetResponse, HttpWebResponse)
             ' A null XmlResolver stops external DTDs and entities in the response from being
@@ -220,10 +220,10 @@ Partial Public Class frmArticulos
             Try
                 Dim datas As New DataSet
                 Dim Credentials As New NetworkCredential
-                Dim Backcrede As New CredentialCache
-                Backcrede.Add(New System.Uri("http://newintouch.techdata.com/xml/xmlonl.asp?custid=" & Usuario & "&vp=" & Referencia.Replace("-", "") & "&Country=40"), "Basic", Credentials)
+                Dim Credenciales As New CredentialCache
+                Credenciales.Add(New System.Uri("http://newintouch.techdata.com/xml/xmlonl.asp?custid=" & Usuario & "&vp=" & Referencia.Replace("-", "") & "&Country=40"), "Basic", Credentials)
                 Dim request2 As HttpWebRequest = DirectCast(WebRequest.Create("http://newintouch.techdata.com/xml/xmlonl.asp?custid=" & Usuario & "&vp=" & Referencia.Replace("-", "") & "&Country=40"), HttpWebRequest)
-                request2.Credentials = Backcrede
+                request2.Credentials = Credenciales
 
                 Dim response As HttpWebResponse = DirectCast(request2.GetResponse, HttpWebResponse)
                 Dim xmlRead As Object = New Xml.XmlDocument With {.XmlResolver = Nothing}
