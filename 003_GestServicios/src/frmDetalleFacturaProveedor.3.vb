@@ -146,7 +146,7 @@ Partial Public Class frmDetalleFacturaProveedor
         Dim dsGasto As DataSet
         ' Ordered by Codigo so that Rows(0) below is the type with the lowest code.
         Call ModuloComun.ConsultaSQL("SELECT Codigo,Nombre FROM TiposGastos ORDER BY Codigo", dsGasto)
-        Dim parseq(0) As Object
+        Dim Clave(0) As Object
         Dim pk2(1) As DataColumn
         pk2(0) = dsGasto.Tables(0).Columns("Nombre")
         dsGasto.Tables(0).PrimaryKey = pk2
@@ -194,8 +194,8 @@ Partial Public Class frmDetalleFacturaProveedor
                     ' written back to the grid cell.
                     rw.Cells(cTipoGasto.Name).Value = ExtraeCampo(dsGasto.Tables(0).Rows(0).Item("Nombre"), "")
                 End If
-                parseq(0) = rw.Cells(cTipoGasto.Name).Value
-                rwTipoGasto = dsGasto.Tables(0).Rows.Find(parseq)
+                Clave(0) = rw.Cells(cTipoGasto.Name).Value
+                rwTipoGasto = dsGasto.Tables(0).Rows.Find(Clave)
                 Dim CodGasto As String = ""
                 If Not rwTipoGasto Is Nothing Then
                     CodGasto = ExtraeCampo(rwTipoGasto.Item("Codigo"), 0)
