@@ -135,7 +135,7 @@ Partial Public Class frmDetalleFacturaProveedor
                             If Vinicio = 0 Then 'No tiene días fijo Pone una serie de vencimientos en función del numero de días del segundo vencimiento
                                 Dim Veces, DiasAcum, VencAcumulado As Integer
                                 Dim AcumTotal As Double
-                                Dim VV As Date
+                                Dim FechaVto As Date
                                 Veces = 1
                                 DiasAcum = 0
                                 VencAcumulado = 0
@@ -156,7 +156,7 @@ Partial Public Class frmDetalleFacturaProveedor
                                             ' comma follows it.
                                             DiasAcum = DiasAcum & CInt(Mid(Dias, i, 1))
                                         End If
-                                        VV = FechaFactura.AddDays(DiasAcum)
+                                        FechaVto = FechaFactura.AddDays(DiasAcum)
                                         ' The last instalment takes what is left after the rows
                                         ' already added, so the amounts add up exactly to Total
                                         ' despite rounding. Example: 100 over "30,60,90" gives
@@ -173,14 +173,14 @@ Partial Public Class frmDetalleFacturaProveedor
                                             Dim Vto As Integer
                                             Vto = dgVencimientos2.Rows.Add
                                             dgVencimientos2.Rows(Vto).Cells(cNumero.Name).Value = VencAcumulado + 1
-                                            dgVencimientos2.Rows(Vto).Cells(cFecha.Name).Value = Format(VV, "dd/MM/yyyy")
+                                            dgVencimientos2.Rows(Vto).Cells(cFecha.Name).Value = Format(FechaVto, "dd/MM/yyyy")
                                             dgVencimientos2.Rows(Vto).Cells(cTotal.Name).Value = Math.Round(Total / Veces, 2)
                                             dgVencimientos2.Rows(Vto).Cells(cClase.Name).Value = ClasePago
                                         Else
                                             Dim Vto As Integer
                                             Vto = dgVencimientos2.Rows.Add
                                             dgVencimientos2.Rows(Vto).Cells(cNumero.Name).Value = VencAcumulado + 1
-                                            dgVencimientos2.Rows(Vto).Cells(cFecha.Name).Value = Format(VV, "dd/MM/yyyy")
+                                            dgVencimientos2.Rows(Vto).Cells(cFecha.Name).Value = Format(FechaVto, "dd/MM/yyyy")
                                             dgVencimientos2.Rows(Vto).Cells(cTotal.Name).Value = AcumTotal
                                             dgVencimientos2.Rows(Vto).Cells(cClase.Name).Value = ClasePago
                                         End If
@@ -196,7 +196,7 @@ Partial Public Class frmDetalleFacturaProveedor
                             Else
                                 Dim Veces, DiasAcum, VencAcumulado As Integer
                                 Dim AcumTotal As Double
-                                Dim VV As Date
+                                Dim FechaVto As Date
                                 Veces = 1
                                 DiasAcum = 0
                                 VencAcumulado = 0
@@ -214,34 +214,34 @@ Partial Public Class frmDetalleFacturaProveedor
                                             DiasAcum = DiasAcum & CInt(Mid(Dias, i, 1))
                                         End If
 
-                                        VV = FechaFactura.AddDays(DiasAcum)
+                                        FechaVto = FechaFactura.AddDays(DiasAcum)
 
                                         ' The fixed-day slot is chosen from the day of the invoice
                                         ' date, not of each instalment, so every instalment uses
-                                        ' the same slot. Only the month and year come from VV.
+                                        ' the same slot. Only the month and year come from FechaVto.
                                         If FechaFactura.Day <= Vinicio Then 'Vinicio
-                                            Do While DateTime.DaysInMonth(VV.Year, VV.Month) < Vinicio
-                                                VV = VV.AddMonths(1)
+                                            Do While DateTime.DaysInMonth(FechaVto.Year, FechaVto.Month) < Vinicio
+                                                FechaVto = FechaVto.AddMonths(1)
                                             Loop
-                                            VV = Vinicio & "/" & VV.Month & "/" & VV.Year
+                                            FechaVto = Vinicio & "/" & FechaVto.Month & "/" & FechaVto.Year
 
                                         ElseIf FechaFactura.Day <= VMedio Then 'VMedio
-                                            Do While DateTime.DaysInMonth(VV.Year, VV.Month) < VMedio
-                                                VV = VV.AddMonths(1)
+                                            Do While DateTime.DaysInMonth(FechaVto.Year, FechaVto.Month) < VMedio
+                                                FechaVto = FechaVto.AddMonths(1)
                                             Loop
-                                            VV = VMedio & "/" & VV.Month & "/" & VV.Year
+                                            FechaVto = VMedio & "/" & FechaVto.Month & "/" & FechaVto.Year
                                         ElseIf FechaFactura.Day <= VFinal Then 'VFin
-                                            Do While DateTime.DaysInMonth(VV.Year, VV.Month) < VFinal
-                                                VV = VV.AddMonths(1)
+                                            Do While DateTime.DaysInMonth(FechaVto.Year, FechaVto.Month) < VFinal
+                                                FechaVto = FechaVto.AddMonths(1)
                                             Loop
-                                            VV = VFinal & "/" & VV.Month & "/" & VV.Year
+                                            FechaVto = VFinal & "/" & FechaVto.Month & "/" & FechaVto.Year
                                         Else
 
-                                            VV = VV.AddMonths(1)
-                                            Do While DateTime.DaysInMonth(VV.Year, VV.Month) < Vinicio
-                                                VV = VV.AddMonths(1)
+                                            FechaVto = FechaVto.AddMonths(1)
+                                            Do While DateTime.DaysInMonth(FechaVto.Year, FechaVto.Month) < Vinicio
+                                                FechaVto = FechaVto.AddMonths(1)
                                             Loop
-                                            VV = Vinicio & "/" & VV.Month & "/" & VV.Year
+                                            FechaVto = Vinicio & "/" & FechaVto.Month & "/" & FechaVto.Year
                                         End If
                                         If VencAcumulado >= Veces - 1 Then
                                             AcumTotal = Total
@@ -255,14 +255,14 @@ Partial Public Class frmDetalleFacturaProveedor
                                             Dim Vto As Integer
                                             Vto = dgVencimientos2.Rows.Add
                                             dgVencimientos2.Rows(Vto).Cells(cNumero.Name).Value = VencAcumulado + 1
-                                            dgVencimientos2.Rows(Vto).Cells(cFecha.Name).Value = Format(VV, "dd/MM/yyyy")
+                                            dgVencimientos2.Rows(Vto).Cells(cFecha.Name).Value = Format(FechaVto, "dd/MM/yyyy")
                                             dgVencimientos2.Rows(Vto).Cells(cTotal.Name).Value = Math.Round(Total / Veces, 2)
                                             dgVencimientos2.Rows(Vto).Cells(cClase.Name).Value = ClasePago
                                         Else
                                             Dim Vto As Integer
                                             Vto = dgVencimientos2.Rows.Add
                                             dgVencimientos2.Rows(Vto).Cells(cNumero.Name).Value = VencAcumulado + 1
-                                            dgVencimientos2.Rows(Vto).Cells(cFecha.Name).Value = Format(VV, "dd/MM/yyyy")
+                                            dgVencimientos2.Rows(Vto).Cells(cFecha.Name).Value = Format(FechaVto, "dd/MM/yyyy")
                                             dgVencimientos2.Rows(Vto).Cells(cTotal.Name).Value = AcumTotal
                                             dgVencimientos2.Rows(Vto).Cells(cClase.Name).Value = ClasePago
                                         End If
