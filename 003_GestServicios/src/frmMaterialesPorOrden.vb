@@ -57,8 +57,8 @@ Partial Public Class frmMaterialesPorOrden
         ConsultaSQL(Cadena, dsDatos)
         tabla.Items.Clear()
 
-        For Each filador As DataRow In dsDatos.Tables(0).Rows
-            With filador
+        For Each Fila As DataRow In dsDatos.Tables(0).Rows
+            With Fila
                 'si cantidad negativa saltar fila
                 If ModuloComun.ExtraeCampo(.Item("Cantidad"), 0) > 0 Then
                     'abrimos fila y lo que queramos
