@@ -188,18 +188,18 @@ Partial Public Class dlgVencimientos2
             ' OpenReportByTempCopy works on a temporary copy of the file.
             Recibos.Load(Application.StartupPath & "\Informes\" & IIf(Empresa = "00", "", Empresa & "\") & "Recibos.rpt", CrystalDecisions.Shared.OpenReportMethod.OpenReportByTempCopy)
             Recibos.SetDataSource(ds1)
-            Dim lfor As New frmImprimir
-            lfor.Text = "Vista Previa"
-            lfor.Impresora.ReportSource = Recibos
-            lfor.ShowDialog()
+            Dim Pantalla As New frmImprimir
+            Pantalla.Text = "Vista Previa"
+            Pantalla.Impresora.ReportSource = Recibos
+            Pantalla.ShowDialog()
         Else
             ' Otherwise the Recibos report built into the program is used.
             Dim Recibos As New Recibos
             Recibos.SetDataSource(ds1)
-            Dim lfor As New frmImprimir
-            lfor.Text = "Vista Previa"
-            lfor.Impresora.ReportSource = Recibos
-            lfor.ShowDialog()
+            Dim Pantalla As New frmImprimir
+            Pantalla.Text = "Vista Previa"
+            Pantalla.Impresora.ReportSource = Recibos
+            Pantalla.ShowDialog()
 
         End If
 
