@@ -62,13 +62,13 @@ Public Class dlgVerImagen
                     Ratio = Single.Parse(Imagen.Width / Imagen1.Width)
                 End If
 
-                Dim bmpTemo As Bitmap
-                bmpTemo = New Bitmap(Imagen1)
+                Dim bmpTemp As Bitmap
+                bmpTemp = New Bitmap(Imagen1)
                 Dim bmp As Bitmap
-                bmp = New Bitmap(CInt(bmpTemo.Width * Ratio), CInt(bmpTemo.Height * Ratio))
+                bmp = New Bitmap(CInt(bmpTemp.Width * Ratio), CInt(bmpTemp.Height * Ratio))
                 Dim Graph As Graphics
                 Graph = Graphics.FromImage(bmp)
-                Graph.DrawImage(bmpTemo, 0, 0, bmp.Width + 1, bmp.Height + 1)
+                Graph.DrawImage(bmpTemp, 0, 0, bmp.Width + 1, bmp.Height + 1)
                 Imagen.Image = bmp
                 Imagen.Show()
             Catch ex As Exception
@@ -94,13 +94,13 @@ Public Class dlgVerImagen
                 Ratio = Single.Parse(Imagen.Width / Imagen1.Width)
             End If
 
-            Dim bmpTemo As Bitmap
-            bmpTemo = New Bitmap(Imagen1)
+            Dim bmpTemp As Bitmap
+            bmpTemp = New Bitmap(Imagen1)
             Dim bmp As Bitmap
-            bmp = New Bitmap(CInt(bmpTemo.Width * Ratio), CInt(bmpTemo.Height * Ratio))
+            bmp = New Bitmap(CInt(bmpTemp.Width * Ratio), CInt(bmpTemp.Height * Ratio))
             Dim Graph As Graphics
             Graph = Graphics.FromImage(bmp)
-            Graph.DrawImage(bmpTemo, 0, 0, bmp.Width + 1, bmp.Height + 1)
+            Graph.DrawImage(bmpTemp, 0, 0, bmp.Width + 1, bmp.Height + 1)
             Imagen.Image = bmp
             Imagen.Show()
         Catch ex As Exception
