@@ -125,29 +125,29 @@ Partial Public Class frmDetalleFactura
                                 ' If the payment day is 31 and the month has 30 days, the date
                                 ' moves on a month until the day exists before the date is
                                 ' rebuilt.
-                                While System.DateTime.DaysInMonth(FechaFactura.Year, FechaFactura.Month) < CInt(DiaPago1)
+                                While System.DateTime.DaysInMonth(FechaFactura.Year, FechaFactura.Month) < DiaPago1
                                     FechaFactura = FechaFactura.AddMonths(1)
                                 End While
                                 ' The date string is parsed with the current culture, so it
                                 ' assumes day/month/year order.
-                                FechaFactura = CDate(CInt(DiaPago1) & "/" & FechaFactura.Month & "/" & FechaFactura.Year)
+                                FechaFactura = CDate(DiaPago1 & "/" & FechaFactura.Month & "/" & FechaFactura.Year)
 
                             ElseIf FechaFactura.Day <= CInt(TextoNumerico(DiaPago2, "0")) Then
-                                While System.DateTime.DaysInMonth(FechaFactura.Year, FechaFactura.Month) < CInt(DiaPago2)
+                                While System.DateTime.DaysInMonth(FechaFactura.Year, FechaFactura.Month) < DiaPago2
                                     FechaFactura = FechaFactura.AddMonths(1)
                                 End While
-                                FechaFactura = CDate(CInt(DiaPago2) & "/" & FechaFactura.Month & "/" & FechaFactura.Year)
+                                FechaFactura = CDate(DiaPago2 & "/" & FechaFactura.Month & "/" & FechaFactura.Year)
                             ElseIf FechaFactura.Day <= CInt(TextoNumerico(DiaPago3, "0")) Then
-                                While System.DateTime.DaysInMonth(FechaFactura.Year, FechaFactura.Month) < CInt(DiaPago3)
+                                While System.DateTime.DaysInMonth(FechaFactura.Year, FechaFactura.Month) < DiaPago3
                                     FechaFactura = FechaFactura.AddMonths(1)
                                 End While
-                                FechaFactura = CDate(CInt(DiaPago3) & "/" & FechaFactura.Month & "/" & FechaFactura.Year)
+                                FechaFactura = CDate(DiaPago3 & "/" & FechaFactura.Month & "/" & FechaFactura.Year)
                             Else
                                 FechaFactura = FechaFactura.AddMonths(1)
-                                While System.DateTime.DaysInMonth(FechaFactura.Year, FechaFactura.Month) < CInt(DiaPago1)
+                                While System.DateTime.DaysInMonth(FechaFactura.Year, FechaFactura.Month) < DiaPago1
                                     FechaFactura = FechaFactura.AddMonths(1)
                                 End While
-                                FechaFactura = CDate(CInt(DiaPago1) & "/" & FechaFactura.Month & "/" & FechaFactura.Year)
+                                FechaFactura = CDate(DiaPago1 & "/" & FechaFactura.Month & "/" & FechaFactura.Year)
                             End If
                             i = dgVencimientos2.Rows.Add()
                             dgVencimientos2.Rows(i).Cells(cNumero.Name).Value = 1
@@ -238,24 +238,24 @@ Partial Public Class frmDetalleFactura
                                         While System.DateTime.DaysInMonth(Fven.Year, Fven.Month) < DiaPago1
                                             Fven = Fven.AddMonths(1)
                                         End While
-                                        Fven = CDate(CInt(DiaPago1) & "/" & Fven.Month & "/" & Fven.Year)
+                                        Fven = CDate(DiaPago1 & "/" & Fven.Month & "/" & Fven.Year)
 
                                     ElseIf FechaFactura.Day <= DiaPago2 Then
                                         While System.DateTime.DaysInMonth(Fven.Year, Fven.Month) < DiaPago2
                                             Fven = Fven.AddMonths(1)
                                         End While
-                                        Fven = CDate(CInt(DiaPago2) & "/" & Fven.Month & "/" & Fven.Year)
+                                        Fven = CDate(DiaPago2 & "/" & Fven.Month & "/" & Fven.Year)
                                     ElseIf FechaFactura.Day <= DiaPago3 Then
                                         While System.DateTime.DaysInMonth(Fven.Year, Fven.Month) < DiaPago3
                                             Fven = Fven.AddMonths(1)
                                         End While
-                                        Fven = CDate(CInt(DiaPago3) & "/" & Fven.Month & "/" & Fven.Year)
+                                        Fven = CDate(DiaPago3 & "/" & Fven.Month & "/" & Fven.Year)
                                     Else
                                         Fven = Fven.AddMonths(1)
                                         While System.DateTime.DaysInMonth(Fven.Year, Fven.Month) < DiaPago1
                                             Fven = Fven.AddMonths(1)
                                         End While
-                                        Fven = CDate(CInt(DiaPago1) & "/" & Fven.Month & "/" & Fven.Year)
+                                        Fven = CDate(DiaPago1 & "/" & Fven.Month & "/" & Fven.Year)
                                     End If
                                     If vl >= NumeroVto - 1 Then
                                         acum = TotalFactura
