@@ -128,7 +128,7 @@ Partial Public Class dlgBuscarArticulo
     ''' Doubles single quotes so the value can sit inside a '...' SQL literal.
     ''' </summary>
     Private Function LiteralSQL(ByVal valor As String) As String
-        Return CStr(valor).Replace("'", "''")
+        Return valor.Replace("'", "''")
     End Function
 
     ''' <summary>
