@@ -18,7 +18,7 @@ Partial Public Class dlgVencimientos2
             ' One instalment that is already posted cancels the whole remittance before any file
             ' is opened.
             If Item.SubItems(0).Text = "Sí" Then
-                MsgBox("No se puede remesar un vencimiento ya contabilizado", 48)
+                MsgBox("No se puede remesar un vencimiento ya contabilizado", MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
 
@@ -90,7 +90,7 @@ Partial Public Class dlgVencimientos2
                     CIFEmpresa = ExtraeCampo(Datos.Tables(0).Rows(0)("CIF"), "")
                     NombreEmpresa = QuitarAcentos(RellenaCaracter(Strings.Left(ExtraeCampo(Datos.Tables(0).Rows(0)("Nombre"), ""), 40), 40, " ").ToUpper)
                 Else
-                    MsgBox("Debe rellenar el apartado Datos de Empresa", 48)
+                    MsgBox("Debe rellenar el apartado Datos de Empresa", MsgBoxStyle.Exclamation)
                     ' Every early exit closes the writer so the file handle is released, leaving
                     ' on disk whatever was written so far.
                     Remesa.Close()
@@ -98,13 +98,13 @@ Partial Public Class dlgVencimientos2
                 End If
 
                 If CIFEmpresa = "" Then
-                    MsgBox("Debe introducir el CIF en el apartado Datos de Empresa", 48)
+                    MsgBox("Debe introducir el CIF en el apartado Datos de Empresa", MsgBoxStyle.Exclamation)
                     Remesa.Close()
                     Exit Sub
                 End If
 
                 If NombreEmpresa = "" Then
-                    MsgBox("Debe introducir el Nombre en el apartado Datos de Empresa", 48)
+                    MsgBox("Debe introducir el Nombre en el apartado Datos de Empresa", MsgBoxStyle.Exclamation)
                     Remesa.Close()
                     Exit Sub
                 End If
@@ -120,7 +120,7 @@ Partial Public Class dlgVencimientos2
                 Sufijo = ExtraeCampo(Datos.Tables(0).Rows(0)("Sufijo"), "")
 
                 If Sufijo = "" Then
-                    MsgBox("Debe introducir el sufijo para la entidad bancaria", 48)
+                    MsgBox("Debe introducir el sufijo para la entidad bancaria", MsgBoxStyle.Exclamation)
                     Remesa.Close()
                     Exit Sub
                 End If
@@ -165,7 +165,7 @@ Partial Public Class dlgVencimientos2
                     ' matching customer account. These checks stop the remittance there.
                     ' Instalments handled in earlier iterations stay updated in the database.
                     If EntidadBancaria = "" Then
-                        MsgBox("Debe introducir la cuenta bancaria para el cliente", 48)
+                        MsgBox("Debe introducir la cuenta bancaria para el cliente", MsgBoxStyle.Exclamation)
                         Remesa.Close()
                         Exit Sub
                     End If
@@ -173,7 +173,7 @@ Partial Public Class dlgVencimientos2
                     OficinaBancaria = ExtraeCampo(DatosCliente.Tables(0).Rows(0)("Oficina"), "")
 
                     If OficinaBancaria = "" Then
-                        MsgBox("Debe introducir la cuenta bancaria para el cliente", 48)
+                        MsgBox("Debe introducir la cuenta bancaria para el cliente", MsgBoxStyle.Exclamation)
                         Remesa.Close()
                         Exit Sub
                     End If
@@ -181,7 +181,7 @@ Partial Public Class dlgVencimientos2
                     DC = ExtraeCampo(DatosCliente.Tables(0).Rows(0)("DC"), "")
 
                     If DC = "" Then
-                        MsgBox("Debe introducir la cuenta bancaria para el cliente", 48)
+                        MsgBox("Debe introducir la cuenta bancaria para el cliente", MsgBoxStyle.Exclamation)
                         Remesa.Close()
                         Exit Sub
                     End If
@@ -189,7 +189,7 @@ Partial Public Class dlgVencimientos2
                     Cuenta = ExtraeCampo(DatosCliente.Tables(0).Rows(0)("Cuenta"), "")
 
                     If Cuenta = "" Then
-                        MsgBox("Debe introducir la cuenta bancaria para el cliente", 48)
+                        MsgBox("Debe introducir la cuenta bancaria para el cliente", MsgBoxStyle.Exclamation)
                         Remesa.Close()
                         Exit Sub
                     End If
@@ -246,19 +246,19 @@ Partial Public Class dlgVencimientos2
                     CIFEmpresa = ExtraeCampo(Datos.Tables(0).Rows(0)("CIF"), "")
                     NombreEmpresa = QuitarAcentos(RellenaCaracter(Strings.Left(ExtraeCampo(Datos.Tables(0).Rows(0)("Nombre"), ""), 40), 40, " ").ToUpper)
                 Else
-                    MsgBox("Debe rellenar el apartado Datos de Empresa", 48)
+                    MsgBox("Debe rellenar el apartado Datos de Empresa", MsgBoxStyle.Exclamation)
                     Remesa.Close()
                     Exit Sub
                 End If
 
                 If CIFEmpresa = "" Then
-                    MsgBox("Debe introducir el CIF en el apartado Datos de Empresa", 48)
+                    MsgBox("Debe introducir el CIF en el apartado Datos de Empresa", MsgBoxStyle.Exclamation)
                     Remesa.Close()
                     Exit Sub
                 End If
 
                 If NombreEmpresa = "" Then
-                    MsgBox("Debe introducir el Nombre en el apartado Datos de Empresa", 48)
+                    MsgBox("Debe introducir el Nombre en el apartado Datos de Empresa", MsgBoxStyle.Exclamation)
                     Remesa.Close()
                     Exit Sub
                 End If
@@ -275,7 +275,7 @@ Partial Public Class dlgVencimientos2
                 Plaza = RellenaCaracter(ExtraeCampo(Datos.Tables(0).Rows(0)("CodPlaza"), "         "), 9, " ")
 
                 If Sufijo = "" Then
-                    MsgBox("Debe introducir el sufijo para la entidad bancaria", 48)
+                    MsgBox("Debe introducir el sufijo para la entidad bancaria", MsgBoxStyle.Exclamation)
                     Remesa.Close()
                     Exit Sub
                 End If
@@ -313,7 +313,7 @@ Partial Public Class dlgVencimientos2
                     EntidadBancaria = ExtraeCampo(DatosCliente.Tables(0).Rows(0)("Entidad"), "")
 
                     If EntidadBancaria = "" Then
-                        MsgBox("Debe introducir la cuenta bancaria para el cliente", 48)
+                        MsgBox("Debe introducir la cuenta bancaria para el cliente", MsgBoxStyle.Exclamation)
                         Remesa.Close()
                         Exit Sub
                     End If
@@ -321,7 +321,7 @@ Partial Public Class dlgVencimientos2
                     OficinaBancaria = ExtraeCampo(DatosCliente.Tables(0).Rows(0)("Oficina"), "")
 
                     If OficinaBancaria = "" Then
-                        MsgBox("Debe introducir la cuenta bancaria para el cliente", 48)
+                        MsgBox("Debe introducir la cuenta bancaria para el cliente", MsgBoxStyle.Exclamation)
                         Remesa.Close()
                         Exit Sub
                     End If
@@ -329,7 +329,7 @@ Partial Public Class dlgVencimientos2
                     DC = ExtraeCampo(DatosCliente.Tables(0).Rows(0)("DC"), "")
 
                     If DC = "" Then
-                        MsgBox("Debe introducir la cuenta bancaria para el cliente", 48)
+                        MsgBox("Debe introducir la cuenta bancaria para el cliente", MsgBoxStyle.Exclamation)
                         Remesa.Close()
                         Exit Sub
                     End If
@@ -337,7 +337,7 @@ Partial Public Class dlgVencimientos2
                     Cuenta = ExtraeCampo(DatosCliente.Tables(0).Rows(0)("Cuenta"), "")
 
                     If Cuenta = "" Then
-                        MsgBox("Debe introducir la cuenta bancaria para el cliente", 48)
+                        MsgBox("Debe introducir la cuenta bancaria para el cliente", MsgBoxStyle.Exclamation)
                         Remesa.Close()
                         Exit Sub
                     End If
@@ -390,7 +390,7 @@ Partial Public Class dlgVencimientos2
             Remesa.Close()
 
             ' 64 + 4 is an information icon with Yes/No buttons, and 6 is Yes.
-            If MsgBox("Remesa generada correctamente. ¿Desea imprimirla?", 64 + 4) = 6 Then
+            If MsgBox("Remesa generada correctamente. ¿Desea imprimirla?", MsgBoxStyle.Information + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 ImprimirRemesa(NuevaRemesa.NRemesa, NuevaRemesa.NEntidad)
             End If
 
