@@ -232,7 +232,7 @@ Public Class dlgMarcas
 
 
     Private Sub txtNContacto_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
-        FormatoTextBox(sender, 1)
+        FormatoTextBox(sender, TextBoxFormat.Codigo)
     End Sub
     Private Sub txtNombre_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtNombre.TextChanged
         FormatoTextBox(sender, TextBoxFormat.Texto)
@@ -245,7 +245,7 @@ Public Class dlgMarcas
     End Sub
 
     Private Sub txtTelefono_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
-        FormatoTextBox(sender, 1)
+        FormatoTextBox(sender, TextBoxFormat.Codigo)
     End Sub
     Private Sub txtObservaciones_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         FormatoTextBox(sender, TextBoxFormat.Texto)
