@@ -404,8 +404,8 @@ Partial Module ModuloComun
             If Not Elemento.Checked Then Continue For
             Dim Pro As DataRow = FilaConfiguracion("SELECT Proveedores.* FROM FacturasProveedor INNER JOIN Proveedores ON FacturasProveedor.NProveedor = Proveedores.NProveedor WHERE FacturasProveedor.NFactura=@p0", Elemento.Text)
             If Not IsDBNull(Pro("NProveedor")) Then
-                f.WriteLine(CampoFijo(ExtraeCampo(Pro("CodContable"), ""), 12) & CampoFijo(QuitaAcentos(ExtraeCampo(Pro("Nombre"), "")), 40) & CampoFijo(ExtraeCampo(Pro("CIF"), ""), 15) & _
-                            CampoFijo(ExtraeCampo(Pro("Direccion"), ""), 35) & CampoFijo(QuitaAcentos(ExtraeCampo(Pro("Poblacion"), "")), 25) & _
+                f.WriteLine(CampoFijo(ExtraeCampo(Pro("CodContable"), ""), 12) & CampoFijo(QuitarAcentos(ExtraeCampo(Pro("Nombre"), "")), 40) & CampoFijo(ExtraeCampo(Pro("CIF"), ""), 15) & _
+                            CampoFijo(ExtraeCampo(Pro("Direccion"), ""), 35) & CampoFijo(QuitarAcentos(ExtraeCampo(Pro("Poblacion"), "")), 25) & _
                             CampoFijo(ExtraeCampo(Pro("Provincia"), ""), 20) & CampoFijo(ExtraeCampo(Pro("CPostal"), ""), 5) & "F     FF ")
             End If
         Next
@@ -558,7 +558,7 @@ Partial Module ModuloComun
             If Not A3 Then c = New StreamWriter(RutaComentarios, False, System.Text.Encoding.ASCII, 10000)
             For i As Integer = 0 To Apuntes.Count - 1
                 Dim Apunte As ApunteContable = Apuntes(i)
-                Dim Concepto As String = QuitaAcentos(Apunte.Concepto)
+                Dim Concepto As String = QuitarAcentos(Apunte.Concepto)
                 If A3 Then
                     Dim Posicion As String = "M"
                     If i = Apuntes.Count - 1 OrElse Apuntes(i + 1).Asiento <> Apunte.Asiento Then Posicion = "U"
