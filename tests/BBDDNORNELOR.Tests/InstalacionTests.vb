@@ -2,7 +2,7 @@ Imports System.Data.SqlClient
 Imports System.IO
 Imports Xunit
 
-''' <summary>Jobs 3 and 4: Mono's installutil runs BBDDNORNELOR.Installer against the SQL Server stand-in, (local)\DISCOM.</summary>
+''' <summary>Mono's installutil runs BBDDNORNELOR.Installer against the SQL Server stand-in, (local)\DISCOM.</summary>
 Public Class InstalacionTests
 
     Private Const Servidor As String = "data source=(local)\DISCOM;user id=sa;pwd=YOUR_PASSWORD;"
@@ -75,7 +75,7 @@ Public Class InstalacionTests
         Assert.False(ExisteBaseDatos())
     End Sub
 
-    ''' <summary>Job 6 and dlgEmpresas: ActuBD.sql on the installed database, split as frmSplash.ActualizarBD splits it,
+    ''' <summary>ActuBD.sql on the installed database, split as frmSplash.ActualizarBD splits it,
     ''' then again as dlgEmpresas.CrearBBDD splits it; every table is already there both times.</summary>
     <Fact>
     Public Sub ActuBDSePuedeEjecutarDosVecesSobreLaBaseInstalada()
