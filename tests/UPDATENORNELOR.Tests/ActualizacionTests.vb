@@ -13,7 +13,7 @@ Public Module ArranqueFalso
     End Sub
 End Module
 
-''' <summary>Job 1: UPDATENORNELOR.exe Exe, against an update server on 127.0.0.1 reached as the http_proxy.</summary>
+''' <summary>UPDATENORNELOR.exe Exe, against an update server on 127.0.0.1 reached as the http_proxy.</summary>
 Public Class ActualizacionTests
 
     ''' <summary>A plain HTTP proxy: answers GET http://host/path with the file of that path, or 404.</summary>
