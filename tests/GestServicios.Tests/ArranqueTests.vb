@@ -9,7 +9,7 @@ Public Class ColeccionVentanas
 End Class
 
 ''' <summary>
-''' Jobs 5-8 and 11-13: the program's start against the SQL Server stand-in, installed by the installer (002):
+''' The program's start against the SQL Server stand-in, installed by the installer (002):
 ''' the licence refused into the demo, the login, the menu built from the database, leaving the program.
 ''' </summary>
 <Collection("Ventanas")>
@@ -144,7 +144,7 @@ Public Class ArranqueTests
         Assert.True(ValidarPermiso("ALBARANES CLIENTES", "ELIMINAR", False))
         Assert.False(ValidarPermiso("ALBARANES CLIENTES", "SOLO LECTURA", False))
 
-        ' Leaving (job 13): the program asks, then writes its settings beside itself.
+        ' Leaving: the program asks, then writes its settings beside itself.
         principal.Close()
         Assert.Contains("¿Desea cerrar el programa?", Mensajes)
         For Each archivo In {"conexiones.xml", "ConfigTpv.xml", "ConfigEscaner.xml", "EstadoControles.xml"}

@@ -8,7 +8,7 @@ Imports System.Windows.Forms
 Imports Xunit
 Imports GestServicios
 
-''' <summary>Articles, catalogue, prices, labels and warehouses (jobs 42-58), in the demo edition, on a database
+''' <summary>Articles, catalogue, prices, labels and warehouses, in the demo edition, on a database
 ''' made by ActuBD.sql in the SQL Server stand-in.</summary>
 Public Class ArticulosTests
     Inherits PruebaDeVentanas
@@ -110,7 +110,7 @@ Public Class ArticulosTests
         Return f
     End Function
 
-    ''' <summary>Job 43: from an article's family buttons, a family made in dlgFamilias (first without its name, which
+    ''' <summary>From an article's family buttons, a family made in dlgFamilias (first without its name, which
     ''' is refused), a subfamily, a group and a brand made and chosen.</summary>
     <Fact>
     Public Sub FamiliaSubfamiliaGrupoYMarcaDesdeElArticulo()
@@ -190,7 +190,7 @@ Public Class ArticulosTests
         Ctl(Of TextBox)(f, "txtPrecioCoste").Text = Coste
     End Sub
 
-    ''' <summary>Job 42: two articles made in frmArticulos, the second first saved with the first's reference (refused),
+    ''' <summary>Two articles made in frmArticulos, the second first saved with the first's reference (refused),
     ''' the first with a barcode, a fee made in dlgTasas and its price from the cost and the group's 20 % margin; then the first found in the
     ''' finder and renamed.</summary>
     <Fact>
@@ -236,7 +236,7 @@ Public Class ArticulosTests
     End Sub
 
 
-    ''' <summary>Job 42: an article duplicated (Duplicar) and saved under a new reference, first with the original's
+    ''' <summary>An article duplicated (Duplicar) and saved under a new reference, first with the original's
     ''' (refused); then the original deleted (Eliminar).</summary>
     <Fact>
     Public Sub ArticuloDuplicadoYElOriginalEliminado()
@@ -256,7 +256,7 @@ Public Class ArticulosTests
         Assert.Equal({"2 TAL-1 TALADRO 010102", "3 MAR-2 MARTILLO 010101"}, a.Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray)))
     End Sub
 
-    ''' <summary>Job 42: a fee of the fees table given to an article (Tasas y Cánones, chosen in the finder), chosen a
+    ''' <summary>A fee of the fees table given to an article (Tasas y Cánones, chosen in the finder), chosen a
     ''' second time (refused), kept with the article's price of it.</summary>
     <Fact>
     Public Sub TasaAsignadaAlArticulo()
@@ -280,7 +280,7 @@ Public Class ArticulosTests
         Assert.Equal({"1 01 0,5"}, Consulta("SELECT NArticulo, NTasa, Precio FROM TasasArticulos").Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray)))
     End Sub
 
-    ''' <summary>Job 42: a picture chosen for a new article (Cargar Imagen, first pressed while not editing, which does
+    ''' <summary>A picture chosen for a new article (Cargar Imagen, first pressed while not editing, which does
     ''' nothing) is kept by its path and shown again when the article is loaded.</summary>
     <Fact>
     Public Sub ImagenDelArticulo()
@@ -303,7 +303,7 @@ Public Class ArticulosTests
         Assert.Equal(Foto, Consulta("SELECT Url_Imagen FROM Articulos").Rows(0)(0))
     End Sub
 
-    ''' <summary>Job 42: the articles found in the finder walked with ► and ◄ (► on the last one stays there).</summary>
+    ''' <summary>The articles found in the finder walked with ► and ◄ (► on the last one stays there).</summary>
     <Fact>
     Public Sub RecorridoDeLosArticulosEncontrados()
         DosArticulos()
@@ -325,7 +325,7 @@ Public Class ArticulosTests
         End Using
     End Sub
 
-    ''' <summary>Job 42: the article's purchases (Alb. Entrada tab): this year's supplier delivery note, as the tab's date
+    ''' <summary>The article's purchases (Alb. Entrada tab): this year's supplier delivery note, as the tab's date
     ''' filter starts, then last year's too once the filter is off; the note opened in the main window (Ver albarán).</summary>
     <Fact>
     Public Sub AlbaranesDeEntradaDelArticulo()
@@ -350,7 +350,7 @@ Public Class ArticulosTests
         End Using
     End Sub
 
-    ''' <summary>Job 42: an article's serial numbers (Numeros de Serie tab), filtered to those in stock, then by number,
+    ''' <summary>An article's serial numbers (Numeros de Serie tab), filtered to those in stock, then by number,
     ''' and the sale delivery note of one opened from the list's menu in the main window.</summary>
     <Fact>
     Public Sub NumerosDeSerieDelArticulo()
@@ -381,7 +381,7 @@ Public Class ArticulosTests
         Ejecuta("INSERT INTO Articulos (NArticulo, Referencia, Nombre, NFamilia, NSubfamilia, NGrupo, NIVA, Precio, CosteSinIVA) VALUES (2, 'TAL-1', 'TALADRO', '01', '0101', '010102', '01', 50, 40)")
     End Sub
 
-    ''' <summary>Job 44: in the finder, the family tree walked down to a group and searched; articles moved to another
+    ''' <summary>In the finder, the family tree walked down to a group and searched; articles moved to another
     ''' group (cut first with none chosen, which is refused) and one marked to be discontinued.</summary>
     <Fact>
     Public Sub BuscadorMueveArticulosDeGrupoYLosMarcaAExtinguir()
@@ -413,7 +413,7 @@ Public Class ArticulosTests
     End Sub
 
 
-    ''' <summary>Job 44: in the finder, the serial numbers in stock of an article that has them (Ver S/N opens
+    ''' <summary>In the finder, the serial numbers in stock of an article that has them (Ver S/N opens
     ''' dlgBuscadorNumsSerie on it); for one with none nothing opens.</summary>
     <Fact>
     Public Sub NumerosDeSerieDesdeElBuscador()
@@ -444,7 +444,7 @@ Public Class ArticulosTests
         Assert.Equal({"1"}, Abiertos)
     End Sub
 
-    ''' <summary>Job 45: articles made from lines of unknown reference, each dialog opened as its document does, the
+    ''' <summary>Articles made from lines of unknown reference, each dialog opened as its document does, the
     ''' family codes typed in their boxes: a sale line (dlgAgregarArticulo2, first closed without a family, which is
     ''' refused) keeps the customer's special price, a purchase line (dlgAgregarArticulo) the supplier's reference; each
     ''' dialog hands its line the new article's number.</summary>
@@ -487,7 +487,7 @@ Public Class ArticulosTests
         Return Ctl(Of Control)(f, Caja).Text
     End Function
 
-    ''' <summary>Job 50: the margin worked on the retail price, chosen in dlgCalculoMargen (the menu opens it as a dialog),
+    ''' <summary>The margin worked on the retail price, chosen in dlgCalculoMargen (the menu opens it as a dialog),
     ''' is kept in CalculoMargenes and a new article follows it: cost 60 at 25 % sells at 80.</summary>
     <Fact>
     Public Sub MargenCalculadoSobreElPVP()
@@ -520,7 +520,7 @@ Public Class ArticulosTests
     End Sub
 
 
-    ''' <summary>Job 49: in dlgConfiguracionMargenesFamilias a fixed margin set on a family and taken off a subfamily,
+    ''' <summary>In dlgConfiguracionMargenesFamilias a fixed margin set on a family and taken off a subfamily,
     ''' after a first save with nothing chosen (refused).</summary>
     <Fact>
     Public Sub MargenesDeFamiliaYSubfamilia()
@@ -545,7 +545,7 @@ Public Class ArticulosTests
     End Sub
 
 
-    ''' <summary>Job 57: two internal articles made in frmArticulosInt, the first saved once without its name (refused).</summary>
+    ''' <summary>Two internal articles made in frmArticulosInt, the first saved once without its name (refused).</summary>
     <Fact>
     Public Sub ArticulosInternos()
         Ejecuta("DELETE FROM ArticulosInternos")
@@ -575,7 +575,7 @@ Public Class ArticulosTests
         Llamar(f, Tabla & "_CellClick", g, New DataGridViewCellEventArgs(Columna, Fila))
     End Sub
 
-    ''' <summary>Job 58: a warehouse made in frmAlmacenes (first saved without its name, refused; a second one refused by
+    ''' <summary>A warehouse made in frmAlmacenes (first saved without its name, refused; a second one refused by
     ''' the demo) with its first aisle, row and level; a second row and a second level added, one level disabled, and the
     ''' stock of a level seen in dlgContenidoAltura.</summary>
     <Fact>
@@ -612,7 +612,7 @@ Public Class ArticulosTests
     End Sub
 
 
-    ''' <summary>Job 58: an article's stock line moved from one level of a row to the next (COPIAR, then PEGAR on the
+    ''' <summary>An article's stock line moved from one level of a row to the next (COPIAR, then PEGAR on the
     ''' other level), first pasted on the level it came from (refused).</summary>
     <Fact>
     Public Sub StockMovidoEntreUbicaciones()
@@ -640,7 +640,7 @@ Public Class ArticulosTests
         Assert.Equal({"1 1 2 5"}, Consulta("SELECT NArticulo, hilera, altura, Cantidad FROM StockUbicacion").Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray)))
     End Sub
 
-    ''' <summary>Job 56: the article listing of a family ticked in the tree, first exported with nothing listed (refused),
+    ''' <summary>The article listing of a family ticked in the tree, first exported with nothing listed (refused),
     ''' then previewed and exported as tab-separated text.</summary>
     <Fact>
     Public Sub ListadoDeArticulosExportado()
@@ -665,7 +665,7 @@ Public Class ArticulosTests
     End Sub
 
 
-    ''' <summary>Job 48: in dlgFamiliasActPrecios a group's prices revised first without a margin set (refused), then with
+    ''' <summary>In dlgFamiliasActPrecios a group's prices revised first without a margin set (refused), then with
     ''' 50 % set through Modificar margen (dlgMargenFamilia); then a supplier's price file (text, ';') imported through
     ''' dlgImportacionPrecios.</summary>
     <Fact>
@@ -715,7 +715,7 @@ Public Class ArticulosTests
     End Sub
 
 
-    ''' <summary>Job 48: in dlgFamiliasActPrecios a group's articles listed (Ver artículos), one given a fixed margin of
+    ''' <summary>In dlgFamiliasActPrecios a group's articles listed (Ver artículos), one given a fixed margin of
     ''' 50 % in the list (Modificar, then Guardar): its price follows from its cost.</summary>
     <Fact>
     Public Sub MargenFijadoEnLaListaDeArticulos()
@@ -742,7 +742,7 @@ Public Class ArticulosTests
         Assert.Equal(50.0, Valor("SELECT Precio FROM Articulos WHERE NArticulo=2"))
     End Sub
 
-    ''' <summary>Job 51: labels from a template with variables, sent to the label printer of PuertoImpresora (the Ezttnt
+    ''' <summary>Labels from a template with variables, sent to the label printer of PuertoImpresora (the Ezttnt
     ''' stand-in writes what port 1 is sent): two of an article from frmArticulos (first asked with a count that is not
     ''' a number, which prints nothing), then those of a purchase delivery note's lines (dlgImpresionEtiquetas), where
     ''' the line of an article with no label model is refused.</summary>
@@ -781,7 +781,7 @@ Public Class ArticulosTests
     End Sub
 
 
-    ''' <summary>Job 52: articles sent from frmArticulos (Enviar a TPV, shown when TPV sync is on in the registry)
+    ''' <summary>Articles sent from frmArticulos (Enviar a TPV, shown when TPV sync is on in the registry)
     ''' through dlgTipoEnvioTPV: first a range with no first article (refused), then all of them to the TPV's database
     ''' (dlgBarraProg), then two by number to an XML file, then the range from the first one, with the TPV's families gone:
     ''' the first article, already there, is sent again under a new code, and the send stops at the second.</summary>
@@ -843,7 +843,7 @@ Public Class ArticulosTests
     End Sub
 
 
-    ''' <summary>Job 46: the article's sheet from frmArticulos (Imprimir, dlgOpcionesImpresion): previewed with its
+    ''' <summary>The article's sheet from frmArticulos (Imprimir, dlgOpcionesImpresion): previewed with its
     ''' price, then kept as a PDF in a customer's follow-up, first asked with no customer chosen (refused).</summary>
     <Fact>
     Public Sub FichaDelArticuloVistaYGuardadaEnElCliente()
@@ -877,7 +877,7 @@ Public Class ArticulosTests
         Assert.Equal("%PDF", Text.Encoding.ASCII.GetString(CType(Adjunto.Rows(0)(1), Byte()), 0, 4))
     End Sub
 
-    ''' <summary>Job 46: the sheet of a catalogue article from the finder (Ver Ficha del Artículo, dlgFichaArticulo) previewed
+    ''' <summary>The sheet of a catalogue article from the finder (Ver Ficha del Artículo, dlgFichaArticulo) previewed
     ''' through its Imprimir; an article that is not of the catalogue opens no sheet.</summary>
     <Fact>
     Public Sub FichaDesdeElBuscador()
@@ -918,7 +918,7 @@ Public Class ArticulosTests
         Assert.Contains("TALADRO", Vista)
     End Sub
 
-    ''' <summary>Job 46: an article of the catalogue (ICECAT permission) shows its product sheet in frmArticulos (Ficha
+    ''' <summary>An article of the catalogue (ICECAT permission) shows its product sheet in frmArticulos (Ficha
     ''' Producto): the name, the description without its marks, the features by group (the source line left out) and the
     ''' related products that are on file, read from the catalogue server through a local proxy.</summary>
     <Fact>
@@ -951,7 +951,7 @@ Public Class ArticulosTests
         End Using
     End Sub
 
-    ''' <summary>Job 47: the reference price sources set in dlgPreciosReferencia: the TechData customer and a supplier's
+    ''' <summary>The reference price sources set in dlgPreciosReferencia: the TechData customer and a supplier's
     ''' price file (dlgAñadirFicheroPrecios, first given a file that doesn't exist, refused); then the article's
     ''' reference prices in frmArticulos, TechData's price and stock read from its XML service through a local proxy
     ''' (the spreadsheet would need the Jet provider, which Mono lacks).</summary>
@@ -995,7 +995,7 @@ Public Class ArticulosTests
         End Using
     End Sub
 
-    ''' <summary>Job 53: Baselec's catalogue (Agregar Artículos, shown with the ARTICULOS BASELEC permission): with no
+    ''' <summary>Baselec's catalogue (Agregar Artículos, shown with the ARTICULOS BASELEC permission): with no
     ''' catalogue file yet, dlgConfigTraspaso asks for it and its password and keeps them; then dlgTraspaso, asked to add
     ''' with no group chosen, refuses, and a group is chosen in the family and subfamily chosen first. Reading the Access
     ''' file itself needs the Jet provider, which Mono lacks.</summary>
@@ -1083,7 +1083,7 @@ Friend Class ServidorDePrueba
     End Sub
 End Class
 
-''' <summary>The catalogue imports (jobs 54-55), which replace the families, brands and articles: on a database of their
+''' <summary>The catalogue imports, which replace the families, brands and articles: on a database of their
 ''' own.</summary>
 Public Class CatalogoTests
     Inherits PruebaDeVentanas
@@ -1094,7 +1094,7 @@ Public Class CatalogoTests
         Ejecuta("DELETE FROM Articulos; DELETE FROM CodigosBarras; DELETE FROM Marcas; DELETE FROM Familias; DELETE FROM Subfamilias; DELETE FROM Grupos")
     End Sub
 
-    ''' <summary>Job 54: the ICECAT import (dlgImportacionArticulos) from the catalogue's files, where the code looks for
+    ''' <summary>The ICECAT import (dlgImportacionArticulos) from the catalogue's files, where the code looks for
     ''' them (E:\iccat, here a file of that name in the program's working folder): its brands and categories (Importar
     ''' Datos), then its articles on the market in Spain, each read from the catalogue server (a product off the market
     ''' is left out).</summary>
@@ -1161,7 +1161,7 @@ Public Class CatalogoTests
         Return Fichero
     End Function
 
-    ''' <summary>Job 55: frmImportacionICCAT: the whole catalogue from a file (Importar Fichero de Todo), then a file of
+    ''' <summary>frmImportacionICCAT: the whole catalogue from a file (Importar Fichero de Todo), then a file of
     ''' changes (Importar Fichero Manual) first while another computer holds the update lock (nothing is done), again
     ''' once unlocked (Desbloquear Actualizaciones); its log seen in dlgLogActualizaciones.</summary>
     <Fact>

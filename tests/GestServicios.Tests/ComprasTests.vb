@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports Xunit
 Imports GestServicios
 
-''' <summary>Purchasing (jobs 77-86): purchase orders, goods received, supplier invoices and their payments, in the
+''' <summary>Purchasing: purchase orders, goods received, supplier invoices and their payments, in the
 ''' demo edition, on a database made by ActuBD.sql in the SQL Server stand-in. The lists open their detail windows
 ''' in the main window, as the program does.</summary>
 Public Class ComprasTests
@@ -71,7 +71,7 @@ Public Class ComprasTests
         Return Pedido
     End Function
 
-    ''' <summary>Jobs 77-78: a purchase order of two lines made from the list is stored with its supplier, lines and
+    ''' <summary>A purchase order of two lines made from the list is stored with its supplier, lines and
     ''' amounts, NO SERVIDO, and the list opens it again.</summary>
     <Fact>
     Public Sub PedidoDeDosLineasDesdeLaLista()
@@ -122,7 +122,7 @@ Public Class ComprasTests
         Return Albaran
     End Function
 
-    ''' <summary>Jobs 77, 80-81: the order received whole (Albaranar, Todo) makes a goods-received note with its lines;
+    ''' <summary>The order received whole (Albaranar, Todo) makes a goods-received note with its lines;
     ''' the stock goes up by what came and the order is SERVIDO.</summary>
     <Fact>
     Public Sub PedidoRecibidoEnteroSubeElStock()
@@ -169,7 +169,7 @@ Public Class ComprasTests
         Return Factura
     End Function
 
-    ''' <summary>Jobs 80, 82-83: the goods-received note invoiced (Facturar): the invoice takes its lines, VAT and one
+    ''' <summary>The goods-received note invoiced (Facturar): the invoice takes its lines, VAT and one
     ''' due date for the total, and the note is marked invoiced.</summary>
     <Fact>
     Public Sub AlbaranFacturadoConSuVencimiento()
@@ -186,7 +186,7 @@ Public Class ComprasTests
         Assert.Equal(Factura.Rows(0)("NFactura"), Consulta("SELECT NFactura FROM AlbaranesEntrada").Rows(0)(0))
     End Sub
 
-    ''' <summary>Job 84: the invoice's due date paid from the invoice list (Vencimientos, Cobrado): the whole amount
+    ''' <summary>The invoice's due date paid from the invoice list (Vencimientos, Cobrado): the whole amount
     ''' on today's date; then the list of due dates printed.</summary>
     <Fact>
     Public Sub VencimientoDeLaFacturaPagado()
@@ -219,7 +219,7 @@ Public Class ComprasTests
         Assert.Empty(Mensajes)
     End Sub
 
-    ''' <summary>Jobs 78-79: the saved order previewed (the Pedido report with its lines) and sent by e-mail: the order
+    ''' <summary>The saved order previewed (the Pedido report with its lines) and sent by e-mail: the order
     ''' goes as a PDF named after it, to the supplier's address, through dlgCorreo.</summary>
     <Fact>
     Public Sub PedidoVistoYEnviadoPorCorreo()
@@ -246,7 +246,7 @@ Public Class ComprasTests
         Assert.Empty(Mensajes)
     End Sub
 
-    ''' <summary>Jobs 77, 81: part of an order received (Albaranar, Lineas: 6 of the 10 hammers), and a pair of pliers not
+    ''' <summary>Part of an order received (Albaranar, Lineas: 6 of the 10 hammers), and a pair of pliers not
     ''' ordered typed into the note's new row: the stock goes up by both, the order is INCOMPLETO and only what is
     ''' missing is offered the next time.</summary>
     <Fact>
@@ -278,7 +278,7 @@ Public Class ComprasTests
         Assert.Empty(Mensajes)
     End Sub
 
-    ''' <summary>Job 82: from the invoice list, the selected invoice's dates changed (dlgCambioFechasFactProveedor), its
+    ''' <summary>From the invoice list, the selected invoice's dates changed (dlgCambioFechasFactProveedor), its
     ''' accounting number renumbered (dlgRenumeracionNumCont) and the list printed (preview).</summary>
     <Fact>
     Public Sub FacturaConFechasYNumeroContableCambiadosEImpresa()
@@ -311,7 +311,7 @@ Public Class ComprasTests
         Assert.Equal(2, Mensajes.Count)
     End Sub
 
-    ''' <summary>Job 85: a supplier's Facturae file received (Recibir E-Factura) is read by GarreTo; a file that is not
+    ''' <summary>A supplier's Facturae file received (Recibir E-Factura) is read by GarreTo; a file that is not
     ''' one is refused with a message.</summary>
     <Fact>
     Public Sub FacturaElectronicaRecibida()
@@ -343,7 +343,7 @@ Public Class ComprasTests
         Assert.Equal({"Error cargando la factura seleccionada."}, Mensajes)
     End Sub
 
-    ''' <summary>Job 86: an internal delivery note for a worker from its list, one line by reference typed into the
+    ''' <summary>An internal delivery note for a worker from its list, one line by reference typed into the
     ''' grid's new row: saved with its amount, and the internal article's stock goes down.</summary>
     <Fact>
     Public Sub AlbaranInternoDeUnOperario()
@@ -387,7 +387,7 @@ Public Class ComprasTests
         Ejecuta("DELETE FROM Proveedores WHERE NProveedor='000002'")
     End Sub
 
-    ''' <summary>Job 80: a received note deleted from its list gives back what it brought: the stock, the order's
+    ''' <summary>A received note deleted from its list gives back what it brought: the stock, the order's
     ''' received quantities and its state.</summary>
     <Fact>
     Public Sub AlbaranBorradoDevuelveElStock()
@@ -408,7 +408,7 @@ Public Class ComprasTests
         Assert.Equal(0.0, Valor("SELECT Estado FROM PedidosEntrada"))
     End Sub
 
-    ''' <summary>Job 83: a new supplier invoice from the invoice list, its supplier typed, the supplier's pending
+    ''' <summary>A new supplier invoice from the invoice list, its supplier typed, the supplier's pending
     ''' goods-received notes brought in (dlgBuscarAlbaranesProveedor): the invoice takes their lines and marks them
     ''' invoiced. The hammers are invoiced at 120, and two pliers more typed by reference into the grid's new row: a
     ''' total over 1.000, and its due date the same.</summary>

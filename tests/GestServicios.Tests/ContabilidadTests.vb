@@ -4,7 +4,7 @@ Imports GestServicios
 Imports Xunit
 
 ''' <summary>
-''' Jobs 105-111: the accounting export of frmContabilidad and the configuration dialogs, driven through their
+''' The accounting export of frmContabilidad and the configuration dialogs, driven through their
 ''' controls on a database of the SQL Server stand-in made by ActuBD.sql.
 ''' </summary>
 Public Class ContabilidadTests
@@ -42,7 +42,7 @@ Public Class ContabilidadTests
         Ejecuta("INSERT INTO VencimientosFacturas (NFactura,Numero,Clase,Fecha,FechaCobro,Total,Cobrado) VALUES ('A0001',1,3,'15/03/2024','20/03/2024',121,1)")
     End Sub
 
-    ''' <summary>Job 105: two invoices to the text journal and to A3, the log undone and redone.</summary>
+    ''' <summary>Two invoices to the text journal and to A3, the log undone and redone.</summary>
     <Fact>
     Public Sub TraspasoDeFacturasAlDiarioYAA3ConSuLog()
         DatosFacturas()
@@ -97,7 +97,7 @@ Public Class ContabilidadTests
         End Using
     End Sub
 
-    ''' <summary>Job 105, collections: the paid due date of an invoice, from the cash account to the customer's. Then
+    ''' <summary>Collections: the paid due date of an invoice, from the cash account to the customer's. Then
     ''' the day's tickets, a sale and a return of half of it (its VAT stored positive, as frmDevolucion does): the
     ''' return's entry is the sale's, turned round.</summary>
     <Fact>
@@ -146,7 +146,7 @@ Public Class ContabilidadTests
         Assert.Equal(2, Consulta("SELECT * FROM Facturas WHERE isnull(Contabilizada,0)=0").Rows.Count)
     End Sub
 
-    ''' <summary>Job 106: the accounting settings; too few digits is refused, the rest saved and read back.</summary>
+    ''' <summary>The accounting settings; too few digits is refused, the rest saved and read back.</summary>
     <Fact>
     Public Sub ConfiguracionDeContabilidad()
         DatosFacturas()
@@ -177,7 +177,7 @@ Public Class ContabilidadTests
         End Using
     End Sub
 
-    ''' <summary>Job 107: the point-of-sale settings: ticket, an advert for the pole display added, points.</summary>
+    ''' <summary>The point-of-sale settings: ticket, an advert for the pole display added, points.</summary>
     <Fact>
     Public Sub ConfiguracionDelTPV()
         For Each t In {"PubliVisor", "configuracionTPV", "ConfPuntosPorCantidad"}
@@ -216,7 +216,7 @@ Public Class ContabilidadTests
         End Using
     End Sub
 
-    ''' <summary>Job 108: the terminal's code is padded to two digits; a one-digit drawer code is refused.</summary>
+    ''' <summary>The terminal's code is padded to two digits; a one-digit drawer code is refused.</summary>
     <Fact>
     Public Sub IdentificacionDelTerminal()
         Ejecuta("DELETE FROM Terminal")
@@ -243,7 +243,7 @@ Public Class ContabilidadTests
         End Using
     End Sub
 
-    ''' <summary>Job 109: printers, scanner port, quotes folder and VAT by line, each saved where the program reads it.</summary>
+    ''' <summary>Printers, scanner port, quotes folder and VAT by line, each saved where the program reads it.</summary>
     <Fact>
     Public Sub ImpresorasEscanerRutaEIvaPorLinea()
         Using d As New dlgConfigFax
@@ -283,7 +283,7 @@ Public Class ContabilidadTests
         End Using
     End Sub
 
-    ''' <summary>Job 110: the invoice layout opens in the report designer, and an edited layout is saved over
+    ''' <summary>The invoice layout opens in the report designer, and an edited layout is saved over
     ''' Informes\Factura.rpt beside the program when the designer is closed.</summary>
     <Fact>
     Public Sub DisenadorDelInformeDeFactura()
@@ -308,7 +308,7 @@ Public Class ContabilidadTests
         End Try
     End Sub
 
-    ''' <summary>Job 111: the company's data saved and read back, by the dialog and by an e-invoice (its seller).</summary>
+    ''' <summary>The company's data saved and read back, by the dialog and by an e-invoice (its seller).</summary>
     <Fact>
     Public Sub DatosDeLaEmpresaEnLaFacturaElectronica()
         DatosFacturas()

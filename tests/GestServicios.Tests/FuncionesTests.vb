@@ -3,7 +3,7 @@ Imports System.Threading
 Imports GestServicios
 Imports Xunit
 
-''' <summary>The shared helpers of ModuloComun, FuncionesTextBox and Utilidades that jobs rest on.</summary>
+''' <summary>The shared helpers of ModuloComun, FuncionesTextBox and Utilidades that the windows rest on.</summary>
 Public Class FuncionesTests
     Implements IDisposable
 

@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 Imports Xunit
 Imports GestServicios
 
-''' <summary>Master data (jobs 24-41): customers, suppliers, operators, users and the tax, absence and series tables,
+''' <summary>Master data: customers, suppliers, operators, users and the tax, absence and series tables,
 ''' in the demo edition after the demo user's login, on a database made by ActuBD.sql in the SQL Server stand-in.</summary>
 Public Class MaestrosTests
     Inherits PruebaDeVentanas
@@ -84,7 +84,7 @@ Public Class MaestrosTests
         Return Consulta(sql).Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray.Select(Function(v) CStr(If(IsDBNull(v), "", v)).Trim))).ToArray()
     End Function
 
-    ''' <summary>Job 24: a new customer with two contacts (one refused first for its empty name) and a bank account is saved
+    ''' <summary>A new customer with two contacts (one refused first for its empty name) and a bank account is saved
     ''' with them.</summary>
     <Fact>
     Public Sub ClienteNuevoConDosContactos()
@@ -118,7 +118,7 @@ Public Class MaestrosTests
         Assert.Equal({"01|CAJA|ES91|2100|0418|45|0200051332"}, Filas("SELECT NCuenta, Nombre, IBAN, Entidad, Oficina, DC, Cuenta FROM CuentasBancarias WHERE NCliente='000001'"))
     End Sub
 
-    ''' <summary>Job 25: two family discounts (one refused first for its empty value) and an exception concept are
+    ''' <summary>Two family discounts (one refused first for its empty value) and an exception concept are
     ''' saved with the customer; they are saved in a discount group made in dlgGruposDescuentos with "Guardar en grupo",
     ''' removed, and brought back from the group with "Cargar grupo" (the buttons found by their texts).</summary>
     <Fact>
@@ -170,7 +170,7 @@ Public Class MaestrosTests
         Assert.Equal({"01|3|01|10", "01|3|02|5,5"}, Filas("SELECT NGrupo, Tipo, Codigo, Descuento FROM DetalleGrupoDescuento ORDER BY Codigo"))
     End Sub
 
-    ''' <summary>Job 26: a monthly fee with a concept and a bono of ten hours are kept with the customer; one without
+    ''' <summary>A monthly fee with a concept and a bono of ten hours are kept with the customer; one without
     ''' its billing period is refused.</summary>
     <Fact>
     Public Sub MantenimientosDelCliente()
@@ -197,7 +197,7 @@ Public Class MaestrosTests
         Assert.Equal({"1|CUOTA MENSUAL|1|50"}, Filas("SELECT NMantenimiento, Concepto, Cantidad, Precio FROM ConceptosMantenimientos WHERE NCliente='000007'"))
     End Sub
 
-    ''' <summary>Job 27: two follow-up notes are saved; the first's attachment is mailed through the SMTP server of the
+    ''' <summary>Two follow-up notes are saved; the first's attachment is mailed through the SMTP server of the
     ''' operator's account (a listener on 127.0.0.1), after a mail without recipient is refused.</summary>
     <Fact>
     Public Sub SeguimientoYCorreoDelCliente()
@@ -277,7 +277,7 @@ Public Class MaestrosTests
         End Sub
     End Class
 
-    ''' <summary>Job 30: with the TPV synchronization on in the registry, the customer is copied to the point of sale's
+    ''' <summary>With the TPV synchronization on in the registry, the customer is copied to the point of sale's
     ''' database (its Clientes table), by the last five digits of its code, after the user confirms.</summary>
     <Fact>
     Public Sub ClienteEnviadoAlTPV()
@@ -304,7 +304,7 @@ Public Class MaestrosTests
         End Using
     End Sub
 
-    ''' <summary>Job 31: the customer list, filtered by town in dlgFiltroClientes, in the report preview.</summary>
+    ''' <summary>The customer list, filtered by town in dlgFiltroClientes, in the report preview.</summary>
     <Fact>
     Public Sub ListadoDeClientesFiltrado()
         Ejecuta("DELETE FROM Clientes")
@@ -329,7 +329,7 @@ Public Class MaestrosTests
         Assert.DoesNotContain("BAR PEPE", Vista)
     End Sub
 
-    ''' <summary>Job 28: the customer's repairs are listed in their tab, each column from the field its Tag names, and
+    ''' <summary>The customer's repairs are listed in their tab, each column from the field its Tag names, and
     ''' Ver opens the one chosen in the main window.</summary>
     <Fact>
     Public Sub HistorialDeReparacionesDelCliente()
@@ -350,7 +350,7 @@ Public Class MaestrosTests
         End Using
     End Sub
 
-    ''' <summary>Job 29: the customers read from the sheet (the Jet OLE DB provider that reads it is not to be had here,
+    ''' <summary>The customers read from the sheet (the Jet OLE DB provider that reads it is not to be had here,
     ''' so the rows stand in the source list as the loader leaves them) are transferred with their contact; a code
     ''' already there is kept.</summary>
     <Fact>
@@ -376,7 +376,7 @@ Public Class MaestrosTests
         Assert.Equal({"000001|01|JUAN"}, Filas("SELECT NCliente, NContacto, Nombre FROM ContactosCliente"))
     End Sub
 
-    ''' <summary>Job 32: a new supplier with a payment method made in dlgFpago (one without its days refused first),
+    ''' <summary>A new supplier with a payment method made in dlgFpago (one without its days refused first),
     ''' a bank made in dlgEntidadesBancarias, an expense type made in dlgTiposGastos and two contacts.</summary>
     <Fact>
     Public Sub ProveedorNuevoConFormaDePagoBancoYGasto()
@@ -427,7 +427,7 @@ Public Class MaestrosTests
         Assert.Equal({"01|ROSA", "02|PEDRO"}, Filas("SELECT NContacto, Nombre FROM ContactosProveedor WHERE NProveedor='000001' ORDER BY NContacto"))
     End Sub
 
-    ''' <summary>Job 33: two contacts of a supplier made in dlgContactosProveedor as a document opens it (one refused first
+    ''' <summary>Two contacts of a supplier made in dlgContactosProveedor as a document opens it (one refused first
     ''' for its empty name); the second is taken back.</summary>
     <Fact>
     Public Sub ContactosDelProveedorDesdeUnDocumento()
@@ -447,7 +447,7 @@ Public Class MaestrosTests
         Assert.Equal({"01|MARTA|marta@example.com", "02|JORGE|jorge@example.com"}, Filas("SELECT NContacto, Nombre, EMail FROM ContactosProveedor WHERE NProveedor='000005' ORDER BY NContacto"))
     End Sub
 
-    ''' <summary>Job 34: a new operator (refused first without its sales name), with two holidays (one by hours refused
+    ''' <summary>A new operator (refused first without its sales name), with two holidays (one by hours refused
     ''' first without them), a sick leave and a mail account, is saved with them in its group; then the list is printed.</summary>
     <Fact>
     Public Sub OperarioNuevoConFestivosBajaYCuentaDeCorreo()
@@ -493,7 +493,7 @@ Public Class MaestrosTests
         Assert.Contains("LUIS GIL", Vista)
     End Sub
 
-    ''' <summary>Job 35: two operator groups with their hour bands (one without name refused first); the second is taken
+    ''' <summary>Two operator groups with their hour bands (one without name refused first); the second is taken
     ''' for the operator, and the choice of hours by delivery note is kept on closing.</summary>
     <Fact>
     Public Sub GruposDeOperarios()
@@ -524,7 +524,7 @@ Public Class MaestrosTests
         Assert.Equal({"True"}, Filas("SELECT HorasAlbaranes FROM ConfiguracionHoras"))
     End Sub
 
-    ''' <summary>Job 36 in the demo edition: the system users are listed and one is taken for the operator, but none is
+    ''' <summary>In the demo edition: the system users are listed and one is taken for the operator, but none is
     ''' made: the demo refuses it.</summary>
     <Fact>
     Public Sub UsuariosDelSistemaEnLaDemo()
@@ -542,7 +542,7 @@ Public Class MaestrosTests
         Assert.Equal({"1|demo"}, Filas("SELECT NOperario, Usuario FROM UsuariosSistema"))
     End Sub
 
-    ''' <summary>Job 37 in the demo edition: the permission groups and the application's permissions are shown, and
+    ''' <summary>In the demo edition: the permission groups and the application's permissions are shown, and
     ''' changing a group is refused.</summary>
     <Fact>
     Public Sub GruposDePermisosEnLaDemo()
@@ -559,7 +559,7 @@ Public Class MaestrosTests
         Assert.Equal({"001|ADMINISTRADORES"}, Filas("SELECT NGrupoPermisos, Nombre FROM GruposPermisos"))
     End Sub
 
-    ''' <summary>Job 38: two absence types; a nameless one is refused.</summary>
+    ''' <summary>Two absence types; a nameless one is refused.</summary>
     <Fact>
     Public Sub TiposDeAusencia()
         Ejecuta("DELETE FROM TiposAusencias")
@@ -575,7 +575,7 @@ Public Class MaestrosTests
         Assert.Equal({"01|VACACIONES", "02|BAJA MEDICA"}, Filas("SELECT Codigo, Nombre FROM TiposAusencias ORDER BY Codigo"))
     End Sub
 
-    ''' <summary>Job 39: two VAT types with their surcharge, the second predefined; one without a value is refused.</summary>
+    ''' <summary>Two VAT types with their surcharge, the second predefined; one without a value is refused.</summary>
     <Fact>
     Public Sub TiposDeIVA()
         Ejecuta("DELETE FROM TiposIVA")
@@ -595,7 +595,7 @@ Public Class MaestrosTests
         Assert.Equal({"01|GENERAL|21|5,2|False", "02|REDUCIDO|10|1,4|True"}, Filas("SELECT NIVA, Nombre, Valor, ValorRecargo, Predefinido FROM TiposIVA ORDER BY NIVA"))
     End Sub
 
-    ''' <summary>Job 40: two withholding types; a code of one digit is refused.</summary>
+    ''' <summary>Two withholding types; a code of one digit is refused.</summary>
     <Fact>
     Public Sub TiposDeRetencion()
         Ejecuta("DELETE FROM TiposRetencion")
@@ -614,7 +614,7 @@ Public Class MaestrosTests
         Assert.Equal({"01|PROFESIONALES|15", "02|ALQUILERES|19"}, Filas("SELECT NRetencion, Nombre, Valor FROM TiposRetencion ORDER BY NRetencion"))
     End Sub
 
-    ''' <summary>Job 41: two series in each of the three series tables; a series already there is refused.</summary>
+    ''' <summary>Two series in each of the three series tables; a series already there is refused.</summary>
     <Fact>
     Public Sub SeriesDeDocumentos()
         Ejecuta("DELETE FROM SeriesAlbaranes; DELETE FROM SeriesAlbaranesEntrada; DELETE FROM SeriesReparaciones")

@@ -7,7 +7,7 @@ Imports GestServicios
 <Assembly: Xunit.CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>What the tests of 003's windows share: a database of the SQL Server stand-in made by ActuBD.sql, and
-''' the modal windows that a job opens, answered in order from a timer of the UI thread (any other message box is
+''' the modal windows that a test opens, answered in order from a timer of the UI thread (any other message box is
 ''' closed and its text kept in Mensajes).</summary>
 Public MustInherit Class PruebaDeVentanas
     Implements IDisposable

@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 Imports Xunit
 Imports GestServicios
 
-''' <summary>Stock, serial numbers, work orders, service calls, repairs and staff hours (jobs 87-97), in the demo
+''' <summary>Stock, serial numbers, work orders, service calls, repairs and staff hours, in the demo
 ''' edition, on a database made by ActuBD.sql in the SQL Server stand-in.</summary>
 Public Class ServiciosTests
     Inherits PruebaDeVentanas
@@ -96,7 +96,7 @@ Public Class ServiciosTests
         Return ModuloComun.Principal.MdiChildren.OfType(Of T).Single
     End Function
 
-    ''' <summary>Job 87: the stock of two articles seen, raised by 3 (minimum by 1) with dlgIncrementarStock, written
+    ''' <summary>The stock of two articles seen, raised by 3 (minimum by 1) with dlgIncrementarStock, written
     ''' with Regularizar Stock, and the list printed.</summary>
     <Fact>
     Public Sub StockIncrementadoRegularizadoEImpreso()
@@ -154,7 +154,7 @@ Public Class ServiciosTests
         Assert.Equal({5.0, 2.0, 5.0, 3.0}, Articulos.Rows(1).ItemArray.Select(Function(v) CDbl(v)))
     End Sub
 
-    ''' <summary>Job 87: a new stock typed in and Cerrar asks before losing it (No keeps the window); Eliminar entradas de
+    ''' <summary>A new stock typed in and Cerrar asks before losing it (No keeps the window); Eliminar entradas de
     ''' stock removes the stock locations of the chosen article only.</summary>
     <Fact>
     Public Sub StockSinGuardarPreguntadoYUbicacionEliminada()
@@ -181,7 +181,7 @@ Public Class ServiciosTests
         Assert.Equal(5.0, Valor("SELECT Stock FROM Articulos WHERE NArticulo=2"))
     End Sub
 
-    ''' <summary>Job 88: a serial number found by part of it, its list printed, and deleted.</summary>
+    ''' <summary>A serial number found by part of it, its list printed, and deleted.</summary>
     <Fact>
     Public Sub NumeroDeSerieEncontradoImpresoYEliminado()
         Using f As New dlgBuscadorNumsSerie
@@ -203,7 +203,7 @@ Public Class ServiciosTests
         Ejecuta("INSERT INTO NumerosSerie (NArticulo, NumSerie, MesesGarantia, NAlbaranSalida) VALUES ('2', 'TEN-7788', 12, 'A1')")
     End Sub
 
-    ''' <summary>Job 88: the context menu of a serial number opens the incoming delivery note it came in with.</summary>
+    ''' <summary>The context menu of a serial number opens the incoming delivery note it came in with.</summary>
     <Fact>
     Public Sub NumeroDeSerieAbreSuAlbaranDeEntrada()
         Ejecuta("INSERT INTO NumerosSerie (NArticulo, NumSerie, MesesGarantia, NAlbaranEntrada) VALUES ('1', 'MAR-0002', 24, 'E1')")
@@ -220,7 +220,7 @@ Public Class ServiciosTests
         Assert.Equal("E1", Abierta(Of frmDetalleAlbaranEntrada)().NAlbaran)
     End Sub
 
-    ''' <summary>Job 89: the serial numbers of a ticket line (dlgNumerosSerie as the S/N cell of frmTPV opens it): one
+    ''' <summary>The serial numbers of a ticket line (dlgNumerosSerie as the S/N cell of frmTPV opens it): one
     ''' picked from the article's stock in dlgBuscadorNumsSerie and accepted.</summary>
     <Fact>
     Public Sub NumeroDeSerieDelStockElegidoParaUnaLinea()
@@ -245,7 +245,7 @@ Public Class ServiciosTests
         End Using
     End Sub
 
-    ''' <summary>Job 90: from the order finder, an order created in frmDetalleOrden (saving it first without a subject
+    ''' <summary>From the order finder, an order created in frmDetalleOrden (saving it first without a subject
     ''' is refused), then a sub-order of it.</summary>
     <Fact>
     Public Sub OrdenYSubordenCreadas()
@@ -276,7 +276,7 @@ Public Class ServiciosTests
         Assert.Equal("S" & Orden & "/01", Consulta("SELECT NSubOrden FROM SubOrdenes WHERE NOrden='" & Orden & "'").Rows(0)(0))
     End Sub
 
-    ''' <summary>Job 91: an order with a delivery note (a part and labour) and hours booked on it, opened from the order
+    ''' <summary>An order with a delivery note (a part and labour) and hours booked on it, opened from the order
     ''' finder (Ver Orden) and printed; its Resumen menu lists the parts and the labour, and the order summary shows the delivery
     ''' note of a line (dlgAlbaranesRelacionados) and is printed valued at cost and sale price.</summary>
     <Fact>
@@ -329,7 +329,7 @@ Public Class ServiciosTests
         Return Abierta(Of frmDetalleOrden)()
     End Function
 
-    ''' <summary>Job 91: the order's Resumen menu lists its delivery note (opened with Ver) and its invoice (printed),
+    ''' <summary>The order's Resumen menu lists its delivery note (opened with Ver) and its invoice (printed),
     ''' and totals its costs and income (parts, and hours at the operator's prices), printed too.</summary>
     <Fact>
     Public Sub OrdenConSusAlbaranesFacturasYTotales()
@@ -358,7 +358,7 @@ Public Class ServiciosTests
         Herramienta(Totales, "btnImprimir")
     End Sub
 
-    ''' <summary>Job 92: a service call entered (Nuevo of frmAvisos, frmDetalleAviso) for a customer and an operator,
+    ''' <summary>A service call entered (Nuevo of frmAvisos, frmDetalleAviso) for a customer and an operator,
     ''' validated, its report printed, then set EN CURSO with Cambio Estado (dlgCambioEstadoAviso).</summary>
     <Fact>
     Public Sub AvisoRegistradoImpresoYEnCurso()
@@ -393,7 +393,7 @@ Public Class ServiciosTests
         Assert.Contains("CALDERA NO ENCIENDE", Parte)
     End Sub
 
-    ''' <summary>Job 92: the internal delivery notes of a service call (Albaranes internos ▸ Ver Albaranes, refused with
+    ''' <summary>The internal delivery notes of a service call (Albaranes internos ▸ Ver Albaranes, refused with
     ''' no call chosen; frmAlbaranesAviso) are listed, one opened with Ver and archived; then the call is archived.</summary>
     <Fact>
     Public Sub AvisoConSusAlbaranesArchivados()
@@ -424,7 +424,7 @@ Public Class ServiciosTests
         Assert.True(CBool(Consulta("SELECT Archivado FROM Avisos WHERE NAviso='000007'").Rows(0)(0)))
     End Sub
 
-    ''' <summary>Job 93: a repair moved PENDIENTE → EN CURSO → REPARADO with dlgCambioEstado; opening the dialog again
+    ''' <summary>A repair moved PENDIENTE → EN CURSO → REPARADO with dlgCambioEstado; opening the dialog again
     ''' shows and keeps its end date, not its start date.</summary>
     <Fact>
     Public Sub ReparacionPorSusEstados()
@@ -453,7 +453,7 @@ Public Class ServiciosTests
         Assert.Equal(#12/20/2026#, CDate(Reparacion("FechaFin")).Date)
     End Sub
 
-    ''' <summary>Job 93: two repairs of two customers are refused a delivery note together; the internal delivery note of
+    ''' <summary>Two repairs of two customers are refused a delivery note together; the internal delivery note of
     ''' one (Albaranes internos ▸ Ver Albaranes, frmAlbaranesReparacion) is archived, and the other repair is archived,
     ''' then found with Buscar in the archived list.</summary>
     <Fact>
@@ -501,7 +501,7 @@ Public Class ServiciosTests
         Assert.True(CBool(Consulta("SELECT Archivado FROM Reparaciones WHERE NReparacion='A260002'").Rows(0)(0)))
     End Sub
 
-    ''' <summary>Job 93: Ver opens the chosen repair in its tab with its data; back in the list, the reloaded list
+    ''' <summary>Ver opens the chosen repair in its tab with its data; back in the list, the reloaded list
     ''' selects it again.</summary>
     <Fact>
     Public Sub ReparacionVistaYElegidaAlVolver()
@@ -520,7 +520,7 @@ Public Class ServiciosTests
         Assert.Equal("A260001", Tabla.SelectedItems(0).SubItems(1).Text)
     End Sub
 
-    ''' <summary>Job 94: a new repair (Nuevo of frmReparaciones) with a material line and a labour line typed into the
+    ''' <summary>A new repair (Nuevo of frmReparaciones) with a material line and a labour line typed into the
     ''' grids' new rows, filled in from the article and the operator, saved, and its report (Parte) and final report
     ''' (Parte Final) shown.</summary>
     <Fact>
@@ -558,7 +558,7 @@ Public Class ServiciosTests
         Assert.Contains("MARTILLO", Partes(1))
     End Sub
 
-    ''' <summary>Job 95: the repair settings (series of the delivery notes, clauses) saved on closing.</summary>
+    ''' <summary>The repair settings (series of the delivery notes, clauses) saved on closing.</summary>
     <Fact>
     Public Sub ConfiguracionDeReparacionesGuardada()
         Ejecuta("DELETE FROM SeriesAlbaranes; INSERT INTO SeriesAlbaranes (Serie) VALUES ('A'); INSERT INTO SeriesAlbaranes (Serie) VALUES ('R')")
@@ -574,7 +574,7 @@ Public Class ServiciosTests
         Assert.Equal("GARANTIA DE 3 MESES", Config.Rows(0)("Clausulas"))
     End Sub
 
-    ''' <summary>Jobs 97 and 96: in the hours grid, Introducir Horas opens frmIntroducirHorasCuadrante, where 8 hours
+    ''' <summary>In the hours grid, Introducir Horas opens frmIntroducirHorasCuadrante, where 8 hours
     ''' of this Monday go to an order chosen with its button cell; the month's grid then shows them and its summary is
     ''' printed.</summary>
     <Fact>
@@ -611,7 +611,7 @@ Public Class ServiciosTests
         End Using
     End Sub
 
-    ''' <summary>Job 96: in this month's grid, day 3 of an absence (stored with no hours) is marked, and its buttons
+    ''' <summary>In this month's grid, day 3 of an absence (stored with no hours) is marked, and its buttons
     ''' show the absence as 8 hours (dlgMostrarAusencia) and the day's hours per order (dlgOrdenesOperarios); the
     ''' month's salary is saved and printed in the operators' totals and in the breakdown with each day's orders.</summary>
     <Fact>
@@ -651,7 +651,7 @@ Public Class ServiciosTests
         End Using
     End Sub
 
-    ''' <summary>Job 96 with the hours taken from delivery notes: double-clicking a day of the grid lists the delivery
+    ''' <summary>With the hours taken from delivery notes: double-clicking a day of the grid lists the delivery
     ''' notes of the operator's hours that day (dlgAlbaranesOperarios), a validated one in green.</summary>
     <Fact>
     Public Sub AlbaranesDeUnDiaEnElCuadrante()
@@ -674,7 +674,7 @@ Public Class ServiciosTests
         End Using
     End Sub
 
-    ''' <summary>Job 96, tabs Entre Fechas and Mensual: the month's hours of each operator are calculated and each tab's
+    ''' <summary>Tabs Entre Fechas and Mensual: the month's hours of each operator are calculated and each tab's
     ''' list printed with Imprimir.</summary>
     <Fact>
     Public Sub HorasEntreFechasYMensualesImpresas()
@@ -700,7 +700,7 @@ Public Class ServiciosTests
         End Using
     End Sub
 
-    ''' <summary>Job 93, Cobrar: a repair with a material line and a labour line goes to a new delivery note
+    ''' <summary>Cobrar: a repair with a material line and a labour line goes to a new delivery note
     ''' (Cobrar ▸ Albarán), saved with both lines; charged again it is refused; another repair goes to a new invoice
     ''' (Cobrar ▸ Factura) with its line.</summary>
     <Fact>
@@ -751,7 +751,7 @@ Public Class ServiciosTests
         Assert.Equal("1", CStr(Consulta("SELECT NCuenta FROM DetalleFactura WHERE Concepto='MARTILLO'").Rows(0)(0)))
     End Sub
 
-    ''' <summary>Job 92: from a service call (Ver of frmAvisos), Albaranes internos ▸ Nuevo opens a delivery note
+    ''' <summary>From a service call (Ver of frmAvisos), Albaranes internos ▸ Nuevo opens a delivery note
     ''' tied to the call and its customer, saved as the call's; the call's Ver Albaranes lists it and Ver opens it.</summary>
     <Fact>
     Public Sub AvisoConAlbaranNuevoYVisto()
@@ -788,7 +788,7 @@ Public Class ServiciosTests
         Herramienta(Lista, "btnCerrar")
     End Sub
 
-    ''' <summary>Job 93, Cobrar ▸ Ticket TPV: the repair's lines go to the till (frmTPV), are sold in cash and the
+    ''' <summary>Cobrar ▸ Ticket TPV: the repair's lines go to the till (frmTPV), are sold in cash and the
     ''' repair takes the ticket's number.</summary>
     <Fact>
     Public Sub ReparacionCobradaConTicket()

@@ -8,7 +8,7 @@ Imports GestServicios
 Imports Xunit
 
 ''' <summary>
-''' The system jobs (analysis/jobs.md 9, 10, 16, 17, 19-23) from the program's start: the demo logs in and the user
+''' The system functions from the program's start: the demo logs in and the user
 ''' opens the windows from the menu and the toolbar, or the main window's timers and threads act.
 ''' </summary>
 <Collection("Ventanas")>
@@ -213,7 +213,7 @@ Public Class SistemaTests
 
     <Fact>
     Public Sub ElDemoTraeSusArticulosClientesYProveedores()
-        ' Job 9: the demo's start fills the empty tables with sample rows; the next start finds them and adds none.
+        ' The demo's start fills the empty tables with sample rows; the next start finds them and adds none.
         Entrar().Close()
         Entrar()
 
@@ -226,7 +226,7 @@ Public Class SistemaTests
 
     <Fact>
     Public Sub LaConexionSQLBuscaServidorYBaseYHaceCopiasDeSeguridad()
-        ' Job 16: Conexión SQL Server in the menu; the server and database pickers; two backups and a restore.
+        ' Conexión SQL Server in the menu; the server and database pickers; two backups and a restore.
         Dim copia1 = Path.Combine(Path.GetTempPath(), "GestServicios-1.bak"), copia2 = Path.Combine(Path.GetTempPath(), "GestServicios-2.bak")
         Dim servidores As String() = Nothing, bases As String() = Nothing, servidorElegido As String = Nothing
         Entrar()
@@ -287,7 +287,7 @@ Public Class SistemaTests
 
     <Fact>
     Public Sub LasEmpresasSeCreanSeSeleccionanYSeEliminan()
-        ' Job 17: Selección de Empresa in the menu. Two new companies, each with its database built by ActuBD.sql
+        ' Selección de Empresa in the menu. Two new companies, each with its database built by ActuBD.sql
         ' beside the program; the first is selected, then the master company again, and both are deleted.
         Dim actuBD = Path.Combine(Application.StartupPath, "ActuBD.sql")
         File.Copy(Path.Combine(Path.GetDirectoryName(GetType(frmSplash).Assembly.Location), "ActuBD.sql"), actuBD, True)
@@ -375,7 +375,7 @@ Public Class SistemaTests
 
     <Fact>
     Public Sub LaComprobacionDeVersionAnunciaUnaNueva()
-        ' Job 10, which the full editions run at the start (the demo skips it, as the code says): version.txt from the
+        ' Run by the full editions at the start (the demo skips it, as the code says): version.txt from the
         ' update server, here served on this machine and reached through the machine's proxy setting. A newer
         ' version is announced (the user says no), an older one is not, and a missing file is reported. Last, the user
         ' says yes and the updater comes up.
@@ -439,7 +439,7 @@ Public Class SistemaTests
 
     <Fact>
     Public Sub SinElServidorDelDistribuidorElCatalogoNoSeActualizaYSeDesbloquea()
-        ' Job 19, the update thread of the full editions 3 and 4 (called here as the main window starts it): the lock
+        ' The update thread of the full editions 3 and 4 (called here as the main window starts it): the lock
         ' of another computer is respected, and this one's too when the user says so; with no lock the lock is taken
         ' and, with the distributor's server out of reach, given back.
         Entrar()
@@ -461,7 +461,7 @@ Public Class SistemaTests
 
     <Fact>
     Public Sub ElAvisoDeMantenimientosAbreSuPantalla()
-        ' Job 20: the main window's reminder thread reads the customers' maintenance contracts to bill; a click on its
+        ' The main window's reminder thread reads the customers' maintenance contracts to bill; a click on its
         ' notice opens the maintenance window, which lists the active ones with their next billing date, in red
         ' those already within their days of notice. An inactive contract is left out.
         Dim hoy = Today
@@ -492,7 +492,7 @@ Public Class SistemaTests
 
     <Fact>
     Public Sub LosAlbaranesPendientesSeImprimenEnLaMatricial()
-        ' Job 21: the main window's print timer sends each delivery note marked to print to the delivery-note printer
+        ' The main window's print timer sends each delivery note marked to print to the delivery-note printer
         ' (its raw printing goes to a file of the printer) and clears the mark; a note not marked is left alone.
         Dim prn = Path.Combine(If(Environment.GetEnvironmentVariable("NORNELOR_DISPOSITIVOS"), "/tmp/nornelor-dispositivos"), "Matricial.prn")
         File.Delete(prn)
@@ -518,7 +518,7 @@ Public Class SistemaTests
 
     <Fact>
     Public Sub ElCodigoDeBarrasLeidoBuscaSuArticulo()
-        ' Job 22: what the scanner sent (DatosEscaner, filled by the main window's serial port) is read by the open
+        ' What the scanner sent (DatosEscaner, filled by the main window's serial port) is read by the open
         ' article search (it opens with the articles window), which finds the article of that barcode; a barcode of
         ' no article finds none.
         Ejecutar("INSERT INTO CodigosBarras (NArticulo,CodigoBarras) VALUES ('1','8400000000017')")
@@ -545,7 +545,7 @@ Public Class SistemaTests
 
     <Fact>
     Public Sub LaTiendaOnlineSeConfiguraYSeConecta()
-        ' Job 23: the shop button of the tool bar. With no settings the shop's MySQL server "(local)" is not found and
+        ' The shop button of the tool bar. With no settings the shop's MySQL server "(local)" is not found and
         ' its settings open; that server is refused again, the right one is kept in datosTienda.xml and shown again
         ' from Conexiones BBDD > MySQL.
         Entrar()
@@ -579,7 +579,7 @@ Public Class SistemaTests
 
     <Fact>
     Public Sub LaBaseDelTPVSincronizadoSePideSiNoSeAlcanza()
-        ' Job 23, the TPV's database: with the TPV synchronized (SincroTPV in the registry), the start opens its
+        ' The TPV's database: with the TPV synchronized (SincroTPV in the registry), the start opens its
         ' connection window when the database of the registry can't be reached, filled with what failed. The same data
         ' is refused again; the right database is kept in the registry and is the TPV's from then on.
         ' The key as the program names it, written at once: Mono keeps one copy a name, which the program's Close ends.

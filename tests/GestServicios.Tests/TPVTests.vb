@@ -4,7 +4,7 @@ Imports System.Windows.Forms
 Imports Xunit
 Imports GestServicios
 
-''' <summary>Point of sale (jobs 98-104): frmTPV and its dialogs, in the demo edition, on a database made by
+''' <summary>Point of sale: frmTPV and its dialogs, in the demo edition, on a database made by
 ''' ActuBD.sql in the SQL Server stand-in; tickets go to the raw printer stand-in (a file per printer).</summary>
 Public Class TPVTests
     Inherits PruebaDeVentanas
@@ -65,7 +65,7 @@ Public Class TPVTests
         Pulsar(tpv, "btnVenta")
     End Sub
 
-    ''' <summary>Job 98: two articles scanned, the second with its quantity asked (Cantidad, dlgModCantidad), and paid in
+    ''' <summary>Two articles scanned, the second with its quantity asked (Cantidad, dlgModCantidad), and paid in
     ''' cash: the ticket, its lines, the cash movement and the stock are written and the ticket is printed.</summary>
     <Fact>
     Public Sub VentaDeDosArticulosEnEfectivoConTicket()
@@ -96,7 +96,7 @@ Public Class TPVTests
         Assert.Contains("TENAZAS                6,05   12,10", Papel)
     End Sub
 
-    ''' <summary>Job 99: a ticket parked and recovered in dlgAparcados comes back with its lines.</summary>
+    ''' <summary>A ticket parked and recovered in dlgAparcados comes back with its lines.</summary>
     <Fact>
     Public Sub TicketAparcadoYRecuperado()
         Using tpv As New frmTPV
@@ -117,7 +117,7 @@ Public Class TPVTests
         End Using
     End Sub
 
-    ''' <summary>Job 100: the sold ticket found by its concept (dlgBuscarConceptosTickets), given a 10 % discount
+    ''' <summary>The sold ticket found by its concept (dlgBuscarConceptosTickets), given a 10 % discount
     ''' (dlgModificarDto), returned whole and refunded in cash (dlgGenerarDevolucion): a negative "D" ticket at the
     ''' discounted price, the refund movement, the stock back and the voucher printed.</summary>
     <Fact>
@@ -156,7 +156,7 @@ Public Class TPVTests
         Assert.Contains("MARTILLO", Impreso())
     End Sub
 
-    ''' <summary>Job 101: a sale to a customer left pending (nothing paid), then collected from dlgCredito with
+    ''' <summary>A sale to a customer left pending (nothing paid), then collected from dlgCredito with
     ''' dlgCobrarTickets: the ticket is closed, the payment recorded and its ticket printed.</summary>
     <Fact>
     Public Sub TicketACreditoCobradoDespues()
@@ -194,7 +194,7 @@ Public Class TPVTests
         Assert.Contains(CStr(Consulta("SELECT NTicket FROM CabTicket").Rows(0)(0)), Papel)
     End Sub
 
-    ''' <summary>Job 103: a cash entry (frmMovimientos) and the day's closing (frmCierre, dlgCambioEnCaja) printed on the
+    ''' <summary>A cash entry (frmMovimientos) and the day's closing (frmCierre, dlgCambioEnCaja) printed on the
     ''' ticket printer (dlgImpCierre): the closing counts the sale and the entry, and the drawer is emptied.</summary>
     <Fact>
     Public Sub EntradaDeCajaYCierreDelDia()
@@ -249,7 +249,7 @@ Public Class TPVTests
                                   End Sub)
     End Sub
 
-    ''' <summary>Job 102: the day's tickets (dlgTickets): the ticket is reprinted, and voiding it deletes it with its
+    ''' <summary>The day's tickets (dlgTickets): the ticket is reprinted, and voiding it deletes it with its
     ''' lines and movements and puts the stock back.</summary>
     <Fact>
     Public Sub TicketsDelDiaReimpresionYAnulacion()
@@ -274,7 +274,7 @@ Public Class TPVTests
         Assert.Equal(10.0, Valor("SELECT Stock FROM Articulos WHERE NArticulo=1"))
     End Sub
 
-    ''' <summary>Job 104: the back office (frmTicketsControl) lists the day's ticket and prints the list, shows the
+    ''' <summary>The back office (frmTicketsControl) lists the day's ticket and prints the list, shows the
     ''' closing in dlgControlCaja and prints it on A4 (FichaCierre), and deletes the ticket, stock back.</summary>
     <Fact>
     Public Sub ControlDeTicketsYCierres()

@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 Imports Xunit
 Imports GestServicios
 
-''' <summary>Sales (jobs 59-76): quotes, customer orders, delivery notes, invoices, the Facturae file, due dates,
+''' <summary>Sales: quotes, customer orders, delivery notes, invoices, the Facturae file, due dates,
 ''' collections and remittances, in the demo edition, on a database made by ActuBD.sql in the SQL Server stand-in.
 ''' Reports are read from the viewer of the report stand-in (frmImprimir), Word documents from the Word stand-in.</summary>
 Public Class VentasTests
@@ -31,7 +31,7 @@ Public Class VentasTests
         ModuloComun.GenerarDatasetEstadoControles()
         ModuloComun.CadenaConexion = ModuloComun.Conexion.ConnectionString
         ModuloComun.conexionPrincipal = New Data.SqlClient.SqlConnection(ModuloComun.CadenaConexion)
-        ' No permission is granted but deleting delivery notes (the demo group's other rights don't change these jobs).
+        ' No permission is granted but deleting delivery notes (the demo group's other rights don't change these tests).
         ModuloComun.DatosPermisos = New DataTable
         ModuloComun.DatosPermisos.Columns.Add("ID")
         ModuloComun.DatosPermisos.Columns.Add("Nombre")
@@ -54,7 +54,7 @@ Public Class VentasTests
         End If
         MyBase.Dispose()
         Directory.Delete(Carpeta, True)
-        ' No job may meet a failing query (ConsultaSQL and EjecutaSQL show the database's error and go on).
+        ' No test may meet a failing query (ConsultaSQL and EjecutaSQL show the database's error and go on).
         Assert.DoesNotContain(Mensajes, Function(m) m.StartsWith("Error"))
     End Sub
 
@@ -194,7 +194,7 @@ Public Class VentasTests
                                   End Sub)
     End Sub
 
-    ''' <summary>Job 60: a quote for the customer with two material lines (the second with a 10 % discount), a labour
+    ''' <summary>A quote for the customer with two material lines (the second with a 10 % discount), a labour
     ''' line typed by the worker's code into the labour grid's new row, and 21 % VAT is saved with its lines and
     ''' totals.</summary>
     <Fact>
@@ -221,7 +221,7 @@ Public Class VentasTests
     End Sub
 
 
-    ''' <summary>Job 60: a quote with a part (Agregar Partida, dlgAgregarPartida) whose material and labour lines are
+    ''' <summary>A quote with a part (Agregar Partida, dlgAgregarPartida) whose material and labour lines are
     ''' typed into the grids' new rows after Modificar Datos and kept with Guardar Datos, and a predefined clause picked
     ''' from the clauses' menu: all saved with the quote, whose totals take in the part.</summary>
     <Fact>
@@ -272,7 +272,7 @@ Public Class VentasTests
         Assert.Equal("Validez de la oferta: 30 dias", Consulta("SELECT Clausula FROM ClausulasPresupuesto").Rows(0)(0))
     End Sub
 
-    ''' <summary>Job 59: in the list the quote is accepted (Estado), archived, and deleted with its lines.</summary>
+    ''' <summary>In the list the quote is accepted (Estado), archived, and deleted with its lines.</summary>
     <Fact>
     Public Sub PresupuestoAceptadoArchivadoYEliminado()
         PresupuestoGuardado()
@@ -299,7 +299,7 @@ Public Class VentasTests
         Assert.Equal(0, Consulta("SELECT * FROM DetallePresupuesto2").Rows.Count)
     End Sub
 
-    ''' <summary>Job 61: the quote's cover with its clauses, its summary, its main part (materials, then labour), its parts
+    ''' <summary>The quote's cover with its clauses, its summary, its main part (materials, then labour), its parts
     ''' and its articles' data sheets are shown by the report stand-in; the demo refuses a second quote.</summary>
     <Fact>
     Public Sub PresupuestoImpreso()
@@ -331,7 +331,7 @@ Public Class VentasTests
         Assert.Equal({"En la versión demo no es posible crear mas un presupuesto."}, Mensajes.ToArray)
     End Sub
 
-    ''' <summary>Job 62: Generar Word fills the template's marks in the Word stand-in; Ver Word in the list opens the document
+    ''' <summary>Generar Word fills the template's marks in the Word stand-in; Ver Word in the list opens the document
     ''' kept in the quotes' folder.</summary>
     <Fact>
     Public Sub PresupuestoEnWord()
@@ -366,7 +366,7 @@ Public Class VentasTests
         Assert.Empty(Mensajes)
     End Sub
 
-    ''' <summary>Job 64: an order with two lines is saved PENDIENTE with its lines, and its preview shows them, with their
+    ''' <summary>An order with two lines is saved PENDIENTE with its lines, and its preview shows them, with their
     ''' prices and amounts only once "Ocultar importe al imprimir" is unticked.</summary>
     <Fact>
     Public Sub PedidoConDosLineasYSuVistaPrevia()
@@ -396,8 +396,8 @@ Public Class VentasTests
         Assert.Contains("Cable de red | 10 | 1,5 | 4,05", Informes(1))
     End Sub
 
-    ''' <summary>Job 63: Albaranar makes a delivery note of the order's lines and totals; saving it serves the order,
-    ''' deleting it (job 65) undoes that.</summary>
+    ''' <summary>Albaranar makes a delivery note of the order's lines and totals; saving it serves the order,
+    ''' deleting it undoes that.</summary>
     <Fact>
     Public Sub PedidoAlbaranado()
         PedidoGuardado()
@@ -432,7 +432,7 @@ Public Class VentasTests
         Assert.Equal(10.0, Valor("SELECT Stock FROM Articulos WHERE NArticulo=1"))
     End Sub
 
-    ''' <summary>Job 66: a delivery note with two lines is saved with its lines and totals and takes the hammers out of
+    ''' <summary>A delivery note with two lines is saved with its lines and totals and takes the hammers out of
     ''' stock.</summary>
     <Fact>
     Public Sub AlbaranConDosLineas()
@@ -451,8 +451,8 @@ Public Class VentasTests
         Assert.Equal(8.0, Valor("SELECT Stock FROM Articulos WHERE NArticulo=1"))
     End Sub
 
-    ''' <summary>Job 66: the fees of a delivery note line (dlgTasasFactura, offered at the article's fee price) are saved
-    ''' with the note and go on to the invoice made from it (job 69).</summary>
+    ''' <summary>The fees of a delivery note line (dlgTasasFactura, offered at the article's fee price) are saved
+    ''' with the note and go on to the invoice made from it.</summary>
     <Fact>
     Public Sub TasasDelAlbaranFacturadas()
         Ejecuta("DELETE FROM Tasas; DELETE FROM TasasArticulos; DELETE FROM TasasAlbaran; DELETE FROM TasasFactura")
@@ -491,7 +491,7 @@ Public Class VentasTests
         Assert.Equal({CStr(Linea), "1", "0,5"}, Consulta("SELECT NConcepto, NTasa, Precio FROM TasasFactura").Rows(0).ItemArray.Select(Function(c) CStr(c)).ToArray)
     End Sub
 
-    ''' <summary>Job 66: a delivery note's supplements (Suplementos, dlgAñadirSuplemento): a day's allowance of the operator,
+    ''' <summary>A delivery note's supplements (Suplementos, dlgAñadirSuplemento): a day's allowance of the operator,
     ''' priced at his group's rate, is saved with the note, and so is his labour line.</summary>
     <Fact>
     Public Sub AlbaranConSuplemento()
@@ -525,7 +525,7 @@ Public Class VentasTests
         Assert.Equal({"0001", "OFICIAL"}, Consulta("SELECT Referencia, Operario FROM DetalleAlbaran2").Rows(0).ItemArray.Select(Function(c) CStr(c)).ToArray)
     End Sub
 
-    ''' <summary>Job 66: a line's options (dlgOpcionesArticulo): its net price taken from the last purchase (dlgUltimasCompras,
+    ''' <summary>A line's options (dlgOpcionesArticulo): its net price taken from the last purchase (dlgUltimasCompras,
     ''' the supplier's price less his discount), and its price kept as the customer's special price.</summary>
     <Fact>
     Public Sub UltimaCompraYPrecioEspecial()
@@ -557,7 +557,7 @@ Public Class VentasTests
         Assert.Equal({"0", "1", "1", "10"}, Consulta("SELECT Tipo, Codigo, PVP, Neto FROM DescuentosClientes WHERE NCliente='000001'").Rows(0).ItemArray.Select(Function(c) CStr(c)).ToArray)
     End Sub
 
-    ''' <summary>Job 66: a serial number in stock picked for a line (dlgNumerosSerie, dlgBuscadorNumsSerie) leaves with the
+    ''' <summary>A serial number in stock picked for a line (dlgNumerosSerie, dlgBuscadorNumsSerie) leaves with the
     ''' delivery note.</summary>
     <Fact>
     Public Sub AlbaranConNumeroDeSerie()
@@ -600,7 +600,7 @@ Public Class VentasTests
         Assert.Equal({"En la versión demo no es posible crear mas de tres albaranes.", "En la versión demo no es posible crear mas de tres facturas."}, Mensajes.ToArray)
     End Sub
 
-    ''' <summary>Job 66: from its own window a delivery note not validated is not invoiced; Validar marks it, and Facturar
+    ''' <summary>From its own window a delivery note not validated is not invoiced; Validar marks it, and Facturar
     ''' then opens the invoice of its lines.</summary>
     <Fact>
     Public Sub AlbaranValidadoYFacturadoDesdeSuFicha()
@@ -622,7 +622,7 @@ Public Class VentasTests
         Assert.Equal(50.0, Valor("SELECT SUM(Importe) FROM DetalleFactura"), 2)
     End Sub
 
-    ''' <summary>Job 65: Facturar in the list opens an invoice with the note's lines; saved, the note is invoiced, and the
+    ''' <summary>Facturar in the list opens an invoice with the note's lines; saved, the note is invoiced, and the
     ''' list refuses to invoice it again.</summary>
     <Fact>
     Public Sub AlbaranFacturadoUnaSolaVez()
@@ -654,7 +654,7 @@ Public Class VentasTests
         Assert.Equal("1", CStr(Consulta("SELECT NCuenta FROM DetalleFactura WHERE Referencia='MAR'").Rows(0)(0)))
     End Sub
 
-    ''' <summary>Job 65: Asociar Factura joins a delivery note to an invoice of its customer picked in dlgAsociarFactura.</summary>
+    ''' <summary>Asociar Factura joins a delivery note to an invoice of its customer picked in dlgAsociarFactura.</summary>
     <Fact>
     Public Sub AlbaranAsociadoAFactura()
         AlbaranGuardado()
@@ -677,7 +677,7 @@ Public Class VentasTests
         Assert.Equal("A260001", Consulta("SELECT NFactura FROM Albaranes").Rows(0)(0))
     End Sub
 
-    ''' <summary>Job 69: an invoice for the customer who pays by receipts, with two lines: its totals, VAT, lines and two due
+    ''' <summary>An invoice for the customer who pays by receipts, with two lines: its totals, VAT, lines and two due
     ''' dates (30 and 60 days) that add up to the total.</summary>
     <Fact>
     Public Sub FacturaConDosLineasYSusVencimientos()
@@ -709,7 +709,7 @@ Public Class VentasTests
         Assert.Equal(29.1, CDbl(vtos.Rows(0)("Total")) + CDbl(vtos.Rows(1)("Total")), 2)
     End Sub
 
-    ''' <summary>Job 69: the invoice's due dates changed by hand: with one of them removed the sum no longer matches the
+    ''' <summary>The invoice's due dates changed by hand: with one of them removed the sum no longer matches the
     ''' total and the invoice is not saved; with the rest put on the other, it is saved with that one due date.</summary>
     <Fact>
     Public Sub VencimientosCambiadosAMano()
@@ -736,7 +736,7 @@ Public Class VentasTests
         Assert.Equal({"1 24,2"}, Consulta("SELECT Numero, Total FROM VencimientosFacturas").Rows.Cast(Of DataRow).Select(Function(r) r(0) & " " & r(1)).ToArray)
     End Sub
 
-    ''' <summary>Job 70: the invoice printed (Imprimir Factura, in the layout of Informes\Factura.rpt) shows its lines and totals.</summary>
+    ''' <summary>The invoice printed (Imprimir Factura, in the layout of Informes\Factura.rpt) shows its lines and totals.</summary>
     <Fact>
     Public Sub FacturaImpresa()
         FacturaGuardada()
@@ -753,7 +753,7 @@ Public Class VentasTests
         Assert.Contains("29,1", Informes(0))
     End Sub
 
-    ''' <summary>Job 70: the invoice list printed (Imprimir in the list) and the invoice's summary (Imprimir Resumen) with
+    ''' <summary>The invoice list printed (Imprimir in the list) and the invoice's summary (Imprimir Resumen) with
     ''' the delivery note it invoices.</summary>
     <Fact>
     Public Sub ListaDeFacturasYResumenImpresos()
@@ -775,7 +775,7 @@ Public Class VentasTests
         Assert.Contains("A260001 | 000002 | TALLERES SUR SL", Informes(1))
     End Sub
 
-    ''' <summary>Job 68: Simulación Fact. opens the invoice to try changes: printed as on screen, nothing saved; Contabilizar
+    ''' <summary>Simulación Fact. opens the invoice to try changes: printed as on screen, nothing saved; Contabilizar
     ''' marks the invoice as booked.</summary>
     <Fact>
     Public Sub FacturaSimuladaYContabilizada()
@@ -803,7 +803,7 @@ Public Class VentasTests
         Assert.True(CBool(Consulta("SELECT Contabilizada FROM Facturas").Rows(0)(0)))
     End Sub
 
-    ''' <summary>Job 71: Generar E-Factura in the list writes the invoice's Facturae file (GarreTo) in the folder chosen:
+    ''' <summary>Generar E-Factura in the list writes the invoice's Facturae file (GarreTo) in the folder chosen:
     ''' seller, buyer, both lines, the totals and each due date's means of payment; none without the account a transfer
     ''' needs.</summary>
     <Fact>
@@ -837,7 +837,7 @@ Public Class VentasTests
         End Using
     End Sub
 
-    ''' <summary>Job 72: the first due date collected in cash (Cobrado, dlgCobrarVencimiento with the whole amount); the
+    ''' <summary>The first due date collected in cash (Cobrado, dlgCobrarVencimiento with the whole amount); the
     ''' second refused as collected by remittance, then collected in part: the rest is left due in a new due date.</summary>
     <Fact>
     Public Sub VencimientoCobrado()
@@ -873,7 +873,7 @@ Public Class VentasTests
         Assert.Equal(4.55, CDbl(vto.Rows(2)("Total")), 2)
     End Sub
 
-    ''' <summary>Job 72: Devolución refuses a due date not collected and booked; the collected one, booked (Contabilizar),
+    ''' <summary>Devolución refuses a due date not collected and booked; the collected one, booked (Contabilizar),
     ''' is returned with its expenses (dlgDevolucion) and listed as returned.</summary>
     <Fact>
     Public Sub VencimientoDevuelto()
@@ -902,7 +902,7 @@ Public Class VentasTests
         Assert.Equal("Si", Tabla.Items.Cast(Of ListViewItem).Single(Function(i) i.SubItems(5).Text = "1").SubItems(11).Text)
     End Sub
 
-    ''' <summary>Job 72: Eliminar adds a due date's amount to the other one still to collect; the last one left is refused.</summary>
+    ''' <summary>Eliminar adds a due date's amount to the other one still to collect; the last one left is refused.</summary>
     <Fact>
     Public Sub VencimientoEliminado()
         FacturaGuardada()
@@ -920,7 +920,7 @@ Public Class VentasTests
         Assert.Equal(1, Valor("SELECT COUNT(*) FROM VencimientosFacturas"))
     End Sub
 
-    ''' <summary>Job 73: both due dates remitted to the bank (Remesar, dlgGenerarRemesa, norm 19): the CSB 19 file's records
+    ''' <summary>Both due dates remitted to the bank (Remesar, dlgGenerarRemesa, norm 19): the CSB 19 file's records
     ''' and the due dates marked as remitted and collected.</summary>
     <Fact>
     Public Sub RemesaNorma19()
@@ -958,7 +958,7 @@ Public Class VentasTests
                                                 End Sub)
     End Sub
 
-    ''' <summary>Job 67: the delivery note printed shows its lines; the dot-matrix print goes as raw text to the printer of
+    ''' <summary>The delivery note printed shows its lines; the dot-matrix print goes as raw text to the printer of
     ''' delivery notes (the raw printer stand-in writes it to a file).</summary>
     <Fact>
     Public Sub AlbaranImpresoYEnMatricial()
@@ -979,7 +979,7 @@ Public Class VentasTests
         Assert.Contains("BAR PEPE", Papel)
     End Sub
 
-    ''' <summary>Job 68: Cambio Nº Fra. refuses a short number or another year's date, then moves the invoice, its lines,
+    ''' <summary>Cambio Nº Fra. refuses a short number or another year's date, then moves the invoice, its lines,
     ''' tax, due dates and delivery note to the new number and date; deleting it frees the delivery note.</summary>
     <Fact>
     Public Sub FacturaRenumeradaYEliminada()
@@ -1018,7 +1018,7 @@ Public Class VentasTests
         Assert.True(IsDBNull(Consulta("SELECT NFactura FROM Albaranes").Rows(0)(0)))
     End Sub
 
-    ''' <summary>Job 74: the due dates' list and the receipt of one of them (its amount in words) in the report stand-in.</summary>
+    ''' <summary>The due dates' list and the receipt of one of them (its amount in words) in the report stand-in.</summary>
     <Fact>
     Public Sub ListaDeVencimientosYRecibo()
         FacturaGuardada()
@@ -1034,7 +1034,7 @@ Public Class VentasTests
         Assert.Contains("CATORCE EUROS CON CINCUENTA Y CINCO CÉNTIMOS", Informes(1))
     End Sub
 
-    ''' <summary>Job 76: the invoiced articles in the statistics (Facturación de Artículos), listed and printed; the month's
+    ''' <summary>The invoiced articles in the statistics (Facturación de Artículos), listed and printed; the month's
     ''' sales by customer and by article, the year's summaries (Imprimir Resumen), the units sold to each customer.</summary>
     <Fact>
     Public Sub EstadisticaDeFacturacionDeArticulos()
@@ -1083,7 +1083,7 @@ Public Class VentasTests
         Assert.Contains(UCase(MonthName(Today.Month)) & " | 0 | 29,1 | 24,05 | 5,05", Informes(1))
     End Sub
 
-    ''' <summary>Job 75: the day's TPV tickets imported as an invoice (Importar Ventas TPV): a ticket of two hammers becomes
+    ''' <summary>The day's TPV tickets imported as an invoice (Importar Ventas TPV): a ticket of two hammers becomes
     ''' an invoice with its line, tax and a collected due date.</summary>
     <Fact>
     Public Sub VentasDelTPVImportadas()
