@@ -16,7 +16,7 @@ Public Class SistemaTests
     Implements IDisposable
 
     Private Const Servidor As String = "data source=(local)\QUAVORIA;user id=sa;pwd=1234;"
-    Private Const Privado As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance
+    Private Const Miembros As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance
 
     ' The texts of the message boxes the program showed.
     Private ReadOnly Mensajes As New List(Of String)
@@ -111,12 +111,12 @@ Public Class SistemaTests
     End Function
 
     Private Shared Function Campo(ByVal objeto As Object, ByVal nombre As String) As Object
-        Return objeto.GetType().GetField(nombre, Privado).GetValue(objeto)
+        Return objeto.GetType().GetField(nombre, Miembros).GetValue(objeto)
     End Function
 
     Private Shared Function Invocar(ByVal objeto As Object, ByVal metodo As String, ParamArray argumentos() As Object) As Object
         Try
-            Return objeto.GetType().GetMethod(metodo, Privado).Invoke(objeto, argumentos)
+            Return objeto.GetType().GetMethod(metodo, Miembros).Invoke(objeto, argumentos)
         Catch ex As TargetInvocationException
             Throw ex.InnerException
         End Try
@@ -143,13 +143,13 @@ Public Class SistemaTests
                 Buscar(Of Button)(f, "btnDemo").PerformClick()
             ElseIf f.GetType().Name = "MessageBoxForm" Then
                 Atendidas.Add(f)
-                Dim texto = CStr(f.GetType().GetField("msgbox_text", Privado).GetValue(f))
+                Dim texto = CStr(f.GetType().GetField("msgbox_text", Miembros).GetValue(f))
                 Mensajes.Add(texto)
                 Dim respuesta = Botones.FirstOrDefault(Function(b) texto.StartsWith(b.Key))
                 Dim boton = CType(f.AcceptButton, Button)
                 If respuesta.Key IsNot Nothing Then boton = f.Controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = respuesta.Value)
                 boton.PerformClick()
-            ElseIf Usuario.ContainsKey(f.GetType()) AndAlso CBool(GetType(Form).GetField("shown_raised", Privado).GetValue(f)) Then
+            ElseIf Usuario.ContainsKey(f.GetType()) AndAlso CBool(GetType(Form).GetField("shown_raised", Miembros).GetValue(f)) Then
                 ' Once shown (Mono's mark), so that the user acts after the window's Load, as a person does.
                 Atendidas.Add(f)
                 Dim accion = Usuario(f.GetType())
