@@ -64,7 +64,7 @@ Public Class FuncionesTests
             ' Codes: only digits; the cursor stays after what was typed.
             Caja.Text = "12a3"
             Caja.SelectionStart = 3
-            ModuloComun.FormatoTextBox(Caja, 1)
+            ModuloComun.FormatoTextBox(Caja, TextBoxFormat.Codigo)
             Assert.Equal("123", Caja.Text)
             Assert.Equal(2, Caja.SelectionStart)
             ' Amounts: digits and the decimal comma; a sign only where the format allows it.
@@ -76,7 +76,7 @@ Public Class FuncionesTests
             Assert.Equal("-12,5", Caja.Text)
             ' Texts are left as typed.
             Caja.Text = "O'Brien & Cía"
-            ModuloComun.FormatoTextBox(Caja, 55)
+            ModuloComun.FormatoTextBox(Caja, TextBoxFormat.Texto)
             Assert.Equal("O'Brien & Cía", Caja.Text)
             ' Dates: the slashes go in as the day and month are typed, and a date is checked on leaving.
             Caja.Text = "010"
