@@ -17,7 +17,6 @@ using Org.BouncyCastle.X509;
 using GarreTo;
 using X509Certificate = Org.BouncyCastle.X509.X509Certificate;
 using X509Extension = Org.BouncyCastle.Asn1.X509.X509Extension;
-using OcspRespGenerator = Org.BouncyCastle.Ocsp.OcspRespStatus;
 
 namespace GarreTo
 {
@@ -304,7 +303,7 @@ namespace GarreTo
                     }
 
                     //check if the OCSP-response is a succesful one
-                    if (httpResponseOCSP.Status == OcspRespGenerator.Successful)
+                    if (httpResponseOCSP.Status == OCSPRespGenerator.Successful)
                     {
                         log.info("Obtenida respuesta correcta OCSP.  Estado:" + httpResponseOCSP.Status);
                         CertificateID certID = new CertificateID("1.3.14.3.2.26", certificadoX509Emisor, certificadoX509.SerialNumber);
@@ -361,27 +360,27 @@ namespace GarreTo
 
                         return CodigoError.OK_CERTIFICADO_VALIDADO;
                     }
-                    else if (OcspRespGenerator.MalformedRequest == httpResponseOCSP.Status)
+                    else if (OCSPRespGenerator.MalformedRequest == httpResponseOCSP.Status)
                     {
                         log.warn("Obtenida respuesta Incorrecta OCSP: malformedRequest (1), --Illegal confirmation request. estatus: " + httpResponseOCSP.Status);
                         return CodigoError.ERROR_OCSP_URL;
                     }
-                    else if (OcspRespGenerator.InternalError == httpResponseOCSP.Status)
+                    else if (OCSPRespGenerator.InternalError == httpResponseOCSP.Status)
                     {
                         log.warn("Obtenida respuesta Incorrecta OCSP: internalError (2),--Internal error in issuer. estatus: " + httpResponseOCSP.Status);
                         return CodigoError.ERROR_OCSP_INTERNAL_ERROR;
                     }
-                    else if (OcspRespGenerator.TryLater == httpResponseOCSP.Status)
+                    else if (OCSPRespGenerator.TryLater == httpResponseOCSP.Status)
                     {
                         log.warn("Obtenida respuesta Incorrecta OCSP: tryLater (3), --Try again later. estatus: " + httpResponseOCSP.Status);
                         return CodigoError.ERROR_OCSP_TRY_LATER;
                     }
-                    else if (OcspRespGenerator.SigRequired == httpResponseOCSP.Status)
+                    else if (OCSPRespGenerator.SigRequired == httpResponseOCSP.Status)
                     {
                         log.warn("Obtenida respuesta Incorrecta OCSP: sigRequired(5),--Must sign the request. estatus: " + httpResponseOCSP.Status);
                         return CodigoError.ERROR_OCSP_INTERNAL_ERROR;
                     }
-                    else if (OcspRespGenerator.Unauthorized == httpResponseOCSP.Status)
+                    else if (OCSPRespGenerator.Unauthorized == httpResponseOCSP.Status)
                     {
                         log.warn("Obtenida respuesta Incorrecta OCSP: unauthorized (6)--Request unauthorized. estatus: " + httpResponseOCSP.Status);
                         return CodigoError.ERROR_OCSP_INTERNAL_ERROR;
