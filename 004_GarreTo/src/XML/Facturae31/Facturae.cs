@@ -2,7 +2,6 @@ using System;
 using System.IO;
 using System.Xml;
 using System.Xml.Serialization;
-using PhysicalOrJuridicalEntityType = GarreTo.PersonTypeCodeType;
 
 
 namespace GarreTo.XML.Facturae31
@@ -136,7 +135,7 @@ namespace GarreTo.XML.Facturae31
                         else
                         {
 
-                            if (this.FileHeader.ThirdParty.TaxIdentification.PersonTypeCode == PhysicalOrJuridicalEntityType.Physical)
+                            if (this.FileHeader.ThirdParty.TaxIdentification.PersonTypeCode == PersonTypeCodeType.Physical)
                             {
                                 if (this.FileHeader.ThirdParty.Item == null || !(this.FileHeader.ThirdParty.Item is IndividualType))
                                 {
@@ -191,7 +190,7 @@ namespace GarreTo.XML.Facturae31
                         else
                         {
 
-                            if (this.FileHeader.FactoringAssignmentData.Assignee.TaxIdentification.PersonTypeCode == PhysicalOrJuridicalEntityType.Physical)
+                            if (this.FileHeader.FactoringAssignmentData.Assignee.TaxIdentification.PersonTypeCode == PersonTypeCodeType.Physical)
                             {
 
                                 if (this.FileHeader.FactoringAssignmentData.Assignee.Item == null || !(this.FileHeader.FactoringAssignmentData.Assignee.Item is IndividualType))

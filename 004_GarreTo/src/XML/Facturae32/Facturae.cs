@@ -2,7 +2,6 @@
 
 namespace GarreTo.XML.Facturae32 {
     using System.Xml.Serialization;
-    using FileHeaderPartyTypePersonTypeCode = GarreTo.PersonTypeCodeType;
     
     
     /// <remarks/>
@@ -89,7 +88,7 @@ namespace GarreTo.XML.Facturae32 {
                         Util.LanzaExcepcion("El tipo de emisor es Tercero pero no existen los datos del tercero,ref- 1.4.");
                     } else if (FileHeader.ThirdParty.TaxIdentification == null) {
                         Util.LanzaExcepcion("Debe informar el nodo FileHeader.ThirdParty.TaxIdentification,ref- 1.4.1");
-                    } else if (FileHeader.ThirdParty.TaxIdentification.PersonTypeCode == FileHeaderPartyTypePersonTypeCode.F) {
+                    } else if (FileHeader.ThirdParty.TaxIdentification.PersonTypeCode == PersonTypeCodeType.F) {
                         if (FileHeader.ThirdParty.Item == null || !(FileHeader.ThirdParty.Item is IndividualType)) {
                             Util.LanzaExcepcion("Si TipoPersona de Tercero es F debe venir el nodo PersonaFisica,ref- 1.4.2.2");
                         } else {
@@ -113,7 +112,7 @@ namespace GarreTo.XML.Facturae32 {
                         Util.LanzaExcepcion("Debe especificar los datos del cesionario, ref- 1.6.1");
                     } else if (FileHeader.FactoringAssignmentData.Assignee.TaxIdentification == null) {
                         Util.LanzaExcepcion("Debe especificar los datos de identificación fiscal del cesionario, ref- 1.6.1.1.");
-                    } else if (FileHeader.FactoringAssignmentData.Assignee.TaxIdentification.PersonTypeCode == FileHeaderPartyTypePersonTypeCode.F) {
+                    } else if (FileHeader.FactoringAssignmentData.Assignee.TaxIdentification.PersonTypeCode == PersonTypeCodeType.F) {
                         if (FileHeader.FactoringAssignmentData.Assignee.Item == null || !(FileHeader.FactoringAssignmentData.Assignee.Item is IndividualType)) {
                             Util.LanzaExcepcion("Si TipoPersona de DatosCesionFactoring es F debe venir el nodo Individual, ref- 1.6.1.2.2.");
                         } else if (((IndividualType)FileHeader.FactoringAssignmentData.Assignee.Item).Item != null) {
