@@ -297,7 +297,7 @@ namespace GarreTo
             // When the document has no signatures, an empty collection is returned.
             for (int k = 0; k < names.Count; ++k)
             {
-                string name = (string)names[k];
+                string name = names[k];
                 Console.WriteLine("Signature name: " + name);
                 Console.WriteLine("Signature covers whole document: "
                 + af.SignatureCoversWholeDocument(name));
