@@ -125,27 +125,25 @@ namespace GarreTo.XML.Facturae31
         internal CuentaBancaria ParseToCuentaBancaria()
         {
 
-            AccountType myobj = this;
-
             CuentaBancaria cuenta = new CuentaBancaria();
 
             try
             {
 
-                cuenta.IBAN = myobj.IBAN;
-                cuenta.CodigoEntidad = myobj.BankCode;
-                cuenta.CodigoOficina = myobj.BranchCode;
+                cuenta.IBAN = this.IBAN;
+                cuenta.CodigoEntidad = this.BankCode;
+                cuenta.CodigoOficina = this.BranchCode;
 
-                if (myobj.Item != null)
+                if (this.Item != null)
                 {
 
-                    if (myobj.Item is AddressType)
+                    if (this.Item is AddressType)
                     {
-                        cuenta.Direccion = ((AddressType)myobj.Item).ParserToDireccion();
+                        cuenta.Direccion = ((AddressType)this.Item).ParserToDireccion();
                     }
-                    else if (myobj.Item is OverseasAddressType)
+                    else if (this.Item is OverseasAddressType)
                     {
-                        cuenta.Direccion = ((OverseasAddressType)myobj.Item).ParserToDireccion();
+                        cuenta.Direccion = ((OverseasAddressType)this.Item).ParserToDireccion();
                     }
 
                 }

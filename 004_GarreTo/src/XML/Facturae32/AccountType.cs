@@ -125,22 +125,21 @@ namespace GarreTo.XML.Facturae32 {
         }
 
         internal CuentaBancaria ParseToCuentaBancaria() {
-            AccountType acc = this;
             CuentaBancaria cuenta = new CuentaBancaria();
             try {
-                if (acc.ItemElementName == ItemChoiceType.IBAN) {
-                    cuenta.IBAN = acc.Item;
+                if (this.ItemElementName == ItemChoiceType.IBAN) {
+                    cuenta.IBAN = this.Item;
                 } else {
-                    cuenta.CodigoCuenta = acc.Item;
+                    cuenta.CodigoCuenta = this.Item;
                 }
-                cuenta.BIC = acc.BIC;
-                cuenta.CodigoEntidad = acc.BankCode;
-                cuenta.CodigoOficina = acc.BranchCode;
-                if (acc.Item1 != null) {
-                    if (acc.Item1 is AddressType) {
-                        cuenta.Direccion = ((AddressType)acc.Item1).ParserToDireccion();
-                    } else if (acc.Item1 is OverseasAddressType) {
-                        cuenta.Direccion = ((OverseasAddressType)acc.Item1).ParserToDireccion();
+                cuenta.BIC = this.BIC;
+                cuenta.CodigoEntidad = this.BankCode;
+                cuenta.CodigoOficina = this.BranchCode;
+                if (this.Item1 != null) {
+                    if (this.Item1 is AddressType) {
+                        cuenta.Direccion = ((AddressType)this.Item1).ParserToDireccion();
+                    } else if (this.Item1 is OverseasAddressType) {
+                        cuenta.Direccion = ((OverseasAddressType)this.Item1).ParserToDireccion();
                     }
                 }
 
