@@ -511,12 +511,12 @@ public class InvoiceTotalsType : IValidateData
             calculo = 0;
             for (int i = 0; i < GeneralSurcharges.Length; i++)
             {
-                ChargeType chart = GeneralSurcharges[i];
-                if ((double)chart.ChargeRate != 0)
+                ChargeType cargo = GeneralSurcharges[i];
+                if ((double)cargo.ChargeRate != 0)
                 {
-                    calculo = Invoice.GetTotalAmountGross() * chart.ChargeRate.Value / 100d;
-                    if (!chart.ChargeAmount.EsIgual(calculo))
-                        Util.LanzaExcepcion("El importe del recargo '" + chart.ChargeReason +
+                    calculo = Invoice.GetTotalAmountGross() * cargo.ChargeRate.Value / 100d;
+                    if (!cargo.ChargeAmount.EsIgual(calculo))
+                        Util.LanzaExcepcion("El importe del recargo '" + cargo.ChargeReason +
                             "' de la factura número " +
                     Invoice.InvoiceHeader.InvoiceNumber + " no coincide con el porcentaje de descuento aplicado sobre el importe bruto total, debería ser : " +
                     Util.ParseTwoDecimals(calculo));
@@ -524,7 +524,7 @@ public class InvoiceTotalsType : IValidateData
                     TotalCargos += calculo;
                 }
                 else
-                    TotalCargos += (double)chart.ChargeAmount;
+                    TotalCargos += (double)cargo.ChargeAmount;
             }
         }
 
@@ -642,9 +642,9 @@ public class InvoiceTotalsType : IValidateData
         {
             for (int i = 0; i < ReimbursableExpenses.Length; i++)
             {
-                ReimbursableExpensesType helper = ReimbursableExpenses[i];
-                importeSuplidos += helper.ReimbursableExpensesAmount.Value;
-                helper = null;
+                ReimbursableExpensesType suplido = ReimbursableExpenses[i];
+                importeSuplidos += suplido.ReimbursableExpensesAmount.Value;
+                suplido = null;
             }
 
             if (!TotalReimbursableExpenses.EsIgual(importeSuplidos))
