@@ -545,21 +545,21 @@ namespace GarreTo
             xad.Signature.Id = "Signature";
             xad.SignedInfo.Id = "Signature-SignedInfo";
 
-            Xades navegador = new Xades();
-            navegador.SigningTime = DateTime.Now;
-            navegador.X509IssuerName = cert.IssuerName.Name.Replace(" E=", " EMAILADDRESS=");
+            Xades xades = new Xades();
+            xades.SigningTime = DateTime.Now;
+            xades.X509IssuerName = cert.IssuerName.Name.Replace(" E=", " EMAILADDRESS=");
 
             BigInt serial = new BigInt();
             serial.FromHexadecimal(cert.SerialNumber);
-            navegador.X509SerialNumber = serial.ToDecimal();
+            xades.X509SerialNumber = serial.ToDecimal();
             serial = null;
 
-            navegador.Certificado = cert;
+            xades.Certificado = cert;
 
             //Añadimos el objeto a la firma
             DataObject obj = new DataObject();
-            obj.Data = navegador.GetXml(doc).ChildNodes;
-            obj.XadesObject = navegador;
+            obj.Data = xades.GetXml(doc).ChildNodes;
+            obj.XadesObject = xades;
             obj.Id = "ObjectData";
 
             xad.AddObject(obj);
@@ -590,12 +590,12 @@ namespace GarreTo
             XmlDsigEnvelopedSignatureTransform env = new XmlDsigEnvelopedSignatureTransform();
             reference1.AddTransform(env);
 
-            KeyInfo keyInfo3 = new KeyInfo();
-            keyInfo3.Id = "Certificate1";
+            KeyInfo keyInfo = new KeyInfo();
+            keyInfo.Id = "Certificate1";
 
-            keyInfo3.AddClause(new KeyInfoX509Data(cert, X509IncludeOption.EndCertOnly));
-            keyInfo3.AddClause(new RSAKeyValue((RSA)cert.PrivateKey));
-            xad.KeyInfo = keyInfo3;
+            keyInfo.AddClause(new KeyInfoX509Data(cert, X509IncludeOption.EndCertOnly));
+            keyInfo.AddClause(new RSAKeyValue((RSA)cert.PrivateKey));
+            xad.KeyInfo = keyInfo;
             
             // Calculamos la firma
             xad.ComputeSignature();
@@ -632,8 +632,8 @@ namespace GarreTo
 
             if(signedXml.SignedInfo.References.Count > 0){
                 bool referenciafactura = false;
-                bool referenciaces = false;
-                bool referenciacerttificate = false;
+                bool referenciapropiedades = false;
+                bool referenciacertificado = false;
                 string idkeyinfo = signedXml.KeyInfo.Id;
                 XmlNodeList list = ((XmlElement)(nodeList[0])).GetElementsByTagName("SignedProperties", "http://uri.etsi.org/01903/v1.3.2#");
 
@@ -647,22 +647,22 @@ namespace GarreTo
                     }
                     else if (refes.Uri.Equals("#" + idkeyinfo))
                     {
-                        referenciacerttificate = true;
+                        referenciacertificado = true;
                     }else if(refes.Uri.Equals("#" + idpropiedadesfirma)){
-                        referenciaces = true;
+                        referenciapropiedades = true;
                     }
                 }
-                if (!referenciafactura || !referenciacerttificate || !referenciaces)
+                if (!referenciafactura || !referenciacertificado || !referenciapropiedades)
                 {
                     if (!referenciafactura)
                     {
                         Util.LanzaExcepcion("La firma debe contener una referencia a -> Todos los elementos de la factura");
                     }
-                    else if(!referenciacerttificate)
+                    else if(!referenciacertificado)
                     {
                         Util.LanzaExcepcion("La firma debe contener una referencia a -> El certificado digital con el que se ha firmado incluido en el elemento “KeyInfo”");
                     }
-                    else if (!referenciaces)
+                    else if (!referenciapropiedades)
                     {
                         Util.LanzaExcepcion("La firma debe contener una referencia a -> Los elementos de firma ubicados en el contenedor “SignedProperties”");
                     }
