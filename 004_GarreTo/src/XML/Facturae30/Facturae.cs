@@ -39,14 +39,14 @@ namespace GarreTo.XML.Facturae30 {
             System.Xml.XmlReaderSettings settings = new System.Xml.XmlReaderSettings();
             settings.Schemas.Add(Facturae.Namespace, System.Xml.XmlReader.Create(new System.IO.StringReader(GarreTo.Properties.Resources.Facturaev3_0), settings));
             settings.ValidationType = System.Xml.ValidationType.Schema;
-            settings.ValidationEventHandler += new System.Xml.Schema.ValidationEventHandler(booksSettingsValidationEventHandler);
+            settings.ValidationEventHandler += new System.Xml.Schema.ValidationEventHandler(ValidacionEsquemaEventHandler);
             System.IO.MemoryStream ms = GetStream();
             using (System.Xml.XmlReader reader = System.Xml.XmlReader.Create(ms, settings)) {
                 while (reader.Read()) ;
                 reader.Close();
             }
         }
-        private static void booksSettingsValidationEventHandler(object sender, System.Xml.Schema.ValidationEventArgs e) {
+        private static void ValidacionEsquemaEventHandler(object sender, System.Xml.Schema.ValidationEventArgs e) {
             if (e.Severity == System.Xml.Schema.XmlSeverityType.Warning) {
                 Util.LanzaExcepcion(e.Message);
             } else if (e.Severity == System.Xml.Schema.XmlSeverityType.Error) {

@@ -51,7 +51,7 @@ namespace GarreTo.XML.Facturae31
             xmlReaderSettings.Schemas.Add(Namespace, XmlReader.Create(new StringReader(Properties.Resources.Facturaev3_1), xmlReaderSettings));
 
             xmlReaderSettings.ValidationType = ValidationType.Schema;
-            xmlReaderSettings.ValidationEventHandler += booksSettingsValidationEventHandler;
+            xmlReaderSettings.ValidationEventHandler += ValidacionEsquemaEventHandler;
 
             MemoryStream stream = GetStream();
 
@@ -63,7 +63,7 @@ namespace GarreTo.XML.Facturae31
             }
         }
 
-        private static void booksSettingsValidationEventHandler(object sender, System.Xml.Schema.ValidationEventArgs e)
+        private static void ValidacionEsquemaEventHandler(object sender, System.Xml.Schema.ValidationEventArgs e)
         {
             if((e.Severity == System.Xml.Schema.XmlSeverityType.Warning))
             {

@@ -42,7 +42,7 @@ namespace GarreTo.XML.Facturae32 {
             System.Xml.XmlReaderSettings settings = new System.Xml.XmlReaderSettings();
             settings.Schemas.Add(Namespace, System.Xml.XmlReader.Create(new System.IO.StringReader(Properties.Resources.Facturaev3_2), settings));
             settings.ValidationType = System.Xml.ValidationType.Schema;
-            settings.ValidationEventHandler += new System.Xml.Schema.ValidationEventHandler(booksSettingsValidationEventHandler);
+            settings.ValidationEventHandler += new System.Xml.Schema.ValidationEventHandler(ValidacionEsquemaEventHandler);
             System.IO.MemoryStream memoryStream = GetStream();
             using (System.Xml.XmlReader reader = System.Xml.XmlReader.Create(memoryStream, settings)) {
                 while (reader.Read()) ;
@@ -50,7 +50,7 @@ namespace GarreTo.XML.Facturae32 {
             }
         }
 
-        private static void booksSettingsValidationEventHandler(object sender, System.Xml.Schema.ValidationEventArgs e) {
+        private static void ValidacionEsquemaEventHandler(object sender, System.Xml.Schema.ValidationEventArgs e) {
             if (e.Severity == System.Xml.Schema.XmlSeverityType.Warning) {
                 Util.LanzaExcepcion(e.Message);
             } else if (e.Severity == System.Xml.Schema.XmlSeverityType.Error) {
