@@ -57,18 +57,18 @@ Public Class frmPrincipal
         System.Threading.Thread.Sleep(500)
 
         Dim sLocalPath As String
-        Dim d As String
-        Dim m As String
-        Dim l As String
+        Dim servidor As String
+        Dim carpetaPrograma As String
+        Dim carpetaServidor As String
 
-        m = Application.StartupPath.ToString
-        d = "http://www.updates.example"
-        l = "NORNELORUPD"
+        carpetaPrograma = Application.StartupPath.ToString
+        servidor = "http://www.updates.example"
+        carpetaServidor = "NORNELORUPD"
         sLocalPath = "GestServicios.exe"
 
-        Dim sRemotePath As String = System.String.Join("/", d, l, sLocalPath)
-        Dim local As String = Path.Combine(m, "GestServicios.upgrade.exe")
-        Dim eliminar As String = Path.Combine(m, sLocalPath)
+        Dim sRemotePath As String = System.String.Join("/", servidor, carpetaServidor, sLocalPath)
+        Dim local As String = Path.Combine(carpetaPrograma, "GestServicios.upgrade.exe")
+        Dim eliminar As String = Path.Combine(carpetaPrograma, sLocalPath)
 
         Try
             'con un try, por si falla poder responder en casos determinados
@@ -92,15 +92,15 @@ Public Class frmPrincipal
             Dim beliminar As String
             Try
                 bdestino = Application.StartupPath.ToString
-                Dim bd, bm, bl As String
-                bd = "http://www.updates.example"
-                bm = "NORNELORUPD"
-                bl = "ActuBD.sql"
+                Dim bservidor, bcarpetaServidor, barchivoScript As String
+                bservidor = "http://www.updates.example"
+                bcarpetaServidor = "NORNELORUPD"
+                barchivoScript = "ActuBD.sql"
                 bsLocalPath = "ActuBD.upgrade.sql"
 
-                bsRemotePath = System.String.Join("/", bd, bm, bl)
+                bsRemotePath = System.String.Join("/", bservidor, bcarpetaServidor, barchivoScript)
                 blocal = Path.Combine(bdestino, bsLocalPath)
-                beliminar = Path.Combine(bdestino, bl)
+                beliminar = Path.Combine(bdestino, barchivoScript)
 
                 'Inicio la descarga normalmente
                 web.DownloadFile(bsRemotePath, blocal)
@@ -114,12 +114,12 @@ Public Class frmPrincipal
             'FIN
 
             Dim pi As New System.Diagnostics.ProcessStartInfo(eliminar)
-            pi.WorkingDirectory = m
+            pi.WorkingDirectory = carpetaPrograma
             System.Diagnostics.Process.Start(pi)
             System.Environment.Exit(0)
             estado = "Hecho!"
         Catch ex As Exception
-            Dim result As DialogResult = MessageBox.Show(String.Format("Error during upgrade.{0}{1}", vbCrLf, ex.Message.ToString))
+            MessageBox.Show(String.Format("Error during upgrade.{0}{1}", vbCrLf, ex.Message.ToString))
 
             End
         End Try
