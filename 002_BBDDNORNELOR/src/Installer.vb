@@ -161,8 +161,12 @@ Public Class Installer
             ' matches, the stream is Nothing and creating the reader throws.
             Dim stream As IO.Stream = _assembly.GetManifestResourceStream(_assembly.GetName.Name & "." & Name)
             sr = New IO.StreamReader(stream)
-            'crear la consulta de las tablas
-            contenido = sr.ReadToEnd()
+            Try
+                'crear la consulta de las tablas
+                contenido = sr.ReadToEnd()
+            Finally
+                sr.Close()
+            End Try
             'Sacamos las Go del Sql
             contenido = Replace(contenido, "GO" & Chr(13) & Chr(10), Chr(13) & Chr(10))
 
