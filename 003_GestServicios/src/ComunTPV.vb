@@ -263,7 +263,7 @@ Public Module ComunTPV
         ' The extra column is for the row numbers.
         Tabla.Cols = Record.Tables(Consulta).Columns.Count + 1
 
-        Tabla.TextMatrix(0, 1) = ">"
+        Tabla.TextMatrix(0, 0) = ">"
         For Each DC As DataColumn In Record.Tables(Consulta).Columns
             Col = Col + 1
             Tabla.TextMatrix(0, Col) = DC.ColumnName
