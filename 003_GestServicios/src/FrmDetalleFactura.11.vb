@@ -116,7 +116,7 @@ Partial Public Class frmDetalleFactura
                             dgVencimientos2.Rows(i).Cells(cClase.Name).Value = Clase
                         Else
                             Dim i As Integer
-                            FechaFactura = FechaFactura.AddDays(CInt(DiasP))
+                            FechaFactura = FechaFactura.AddDays(CInt(TextoNumerico(DiasP, "0")))
                             ' The due date moves to the first fixed payment day that is not before
                             ' it. With invoice 10/03, Dias 30, DiaPago1 5 and DiaPago2 20, the
                             ' date becomes 09/04, which is past 5 but within 20, so the result is
@@ -231,21 +231,21 @@ Partial Public Class frmDetalleFactura
                                         con = con & CInt(Mid(DiasP, i, 1))
                                     End If
                                     Dim Fven As Date = FechaFactura.AddDays(con)
-                                    ' The payment day is picked by comparing the invoice day, not
-                                    ' each instalment's own day. Every instalment therefore moves
-                                    ' to the same payment day in whatever month Fven falls in.
-                                    If FechaFactura.Day <= DiaPago1 Then
+                                    ' The payment day is picked by comparing each instalment's own
+                                    ' day. Every instalment therefore moves to the first fixed
+                                    ' payment day that is not before it.
+                                    If Fven.Day <= DiaPago1 Then
                                         While System.DateTime.DaysInMonth(Fven.Year, Fven.Month) < DiaPago1
                                             Fven = Fven.AddMonths(1)
                                         End While
                                         Fven = CDate(DiaPago1 & "/" & Fven.Month & "/" & Fven.Year)
 
-                                    ElseIf FechaFactura.Day <= DiaPago2 Then
+                                    ElseIf Fven.Day <= DiaPago2 Then
                                         While System.DateTime.DaysInMonth(Fven.Year, Fven.Month) < DiaPago2
                                             Fven = Fven.AddMonths(1)
                                         End While
                                         Fven = CDate(DiaPago2 & "/" & Fven.Month & "/" & Fven.Year)
-                                    ElseIf FechaFactura.Day <= DiaPago3 Then
+                                    ElseIf Fven.Day <= DiaPago3 Then
                                         While System.DateTime.DaysInMonth(Fven.Year, Fven.Month) < DiaPago3
                                             Fven = Fven.AddMonths(1)
                                         End While
