@@ -132,7 +132,7 @@ Partial Public Class frmTPV
             ' same way as for parts.
             ConsultaSQL("SELECT DetalleReparacion2.*,Operarios.PrecioNeto,TiposIva.Valor As ValorIva,TiposIva.ValorRecargo  FROM DetalleReparacion2 LEFT OUTER JOIN Operarios ON Operarios.NOperario=DetalleReparacion2.Referencia   LEFT OUTER JOIN Reparaciones ON DetalleReparacion2.NReparacion=Reparaciones.NReparacion  LEFT OUTER JOIN TiposIVa ON TiposIva.NIva=Reparaciones.TipoIva WHERE DetalleReparacion2.NReparacion='" & Replace(NReparacion, "'", "''") & "'", tBases)
             For Each dRow As DataRow In tBases.Tables(0).Rows
-                Cantidad = ExtraeCampo(dRow("Cantidad"), "")
+                Cantidad = ExtraeCampo(dRow("Cantidad"), 0)
                 Facturar = ExtraeCampo(dRow("Facturar"), True)
                 Dim Fila1 As Integer
                 If Facturar = False Then
@@ -182,6 +182,7 @@ Partial Public Class frmTPV
         End If
 
         Frm.ShowDialog()
+        Frm.Dispose()
         If Not CodVendedor = "" Then
             btnVendedor.Text = "   VENDEDOR(F1): " & Rellena(CodVendedor, 2) & " - " & NomVendedor
             btnVenta.Text = Mid(btnVenta.Text, 1, 33)
@@ -289,6 +290,7 @@ Partial Public Class frmTPV
                     Else
                         ImprimirCierre()
                     End If
+                    Frm1.Dispose()
                 End If
 
                 ' Type "3" records the close with the counted balance; TextoNumerico falls back to
@@ -306,6 +308,7 @@ Partial Public Class frmTPV
                 ComunTPV.SaldoCierre = ""
             End If
         End If
+        frm.Dispose()
         SetFocus2(txtBuscarCodigo)
     End Sub
 
@@ -327,6 +330,7 @@ Partial Public Class frmTPV
             AñadirLinTicket(Frm.txtCantidad.Text, Frm.txtConcepto.Text, Frm.lblBaseImp.Text, "", "", "", Frm.ValorIva, Frm.ValorRecargo)
 
         End If
+        Frm.Dispose()
         SetFocus2(txtBuscarCodigo)
     End Sub
 
@@ -350,6 +354,7 @@ Partial Public Class frmTPV
                 lstTicket1.Rows(lstTicket1.Rows.Count - 2).DefaultCellStyle.BackColor = System.Drawing.Color.Yellow
             Next
         End If
+        Frm.Dispose()
 
         SetFocus2(txtBuscarCodigo)
     End Sub
