@@ -61,10 +61,12 @@ Module ImpresionEtiquetas
       If isready() = 0 Then
          MsgBox("La impresora de etiquetas está apagada o no se han configurado correctamente las comunicaciones",
                 MsgBoxStyle.Information)
+         closeport()
          Exit Function
       End If
 
       ' Empiezo a leer las instrucciones de la etiqueta.
+      Try
       objFichAux = New IO.StreamReader(RutaEtiqueta)
 
       ' Primer Ciclo Do Loop.
@@ -134,7 +136,7 @@ Module ImpresionEtiquetas
             ' Replaces each placeholder "^Vnn" with its value, e.g. variable 5 becomes "^V05".
             ' Only variables defined by earlier "V" lines have values by this point. The "V"
             ' definition line itself also goes through this loop and is sent to the printer.
-            CadenaVarB = Replace(CadenaVarB, "^V" & Format(VarS, "00"), Reg(VarS))
+            If CadenaVarB <> "" Then CadenaVarB = Replace(CadenaVarB, "^V" & Format(VarS, "00"), Reg(VarS))
          Next
          ' Mando a imprimir la instrucción ya traducida a la impresora de etiquetas.
          If CadenaVarB <> "" Then
@@ -145,10 +147,12 @@ Module ImpresionEtiquetas
          End If
       Loop Until CadenaVarB Is Nothing
 
-      objFichAux.Close()
+      Finally
+      If objFichAux IsNot Nothing Then objFichAux.Close()
 
       '' Por último cierro el puerto de la impresora y dejo libres los registros y variables utilizadas
       closeport()
+      End Try
    End Function
 
    ''' <summary>
