@@ -27,6 +27,8 @@ Module ImpresionTickets
         ' Drawing one pixel past the right and bottom edges makes the scaled image cover the last
         ' column and row; the excess is clipped by the bitmap.
         objGr2.DrawImage(objBm1, 0, 0, objBm2.Width + 1, objBm2.Height + 1)
+        objGr2.Dispose()
+        objBm1.Dispose()
 
         Return objBm2
     End Function
@@ -84,6 +86,7 @@ Module ImpresionTickets
         I = TamañoImagenTicket(I, 110, 220) 'redimensionamos la imagen
         If Not I Is Nothing Then
             e.Graphics.DrawImage(I, 0, 0)
+            I.Dispose()
         End If
 
     End Sub
@@ -577,7 +580,7 @@ Module ImpresionTickets
         If DS3.Tables(0).Rows.Count > 0 Then
             Cad = Cad & vbCrLf & "  --- DETALLE DE ENTREGAS --- " & vbCrLf
             For Each row As DataRow In DS3.Tables(0).Rows
-                Cad = Cad & row("fecha") & " --- " & Format(CDbl(row("saldo")), "0.00") & " " & IIf(row("pago") = "1", "EFE", "TAR") & vbCrLf
+                Cad = Cad & row("fecha") & " --- " & Format(CDbl(row("saldo")), "0.00") & " " & IIf(ExtraeCampo(row("pago"), "1") = "1", "EFE", "TAR") & vbCrLf
             Next
         End If
 
@@ -709,7 +712,7 @@ Module ImpresionTickets
 
         ' Here a customer name is printed only for a 6-character code, and it comes before the
         ' dash rule.
-        If Len(DS.Tables(0).Rows(0)("Cliente")) = 6 Then
+        If DS.Tables(0).Rows.Count > 0 AndAlso Len(ExtraeCampo(DS.Tables(0).Rows(0)("Cliente"), "")) = 6 Then
             Dim Dsnom As New DataSet
             ConsultaSQL("Select nombre from clientes where ncliente='" & TextoSQL(ExtraeCampo(DS.Tables(0).Rows(0)("Cliente"), "")) & "'", Dsnom)
             If Dsnom.Tables(0).Rows.Count > 0 Then
@@ -779,24 +782,24 @@ Module ImpresionTickets
             ' The inner query joins each header to its lines and groups by ticket, so a ticket
             ' with several lines is counted once in the sum. A ticket with no rows in Tickets
             ' drops out of the join. The outer query sums per Cambio/Entrega/Pago combination, and
-            ' only the first resulting row is printed, so the total covers the tickets that share
-            ' the first combination.
+            ' the printed total adds up all resulting rows, while the other columns are read from
+            ' the first row.
             ConsultaSQL("select sum(total) as total,cambio,entrega,Pago from (SELECT     CabTicket.NTicket, CabTicket.Total, CabTicket.Cambio, CabTicket.Entrega, CabTicket.Pago  FROM CabTicket INNER JOIN  Tickets ON CabTicket.NTicket = Tickets.NTicket  WHERE " & aux & "  GROUP BY CabTicket.NTicket, CabTicket.Total, CabTicket.Cambio, CabTicket.Entrega, CabTicket.Pago) as t1  group by cambio,entrega,pago", DS)
             If DS.Tables(0).Rows.Count > 0 Then
                 ' The Entrega and Cambio columns only decide whether an amount is printed. The
                 ' amounts shown come from ResulVenta, and a non-numeric column prints 0.00.
-                names = names & " " & vbCrLf & "TOTAL CON IVA INCLUIDO: " & RellenaCar(Format(CDbl(DS.Tables(0).Rows(0)("total")), "0.00"), 14, ".") & vbCrLf & "ENTREGA: " & RellenaCar(Format(CDbl(IIf(IsNumeric(DS.Tables(0).Rows(0)("entrega")), ResulVenta.EntregaEfectivo, "0")), "0.00"), 29, ".") & vbCrLf & "CAMBIO: " & RellenaCar(Format(CDbl(IIf(IsNumeric(DS.Tables(0).Rows(0)("cambio")), ResulVenta.Cambio, "0")), "0.00"), 30, ".") & vbCrLf
+                names = names & " " & vbCrLf & "TOTAL CON IVA INCLUIDO: " & RellenaCar(Format(CDbl(DS.Tables(0).Compute("Sum(total)", "")), "0.00"), 14, ".") & vbCrLf & "ENTREGA: " & RellenaCar(Format(CDbl(IIf(IsNumeric(DS.Tables(0).Rows(0)("entrega")), ResulVenta.EntregaEfectivo, "0")), "0.00"), 29, ".") & vbCrLf & "CAMBIO: " & RellenaCar(Format(CDbl(IIf(IsNumeric(DS.Tables(0).Rows(0)("cambio")), ResulVenta.Cambio, "0")), "0.00"), 30, ".") & vbCrLf
             End If
         Else
             ' With soloCuenta only the combined total is printed. The payment block below is
             ' skipped as well.
             ConsultaSQL("select sum(total) as total,cambio,entrega,Pago from (SELECT     CabTicket.NTicket, CabTicket.Total, CabTicket.Cambio, CabTicket.Entrega, CabTicket.Pago  FROM CabTicket INNER JOIN  Tickets ON CabTicket.NTicket = Tickets.NTicket  WHERE " & aux & "  GROUP BY CabTicket.NTicket, CabTicket.Total, CabTicket.Cambio, CabTicket.Entrega, CabTicket.Pago) as t1  group by cambio,entrega,pago", DS)
             If DS.Tables(0).Rows.Count > 0 Then
-                names = names & " " & vbCrLf & "TOTAL CON IVA INCLUIDO: " & RellenaCar(Format(CDbl(DS.Tables(0).Rows(0)("total")), "0.00"), 14, ".") & vbCrLf
+                names = names & " " & vbCrLf & "TOTAL CON IVA INCLUIDO: " & RellenaCar(Format(CDbl(DS.Tables(0).Compute("Sum(total)", "")), "0.00"), 14, ".") & vbCrLf
             End If
         End If
-        If Not soloCuenta Then
-            If DS.Tables(0).Rows(0)("pago") = 1 Then
+        If Not soloCuenta AndAlso DS.Tables(0).Rows.Count > 0 Then
+            If ExtraeCampo(DS.Tables(0).Rows(0)("pago"), "1") = 1 Then
                 names = names & "PAGO: EFECTIVO" & vbCrLf
             Else
                 names = names & "PAGO: TARJETA(" & ResulVenta.Tarjeta & ")" & vbCrLf
