@@ -12,9 +12,8 @@ Public Class dlgAñadirFicheroPrecios
     Public ColReferencia As Integer
 
     Private Sub btnAbrir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAbrir.Click
-        OpenFileDialog1.ShowDialog()
-        ' Keeps the typed path when the dialog returns no file name.
-        If OpenFileDialog1.FileName <> "" Then txtArchivo.Text = OpenFileDialog1.FileName
+        ' Keeps the typed path when the dialog is cancelled or returns no file name.
+        If OpenFileDialog1.ShowDialog() = DialogResult.OK AndAlso OpenFileDialog1.FileName <> "" Then txtArchivo.Text = OpenFileDialog1.FileName
     End Sub
 
     Private Sub txtHoja_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtHoja.TextChanged
