@@ -162,6 +162,7 @@ Public Class dlgAñadirSuplemento
             lbNOrden.Text = sel.NOrden
             lbAsuntoOrden.Text = sel.Asunto
         End If
+        sel.Dispose()
     End Sub
 
 
