@@ -152,14 +152,14 @@ Partial Public Class dlgAgregarArticulo
         BloqImp = True
         Select Case Tipo
             Case 0
-                If txtPrecio.Text <> "" Then
+                If IsNumeric(txtPrecio.Text) Then
                     ' Net to price with VAT, e.g. 100 at 21% gives 121.0000.
                     txtPVP.Text = Format(txtPrecio.Text * (1 + ExtraeValorIVA(cbTipoIVA.Text) / 100), "0.0000")
                 Else
                     txtPVP.Text = 0
                 End If
             Case 1
-                If txtPVP.Text <> "" Then
+                If IsNumeric(txtPVP.Text) Then
                     ' Price with VAT back to net, e.g. 121 at 21% gives 100.0000.
                     txtPrecio.Text = Format(txtPVP.Text / (1 + ExtraeValorIVA(cbTipoIVA.Text) / 100), "0.0000")
                 Else
@@ -230,7 +230,7 @@ Partial Public Class dlgAgregarArticulo
                     If PV <> 0 Then
                         txtBeneficio1.Text = Format(100 * (1 - PC / PV), "0.00")
                         If txtPrecio.Text <> "" And txtPrecioCoste.Text <> "" Then
-                            txtBeneficio.Text = Format(txtPrecio.Text - txtPrecioCoste.Text, "0.0000")
+                            txtBeneficio.Text = Format(txtPrecio.Text - PC, "0.0000")
                         End If
                     End If
                 Case 1 'Cambio en el precio de compra (Neto sin IVA)
@@ -255,7 +255,7 @@ Partial Public Class dlgAgregarArticulo
                             End If
                         End If
                         If txtPrecio.Text <> "" And txtPrecioCoste.Text <> "" Then
-                            txtBeneficio.Text = Format(txtPrecio.Text - txtPrecioCoste.Text, "0.0000")
+                            txtBeneficio.Text = Format(txtPrecio.Text - PC, "0.0000")
                         End If
                     End If
                 Case 2 'Cambio en el beneficio sobre el precio de compra (Porcentaje)
@@ -263,9 +263,9 @@ Partial Public Class dlgAgregarArticulo
                         If tipoA <> 1 Then
                             txtPrecio.Text = Format(PC / (1 - Per / 100), "0.0000")
                         End If
-                        If tipoA <> 0 Then txtBeneficio.Text = Format(txtPrecio.Text - PC, "0.00")
+                        If tipoA <> 0 Then txtBeneficio.Text = Format(PV - PC, "0.00")
                     Else
-                        If tipoA <> 0 Then txtBeneficio.Text = Format(PV - txtPrecioCoste.Text, "0.0000")
+                        If tipoA <> 0 Then txtBeneficio.Text = Format(PV - PC, "0.0000")
                         If tipoA <> 1 Then txtPrecio.Text = Format(PC / (1 - Per / 100), "0.0000")
                         txtBeneficio.Text = Format(txtPrecio.Text - PC, "0.00")
                     End If
@@ -280,7 +280,7 @@ Partial Public Class dlgAgregarArticulo
                             txtPrecio.Text = Format(PC + Ben, "0.0000")
                         End If
                         If tipoA <> 0 Then txtBeneficio1.Text = Format((txtPrecio.Text - PC) / PV * 100, "0.00")
-                        txtBeneficio1.Text = Format((PV - txtPrecioCoste.Text) / PV * 100, "0.00")
+                        txtBeneficio1.Text = Format((txtPrecio.Text - PC) / txtPrecio.Text * 100, "0.00")
 
                     End If
             End Select
@@ -289,7 +289,7 @@ Partial Public Class dlgAgregarArticulo
                 Case 0 'Cambio en el precio de venta (Público)
                     If PV <> 0 Then
                         txtBeneficio1.Text = Format(((PV / PC) - 1) * 100, "0.00")
-                        txtBeneficio.Text = Format(txtPrecio.Text - txtPrecioCoste.Text, "0.0000")
+                        txtBeneficio.Text = Format(PV - PC, "0.0000")
                     End If
                 Case 1 'Cambio en el precio de compra (Neto sin IVA)
                     If PV <> 0 Then
@@ -298,7 +298,7 @@ Partial Public Class dlgAgregarArticulo
                         ' below builds it from cost and markup when the price is not fixed.
                         If tipoA <> 1 Then txtPrecio.Text = Format(PC * (Per / 100 + 1), "0.0000")
                         If txtPrecio.Text <> "" And txtPrecioCoste.Text <> "" Then
-                            txtBeneficio.Text = Format(txtPrecio.Text - txtPrecioCoste.Text, "0.0000")
+                            txtBeneficio.Text = Format(txtPrecio.Text - PC, "0.0000")
                         End If
                     Else
                         If tipoA <> 0 Then txtBeneficio1.Text = "0.00"
@@ -307,12 +307,14 @@ Partial Public Class dlgAgregarArticulo
                     End If
                 Case 2 'Cambio en el beneficio sobre el precio de compra (Porcentaje)
                     If tipoA <> 1 Then txtPrecio.Text = Format(PC * (Per / 100 + 1), "0.0000")
-                    txtBeneficio.Text = Format(txtPrecio.Text - PC, "0.00")
+                    If tipoA <> 1 Then PV = CDbl(txtPrecio.Text)
+                    txtBeneficio.Text = Format(PV - PC, "0.00")
                 Case 3 'Cambio en el beneficio (en valor)
                     ' Skipped when cost or profit is zero, since the markup divides by the cost.
                     If Ben <> 0 And PC <> 0 Then
                         If tipoA <> 1 Then txtPrecio.Text = Format(PC + Ben, "0.0000")
-                        txtBeneficio1.Text = Format((txtPrecio.Text / PC - 1) * 100, "0.00")
+                        If tipoA <> 1 Then PV = CDbl(txtPrecio.Text)
+                        txtBeneficio1.Text = Format((PV / PC - 1) * 100, "0.00")
                     End If
             End Select
         End If
