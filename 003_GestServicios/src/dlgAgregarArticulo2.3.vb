@@ -185,13 +185,13 @@ Partial Public Class dlgAgregarArticulo2
         BloqImp = True
         Select Case Tipo
             Case 0
-                If txtPrecio.Text <> "" Then
+                If IsNumeric(txtPrecio.Text) Then
                     txtPVP.Text = Format((CDbl(txtPrecio.Text) * (1 + CDbl(ExtraeValorIVA(cbTipoIVA.Text)) / 100)), "0.0000")
                 Else
                     txtPVP.Text = 0
                 End If
             Case 1
-                If txtPVP.Text <> "" Then
+                If IsNumeric(txtPVP.Text) Then
                     txtPrecio.Text = Format((CDbl(txtPVP.Text) / (1 + CDbl(ExtraeValorIVA(cbTipoIVA.Text)) / 100)), "0.0000")
                 Else
                     txtPrecio.Text = 0
@@ -286,7 +286,7 @@ Partial Public Class dlgAgregarArticulo2
                 If Precio <> 0 Then
                     txtBeneficio1.Text = Format(100 * (1 - PrecioCoste / Precio), "0.00")
                     If txtPrecio.Text <> "" And txtPrecioCoste.Text <> "" Then
-                        txtBeneficio.Text = Format(CDbl(txtPrecio.Text) - CDbl(txtPrecioCoste.Text), "0.0000")
+                        txtBeneficio.Text = Format(CDbl(txtPrecio.Text) - PrecioCoste, "0.0000")
                     End If
                 End If
             ElseIf Tipo = 1 Then
@@ -312,7 +312,7 @@ Partial Public Class dlgAgregarArticulo2
                         End If
                     End If
                     If txtPrecio.Text <> "" And txtPrecioCoste.Text <> "" Then
-                        txtBeneficio.Text = Format(CDbl(txtPrecio.Text) - CDbl(txtPrecioCoste.Text), "0.0000")
+                        txtBeneficio.Text = Format(CDbl(txtPrecio.Text) - PrecioCoste, "0.0000")
                     End If
                 End If
             ElseIf Tipo = 2 Then
@@ -321,11 +321,11 @@ Partial Public Class dlgAgregarArticulo2
                         txtPrecio.Text = Format(PrecioCoste / (1 - Beneficio1 / 100), "0.0000")
                     End If
                     If TipoAc <> 0 Then
-                        txtBeneficio.Text = Format(CDbl(txtPrecio.Text) - PrecioCoste, "0.00")
+                        txtBeneficio.Text = Format(Precio - PrecioCoste, "0.00")
                     End If
                 Else
                     If TipoAc <> 0 Then
-                        txtBeneficio.Text = Format(Precio - CDbl(txtPrecioCoste.Text), "0.0000")
+                        txtBeneficio.Text = Format(Precio - PrecioCoste, "0.0000")
                     End If
                     If TipoAc <> 1 Then
                         txtPrecio.Text = Format(PrecioCoste / (1 - Beneficio1 / 100), "0.0000")
@@ -347,7 +347,7 @@ Partial Public Class dlgAgregarArticulo2
                     If TipoAc <> 0 Then
                         txtBeneficio1.Text = Format(((CDbl(txtPrecio.Text) - PrecioCoste) / Precio) * 100, "0.00")
                     End If
-                    txtBeneficio1.Text = Format(((Precio - CDbl(txtPrecioCoste.Text)) / Precio) * 100, "0.00")
+                    txtBeneficio1.Text = Format(((CDbl(txtPrecio.Text) - PrecioCoste) / CDbl(txtPrecio.Text)) * 100, "0.00")
                 End If
             End If
 
@@ -356,7 +356,7 @@ Partial Public Class dlgAgregarArticulo2
                 If Precio <> 0 Then
                     txtBeneficio1.Text = Format(((Precio / PrecioCoste) - 1) * 100, "0.00")
                     If txtPrecioCoste.Text <> "" Then
-                        txtBeneficio.Text = Format(CDbl(txtPrecio.Text) - CDbl(txtPrecioCoste.Text), "0.0000")
+                        txtBeneficio.Text = Format(CDbl(txtPrecio.Text) - PrecioCoste, "0.0000")
                     End If
                 End If
             ElseIf Tipo = 1 Then
@@ -368,7 +368,7 @@ Partial Public Class dlgAgregarArticulo2
                         txtPrecio.Text = Format(PrecioCoste * ((Beneficio1 / 100) + 1), "0.0000")
                     End If
                     If txtPrecio.Text <> "" And txtPrecioCoste.Text <> "" Then
-                        txtBeneficio.Text = Format(CDbl(txtPrecio.Text) - CDbl(txtPrecioCoste.Text), "0.0000")
+                        txtBeneficio.Text = Format(CDbl(txtPrecio.Text) - PrecioCoste, "0.0000")
                     End If
                 Else
                     If TipoAc <> 0 Then
@@ -384,14 +384,16 @@ Partial Public Class dlgAgregarArticulo2
             ElseIf Tipo = 2 Then
                 If TipoAc <> 1 Then
                     txtPrecio.Text = Format(PrecioCoste * ((Beneficio1 / 100) + 1), "0.0000")
+                    Precio = CDbl(txtPrecio.Text)
                 End If
-                txtBeneficio.Text = Format(CDbl(txtPrecio.Text) - PrecioCoste, "0.00")
+                txtBeneficio.Text = Format(Precio - PrecioCoste, "0.00")
             ElseIf Tipo = 3 Then
                 If Beneficio <> 0 And PrecioCoste <> 0 Then
                     If TipoAc <> 1 Then
                         txtPrecio.Text = Format(PrecioCoste + Beneficio, "0.0000")
+                        Precio = CDbl(txtPrecio.Text)
                     End If
-                    txtBeneficio1.Text = Format(((CDbl(txtPrecio.Text) / PrecioCoste) - 1) * 100, "0.00")
+                    txtBeneficio1.Text = Format(((Precio / PrecioCoste) - 1) * 100, "0.00")
                 End If
             End If
         End If
