@@ -125,14 +125,16 @@ Partial Public Class dlgAgregarArticulo2
 
         Else 'Es nuevo el articulo
 
-            EjecutaSQL("DELETE DescuentosArticulos WHERE NArticulo='" & Comillas(lbCodigo.Text) & "'")
-            EjecutaSQL("DELETE Articulos WHERE NArticulo='" & Comillas(lbCodigo.Text) & "'")
+            ConsultaSQL("SELECT * FROM Articulos WHERE NArticulo='" & Comillas(lbCodigo.Text) & "'", vDatos)
 
             If vDatos.Tables(0).Rows.Count > 0 Then
                 MsgBox("Ya existe este codigo para otro artículo", MsgBoxStyle.Exclamation)
                 lbCodigo.Focus()
                 Exit Sub
             End If
+
+            EjecutaSQL("DELETE DescuentosArticulos WHERE NArticulo='" & Comillas(lbCodigo.Text) & "'")
+            EjecutaSQL("DELETE Articulos WHERE NArticulo='" & Comillas(lbCodigo.Text) & "'")
 
             EjecutaSQL("INSERT INTO Articulos (NArticulo,Referencia,RefAsociada,Nombre,NFamilia,NSubfamilia,NGrupo,NMarca,NModelo,Descripcion,CosteSinIVA,Beneficio1,Beneficio,Precio,NIVA,ObligarNumSerie,CalculoMargenPvp,TipoActualizacion,NCuenta,Medida) " & _
                        "VALUES ('" & Comillas(lbCodigo.Text) & "'," & "'" & Comillas(txtReferencia.Text) & "'," & "'" & Comillas(txtRefProp.Text) & "'," & "'" & Comillas(txtNombre.Text) & "','" & Comillas(lbNFamilia.Text) & "','" & Comillas(lbNSubfamilia.Text) & "','" & Comillas(lbNGrupo.Text) & "'," & SQL & ",'" & Comillas(Mas) & "','" & Comillas(txtDescripcion.Text) & "','" & _
@@ -203,8 +205,9 @@ Partial Public Class dlgAgregarArticulo2
         If Len(codigo) <> 7 And Len(codigo) <> 12 Then
             Return resp
         End If
-        ' Weights are applied from left to right and alternate 1 and 3.
+        ' Weights are applied from left to right and alternate 1 and 3, or 3 and 1 for a 7-digit code.
         PTRN = "131313131313"
+        If Len(codigo) = 7 Then PTRN = "3131313"
         tpeso = 0
 
         ' ' Multiplicamos cada cifra por 1 si es par, o por tres si es impar,
@@ -308,7 +311,7 @@ Partial Public Class dlgAgregarArticulo2
                 End If
 
                 Dim vDatos As DataSet
-                ConsultaSQL("Select NGrupo,Nombre from Grupos Where NGrupo like '%" & Comillas(lbNGrupo.Text) & "%' and NSubFamilia ='" & Comillas(lbNSubfamilia.Text) & "' and NFamilia='" & Comillas(lbNFamilia.Text) & "' order by NSubFamilia", vDatos)
+                ConsultaSQL("Select NGrupo,Nombre from Grupos Where NGrupo like '%" & Comillas(lbNGrupo.Text) & "%' and NSubFamilia ='" & Comillas(lbNSubfamilia.Text) & "' and NFamilia='" & Comillas(lbNFamilia.Text) & "' order by NGrupo", vDatos)
 
                 If vDatos.Tables(0).Rows.Count > 0 Then
                     lbNGrupo.Text = ExtraeCampo(vDatos.Tables(0).Rows(0).Item("NGrupo"), "")
