@@ -78,6 +78,7 @@ Public Class dlgAgregarPartida
             lbNOrden.Text = dlgBuscadorOrdenes.NOrden
             lbAsuntoOrden.Text = dlgBuscadorOrdenes.Asunto
         End If
+        dlgBuscadorOrdenes.Dispose()
     End Sub
 
 End Class
