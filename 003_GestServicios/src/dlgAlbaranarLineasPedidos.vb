@@ -55,7 +55,7 @@ Public Class dlgAlbaranarLineasPedidos
                 If ExtraeCampo(Drl.Item("NombreArt"), "") <> "" Then
                     Dim Nombre As String = ExtraeCampo(Drl.Item("NombreArt"), "")
                     Dim REfe As String = ExtraeCampo(Drl.Item("Referencia"), "")
-                    Dim Precio As Double = CDbl(Format(ExtraeCampo(Drl.Item("CosteSinIva"), ""), "0.0000"))
+                    Dim Precio As Double = CDbl(Format(ExtraeCampo(Drl.Item("CosteSinIva"), 0), "0.0000"))
                     Dim Minimo As Double = ExtraeCampo(Drl.Item("StockMinimo"), 0)
                     Dim Stock As Double = ExtraeCampo(Drl.Item("Stock"), 0)
                     Dim Tip As String = "Referencia:" & vbCrLf & REfe & vbCrLf & vbCrLf & "Nombre:" & vbCrLf & Nombre & vbCrLf & vbCrLf & "PVP: " & Format(Precio, "#,##0.0000") & vbCrLf & "Stock Actual: " & Format(Stock, "#,##0.00") & "   Stock Mínimo: " & Format(Minimo, "#,##0.00")
