@@ -31,6 +31,7 @@ Public Class dlgAlbaranesOperarios
         ' the column order set in Redibuja.
         Obj.Facturado = IIf(Tabla.SelectedItems(0).SubItems(3).Text = "", False, True)
         Obj.ShowDialog()
+        Obj.Dispose()
     End Sub
     Private Sub PintarValidados()
         Dim Datos As DataSet
