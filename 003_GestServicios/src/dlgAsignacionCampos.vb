@@ -31,7 +31,12 @@ Public Class dlgAsignacionCampos
             _contraseña = ""
         End If
 
-        _conexionMySQL = "server=" & _servidor & ";user id=" & _usuario & ";password=" & _contraseña & ";database=" & _base & ""
+        Dim _csb As New MySql.Data.MySqlClient.MySqlConnectionStringBuilder
+        _csb.Server = _servidor
+        _csb.UserID = _usuario
+        _csb.Password = _contraseña
+        _csb.Database = _base
+        _conexionMySQL = _csb.ConnectionString
 
         Dim _error As Boolean = False
         Dim _mensajeError As String = ""
