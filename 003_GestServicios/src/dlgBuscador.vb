@@ -164,7 +164,7 @@ Public Class dlgBuscador
                 ListaData(rs, Tabla, 0, False)
 
             Case 5
-                ConsultaSQL("SELECT NGrupo,  Nombre  FROM Grupos WHERE Nombre LIKE '%" & Replace(Trim(txtNombre.Text), "'", "''") & "%' AND NSubfamilia LIKE '%" & Replace(Trim(txtCodigo.Text), "'", "''") & "%' AND NFamilia='" & Replace(NFamilia, "'", "''") & "' AND NSubfamilia='" & Replace(NSubfamilia, "'", "''") & "' ORDER BY NGrupo", rs)
+                ConsultaSQL("SELECT NGrupo,  Nombre  FROM Grupos WHERE Nombre LIKE '%" & Replace(Trim(txtNombre.Text), "'", "''") & "%' AND NGrupo LIKE '%" & Replace(Trim(txtCodigo.Text), "'", "''") & "%' AND NFamilia='" & Replace(NFamilia, "'", "''") & "' AND NSubfamilia='" & Replace(NSubfamilia, "'", "''") & "' ORDER BY NGrupo", rs)
 
 
                 Tabla.Columns.Clear()
@@ -267,7 +267,7 @@ Public Class dlgBuscador
 
             Case 14
 
-                ConsultaSQL("SELECT Pedidos.NPedido, Fecha, Proveedores.Nombre as Proveedor FROM PedidosEntrada INNER JOIN Proveedores ON Pedidos.NProveedor = Proveedores.NProveedor WHERE Proveedores.Nombre LIKE '%" & Replace(Trim(txtNombre.Text), "'", "''") & "%' AND Pedidos.NPedido LIKE '%" & Replace(Trim(txtCodigo.Text), "'", "''") & "%'", rs)
+                ConsultaSQL("SELECT PedidosEntrada.NPedido, Fecha, Proveedores.Nombre as Proveedor FROM PedidosEntrada INNER JOIN Proveedores ON PedidosEntrada.NProveedor = Proveedores.NProveedor WHERE Proveedores.Nombre LIKE '%" & Replace(Trim(txtNombre.Text), "'", "''") & "%' AND PedidosEntrada.NPedido LIKE '%" & Replace(Trim(txtCodigo.Text), "'", "''") & "%'", rs)
 
                 Tabla.Columns.Clear()
                 Tabla.Columns.Add("Código", 90, HorizontalAlignment.Left)
