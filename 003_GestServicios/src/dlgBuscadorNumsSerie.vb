@@ -75,7 +75,7 @@ Public Class dlgBuscadorNumsSerie
         dialogo.Owner = Me
         dialogo.ShowDialog()
         If dialogo.NArticulo <> "" Then
-            Call ConsultaSQL("Select NArticulo,Nombre,Referencia From Articulos Where NArticulo like '%" & Replace(dialogo.NArticulo, "'", "''") & "%' order by NArticulo", rs)
+            Call ConsultaSQL("Select NArticulo,Nombre,Referencia From Articulos Where NArticulo='" & Replace(dialogo.NArticulo, "'", "''") & "' order by NArticulo", rs)
             ' The first match in NArticulo order is taken. No match clears the article and
             ' reference labels and the Tag.
             If rs.Tables(0).Rows.Count > 0 Then
@@ -221,7 +221,7 @@ Public Class dlgBuscadorNumsSerie
                         codigoS = ""
                     End If
                     filtroS = " AND CabTicket.Fecha_Hora BETWEEN '" & Format(dtDesdeS.Value, "dd/MM/yyyy") & _
-                               "' AND '" & Format(dtHastaS.Value, "dd/MM/yyyy") & "' "
+                               "' AND '" & Format(dtHastaS.Value, "dd/MM/yyyy") & " 23:59:59' "
             End Select
         End If
 
