@@ -85,6 +85,7 @@ Public Class dlgBuscadorOrdenes
         If e.KeyCode = Keys.Enter Then
             If Tabla.SelectedItems.Count > 0 Then
                 NOrden = Tabla.SelectedItems(0).Text
+                Asunto = Tabla.SelectedItems(0).SubItems(3).Text
                 Ok = True
                 Me.Close()
             End If
@@ -152,6 +153,7 @@ Public Class dlgBuscadorOrdenes
             Ordenacion = 1
         Else
             Tabla.ListViewItemSorter = New ListViewItemComparer(e.Column, 0)
+            Ordenacion = 0
         End If
 
         Columna = e.Column
