@@ -397,10 +397,11 @@ Partial Public Class dlgBuscarArticulo
                     NArticulo = Arbol.SelectedNode.Tag
                     ' Rows(0) assumes the article still exists. Columns are read by position: 0
                     ' Nombre, 1 Referencia, 2 CosteSinIVA, 3 Precio, 4 Marca.
-                    ConsultaSQL("SELECT Nombre,Referencia,CosteSinIVA,Precio,Marcas.Nombre AS Marca FROM Articulos LEFT OUTER JOIN Marcas ON Marcas.NMArca=Articulos.NMarca WHERE NArticulo='" & Replace(NArticulo, "'", "''") & "'", Dato)
-                    ' In multiple selection the article is appended, with no duplicate check, and
+                    ConsultaSQL("SELECT Articulos.Nombre,Referencia,CosteSinIVA,Precio,Marcas.Nombre AS Marca FROM Articulos LEFT OUTER JOIN Marcas ON Marcas.NMArca=Articulos.NMarca WHERE NArticulo='" & Replace(NArticulo, "'", "''") & "'", Dato)
+                    ' In multiple selection the article is appended, unless already listed, and
                     ' the dialog stays open. Otherwise Ok is set and the dialog closes.
                     If SeleccionMultiple Then
+                        If ComprobarRepetido(NArticulo) Then Exit Sub
                         listaSeleccion.Items.Add(NArticulo)
                         listaSeleccion.Items(listaSeleccion.Items.Count - 1).SubItems.Add(ExtraeCampo(Dato.Tables(0).Rows(0)(1), ""))
                         listaSeleccion.Items(listaSeleccion.Items.Count - 1).SubItems.Add(ExtraeCampo(Dato.Tables(0).Rows(0)(0), ""))
