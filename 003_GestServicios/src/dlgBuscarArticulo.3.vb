@@ -65,6 +65,7 @@ Partial Public Class dlgBuscarArticulo
         If e.KeyCode = Keys.Enter Then
             If Tabla.SelectedItems.Count > 0 Then
                 If SeleccionMultiple Then
+                    If ComprobarRepetido(Tabla.SelectedItems(0).Text) Then Exit Sub
                     listaSeleccion.Items.Add(Tabla.SelectedItems(0).Text)
                     listaSeleccion.Items(listaSeleccion.Items.Count - 1).SubItems.Add(Tabla.SelectedItems(0).SubItems(1).Text)
                     listaSeleccion.Items(listaSeleccion.Items.Count - 1).SubItems.Add(Tabla.SelectedItems(0).SubItems(2).Text)
@@ -99,12 +100,17 @@ Partial Public Class dlgBuscarArticulo
             Next
             Me.Close()
         Else
-            ' In single mode the dialog closes only when an article has already been chosen.
+            ' In single mode the dialog closes when an article has already been chosen or a row is selected.
             If NArticulo <> "" Then
+                If Tabla.SelectedItems.Count > 0 Then NSeleccion = Tabla.Items.IndexOf(Tabla.SelectedItems(0))
                 Me.Close()
             Else
                 If Tabla.SelectedItems.Count > 0 Then
-                    Tabla.Items.IndexOf(Tabla.SelectedItems(0))
+                    NArticulo = Tabla.SelectedItems(0).Text
+                    NSeleccion = Tabla.Items.IndexOf(Tabla.SelectedItems(0))
+                    Me.Close()
+                Else
+                    Ok = False
                 End If
             End If
         End If
@@ -127,13 +133,13 @@ Partial Public Class dlgBuscarArticulo
         ' Index 0 is never stored as a brand.
         If cbMarcas.SelectedIndex > 0 Then ultimaBusqueda.Marca = cbMarcas.Text
         ' Tag holds the code picked in the tree and Text holds what the user typed. Both are
-        ' trimmed and have single quotes doubled before they are stored.
-        If txtFamilia.Tag <> "" Then ultimaBusqueda.Familia = Replace(Trim(txtFamilia.Tag), "'", "''")
-        If txtFamilia.Text <> "" Then ultimaBusqueda.FamiliaTxt = Replace(Trim(txtFamilia.Text), "'", "''")
-        If txtSubfamilia.Tag <> "" Then ultimaBusqueda.SubFamilia = Replace(Trim(txtSubfamilia.Tag), "'", "''")
-        If txtSubfamilia.Text <> "" Then ultimaBusqueda.SubFamiliaTxt = Replace(Trim(txtSubfamilia.Text), "'", "''")
-        If txtGrupo.Tag <> "" Then ultimaBusqueda.Grupo = Replace(Trim(txtGrupo.Tag), "'", "''")
-        If txtGrupo.Text <> "" Then ultimaBusqueda.GrupoTxt = Replace(Trim(txtGrupo.Text), "'", "''")
+        ' trimmed and stored as shown; the queries double single quotes themselves.
+        If txtFamilia.Tag <> "" Then ultimaBusqueda.Familia = Trim(txtFamilia.Tag)
+        If txtFamilia.Text <> "" Then ultimaBusqueda.FamiliaTxt = Trim(txtFamilia.Text)
+        If txtSubfamilia.Tag <> "" Then ultimaBusqueda.SubFamilia = Trim(txtSubfamilia.Tag)
+        If txtSubfamilia.Text <> "" Then ultimaBusqueda.SubFamiliaTxt = Trim(txtSubfamilia.Text)
+        If txtGrupo.Tag <> "" Then ultimaBusqueda.Grupo = Trim(txtGrupo.Tag)
+        If txtGrupo.Text <> "" Then ultimaBusqueda.GrupoTxt = Trim(txtGrupo.Text)
     End Sub
 
     Private Sub btnCancelar_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCancelar.Click
