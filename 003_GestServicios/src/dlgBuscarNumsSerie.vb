@@ -245,12 +245,13 @@ Public Class dlgBuscarNumsSerie
         txtArticulo.Text = ultimaBusqueda.Nombre
         txtDescripcion.Text = ultimaBusqueda.Descripcion
         txtReferencia.Text = ultimaBusqueda.Referencia
-        ultimaBusqueda.PrimerosResult = chPrimerosResultados.Checked
+        chPrimerosResultados.Checked = ultimaBusqueda.PrimerosResult
 
         If ultimaBusqueda.Marca <> "" Then
             cbMarcas.Text = ultimaBusqueda.Marca
         End If
 
+        cargandoDatosArbol = True
         If ultimaBusqueda.Familia <> "" Then
             familia = ultimaBusqueda.Familia
             txtFamilia.Tag = familia
@@ -273,6 +274,7 @@ Public Class dlgBuscarNumsSerie
         If ultimaBusqueda.GrupoTxt <> "" Then
             txtGrupo.Text = ultimaBusqueda.GrupoTxt
         End If
+        cargandoDatosArbol = False
 
         ' Child nodes are loaded only on demand, so each level is loaded before its children are
         ' searched. Setting SelectedNode raises AfterSelect, which fills the group field and its
@@ -678,8 +680,9 @@ Public Class dlgBuscarNumsSerie
             ' Nodes with icon 17 hold the article code in Tag.
             If Arbol.SelectedNode.ImageIndex = 17 Then
                 NArticulo = Arbol.SelectedNode.Tag
-                ConsultaSQL("SELECT Nombre,Referencia,CosteSinIVA,Precio,Marcas.Nombre AS Marca FROM Articulos LEFT OUTER JOIN Marcas ON Marcas.NMArca=Articulos.NMarca WHERE NArticulo='" & Replace(NArticulo, "'", "''") & "'", dsConsulta)
+                ConsultaSQL("SELECT Articulos.Nombre,Referencia,CosteSinIVA,Precio,Marcas.Nombre AS Marca FROM Articulos LEFT OUTER JOIN Marcas ON Marcas.NMArca=Articulos.NMarca WHERE NArticulo='" & Replace(NArticulo, "'", "''") & "'", dsConsulta)
                 If SeleccionMultiple Then
+                    If ComprobarRepetido(NArticulo) Then Exit Sub
                     listaSeleccion.Items.Add(NArticulo)
                     listaSeleccion.Items(listaSeleccion.Items.Count - 1).SubItems.Add(ExtraeCampo(dsConsulta.Tables(0).Rows(0)(1), ""))
                     listaSeleccion.Items(listaSeleccion.Items.Count - 1).SubItems.Add(ExtraeCampo(dsConsulta.Tables(0).Rows(0)(0), ""))
@@ -750,6 +753,9 @@ Public Class dlgBuscarNumsSerie
         If e.KeyCode = Keys.Enter Then
             If Tabla.SelectedItems.Count > 0 Then
                 If SeleccionMultiple Then
+                    If ComprobarRepetido(Tabla.SelectedItems(0).Text) Then
+                        Exit Sub
+                    End If
                     listaSeleccion.Items.Add(Tabla.SelectedItems(0).Text)
                     listaSeleccion.Items(listaSeleccion.Items.Count - 1).SubItems.Add(Tabla.SelectedItems(0).SubItems(1).Text)
                     listaSeleccion.Items(listaSeleccion.Items.Count - 1).SubItems.Add(Tabla.SelectedItems(0).SubItems(2).Text)
@@ -787,10 +793,14 @@ Public Class dlgBuscarNumsSerie
         Else
             ' In single selection the dialog closes only once a row has been picked.
             If NArticulo <> "" Then
+                If Tabla.SelectedItems.Count > 0 Then
+                    NSeleccion = Tabla.Items.IndexOf(Tabla.SelectedItems(0))
+                End If
                 Close()
             Else
+                Ok = False
                 If Tabla.SelectedItems.Count > 0 Then
-                    Tabla.Items.IndexOf(Tabla.SelectedItems(0))
+                    NSeleccion = Tabla.Items.IndexOf(Tabla.SelectedItems(0))
                 End If
             End If
         End If
@@ -813,26 +823,26 @@ Public Class dlgBuscarNumsSerie
             ultimaBusqueda.Marca = cbMarcas.Text
         End If
         If txtFamilia.Tag <> "" Then
-            ' The codes and names are stored with single quotes already doubled.
-            ultimaBusqueda.Familia = Replace(Trim(txtFamilia.Tag), "'", "''")
+            ' The codes and names are stored as shown, with single quotes left as they are.
+            ultimaBusqueda.Familia = Trim(txtFamilia.Tag)
         End If
 
         If txtFamilia.Text <> "" Then
-            ultimaBusqueda.FamiliaTxt = Replace(Trim(txtFamilia.Text), "'", "''")
+            ultimaBusqueda.FamiliaTxt = Trim(txtFamilia.Text)
         End If
 
         If txtSubfamilia.Tag <> "" Then
-            ultimaBusqueda.SubFamilia = Replace(Trim(txtSubfamilia.Tag), "'", "''")
+            ultimaBusqueda.SubFamilia = Trim(txtSubfamilia.Tag)
         End If
         If txtSubfamilia.Text <> "" Then
-            ultimaBusqueda.SubFamiliaTxt = Replace(Trim(txtSubfamilia.Text), "'", "''")
+            ultimaBusqueda.SubFamiliaTxt = Trim(txtSubfamilia.Text)
         End If
 
         If txtGrupo.Tag <> "" Then
-            ultimaBusqueda.Grupo = Replace(Trim(txtGrupo.Tag), "'", "''")
+            ultimaBusqueda.Grupo = Trim(txtGrupo.Tag)
         End If
         If txtGrupo.Text <> "" Then
-            ultimaBusqueda.GrupoTxt = Replace(Trim(txtGrupo.Text), "'", "''")
+            ultimaBusqueda.GrupoTxt = Trim(txtGrupo.Text)
         End If
     End Sub
 
