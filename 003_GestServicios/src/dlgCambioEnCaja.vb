@@ -14,7 +14,7 @@ Public Class dlgCambioEnCaja
 
     End Sub
 
-    Private Sub dlgCambioEnCaja_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
+    Private Sub dlgCambioEnCaja_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
 
         If e.KeyCode = Keys.Enter Then
             ' Going through the button gives Enter the same validation as a click.
