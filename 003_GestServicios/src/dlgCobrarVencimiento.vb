@@ -121,7 +121,11 @@ Public Class dlgCobrarVencimiento
         End If
         If FechaCobro <> "" And cmbTipo.Text <> "Contado" Then
             ' Takes the first two characters of "Codigo - Nombre", e.g. "01 - Nombre" gives "01".
-            NEntidad = Mid(cbEntidad.Text, 1, 2)
+            If cbEntidad.Text = "<NINGUNO>" Then
+                NEntidad = ""
+            Else
+                NEntidad = Mid(cbEntidad.Text, 1, 2)
+            End If
         End If
         ok = True
         Me.Close()
@@ -209,6 +213,7 @@ Public Class dlgCobrarVencimiento
         CargarEntidades()
         If Dialogo.Ok Then cbEntidad.Text = Dialogo.NEntidad & " - " & _
                                             Dialogo.Nombre
+        Dialogo.Dispose()
     End Sub
     '----------------------------------------------------
     Private Sub txtBancoEmisor_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtBancoEmisor.TextChanged
