@@ -17,7 +17,6 @@ Public Class dlgConceptoFactura
     Public DtoNeto As String
 
     Private Sub btnAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAceptar.Click
-        Ok = True
         Referencia = txtReferencia.Text
         Concepto = txtConcepto.Text
         Cantidad = txtCantidad.Text
@@ -74,6 +73,7 @@ Public Class dlgConceptoFactura
                 Else
                     Tipo = 0
                 End If
+                Ok = True
                 Me.Close()
             End If
         End If
@@ -168,6 +168,7 @@ Public Class dlgConceptoFactura
                 Me.txtCantidad.Focus()
             End If
         End If
+        frmTemp.Dispose()
     End Sub
 
     Private Sub txtNeto_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtNeto.TextChanged
