@@ -345,14 +345,18 @@ Public Class dlgConfigContabilidad2
 
         If Not ComprobarDigitos() Then
             ' Reselects the series whose account is still on screen.
+            bloqueo = True
             cbSerie.Text = Serie
+            bloqueo = False
         Else
 
             ' Index 0 is the placeholder and -1 is no selection; both are rejected.
             If cbSubcuentaVentas.SelectedIndex <= 0 Then
                 MsgBox("Debe seleccionar una cuenta valida para poder continuar.", MsgBoxStyle.Exclamation)
                 cbSubcuentaVentas.Focus()
+                bloqueo = True
                 cbSerie.Text = Serie
+                bloqueo = False
                 DescargarDatos = False
                 Exit Function
             Else
@@ -447,7 +451,7 @@ Public Class dlgConfigContabilidad2
         CargarComboSubcuentas()
 
         If dlgSubcuentas.Ok Then
-            cbSubcuentaVentas.SelectedText = dlgSubcuentas.subcuenta
+            cbSubcuentaVentas.Text = dlgSubcuentas.Nombre
         End If
 
         Dim dtss As DataSet
