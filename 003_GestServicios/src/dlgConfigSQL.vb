@@ -90,7 +90,16 @@ Public Class dlgConfigSQL
         Dim CadConex As String
         ' Pooling=false makes Open create a new physical connection, so the test cannot pass on a
         ' pooled one; Connect Timeout=30 can keep the form waiting up to 30 seconds.
-        CadConex = "workstation id=" + txtServidor.Text + ";packet size=4096;" + "data source=" + txtServidor.Text + ";user id=" + txtUsuario.Text + ";" + "pwd=" + txtContraseña.Text + ";" + "Connect Timeout=30; Pooling= false;" + "initial catalog=" + txtBaseDatos.Text + ";"
+        Dim cb As New SqlConnectionStringBuilder()
+        cb.WorkstationID = txtServidor.Text
+        cb.PacketSize = 4096
+        cb.DataSource = txtServidor.Text
+        cb.UserID = txtUsuario.Text
+        cb.Password = txtContraseña.Text
+        cb.ConnectTimeout = 30
+        cb.Pooling = False
+        cb.InitialCatalog = txtBaseDatos.Text
+        CadConex = cb.ConnectionString
         ' These globals change before the test, so they hold the new name even if the connection
         ' fails.
         BaseDatosApli = txtBaseDatos.Text
@@ -151,11 +160,16 @@ Public Class dlgConfigSQL
         Dim CadConex As String
         ' Connecting to Master means the check does not depend on the typed database existing on
         ' the server.
-        CadConex = "workstation id=" + txtServidor.Text + ";packet size=4096;" + _
-                                 "data source=" + txtServidor.Text + ";user id=" + txtUsuario.Text + ";" + _
-                                     "pwd=" + txtContraseña.Text + ";" + _
-                                     "Connect Timeout=30; Pooling= false;" + _
-                                     "initial catalog=Master;"
+        Dim cb As New SqlConnectionStringBuilder()
+        cb.WorkstationID = txtServidor.Text
+        cb.PacketSize = 4096
+        cb.DataSource = txtServidor.Text
+        cb.UserID = txtUsuario.Text
+        cb.Password = txtContraseña.Text
+        cb.ConnectTimeout = 30
+        cb.Pooling = False
+        cb.InitialCatalog = "Master"
+        CadConex = cb.ConnectionString
         BaseDatosApli = txtBaseDatos.Text
         Dim ocurrioError As Boolean = False
         Dim msgError As String = ""
