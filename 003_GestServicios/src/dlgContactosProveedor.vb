@@ -119,6 +119,7 @@ Public Class dlgContactosProveedor
                     TextoSQL(txtTelefono.Text) & "','" & TextoSQL(txtEmail.Text) & "','" & TextoSQL(txtObservaciones.Text) & "')")
                 Else
                     lbCodigo.Text = AsignarCodigoContacto()
+                    Exit Sub
                 End If
             Else
                 'Comprobamos si existe el contacto a modificar.
