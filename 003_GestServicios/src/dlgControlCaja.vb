@@ -126,7 +126,7 @@ Public Class dlgControlCaja
         Next
         rsCierres.Clear()
 
-        ModuloComun.ConsultaSQL("SELECT SUM(Saldo) FROM movimientos WHERE Fila>'" & nCierre & "' " & CierreIndicado & " AND operacion='5' AND CodTerminal='" & CadenaSQL(Terminal) & "' AND ISNULL(CodCajon,'01')='" & CadenaSQL(cmbCajones.Text) & "' AND isnull(Caja,'T')='" & CadenaSQL(cmbSerie.Text) & "' AND Pago='1'", rsCierres)
+        ModuloComun.ConsultaSQL("SELECT SUM(Saldo) FROM movimientos WHERE Fila>'" & nCierre & "' " & CierreIndicado & " AND operacion='5' AND CodTerminal='" & CadenaSQL(Terminal) & "' AND ISNULL(CodCajon,'01')='" & CadenaSQL(cmbCajones.Text) & "' AND isnull(Caja,'T')='" & CadenaSQL(cmbSerie.Text) & "' AND ISNULL(Pago,'1')='1'", rsCierres)
         Dim DevEfectivo As Double = 0
         For Each r As DataRow In rsCierres.Tables(0).Rows
             DevEfectivo = Math.Round(ExtraeCampo(r.Item(0), 0), 2)
@@ -167,13 +167,13 @@ Public Class dlgControlCaja
         Dim FilaCierre As Integer
         ' FilaCierre is the row of the close whose Ticket equals lblNumCierre. It is 0 when there
         ' is no such close.
-        ModuloComun.ConsultaSQL("Select  FIla from Movimientos Where Caja='" & CadenaSQL(cmbSerie.Text) & "' and CodCajon='" & CadenaSQL(CodCajon) & "' and CodTerminal='" & CadenaSQL(Terminal) & "' and Operacion=3 and Ticket='" & CadenaSQL(lblNumCierre.Text) & "'", rsConsulta)
+        ModuloComun.ConsultaSQL("Select  FIla from Movimientos Where Caja='" & CadenaSQL(cmbSerie.Text) & "' and CodCajon='" & CadenaSQL(cmbCajones.Text) & "' and CodTerminal='" & CadenaSQL(Terminal) & "' and Operacion=3 and Ticket='" & CadenaSQL(lblNumCierre.Text) & "'", rsConsulta)
         If rsConsulta.Tables(0).Rows.Count > 0 Then
             FilaCierre = ModuloComun.ExtraeCampo(rsConsulta.Tables(0).Rows(0).Item(0), "")
         Else : FilaCierre = 0
         End If
         'Busqueda del ultimo cierre para dsar por buena la busqueda de Tickets
-        ModuloComun.ConsultaSQL("SELECT top 1  Fila FROM Movimientos WHERE Operacion='3'  and CodTerminal='" & CadenaSQL(Terminal) & "' AND isnull(Caja,'T')='" & CadenaSQL(cmbSerie.Text) & "' AND ISNULL(CodCajon,'01')='" & CadenaSQL(CodCajon) & "' AND Fila < " & FilaCierre & " ORDER BY Fila DESC", rsConsulta)
+        ModuloComun.ConsultaSQL("SELECT top 1  Fila FROM Movimientos WHERE Operacion='3'  and CodTerminal='" & CadenaSQL(Terminal) & "' AND isnull(Caja,'T')='" & CadenaSQL(cmbSerie.Text) & "' AND ISNULL(CodCajon,'01')='" & CadenaSQL(cmbCajones.Text) & "' AND Fila < " & FilaCierre & " ORDER BY Fila DESC", rsConsulta)
         Dim Primero As String = 0
         Dim Fila As DataRow
         For Each Fila In rsConsulta.Tables(0).Rows
@@ -186,7 +186,7 @@ Public Class dlgControlCaja
         Cadena = ""
         ' Collects the distinct tickets between the previous close and this one. Characters 2-3 of
         ' each ticket must equal the first two characters of the close number.
-        ModuloComun.ConsultaSQL("SELECT DISTINCT Ticket  FROM Movimientos WHERE  Caja='" & CadenaSQL(cmbSerie.Text) & "' and CodCajon='" & CadenaSQL(CodCajon) & "' and CodTerminal='" & CadenaSQL(Terminal) & "' and  Substring(Ticket,2,2)='" & CadenaSQL(Mid(lblNumCierre.Text, 1, 2)) & "' and (Fila < " & FilaCierre & ")    " & FilaInicio & " AND (Ticket <> '')", rsConsulta)
+        ModuloComun.ConsultaSQL("SELECT DISTINCT Ticket  FROM Movimientos WHERE  Caja='" & CadenaSQL(cmbSerie.Text) & "' and CodCajon='" & CadenaSQL(cmbCajones.Text) & "' and CodTerminal='" & CadenaSQL(Terminal) & "' and  Substring(Ticket,2,2)='" & CadenaSQL(Mid(lblNumCierre.Text, 1, 2)) & "' and (Fila < " & FilaCierre & ")    " & FilaInicio & " AND (Ticket <> '')", rsConsulta)
         Dim i As Integer = 0
         For Each Fila In rsConsulta.Tables(0).Rows
             If i = 0 Then NReg = ModuloComun.ExtraeCampo(Fila.Item("Ticket"), "")
@@ -199,6 +199,8 @@ Public Class dlgControlCaja
 
         If Cadena.Length > 0 Then
             Cadena = Mid(Cadena, 1, Cadena.Length - 1)
+        Else
+            Cadena = "NULL"
         End If
 
         'Calcula las bases imponibles y las cuotas de IVA de los tickets del cierre
@@ -455,7 +457,7 @@ Public Class dlgControlCaja
         If IsNothing(ImpresorasDef.Tickets) Then
             Impresoras.PrinterSettings = New System.Drawing.Printing.PrinterSettings
             MsgBox("NO HAY UNA IMPRESORA DE TICKETS PREDETERMINADA, SELECCIONELA PARA IMPRIMIR EL TICKET", MsgBoxStyle.Information)
-            If Impresoras.ShowDialog(Me) Then
+            If Impresoras.ShowDialog(Me) = System.Windows.Forms.DialogResult.OK Then
                 ' The chosen printer is stored under HKCU and in ImpresorasDef.Tickets, so later
                 ' tickets go straight to it.
                 Dim rk As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("SOFTWARE\\Quavoria Technology\\GestServicios\\Impresoras", True)
