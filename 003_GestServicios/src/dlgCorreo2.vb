@@ -66,7 +66,7 @@ Public Class dlgCorreo2
             Try
                 ' MailMessage takes a comma-separated recipient list, so with EnvioCopia the
                 ' sender also gets a copy.
-                Dim mensaje As New MailMessage(DireccionEmp, Direccion & IIf(EnvioCopia, ", " & DireccionEmp, ""))
+                Using mensaje As New MailMessage(DireccionEmp, Direccion & IIf(EnvioCopia, ", " & DireccionEmp, ""))
                 mensaje.Subject = txtAsunto.Text
                 mensaje.Attachments.Add(New Attachment(Application.StartupPath & "\" & "ficha" & ".pdf"))
                 mensaje.Body = txtCuerpo.Text
@@ -75,6 +75,7 @@ Public Class dlgCorreo2
                 ' 120000 ms, two minutes. Send blocks the form until it finishes or times out.
                 clienteSmtp.Timeout = 120000
                 clienteSmtp.Send(mensaje)
+                End Using
                 Application.DoEvents()
             Catch exc As Exception
                 MsgBox("Error1: " & exc.Message & vbNewLine & If(exc.InnerException Is Nothing, "", exc.InnerException.Message))
@@ -133,7 +134,7 @@ Public Class dlgCorreo2
 
         If Direccion <> "" And DireccionEmp <> "" And ServCorreo <> "" Then
             Try
-                Dim mensaje As New MailMessage(DireccionEmp, Direccion & IIf(EnvioCopia, ", " & DireccionEmp, ""))
+                Using mensaje As New MailMessage(DireccionEmp, Direccion & IIf(EnvioCopia, ", " & DireccionEmp, ""))
                 mensaje.Subject = txtAsunto.Text
                 mensaje.Attachments.Add(New Attachment(Application.StartupPath & "\" & "Pedido" & ".pdf"))
                 mensaje.Body = txtCuerpo.Text
@@ -141,6 +142,7 @@ Public Class dlgCorreo2
                 clienteSmtp.Credentials = New System.Net.NetworkCredential(UsuCorreo, ClaveCorreo)
                 clienteSmtp.Timeout = 120000
                 clienteSmtp.Send(mensaje)
+                End Using
                 Application.DoEvents()
             Catch exc As Exception
                 MsgBox("Error1: " & exc.Message & vbNewLine & If(exc.InnerException Is Nothing, "", exc.InnerException.Message))
