@@ -37,9 +37,11 @@ Public Class dlgCredito
                 GeneraTabla()
             Else
                 lblNombre.Text = ""
+                GeneraTabla()
             End If
         Else
             lblNombre.Text = ""
+            GeneraTabla()
         End If
     End Sub
     Private Sub txtNCliente_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtNCliente.LostFocus
@@ -155,7 +157,7 @@ Public Class dlgCredito
         ' and a third click returns to ascending.
         Select Case e.Column
             Case 0
-                If Orden = "CabTicket.Nticket" Then
+                If String.Compare(Orden, "CabTicket.Nticket", True) = 0 Then
                     Orden = "CabTicket.Nticket DESC"
                 Else
                     Orden = "CabTicket.Nticket"
@@ -480,7 +482,7 @@ Public Class dlgCredito
         If IsNothing(ImpresorasDef.Tickets) Then
             Impresoras.PrinterSettings = New Printing.PrinterSettings
             MsgBox("NO HAY UNA IMPRESORA DE TICKETS PREDETERMINADA, SELECCIONELA PARA IMPRIMIR EL TICKET", MsgBoxStyle.Information)
-            If Impresoras.ShowDialog(Me) Then
+            If Impresoras.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
                 ' The chosen printer is saved under the current user and in ImpresorasDef.Tickets,
                 ' so the prompt appears only while none is set.
                 Reg = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("SOFTWARE\\Quavoria Technology\\GestServicios\\Impresoras", True)
@@ -552,7 +554,7 @@ Public Class dlgCredito
         If IsNothing(ImpresorasDef.Tickets) Then
             Impresoras.PrinterSettings = New Printing.PrinterSettings
             MsgBox("NO HAY UNA IMPRESORA DE TICKETS PREDETERMINADA, SELECCIONELA PARA IMPRIMIR EL TICKET", MsgBoxStyle.Information)
-            If Impresoras.ShowDialog(Me) Then
+            If Impresoras.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
                 Reg = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("SOFTWARE\\Quavoria Technology\\GestServicios\\Impresoras", True)
                 If Reg Is Nothing Then
                     Reg = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("SOFTWARE\\Quavoria Technology\\GestServicios\\Impresoras")
