@@ -150,6 +150,8 @@ Public Class dlgDescuentoManoObra
 
             Me.opPVP.Visible = False
             Me.opCoste.Visible = False
+
+            Me.lbPVPNuevo.Text = Me.txtNeto.Text
         End If
     End Sub
 
@@ -245,7 +247,7 @@ Public Class dlgDescuentoManoObra
         End If
 
         ' Any value other than "PVP", including an empty one, selects the net-cost base. This runs
-        ' after the mode is restored, and both radio handlers call CalcularAumento.
+        ' after the mode is restored, and both radio handlers call CalcularAumento only in increase mode.
         If Me.PVP = "PVP" Then
             Me.opPVP.Checked = True
         Else
@@ -254,10 +256,10 @@ Public Class dlgDescuentoManoObra
     End Sub
 
     Private Sub opPVP_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opPVP.CheckedChanged
-        CalcularAumento()
+        If Me.opAumento.Checked Then CalcularAumento()
     End Sub
 
     Private Sub opCoste_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opCoste.CheckedChanged
-        CalcularAumento()
+        If Me.opAumento.Checked Then CalcularAumento()
     End Sub
 End Class
