@@ -62,9 +62,7 @@ Public Class dlgEmpresas
 
         ' LA LINEA DE CONEXION QUE SE USA PARA TODAS LLAMADAS A BBDD,
         '  ADEMAS ES EXACTAMENTE LA MISMA QUE SE USA EN EL INSTALADOR PARA EL DTS
-        cnCadena = "workstation id=" & servidor & ";packet size=4096;data source=" & _
-             servidor & ";user id=" & Usuario & ";pwd=" & contraseña & _
-             ";Connect Timeout=30;Pooling= false;initial catalog=" & baseDatos & ";"
+        cnCadena = CadenaConexionSQL(servidor, Usuario, contraseña, baseDatos)
 
         Dim fallo As Boolean = False
         Dim error_ As String = ""
@@ -438,6 +436,8 @@ Public Class dlgEmpresas
 
         Catch e As Exception
             MessageBox.Show(e.ToString())
+            EjecutaSQLPrincipal("DELETE Empresas WHERE NEmpresa='" & Replace(NEmpresa, "'", "''") & "'")
+            Exit Sub
         Finally
             If sqlConex.State = ConnectionState.Open Then
                 sqlConex.Close()
@@ -482,6 +482,7 @@ Public Class dlgEmpresas
                             Comando.ExecuteNonQuery()
                             Conexion.Close()
                         Catch ex As Exception
+                            Conexion.Close()
                             MsgBox("Se ha producido un error al ejecutar el siguiente comando:" & vbNewLine & celda & _
                             vbNewLine & "Error: " & Err.Description, MsgBoxStyle.Critical)
                         End Try
@@ -746,6 +747,23 @@ Public Class dlgEmpresas
 
     End Sub
 
+    ''' <summary>
+    ''' The connection string built with SqlConnectionStringBuilder, which quotes a value holding ";"
+    ''' (e.g. a password).
+    ''' </summary>
+    Private Function CadenaConexionSQL(ByVal servidor As String, ByVal usuario As String, ByVal contraseña As String, ByVal baseDatos As String) As String
+        Dim cb As New SqlConnectionStringBuilder()
+        cb.WorkstationID = servidor
+        cb.PacketSize = 4096
+        cb.DataSource = servidor
+        cb.UserID = usuario
+        cb.Password = contraseña
+        cb.ConnectTimeout = 30
+        cb.Pooling = False
+        cb.InitialCatalog = baseDatos
+        Return cb.ConnectionString
+    End Function
+
     Private Function ConexionSQL() As Boolean
 
         Dim servidor As String
@@ -788,9 +806,7 @@ Public Class dlgEmpresas
 
         ' LA LINEA DE CONEXION QUE SE USA PARA TODAS LLAMADAS A BBDD,
         '  ADEMAS ES EXACTAMENTE LA MISMA QUE SE USA EN EL INSTALADOR PARA EL DTS
-        cnCadena = "workstation id=" & servidor & ";packet size=4096;data source=" & _
-             servidor & ";user id=" & Usuario & ";pwd=" & contraseña & _
-             ";Connect Timeout=30;Pooling= false;initial catalog=" & baseDatos & ";"
+        cnCadena = CadenaConexionSQL(servidor, Usuario, contraseña, baseDatos)
 
         Dim fallo As Boolean = False
         Dim error_ As String = ""
@@ -829,7 +845,7 @@ Public Class dlgEmpresas
         Dim mc As New Microsoft.SqlServer.Management.Smo.Wmi.ManagedComputer
         ' objetos de los servicios sql
 
-        Dim svcInstance As Microsoft.SqlServer.Management.Smo.Wmi.Service = mc.Services("MSSQLSERVER")
+        Dim svcInstance As Microsoft.SqlServer.Management.Smo.Wmi.Service = mc.Services(NombreServicioSQL())
 
         svcInstance.Stop()
         ' ServiceState is formatted to its enum name, so the comparison depends on the names
@@ -858,6 +874,20 @@ Public Class dlgEmpresas
         pServicio.Visible = False
         Application.DoEvents()
     End Sub
+
+    ''' <summary>
+    ''' Service name of the configured server: MSSQLSERVER for the default instance, otherwise
+    ''' MSSQL$ followed by the instance name.
+    ''' </summary>
+    Private Function NombreServicioSQL() As String
+        Dim servidor As String = "(local)\QUAVORIA"
+        If dsConex.ConexionSQL.Rows.Count > 0 Then
+            servidor = ExtraeCampo(dsConex.ConexionSQL.Rows(0).Item("Servidor"), "(local)\QUAVORIA")
+        End If
+        Dim pos As Integer = servidor.IndexOf("\")
+        If pos < 0 OrElse pos = servidor.Length - 1 Then Return "MSSQLSERVER"
+        Return "MSSQL$" & servidor.Substring(pos + 1).ToUpper()
+    End Function
 
     Private Sub ToolStrip1_ItemClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles ToolStrip1.ItemClicked
 
