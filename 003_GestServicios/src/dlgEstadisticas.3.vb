@@ -82,8 +82,8 @@ Partial Public Class dlgEstadisticas
             sDesde = " AND Facturas.Fecha BETWEEN '" & _
             Format(dtDesde2.Value, "dd/MM/yyyy") & "' AND '" & _
             Format(dtHasta2.Value, "dd/MM/yyyy") & "' "
-            vFiltros = vFiltros & " Entre el " & Format(dtDesde.Value, "dd/MM/yyyy") & " y el " & _
-                    Format(dtHasta.Value, "dd/MM/yyyy")
+            vFiltros = vFiltros & " Entre el " & Format(dtDesde2.Value, "dd/MM/yyyy") & " y el " & _
+                    Format(dtHasta2.Value, "dd/MM/yyyy")
         Else
             sDesde = ""
         End If
@@ -444,9 +444,8 @@ Partial Public Class dlgEstadisticas
                 dlgBuscarArticulo.Owner = Me
                 dlgBuscarArticulo.ShowDialog()
                 If dlgBuscarArticulo.NArticulo <> "" Then
-                    ' The chosen code is matched with LIKE '%...%', so a code that is contained in
-                    ' a lower-ordered code resolves to that other article.
-                    ConsultaSQL("Select NArticulo,Nombre From Articulos Where NArticulo like '%" & Replace(dlgBuscarArticulo.NArticulo, "'", "''") & "%' order by NArticulo", dsd)
+                    ' The chosen code is matched exactly, so only that article is returned.
+                    ConsultaSQL("Select NArticulo,Nombre From Articulos Where NArticulo = '" & Replace(dlgBuscarArticulo.NArticulo, "'", "''") & "' order by NArticulo", dsd)
                     If dsd.Tables(0).Rows.Count > 0 Then
                         txtArticulo.Text = ExtraeCampo(dsd.Tables(0).Rows(0)!NArticulo, "")
                         lblNombre.Text = ExtraeCampo(dsd.Tables(0).Rows(0)!Nombre, "")
