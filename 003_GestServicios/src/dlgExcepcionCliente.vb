@@ -37,6 +37,10 @@ Public Class dlgExcepcionCliente
             txtConcepto.Focus()
             Exit Sub
         End If
+        If Not IsNumeric(txtCantidad.Text) OrElse (txtPVP.Text <> "" AndAlso Not IsNumeric(txtPVP.Text)) OrElse (txtNeto.Text <> "" AndAlso Not IsNumeric(txtNeto.Text)) Then
+            MsgBox("Debe introducir un valor numérico", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
         Ok = True
         Cantidad = IIf(txtCantidad.Text = "", 0, txtCantidad.Text)
         Concepto = txtConcepto.Text
