@@ -56,6 +56,7 @@ Public Class dlgFamilias
         fraSubfamilias.Owner = Me
         fraSubfamilias.NFamilia = Me.Tabla.SelectedItems(0).Text
         fraSubfamilias.ShowDialog()
+        fraSubfamilias.Dispose()
     End Sub
 
     ''' <summary>
@@ -76,6 +77,7 @@ Public Class dlgFamilias
                 End If
             Next
         End If
+        fraBuscador.Dispose()
     End Sub
 
     ''' <summary>
