@@ -370,13 +370,12 @@ Public Class dlgFamiliasActPrecios
                         ' A margin of exactly 100 is excluded because 1 - 100/100 is zero.
                         If margen <> 100 Then
                             nuevoPvp = Costeic / (1 - (margen / 100))
-
+                            Antes = nuevoPvp - Costeic
+                            ' Numbers become text in the current culture, and any decimal comma is
+                            ' swapped for a point before they go into the SQL, so 12,5 becomes 12.5.
+                            ' Each article is updated by its own statement.
+                            EjecutaSQL("Update Articulos set Precio='" & Replace(nuevoPvp, ",", ".") & "' , Beneficio1='" & Replace(margen, ",", ".") & "', Beneficio='" & Replace(Antes, ",", ".") & "' Where NArticulo='" & TextoSQL(ExtraeCampo(Dr("Narticulo"), "")) & "'")
                         End If
-                        Antes = nuevoPvp - Costeic
-                        ' Numbers become text in the current culture, and any decimal comma is
-                        ' swapped for a point before they go into the SQL, so 12,5 becomes 12.5.
-                        ' Each article is updated by its own statement.
-                        EjecutaSQL("Update Articulos set Precio='" & Replace(nuevoPvp, ",", ".") & "' , Beneficio1='" & Replace(margen, ",", ".") & "', Beneficio='" & Replace(Antes, ",", ".") & "' Where NArticulo='" & TextoSQL(ExtraeCampo(Dr("Narticulo"), "")) & "'")
                     Else
                         Costeic = ExtraeCampo(Dr("CosteSinIva"), 0)
                         nuevoPvp = Costeic * (1 + (margen / 100))
@@ -438,10 +437,9 @@ Public Class dlgFamiliasActPrecios
 
                         If margen <> 100 Then
                             nuevoPvp = Costeic / (1 - (margen / 100))
-
+                            Antes = nuevoPvp - Costeic
+                            EjecutaSQL("Update Articulos set Precio='" & Replace(nuevoPvp, ",", ".") & "' , Beneficio1='" & Replace(margen, ",", ".") & "', Beneficio='" & Replace(Antes, ",", ".") & "' Where NArticulo='" & TextoSQL(ExtraeCampo(Dr("Narticulo"), "")) & "'")
                         End If
-                        Antes = nuevoPvp - Costeic
-                        EjecutaSQL("Update Articulos set Precio='" & Replace(nuevoPvp, ",", ".") & "' , Beneficio1='" & Replace(margen, ",", ".") & "', Beneficio='" & Replace(Antes, ",", ".") & "' Where NArticulo='" & TextoSQL(ExtraeCampo(Dr("Narticulo"), "")) & "'")
                     Else
                         Costeic = ExtraeCampo(Dr("CosteSinIva"), 0)
                         nuevoPvp = Costeic * (1 + (margen / 100))
@@ -501,10 +499,9 @@ Public Class dlgFamiliasActPrecios
 
                         If margen <> 100 Then
                             nuevoPvp = Costeic / (1 - (margen / 100))
-
+                            Antes = nuevoPvp - Costeic
+                            EjecutaSQL("Update Articulos set Precio='" & Replace(nuevoPvp, ",", ".") & "' , Beneficio1='" & Replace(margen, ",", ".") & "', Beneficio='" & Replace(Antes, ",", ".") & "' Where NArticulo='" & TextoSQL(ExtraeCampo(Dr("Narticulo"), "")) & "'")
                         End If
-                        Antes = nuevoPvp - Costeic
-                        EjecutaSQL("Update Articulos set Precio='" & Replace(nuevoPvp, ",", ".") & "' , Beneficio1='" & Replace(margen, ",", ".") & "', Beneficio='" & Replace(Antes, ",", ".") & "' Where NArticulo='" & TextoSQL(ExtraeCampo(Dr("Narticulo"), "")) & "'")
                     Else
                         Costeic = ExtraeCampo(Dr("CosteSinIva"), 0)
                         nuevoPvp = Costeic * (1 + (margen / 100))
@@ -607,6 +604,7 @@ Public Class dlgFamiliasActPrecios
                 End Select
             End If
         End If
+        frm.Dispose()
 
     End Sub
 
@@ -956,10 +954,14 @@ Public Class dlgFamiliasActPrecios
                 End If
             ElseIf Tipo = 2 Then
                 If precio = 0 Then
-                    If Tipo1 <> 1 Then dgArticulos.Rows(Fila).Cells(cPrecio.Name).Value = Format(PrecioNeto / ((margenPorc / 100) - 1), "0.0000")
+                    If Tipo1 <> 1 Then dgArticulos.Rows(Fila).Cells(cPrecio.Name).Value = Format(PrecioNeto / (1 - (margenPorc / 100)), "0.0000")
 
                     If Tipo1 <> 0 Then dgArticulos.Rows(Fila).Cells(cMargenEur.Name).Value = Format(ExtraeCampo(dgArticulos.Rows(Fila).Cells(cPrecio.Name).Value, 0) - PrecioNeto, "0.00")
                 Else
+                    If Tipo1 <> 1 Then
+                        dgArticulos.Rows(Fila).Cells(cPrecio.Name).Value = Format(PrecioNeto / (1 - (margenPorc / 100)), "0.0000")
+                        dgArticulos.Rows(Fila).Cells(cMargenEur.Name).Value = Format(ExtraeCampo(dgArticulos.Rows(Fila).Cells(cPrecio.Name).Value, 0) - PrecioNeto, "0.0000")
+                    End If
                     If Tipo1 <> 0 Then dgArticulos.Rows(Fila).Cells(cMargenEur.Name).Value = Format(precio - ExtraeCampo(dgArticulos.Rows(Fila).Cells(cPrecioNeto.Name).Value, 0), "0.0000")
                 End If
             ElseIf Tipo = 3 Then
@@ -976,7 +978,7 @@ Public Class dlgFamiliasActPrecios
             ' 60 at 40 % gives 84.0000 and 24.00 €.
             If Tipo = 0 Then
                 If precio <> 0 Then
-                    dgArticulos.Rows(Fila).Cells(cMargenPorc.Name).Value = Format(((precio / PrecioNeto) - 1) * 100, "0.00")
+                    If PrecioNeto <> 0 Then dgArticulos.Rows(Fila).Cells(cMargenPorc.Name).Value = Format(((precio / PrecioNeto) - 1) * 100, "0.00")
                     dgArticulos.Rows(Fila).Cells(cMargenEur.Name).Value = Format(ExtraeCampo(dgArticulos.Rows(Fila).Cells(cPrecio.Name).Value, 0) - ExtraeCampo(dgArticulos.Rows(Fila).Cells(cPrecioNeto.Name).Value, 0), "0.0000")
                 End If
             ElseIf Tipo = 1 Then
@@ -987,7 +989,7 @@ Public Class dlgFamiliasActPrecios
                 Else
                     If Tipo1 <> 0 Then dgArticulos.Rows(Fila).Cells(cMargenPorc.Name).Value = "0.00"
                     dgArticulos.Rows(Fila).Cells(cMargenEur.Name).Value = "0.00"
-                    If Tipo1 <> 1 Then dgArticulos.Rows(Fila).Cells(cPrecio.Name).Value = Format(ExtraeCampo(dgArticulos.Rows(Fila).Cells(cPrecio.Name).Value, 0) - ExtraeCampo(dgArticulos.Rows(Fila).Cells(cPrecioNeto.Name).Value, 0), "0.0000")
+                    If Tipo1 <> 1 Then dgArticulos.Rows(Fila).Cells(cPrecio.Name).Value = Format(PrecioNeto * ((margenPorc / 100) + 1), "0.0000")
                 End If
             ElseIf Tipo = 2 Then
                 If Tipo1 <> 1 Then dgArticulos.Rows(Fila).Cells(cPrecio.Name).Value = Format(PrecioNeto * ((margenPorc / 100) + 1), "0.0000")
@@ -1050,5 +1052,6 @@ Public Class dlgFamiliasActPrecios
         Dim frm As New dlgImportacionPrecios
         frm.Owner = Me
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 End Class
