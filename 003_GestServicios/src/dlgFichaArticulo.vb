@@ -61,11 +61,14 @@ Partial Public Class dlgFichaArticulo
         conHilo = New SqlClient.SqlConnection(CadenaConexion)
         Application.DoEvents()
         While descargando
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
         End While
         If Not hilo Is Nothing Then
             If hilo.IsAlive Then
                 hilo.Abort()
                 While hilo.IsAlive
+                    Threading.Thread.Sleep(20)
                 End While
             End If
         End If
@@ -150,6 +153,7 @@ Partial Public Class dlgFichaArticulo
         End If
         descargando = False
         cargandoRelacionados = False
+        cargandoCaracteristicas = False
         cargandoOnline = False
     End Sub
     Private Sub CargarRelacionados(ByVal NArticulo As String)
