@@ -187,7 +187,9 @@ Public Class dlgGruposDescuentosManoObra
 
         Bloquear()
 
-        ' Reloads the fields from the selected row, discarding any unsaved typing.
+        ' Reloads the fields from the selected row, discarding any unsaved typing; with no
+        ' selection the fields are cleared instead.
+        If Tabla.SelectedItems.Count = 0 Then Limpiar()
         Tabla_SelectedIndexChanged(sender, e)
 
     End Sub
