@@ -304,6 +304,7 @@ Partial Public Class dlgGruposOperarios
         Me.btnGuardar.Enabled = False
         Me.btnEliminar.Enabled = False
         Me.btnCerrar.Enabled = True
+        Me.btnBuscar.Enabled = True
         Me.btnValidar.Enabled = False
     End Sub
     ''' <summary>
@@ -320,6 +321,7 @@ Partial Public Class dlgGruposOperarios
         Me.btnGuardar.Enabled = True
         Me.btnEliminar.Enabled = True
         Me.btnCerrar.Enabled = False
+        Me.btnBuscar.Enabled = False
         Me.btnValidar.Enabled = False
     End Sub
     ''' <summary>
@@ -649,6 +651,7 @@ Partial Public Class dlgGruposOperarios
             Me.Ordenacion1 = 1
         Else
             Me.Tabla.ListViewItemSorter = New ListViewItemComparer(e.Column, 0)
+            Me.Ordenacion1 = 0
         End If
         Me.Columna1 = e.Column
     End Sub
