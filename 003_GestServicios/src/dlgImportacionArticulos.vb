@@ -258,12 +258,20 @@ Public Class dlgImportacionArticulos
                     cc.Add(New System.Uri("http://data.icecat.biz/" & drArticulo.Item(1)), "Basic", cre)
                     Dim req As Net.HttpWebRequest = System.Net.HttpWebRequest.Create("http://data.icecat.biz/" & drArticulo.Item(1))
                     req.Credentials = cc
+                    Dim rutaTemp As String = System.IO.Path.GetTempFileName()
                     Dim resp As Net.HttpWebResponse = req.GetResponse()
                     Dim xml As Object = New System.Xml.XmlDocument
-                    xml.Load(resp.GetResponseStream())
-                    xml.Save("c:\temp.xml")
-                    resp.Close()
-                    dsdatosAriculo.ReadXml("c:\temp.xml", XmlReadMode.Auto)
+                    Try
+                        xml.Load(resp.GetResponseStream())
+                        xml.Save(rutaTemp)
+                    Finally
+                        resp.Close()
+                    End Try
+                    Try
+                        dsdatosAriculo.ReadXml(rutaTemp, XmlReadMode.Auto)
+                    Finally
+                        System.IO.File.Delete(rutaTemp)
+                    End Try
 
 
                     NArticulo = drArticulo.Item("Product_ID")
