@@ -68,6 +68,7 @@ Public Class dlgImportacionClientes
             miConn = New OleDbConnection("provider=Microsoft.Jet.OLEDB.4.0; data source='" & txtRuta.Text & " '; Extended Properties=Excel 8.0;")
             miConn.Open()
             dtEsquema = miConn.GetOleDbSchemaTable(OleDbSchemaGuid.Tables_Info, Nothing)
+            miConn.Close()
             bOpenAccess = True
         Catch ex As Exception
             bOpenAccess = False
@@ -148,6 +149,7 @@ Public Class dlgImportacionClientes
             miConn = New OleDbConnection("provider=Microsoft.Jet.OLEDB.4.0; data source='" & txtRuta.Text & " '; Extended Properties=Excel 8.0;")
             miConn.Open()
             dtEsquema = miConn.GetOleDbSchemaTable(OleDbSchemaGuid.Tables_Info, Nothing)
+            miConn.Close()
             bOpenAccess = True
         Catch ex As Exception
             bOpenAccess = False
@@ -265,9 +267,8 @@ Public Class dlgImportacionClientes
                 TablaDestino.Items(TablaDestino.Items.Count - 1).SubItems.Add(ExtraeCampo(w("Fax"), ""))
                 TablaDestino.Items(TablaDestino.Items.Count - 1).SubItems.Add(ExtraeCampo(w("EMail"), ""))
                 TablaDestino.Items(TablaDestino.Items.Count - 1).SubItems.Add(ExtraeCampo(w("Telefono2"), ""))
-                TablaDestino.Items(TablaDestino.Items.Count - 1).SubItems.Add(ExtraeCampo(w("Telefono2"), ""))
-                TablaDestino.Items(TablaDestino.Items.Count - 1).SubItems.Add("")
                 TablaDestino.Items(TablaDestino.Items.Count - 1).SubItems.Add(ExtraeCampo(w("CodContable"), ""))
+                TablaDestino.Items(TablaDestino.Items.Count - 1).SubItems.Add("")
                 z = z + 1
                 barra.Value = z
             Next
@@ -301,9 +302,8 @@ Public Class dlgImportacionClientes
                 TablaDestino.Items(TablaDestino.Items.Count - 1).SubItems.Add(ExtraeCampo(w("Fax"), ""))
                 TablaDestino.Items(TablaDestino.Items.Count - 1).SubItems.Add(ExtraeCampo(w("EMail"), ""))
                 TablaDestino.Items(TablaDestino.Items.Count - 1).SubItems.Add(ExtraeCampo(w("Telefono2"), ""))
-                TablaDestino.Items(TablaDestino.Items.Count - 1).SubItems.Add(ExtraeCampo(w("Telefono2"), ""))
-                TablaDestino.Items(TablaDestino.Items.Count - 1).SubItems.Add(ExtraeCampo(w("NomComercial"), ""))
                 TablaDestino.Items(TablaDestino.Items.Count - 1).SubItems.Add(ExtraeCampo(w("CodContable"), ""))
+                TablaDestino.Items(TablaDestino.Items.Count - 1).SubItems.Add(ExtraeCampo(w("NomComercial"), ""))
                 z = z + 1
                 barra.Value = z
             Next
@@ -379,6 +379,7 @@ Public Class dlgImportacionClientes
         Catch ex As Exception
             MessageBox.Show("Error en Fill:" & vbCrLf & ex.Message)
         End Try
+        Conexion.Close()
     End Sub
 
     Private Sub CargaClientesFacturaPlus(ByVal Ruta As String)
