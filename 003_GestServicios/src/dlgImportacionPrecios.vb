@@ -46,6 +46,7 @@ Public Class dlgImportacionPrecios
             txtPrecioV.Text = reg.GetValue("PrecioV", "")
             txtPrecioC.Text = reg.GetValue("PrecioC", "")
             txtCodBarras.Text = reg.GetValue("CodBarras", "")
+            reg.Close()
         End If
     End Sub
 
@@ -143,10 +144,10 @@ Public Class dlgImportacionPrecios
 
         ' Column numbers in the text boxes are 1-based, and a blank box means the field is not in
         ' the file. Example: Referencia "3" becomes index 2, and blank becomes -1.
-        Cam2 = CInt(CInt(IIf(txtReferencia.Text.Trim = "", 0, txtReferencia.Text)))
-        camValor = CInt(CInt(IIf(txtPrecioV.Text.Trim = "", 0, txtPrecioV.Text)))
-        CamCoste = CInt(CInt(IIf(txtPrecioC.Text.Trim = "", 0, txtPrecioC.Text)))
-        Cam1 = CInt(CInt(IIf(txtCodBarras.Text.Trim = "", 0, txtCodBarras.Text)))
+        Cam2 = CInt(Val(IIf(txtReferencia.Text.Trim = "", 0, txtReferencia.Text)))
+        camValor = CInt(Val(IIf(txtPrecioV.Text.Trim = "", 0, txtPrecioV.Text)))
+        CamCoste = CInt(Val(IIf(txtPrecioC.Text.Trim = "", 0, txtPrecioC.Text)))
+        Cam1 = CInt(Val(IIf(txtCodBarras.Text.Trim = "", 0, txtCodBarras.Text)))
 
         ' After this shift, a negative index means "not present". The "And ... >= 0" checks below
         ' rely on that.
@@ -238,7 +239,7 @@ Public Class dlgImportacionPrecios
                     End If
                     encontrado = False
                     'Primero buscamos si es por referencia
-                    dv = New DataView(miDataSet.Tables(0), "Referencia='" & valorRefArchivo & "'", "", DataViewRowState.CurrentRows)
+                    dv = New DataView(miDataSet.Tables(0), "Referencia='" & Replace(CStr(valorRefArchivo), "'", "''") & "'", "", DataViewRowState.CurrentRows)
                     ' The non-empty check stops an empty reference from matching articles whose
                     ' Referencia is also empty.
                     If valorRefArchivo <> "" And dv.ToTable.Rows.Count > 0 Then
@@ -249,7 +250,7 @@ Public Class dlgImportacionPrecios
                         encontrado = True
                     Else
                         'Buscamos codigo barras
-                        dv2 = New DataView(miDataSet.Tables(0), "CodigoBarras='" & valorCodBarras & "'", "", DataViewRowState.CurrentRows)
+                        dv2 = New DataView(miDataSet.Tables(0), "CodigoBarras='" & Replace(valorCodBarras, "'", "''") & "'", "", DataViewRowState.CurrentRows)
                         If valorCodBarras <> "" And dv2.ToTable.Rows.Count > 0 Then
                             FilaArticulo = dv2.ToTable.Rows(0)
                             encontrado = True
@@ -309,11 +310,11 @@ Public Class dlgImportacionPrecios
 
                             dgArticulos.Rows(dgArticulos.Rows.Count - 1).Cells(cPrecioN.Name).Value = nValor
                             dgArticulos.Rows(dgArticulos.Rows.Count - 1).Cells(cPrecioN.Name).Tag = nValor
-                            dgArticulos.Rows(dgArticulos.Rows.Count - 1).Cells(cCosteN.Name).Value = ValorPrecio
+                            dgArticulos.Rows(dgArticulos.Rows.Count - 1).Cells(cCosteN.Name).Value = dgArticulos.Rows(dgArticulos.Rows.Count - 1).Cells(cPrecioNeto.Name).Value
                             Calculo(0, IIf(CStr(dgArticulos.Rows(dgArticulos.Rows.Count - 1).Cells(cTipoCalculo.Name).Value) = "Rspcto. Pvp", 0, 1), dgArticulos.Rows.Count - 1)
 
                         ElseIf ValorPrecio > 0 And nValor = 0 Then
-                            dgArticulos.Rows(dgArticulos.Rows.Count - 1).Cells(cPrecioN.Name).Value = nValor
+                            dgArticulos.Rows(dgArticulos.Rows.Count - 1).Cells(cPrecioN.Name).Value = IIf(CStr(dgArticulos.Rows(dgArticulos.Rows.Count - 1).Cells(cTipoAct.Name).Value) = "Fijar PVP" Or CStr(dgArticulos.Rows(dgArticulos.Rows.Count - 1).Cells(cTipoAct.Name).Value) = "PVP Recom. a PVP", dgArticulos.Rows(dgArticulos.Rows.Count - 1).Cells(cPrecio.Name).Value, nValor)
                             dgArticulos.Rows(dgArticulos.Rows.Count - 1).Cells(cPrecioN.Name).Tag = nValor
                             dgArticulos.Rows(dgArticulos.Rows.Count - 1).Cells(cCosteN.Name).Value = ValorPrecio
                             dgArticulos.Rows(dgArticulos.Rows.Count - 1).Cells(cMargenPorcN.Name).Value = dgArticulos.Rows(dgArticulos.Rows.Count - 1).Cells(cMargenPorc.Name).Value
@@ -349,6 +350,9 @@ Public Class dlgImportacionPrecios
 
                 Catch ex As Exception
                     encontro = False
+                    MsgBox("No se pudo abrir el archivo Excel: " & ex.Message, MsgBoxStyle.Exclamation)
+                    If miconector IsNot Nothing Then miconector.Close()
+                    Exit Sub
 
                 End Try
                 If tablaExcel.Rows.Count > 0 Then
@@ -360,6 +364,7 @@ Public Class dlgImportacionPrecios
                 If NTablaExcel <> "" Then
 
 
+                    miconector.Close()
                     ' The connection is opened by Fill itself and is not left open by it.
                     miconector = New System.Data.OleDb.OleDbConnection("provider=Microsoft.Jet.OLEDB.4.0; data source='" & txtRuta.Text & " '; Extended Properties=Excel 8.0;")
                     miAdaptador = New System.Data.OleDb.OleDbDataAdapter("select * from [" & NTablaExcel & "]", miconector)
@@ -416,13 +421,13 @@ Public Class dlgImportacionPrecios
                         End If
                         encontrado = False
                         'Primero buscamos si es por referencia
-                        dv = New DataView(miDataSet.Tables(0), "Referencia='" & valorRefArchivo & "'", "", DataViewRowState.CurrentRows)
+                        dv = New DataView(miDataSet.Tables(0), "Referencia='" & Replace(CStr(valorRefArchivo), "'", "''") & "'", "", DataViewRowState.CurrentRows)
                         If valorRefArchivo <> "" And dv.ToTable.Rows.Count > 0 Then
                             FilaArticulo = dv.ToTable.Rows(0)
                             encontrado = True
                         Else
                             'Buscamos codigo barras
-                            dv2 = New DataView(miDataSet.Tables(0), "CodigoBarras='" & valorCodBarras & "'", "", DataViewRowState.CurrentRows)
+                            dv2 = New DataView(miDataSet.Tables(0), "CodigoBarras='" & Replace(valorCodBarras, "'", "''") & "'", "", DataViewRowState.CurrentRows)
                             If valorCodBarras <> "" And dv2.ToTable.Rows.Count > 0 Then
                                 FilaArticulo = dv2.ToTable.Rows(0)
                                 encontrado = True
@@ -470,11 +475,11 @@ Public Class dlgImportacionPrecios
 
                                 dgArticulos.Rows(dgArticulos.Rows.Count - 1).Cells(cPrecioN.Name).Value = nValor
                                 dgArticulos.Rows(dgArticulos.Rows.Count - 1).Cells(cPrecioN.Name).Tag = nValor
-                                dgArticulos.Rows(dgArticulos.Rows.Count - 1).Cells(cCosteN.Name).Value = ValorPrecio
+                                dgArticulos.Rows(dgArticulos.Rows.Count - 1).Cells(cCosteN.Name).Value = dgArticulos.Rows(dgArticulos.Rows.Count - 1).Cells(cPrecioNeto.Name).Value
                                 Calculo(0, IIf(CStr(dgArticulos.Rows(dgArticulos.Rows.Count - 1).Cells(cTipoCalculo.Name).Value) = "Rspcto. Pvp", 0, 1), dgArticulos.Rows.Count - 1)
 
                             ElseIf ValorPrecio > 0 And nValor = 0 Then
-                                dgArticulos.Rows(dgArticulos.Rows.Count - 1).Cells(cPrecioN.Name).Value = nValor
+                                dgArticulos.Rows(dgArticulos.Rows.Count - 1).Cells(cPrecioN.Name).Value = IIf(CStr(dgArticulos.Rows(dgArticulos.Rows.Count - 1).Cells(cTipoAct.Name).Value) = "Fijar PVP" Or CStr(dgArticulos.Rows(dgArticulos.Rows.Count - 1).Cells(cTipoAct.Name).Value) = "PVP Recom. a PVP", dgArticulos.Rows(dgArticulos.Rows.Count - 1).Cells(cPrecio.Name).Value, nValor)
                                 dgArticulos.Rows(dgArticulos.Rows.Count - 1).Cells(cPrecioN.Name).Tag = nValor
                                 dgArticulos.Rows(dgArticulos.Rows.Count - 1).Cells(cCosteN.Name).Value = ValorPrecio
                                 dgArticulos.Rows(dgArticulos.Rows.Count - 1).Cells(cMargenPorcN.Name).Value = dgArticulos.Rows(dgArticulos.Rows.Count - 1).Cells(cMargenPorc.Name).Value
@@ -516,7 +521,7 @@ Public Class dlgImportacionPrecios
 
             Case cTipoAct.Index
                 ' "Hered. Margen" locks the new price and margins, loads the group, subfamily or
-                ' family margin into cMargenPorc, then recalculates the price from the new margin
+                ' family margin into cMargenPorcN, then recalculates the price from the new margin
                 ' %.
                 If CStr(dgArticulos.Rows(e.RowIndex).Cells(e.ColumnIndex).Value) = "Hered. Margen" Then
                     dgArticulos.Rows(e.RowIndex).Cells(cMargenPorcN.Name).ReadOnly = True
@@ -574,7 +579,7 @@ Public Class dlgImportacionPrecios
 
     ''' <summary>
     ''' Looks up the margin the article inherits. Precedence is group, then subfamily, then family,
-    ''' and the first whose AplicarMargen is true wins. With none applicable, cMargenPorc is left as
+    ''' and the first whose AplicarMargen is true wins. With none applicable, cMargenPorcN is left as
     ''' it was.
     ''' </summary>
     Private Sub CargaMargenFamilia(ByVal NArticulo As String, ByVal Fila As Integer)
@@ -594,7 +599,7 @@ Public Class dlgImportacionPrecios
             ConsultaSQL("Select Margen,AplicarMargen from Grupos Where NGrupo='" & ExtraeCampo(miDataSet.Tables(0).Rows(0).Item("NGrupo"), "") & "'", miDataSet2)
             If miDataSet2.Tables(0).Rows.Count > 0 Then
                 If ExtraeCampo(miDataSet2.Tables(0).Rows(0).Item("AplicarMargen"), False) Then
-                    dgArticulos.Rows(Fila).Cells(cMargenPorc.Name).Value = Format(ExtraeCampo(miDataSet2.Tables(0).Rows(0).Item("Margen"), 0), "0.00")
+                    dgArticulos.Rows(Fila).Cells(cMargenPorcN.Name).Value = Format(ExtraeCampo(miDataSet2.Tables(0).Rows(0).Item("Margen"), 0), "0.00")
                     encontrado = True
                 End If
             End If
@@ -603,7 +608,7 @@ Public Class dlgImportacionPrecios
             ConsultaSQL("Select Margen,AplicarMargen from Subfamilias Where NSubfamilia='" & ExtraeCampo(miDataSet.Tables(0).Rows(0).Item("NSubfamilia"), "") & "'", miDataSet2)
             If Not encontrado And miDataSet2.Tables(0).Rows.Count > 0 Then
                 If ExtraeCampo(miDataSet2.Tables(0).Rows(0).Item("AplicarMargen"), False) Then
-                    dgArticulos.Rows(Fila).Cells(cMargenPorc.Name).Value = Format(ExtraeCampo(miDataSet2.Tables(0).Rows(0).Item("Margen"), 0), "0.00")
+                    dgArticulos.Rows(Fila).Cells(cMargenPorcN.Name).Value = Format(ExtraeCampo(miDataSet2.Tables(0).Rows(0).Item("Margen"), 0), "0.00")
                     encontrado = True
                 End If
             End If
@@ -612,7 +617,7 @@ Public Class dlgImportacionPrecios
             ConsultaSQL("Select Margen,AplicarMargen from Familias Where NFamilia='" & ExtraeCampo(miDataSet.Tables(0).Rows(0).Item("NFamilia"), "") & "'", miDataSet2)
             If Not encontrado And miDataSet2.Tables(0).Rows.Count > 0 Then
                 If ExtraeCampo(miDataSet2.Tables(0).Rows(0).Item("AplicarMargen"), False) Then
-                    dgArticulos.Rows(Fila).Cells(cMargenPorc.Name).Value = Format(ExtraeCampo(miDataSet2.Tables(0).Rows(0).Item("Margen"), 0), "0.00")
+                    dgArticulos.Rows(Fila).Cells(cMargenPorcN.Name).Value = Format(ExtraeCampo(miDataSet2.Tables(0).Rows(0).Item("Margen"), 0), "0.00")
                     encontrado = True
                 End If
             End If
@@ -705,7 +710,7 @@ Public Class dlgImportacionPrecios
                 'calculamos margen % ( actualiza el margen nuevo y despues actualiza el pvp, el pvp puede modificar el margen?)
                 '-----------------------------
                 If precioVenta = 0 Then
-                    If tipoA <> 1 Then dgArticulos.Rows(Fila).Cells(cPrecioN.Name).Value = Format(precioneto / ((margenPorc / 100) - 1), "0.0000")
+                    If tipoA <> 1 Then dgArticulos.Rows(Fila).Cells(cPrecioN.Name).Value = Format(precioneto / (1 - (margenPorc / 100)), "0.0000")
                     If tipoA <> 0 Then dgArticulos.Rows(Fila).Cells(cMargenEurN.Name).Value = Format(ExtraeCampo(dgArticulos.Rows(Fila).Cells(cPrecioN.Name).Value, 0) - precioneto, "0.00")
                 Else
                     If tipoA <> 0 Then dgArticulos.Rows(Fila).Cells(cMargenEurN.Name).Value = Format(precioVenta - ExtraeCampo(dgArticulos.Rows(Fila).Cells(cCosteN.Name).Value, 0), "0.0000")
@@ -744,7 +749,7 @@ Public Class dlgImportacionPrecios
                 Else
                     If tipoA <> 0 Then dgArticulos.Rows(Fila).Cells(cMargenPorcN.Name).Value = "0.00"
                     dgArticulos.Rows(Fila).Cells(cMargenEurN.Name).Value = "0.00"
-                    If tipoA <> 1 Then dgArticulos.Rows(Fila).Cells(cPrecioN.Name).Value = Format(ExtraeCampo(dgArticulos.Rows(Fila).Cells(cPrecioN.Name).Value, 0) - ExtraeCampo(dgArticulos.Rows(Fila).Cells(cCosteN.Name).Value, 0), "0.0000")
+                    If tipoA <> 1 Then dgArticulos.Rows(Fila).Cells(cPrecioN.Name).Value = Format((precioneto) * ((margenPorc / 100) + 1), "0.0000")
                 End If
             ElseIf Tipo = 2 Then
                 'Si modificamos margen %
@@ -782,6 +787,8 @@ Public Class dlgImportacionPrecios
         ' the values are read.
         dgArticulos.EndEdit()
         For Each fila As DataGridViewRow In dgArticulos.Rows
+            If CStr(fila.Cells(cCosteN.Name).Value) = "" And CStr(fila.Cells(cPrecioN.Name).Value) = "" Then Continue For
+            ftipoArt = 0
             ' Same 0 to 3 mapping used when loading TipoActualizacion in MuestraDatos.
             If CStr(fila.Cells(cTipoAct.Name).Value) = "Hered. Margen" Then
                 ftipoArt = 0
