@@ -158,7 +158,7 @@ Public Class dlgImportarVentasTPV
 
         CodigoFactura = cbSerieFacturas.Text & AsignarCodigoFactura()
 
-        ConsultaSQLTPV("SELECT Cabticket.Total AS TotTicket,Cabticket.*,Clientes.CIF,Clientes.Nombre,Clientes.Direccion,Clientes.CPostal,Clientes.Poblacion,Clientes.Provincia,Clientes.Pais FROM CabTicket LEFT OUTER JOIN Clientes ON CabTicket.Cliente=Clientes.NCliente WHERE RIGHT(NTicket,6) > '" & CStr(NumeroTickets).PadLeft(6, "0") & "' AND (SUBSTRING(NTicket, 1, 1)='T') and (SUBSTRING(NTicket, 2, 2) = '" & Format(Now, "yy") & "') AND (SUBSTRING(NTicket, 4, 2) = '" & Terminal & "') AND FechaCobro between '" & dtFecha.Value.ToShortDateString & " 00:00:00' and '" & dtFecha.Value.ToShortDateString & " 23:59:59' ORDER BY ncLIENTE, NTicket", DsTickets)
+        ConsultaSQLTPV("SELECT Cabticket.Total AS TotTicket,Cabticket.*,Clientes.CIF,Clientes.Nombre,Clientes.Direccion,Clientes.CPostal,Clientes.Poblacion,Clientes.Provincia,Clientes.Pais FROM CabTicket LEFT OUTER JOIN Clientes ON CabTicket.Cliente=Clientes.NCliente WHERE RIGHT(NTicket,6) > '" & CStr(NumeroTickets).PadLeft(6, "0") & "' AND (SUBSTRING(NTicket, 1, 1)='T') and (SUBSTRING(NTicket, 2, 2) = '" & Format(dtFecha.Value, "yy") & "') AND (SUBSTRING(NTicket, 4, 2) = '" & Terminal & "') AND FechaCobro between '" & dtFecha.Value.ToShortDateString & " 00:00:00' and '" & dtFecha.Value.ToShortDateString & " 23:59:59' ORDER BY ncLIENTE, NTicket", DsTickets)
         ConsultaSQL("Select * from TiposIva Where Predefinido='True'", DsTipoIVA)
         If DsTipoIVA.Tables(0).Rows.Count > 0 Then
             Impuestos = ExtraeCampo(DsTipoIVA.Tables(0).Rows(0).Item("NIva"), "")
@@ -174,6 +174,7 @@ Public Class dlgImportarVentasTPV
 
         DsTiposIva.Tables(0).PrimaryKey = PrimaryKey
         Conexion.Open()
+        Try
         SerieTicket = ""
 
         ' Iniciar transaccion
@@ -331,7 +332,7 @@ Public Class dlgImportarVentasTPV
                     comm.ExecuteNonQuery()
                     Ordinal = Ordinal + 1
 
-                    Consulta = "INSERT INTO TICKETS(Fecha,SERIE,NUMERO,Factura) VALUES ('" & dtFecha.Text & "','" & cmbSerie.Text & "','" & CInt(Mid(NumeroTicket, 8, 6)) & "','" & CodigoFactura & "')"
+                    Consulta = "INSERT INTO TICKETS2(Fecha,SERIE,NUMERO,Factura) VALUES ('" & dtFecha.Text & "','" & cmbSerie.Text & "','" & CInt(Mid(NumeroTicket, 8, 6)) & "','" & CodigoFactura & "')"
                     comm.CommandText = Consulta
                     comm.ExecuteNonQuery()
 
@@ -419,7 +420,7 @@ Public Class dlgImportarVentasTPV
                     comm.ExecuteNonQuery()
                     Ordinal = Ordinal + 1
 
-                    Consulta = "INSERT INTO TICKETS(Fecha,SERIE,NUMERO,Factura) VALUES ('" & dtFecha.Text & "','" & cmbSerie.Text & "','" & CInt(Mid(NumeroTicket, 8, 6)) & "','" & CodigoFactura & "')"
+                    Consulta = "INSERT INTO TICKETS2(Fecha,SERIE,NUMERO,Factura) VALUES ('" & dtFecha.Text & "','" & cmbSerie.Text & "','" & CInt(Mid(NumeroTicket, 8, 6)) & "','" & CodigoFactura & "')"
                     comm.CommandText = Consulta
                     comm.ExecuteNonQuery()
 
@@ -465,6 +466,12 @@ Public Class dlgImportarVentasTPV
 
 
         Tran.Commit()
+        Catch
+            If Not Tran Is Nothing Then Tran.Rollback()
+            Throw
+        Finally
+            Conexion.Close()
+        End Try
 
         lblProgreso.Text = ""
         MsgBox("Los Tickets han sido exportados correctamente", MsgBoxStyle.Information)
