@@ -150,6 +150,7 @@ Public Class dlgImpresionEtiquetas
             End Select
             If isready() = 0 Then
                 MsgBox("La impresora de etiquetas está apagada o no se han configurado correctamente las comunicaciones", MsgBoxStyle.Information)
+                Call closeport()
             Else
                 Dim objReader As New System.IO.StreamReader(RutaEtiqueta)
                 Do
