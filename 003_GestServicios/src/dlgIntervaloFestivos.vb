@@ -15,9 +15,9 @@ Public Class dlgIntervaloFestivos
             ' A single day, so both ends of the range get the same date.
             Desde = dtDia.Value
             Hasta = dtDia.Value
-            ' Only empty text or exactly "0" is rejected. Ok returns to False and the dialog stays
-            ' open.
-            If txtHoras.Text = "" Or txtHoras.Text = "0" Then
+            ' Empty or non-numeric text or exactly "0" is rejected. Ok returns to False and the
+            ' dialog stays open.
+            If txtHoras.Text = "" Or txtHoras.Text = "0" OrElse Not IsNumeric(txtHoras.Text) Then
                 MsgBox("Debe especificar la cantidad de horas", vbExclamation)
                 txtHoras.Focus()
                 Ok = False
