@@ -177,7 +177,7 @@ Partial Public Class dlgListadoArticulos
         End If
 
         ' Children are rebuilt every time the node is selected, so ticks on its subfamilies are
-        ' lost. The family's own tick survives and still selects the whole family.
+        ' lost. Each rebuilt subfamily takes the family's own tick.
         Arbol.Nodes(i).Nodes.Clear()
         For Each rsTemp In Datos.Tables(0).Rows
             Padre = New TreeNode
@@ -185,6 +185,7 @@ Partial Public Class dlgListadoArticulos
             numArt = ExtraeCampo(rsTemp("NumArt"), "")
             Padre.Text = rsTemp("NSubfamilia") + " - " + CType(rsTemp("Nombre"), String).Trim & "  (" & numArt & ")"
             Padre.Tag = rsTemp("NSubfamilia")
+            Padre.Checked = Arbol.Nodes(i).Checked
             Arbol.Nodes(i).Nodes.Add(Padre)
         Next
     End Sub
@@ -215,8 +216,8 @@ Partial Public Class dlgListadoArticulos
                         " Group By Grupos.NGrupo,Grupos.Nombre  ORDER BY  Grupos.NGrupo", Datos)
         End If
 
-        ' Rebuilt on every selection, so ticks on these groups are lost. The subfamily's own tick
-        ' survives.
+        ' Rebuilt on every selection, so ticks on these groups are lost. Each rebuilt group takes
+        ' the subfamily's own tick.
         Arbol.Nodes(i).Nodes(j).Nodes.Clear()
         For Each rsTemp In Datos.Tables(0).Rows
             Padre = New TreeNode
@@ -224,6 +225,7 @@ Partial Public Class dlgListadoArticulos
             numArt = ExtraeCampo(rsTemp("NumArt"), "")
             Padre.Text = rsTemp("NGrupo") + " - " + CType(rsTemp("Nombre"), String).Trim & "  (" & numArt & ")"
             Padre.Tag = rsTemp("NGrupo")
+            Padre.Checked = Arbol.Nodes(i).Nodes(j).Checked
             Arbol.Nodes(i).Nodes(j).Nodes.Add(Padre)
         Next
     End Sub
@@ -285,6 +287,11 @@ Partial Public Class dlgListadoArticulos
                         ' Same rule one level down: the subfamily is unticked without clearing its
                         ' other groups.
                         e.Node.Parent.Checked = False
+                        checkando = False
+                    End If
+                    If e.Node.Parent.Parent.Checked Then
+                        checkando = True
+                        e.Node.Parent.Parent.Checked = False
                         checkando = False
                     End If
                 End If
@@ -451,10 +458,11 @@ Partial Public Class dlgListadoArticulos
                 dgArticulos.Rows.Item(dgArticulos.Rows.Count - 1).Cells(cImagen.Name).Value = ExtraeCampo(rsTemp("Url_Imagen"), "")
 
                 ' Discontinued is tested first, so an article that is both discontinued and off
-                ' the market shows in salmon. NULL flags count as False.
+                ' the market shows in salmon. A NULL AExtinguir counts as False and a NULL
+                ' EnMercado as True.
                 If ExtraeCampo(rsTemp("AExtinguir"), False) Then
                     dgArticulos.Rows.Item(dgArticulos.Rows.Count - 1).DefaultCellStyle.BackColor = Color.Salmon
-                ElseIf Not ExtraeCampo(rsTemp("EnMercado"), False) Then
+                ElseIf Not ExtraeCampo(rsTemp("EnMercado"), True) Then
                     dgArticulos.Rows.Item(dgArticulos.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightYellow
                 Else
                     dgArticulos.Rows.Item(dgArticulos.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightSteelBlue
