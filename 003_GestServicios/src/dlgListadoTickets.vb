@@ -115,7 +115,7 @@ Public Class dlgListadoTickets
             ModCodigoIniciaPor = ""
         End If
 
-        Tl = SQL1 & TerLimpio & VenLimpio & ti & SQL2 & " ORDER BY CabTicket.Fecha_Hora"
+        Tl = SQL1 & TerLimpio & VenLimpio & ti & SQL2 & " ORDER BY CabTicket.Fecha_Hora, CabTicket.NTicket"
         ' The article reference filter applies only to the line query, not to the summary.
         Tl2 = Tl2 & TerLimpio & VenLimpio & ti & ModCodigoIniciaPor & " ORDER BY CabTicket.Fecha_Hora"
 
@@ -127,13 +127,13 @@ Public Class dlgListadoTickets
                 ' Pago 2 goes to Tarjeta and anything else to Efectivo. A null Pago defaults to 1
                 ' (cash), and Operacion "5" negates the amount.
                 If ExtraeCampo((filaT("Pago")), 1) = 2 Then
-                    dtsT.LstTickets(dtsT.LstTickets.Count - 1)("Tarjeta") = IIf(ExtraeCampo((filaT("Operacion")), "") = "5", -1, 1) * ExtraeCampo((filaT("Cob")), 0)
+                    dtsT.LstTickets(dtsT.LstTickets.Count - 1)("Tarjeta") = dtsT.LstTickets(dtsT.LstTickets.Count - 1)("Tarjeta") + IIf(ExtraeCampo((filaT("Operacion")), "") = "5", -1, 1) * ExtraeCampo((filaT("Cob")), 0)
                 Else
-                    dtsT.LstTickets(dtsT.LstTickets.Count - 1)("Efectivo") = IIf(ExtraeCampo((filaT("Operacion")), "") = "5", -1, 1) * ExtraeCampo((filaT("Cob")), 0)
+                    dtsT.LstTickets(dtsT.LstTickets.Count - 1)("Efectivo") = dtsT.LstTickets(dtsT.LstTickets.Count - 1)("Efectivo") + IIf(ExtraeCampo((filaT("Operacion")), "") = "5", -1, 1) * ExtraeCampo((filaT("Cob")), 0)
                 End If
             Else
                 ' This is the first row of a ticket, so only the column for its own Pago (1 cash,
-                ' 2 card) is filled. A later row for the same ticket fills the other column.
+                ' 2 card) is filled. A later row for the same ticket adds to the column for its Pago.
                 dtsT.LstTickets.AddLstTicketsRow(ExtraeCampo((filaT("NTicket")), ""), ExtraeCampo((filaT("Total")), 0), 0, 0, "", ExtraeCampo3((filaT("Fecha_Hora")), ""), ExtraeCampo((filaT("Dto")), 0), IIf(ExtraeCampo((filaT("Pago")), 1) = 1, IIf(ExtraeCampo((filaT("Operacion")), "") = "5", -1, 1) * ExtraeCampo((filaT("Cob")), 0), 0), IIf(ExtraeCampo((filaT("Pago")), 1) = 2, IIf(ExtraeCampo((filaT("Operacion")), "") = "5", -1, 1) * ExtraeCampo((filaT("Cob")), 0), 0), ExtraeCampo((filaT("Cliente")), ""))
             End If
             TicketAnterior = ExtraeCampo((filaT("NTicket")), "")
