@@ -197,6 +197,7 @@ Public Class dlgMarcas
         btnEliminar.Enabled = False
         btnCerrar.Enabled = True
         btnValidar.Enabled = False
+        btnBuscar.Enabled = True
     End Sub
     ''' <summary>
     ''' Edit mode. The list and Cerrar are disabled so the selection cannot change and the dialog
@@ -213,6 +214,7 @@ Public Class dlgMarcas
         btnEliminar.Enabled = True
         btnCerrar.Enabled = False
         btnValidar.Enabled = False
+        btnBuscar.Enabled = False
     End Sub
 
     Private Sub Limpiar()
