@@ -39,7 +39,12 @@ Public Class dlgMargenFamilia
 
     Private Sub btnAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAceptar.Click
         ' Empty text yields 0; other text goes through CDbl with the current culture, and
-        ' non-numeric text throws.
+        ' non-numeric text is reported while the dialog stays open.
+        If txtMargen.Text <> "" AndAlso Not IsNumeric(txtMargen.Text) Then
+            MsgBox("El margen no es un número válido.", MsgBoxStyle.Exclamation)
+            txtMargen.Focus()
+            Exit Sub
+        End If
         margen = If(txtMargen.Text = "", 0, CDbl(txtMargen.Text))
         aplicar = chAplicarMargen.Checked
         ok = True
