@@ -40,13 +40,13 @@ Public Class dlgModificarDto2
     End Sub
 
     Private Sub btnAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAceptar.Click
-        If txtDescuento.Text < 0 Then
+        If txtDescuento.Text <> "" AndAlso txtDescuento.Text < 0 Then
             MsgBox("El descuento no puede ser negativo", MsgBoxStyle.Information)
             txtDescuento.SelectAll()
             txtDescuento.Focus()
             Exit Sub
         End If
-        If txtTotal.Text < 0 Then
+        If txtTotal.Text <> "" AndAlso txtTotal.Text < 0 Then
             MsgBox("El total del ticket no puede ser negativo", MsgBoxStyle.Information)
             txtTotal.SelectAll()
             txtTotal.Focus()
@@ -100,7 +100,7 @@ Public Class dlgModificarDto2
         ' ticket of 45, so 10% off.
         nDescuento = 100 - ((nTotalDco / Total)) * 100
 
-        txtDescuento.Text = Format(nDescuento, "0.000")
+        If Total <> 0 Then txtDescuento.Text = Format(nDescuento, "0.000")
         lbTotal.Text = Format(nTotalDco, "0.00")
 
         Bloq = True
