@@ -65,6 +65,7 @@ Public Class dlgNuevaEntrega
         Total = CDbl(TextoNumerico(Me.lblTotal.Text, "0"))
         Entrega = CDbl(TextoNumerico(Me.txtEntrega.Text, "0"))
 
+        Descuento = 0
         If Me.CheckBox1.Checked Then
             If Entrega < Total Then
                 ' Pending shows zero because the remainder is covered by the discount.
