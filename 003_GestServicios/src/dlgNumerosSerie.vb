@@ -144,6 +144,7 @@ Public Class dlgNumerosSerie
                 Me.dgConceptos.AllowUserToAddRows = True
             End If
         End If
+        NumSerieAux.Dispose()
 
     End Sub
     Private Sub Panel2_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Panel2.Paint
