@@ -114,7 +114,7 @@ Partial Class dlgOperariosPermisos
                 'HA CAMBIADO ES SU NOMBRE POR LO QUE PUEDA SER QUE LO ESTÉ CAMBIANDO POR UNO
                 'QUE YA EXISTA.
                 tmprec = New DataSet
-                ConsultaSQLPrincipal("SELECT Nombre FROM GruposPermisos  WHERE Nombre='" & Replace(txtNombre.Text, "'", "''") & "'", tmprec)
+                ConsultaSQLPrincipal("SELECT Nombre FROM GruposPermisos  WHERE Nombre='" & Replace(Trim(txtNombre.Text), "'", "''") & "'", tmprec)
                 If tmprec.Tables(0).Rows.Count > 0 Then
                     MsgBox("El nombre de grupo introducido ya se encuentra en el sistema, cámbielo y vuelva a guardar", MsgBoxStyle.Information)
                     SetFocus2(txtNombre)
