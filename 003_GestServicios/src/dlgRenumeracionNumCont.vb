@@ -17,7 +17,9 @@ Public Class dlgRenumeracionNumCont
     End Sub
 
     Private Sub dlgRenumeracionNumCont_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        numCont.Value = AsignaCodigoContable()
+        Dim propuesto As Integer = AsignaCodigoContable()
+        If propuesto > numCont.Maximum Then numCont.Maximum = propuesto
+        numCont.Value = propuesto
     End Sub
 
     Private Function AsignaCodigoContable() As Integer
