@@ -528,12 +528,15 @@ Public Class dlgResumenOrden
     ''' <summary>
     ''' Reads both total labels back as numbers, so it must run after Redibuja has set them.
     ''' Example: PVP 1,000.00 and Neto 750.00 give a margin of 250.00 and 25.00 %. A PVP total of
-    ''' zero divides by zero in Double arithmetic, so no exception is raised, but the percentage is
-    ''' infinite or NaN.
+    ''' zero shows a percentage of 0.00.
     ''' </summary>
     Private Sub CalcularMargenes()
         lbMargenEuros.Text = Format(lbTotalPVP.Text - lbTotalNeto.Text, "#,##0.00")
-        lbMargenPorc.Text = Format(lbMargenEuros.Text / lbTotalPVP.Text * 100, "#,##0.00")
+        If CDbl(lbTotalPVP.Text) = 0 Then
+            lbMargenPorc.Text = Format(0, "#,##0.00")
+        Else
+            lbMargenPorc.Text = Format(lbMargenEuros.Text / lbTotalPVP.Text * 100, "#,##0.00")
+        End If
     End Sub
     ''' <summary>
     ''' Price modes are offered only when the list is valued. No mode is checked at first, so no
