@@ -76,6 +76,7 @@ Public Class dlgSubcuentasVentas
         If clsNom.Codigo <> "" Then
             For I = 0 To Tabla.Items.Count - 1
                 If Tabla.Items.Item(I).Text = clsNom.Codigo Then
+                    Tabla.SelectedItems.Clear()
                     Tabla.Items.Item(I).Selected = True
                     Tabla.EnsureVisible(I)
                 End If
