@@ -48,6 +48,8 @@ Public Class dlgSuplementos
             ConsultaSQL("SELECT * FROM Operarios WHERE NOperario='" & Replace(Suplementos(i).NOperario, "'", "''") & "'", RsAux)
             If RsAux.Tables(0).Rows.Count > 0 Then
                 Tabla.Items(Tabla.Items.Count - 1).SubItems.Add(RsAux.Tables(0).Rows(0).Item("Nombre"))
+            Else
+                Tabla.Items(Tabla.Items.Count - 1).SubItems.Add("")
             End If
             Tabla.Items(Tabla.Items.Count - 1).SubItems.Add(Suplementos(i).NOrden)
         Next
