@@ -101,7 +101,7 @@ Public Class dlgTipoEnvioTPV
     Private Sub btnAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAceptar.Click
         If rbUnico.Checked Then
             ' For modes 0, 1 and 3 NArticuloIni and NArticuloFin are not set here, so the check
-            ' below compares whatever they already hold (0 and 0 on a new dialog).
+            ' below applies only to mode 2.
             tipoEnvio = 0
         Else
             If rbTodos.Checked Then
@@ -134,7 +134,7 @@ Public Class dlgTipoEnvioTPV
 
 
         ' Example: from 120 to 80 is rejected, and from 80 to 80 passes.
-        If NArticuloFin < NArticuloIni Then
+        If tipoEnvio = 2 AndAlso NArticuloFin < NArticuloIni Then
             MsgBox("El articulo final no puede ser anterior al articulo inicial para poder exportarlos.")
             Exit Sub
         End If
@@ -147,11 +147,15 @@ Public Class dlgTipoEnvioTPV
         Dim cadenaConex As String
         ' Pooling is off so Open makes a real new connection with these details instead of reusing
         ' a pooled one.
-        cadenaConex = "workstation id=" & txtServidor.Text & ";packet size=4096" & _
-            ";data source=" & txtServidor.Text & _
-            ";user id=" & txtUsuario.Text & ";pwd=" & txtContraseña.Text & ";" & _
-            " Pooling= false;" & _
-            "initial catalog=" & txtBaseDatos.Text & ";"
+        Dim cb As New SqlClient.SqlConnectionStringBuilder()
+        cb.WorkstationID = txtServidor.Text
+        cb.PacketSize = 4096
+        cb.DataSource = txtServidor.Text
+        cb.UserID = txtUsuario.Text
+        cb.Password = txtContraseña.Text
+        cb.Pooling = False
+        cb.InitialCatalog = txtBaseDatos.Text
+        cadenaConex = cb.ConnectionString
 
         ' DataBaseTPV and ConexionTPV are set before the test and keep these values even if it
         ' fails.
