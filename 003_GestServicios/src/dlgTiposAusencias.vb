@@ -430,11 +430,11 @@ Partial Public Class dlgTiposAusencias
     End Sub
 
     Private Sub Tabla_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tabla.DoubleClick
-        Validar()
+        If Origen Then Validar()
     End Sub
 
     Private Sub Tabla_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Tabla.KeyDown
-        If e.KeyCode = Keys.Enter Then Validar()
+        If e.KeyCode = Keys.Enter AndAlso Origen Then Validar()
     End Sub
 
     Private Sub txtCodigo_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCodigo.TextChanged
