@@ -60,6 +60,7 @@ Public Class dlgTiposIVA
                 End If
             Next
         End If
+        Buscador.Dispose()
     End Sub
     
 
@@ -299,6 +300,8 @@ Despues:
         txtCuenta.Text = ""
         txtCuentaRecargo.Text = ""
         txtCuentaIVASoportado.Text = ""
+        txtComentario.Text = ""
+        txtComentarioSop.Text = ""
         txtObservaciones.Text = ""
         chPredefinido.Checked = 0
         chVentas.Checked = 0
