@@ -318,8 +318,9 @@ Public Class dlgTiposRetencion
         txtNombre.Text = ""
         txtValor.Text = ""
         txtCuenta.Text = ""
-        txtValor.Text = ""
-        txtCuenta.Text = ""
+        txtSoportado.Text = ""
+        txtComentario.Text = ""
+        txtComentarioSop.Text = ""
         txtObservaciones.Text = ""
         chPredefinido.Checked = False
 
