@@ -51,8 +51,8 @@ Public Class dlgUltimasCompras
             ' Aceptar parses this text back, so the returned price is rounded to four decimals.
             TablaFraEntrada.Items(TablaFraEntrada.Items.Count - 1).SubItems.Add(Format(prec, "0.0000"))
             TablaFraEntrada.Items(TablaFraEntrada.Items.Count - 1).SubItems.Add(Format(ExtraeCampo(oRow("Importe"), 0), "0.00"))
-            Cantidad += ExtraeCampo(oRow("Cantidad"), "")
-            Importe += ExtraeCampo(oRow("Importe"), "")
+            Cantidad += ExtraeCampo(oRow("Cantidad"), 0)
+            Importe += ExtraeCampo(oRow("Importe"), 0)
         Next
     End Sub
 
