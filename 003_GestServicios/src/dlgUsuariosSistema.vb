@@ -145,7 +145,7 @@ Public Class dlgUsuariosSistema
             Exit Sub
         End If
 
-        If Modificado And (txtPas.Text <> txtPas.Tag) Then
+        If (Not Modificado) Or (txtPas.Text <> txtPas.Tag) Then
             ModuloComun.ConsultaSQLPrincipal("SELECT Nombre FROM UsuariosSistema WHERE PassWord='" & TextoSQL(txtPas.Text) & "'", Res)
             If Res.Tables(0).Rows.Count > 0 Then
                 MsgBox("El password introducido ya se encuentra en el sistema, cámbielo y vuelva a guardar", MsgBoxStyle.Information)
