@@ -59,6 +59,7 @@ Partial Public Class dlgVencimientos2
         Devoluciones.importe = CType(Tabla.SelectedItems(0).SubItems(7).Text, Double)
 
         Devoluciones.ShowDialog()
+        Devoluciones.Dispose()
 
         Filtrar()
 
