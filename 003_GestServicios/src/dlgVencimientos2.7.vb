@@ -140,19 +140,29 @@ Partial Public Class dlgVencimientos2
     End Sub
 
     ''' <summary>
-    ''' Enter with text looks the customer up and takes the first matching row. If nothing matches,
-    ''' the box is cleared and refocused. Enter on an empty box opens the search dialog instead.
+    ''' Enter with text looks the customer up and takes the row whose code is the typed one, else the
+    ''' first matching row. If nothing matches, the box is cleared and refocused. Enter on an empty
+    ''' box opens the search dialog instead.
     ''' </summary>
     Private Sub txtNCliente_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtNCliente.KeyDown
         Dim Rs As DataSet
+        Dim Fila As Integer
+        Dim j As Integer
 
         If e.KeyCode = Keys.Enter And txtNCliente.Text <> "" Then
             ' Single quotes are doubled so a quote typed in the box stays inside the SQL string
             ' literal.
             ConsultaSQL("SELECT * FROM Clientes WHERE NCliente LIKE '%" & Replace(Trim(txtNCliente.Text), "'", "''") & "'", Rs)
             If Rs.Tables(0).Rows.Count > 0 Then
-                txtNCliente.Text = ExtraeCampo(Rs.Tables(0).Rows(0).Item("NCliente"), "")
-                lblNombre.Text = ExtraeCampo(Rs.Tables(0).Rows(0).Item("Nombre"), "")
+                Fila = 0
+                For j = 0 To Rs.Tables(0).Rows.Count - 1
+                    If CStr(ExtraeCampo(Rs.Tables(0).Rows(j).Item("NCliente"), "")) = Trim(txtNCliente.Text) Then
+                        Fila = j
+                        Exit For
+                    End If
+                Next j
+                txtNCliente.Text = ExtraeCampo(Rs.Tables(0).Rows(Fila).Item("NCliente"), "")
+                lblNombre.Text = ExtraeCampo(Rs.Tables(0).Rows(Fila).Item("Nombre"), "")
                 Filtrar()
             Else
                 txtNCliente.Text = ""
@@ -182,6 +192,7 @@ Partial Public Class dlgVencimientos2
             lblNombre.Text = Dia.Nombre
             inicializeTimer()
         End If
+        Dia.Dispose()
     End Sub
 
     ''' <summary>
@@ -322,6 +333,7 @@ Partial Public Class dlgVencimientos2
             Me.txtNOrden.Text = Dia.NOrden
             Me.lbAsuntoOrden.Text = Dia.Asunto
         End If
+        Dia.Dispose()
         Filtrar()
     End Sub
 
@@ -338,6 +350,7 @@ Partial Public Class dlgVencimientos2
                     lbAsuntoOrden.Text = dialogo.Asunto
                     Filtrar()
                 End If
+                dialogo.Dispose()
             Else
                 ' Orders match by prefix on their own number. Suborders match when their parent
                 ' order number contains the text, and their number is returned as NOrden so both
