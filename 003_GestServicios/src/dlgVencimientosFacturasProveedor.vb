@@ -135,7 +135,7 @@ Public Class dlgVencimientosFacturasProveedor
             Tabla.Items(Tabla.Items.Count - 1).SubItems.Add(ExtraeCampo(DR.Item("Numero"), ""))
             Tabla.Items(Tabla.Items.Count - 1).SubItems.Add(ExtraeCampo(DR.Item("FVto"), ""))
             Tabla.Items(Tabla.Items.Count - 1).SubItems.Add(Format(ExtraeCampo(DR.Item("Total"), ""), "0.00"))
-            Tabla.Items(Tabla.Items.Count - 1).SubItems.Add(Format(ExtraeCampo(DR.Item("CantidadCobrada"), ""), "0.00"))
+            Tabla.Items(Tabla.Items.Count - 1).SubItems.Add(Format(ExtraeCampo(DR.Item("CantidadCobrada"), 0), "0.00"))
             ' A missing payment date comes back as "01/01/00" and is shown blank. That blank
             ' column decides paid or unpaid in CalcularTotales.
             Tabla.Items(Tabla.Items.Count - 1).SubItems.Add(IIf(ExtraeCampo(DR.Item("FechaCobro"), "01/01/00") = "01/01/00", "", ExtraeCampo(DR.Item("FechaCobro"), "")))
