@@ -249,7 +249,7 @@ Public Class dlgVerTicket
         If IsNothing(ImpresorasDef.Tickets) Then
             Impresoras.PrinterSettings() = New Printing.PrinterSettings
             MsgBox("NO HAY UNA IMPRESORA DE TICKETS PREDETERMINADA, SELECCIONELA PARA IMPRIMIR EL TICKET", MsgBoxStyle.Information)
-            If Impresoras.ShowDialog(Me) Then
+            If Impresoras.ShowDialog(Me) = DialogResult.OK Then
                 'Almacenamos en el registro
                 Dim reg As RegistryKey
                 reg = Registry.CurrentUser.OpenSubKey("SOFTWARE\\Quavoria Technology\\GestServicios\\Impresoras", True)
@@ -358,6 +358,7 @@ Public Class dlgVerTicket
         ' among them is left out of the breakdown.
         Dim DetIVA(10) As Impues
         For Ac As Integer = 0 To lstTicket.Items.Count - 1
+            If lstTicket.Items(Ac).BackColor.Name = Color.FromArgb(-16192).Name Then Continue For
             For Ic As Integer = 0 To 9
                 Dim Imp As String
                 'Buscamos el valor del IVA
@@ -421,7 +422,7 @@ Public Class dlgVerTicket
         If IsNothing(ImpresorasDef.Tickets) Then
             Impresoras.PrinterSettings() = New Printing.PrinterSettings
             MsgBox("NO HAY UNA IMPRESORA DE TICKETS PREDETERMINADA, SELECCIONELA PARA IMPRIMIR EL TICKET", MsgBoxStyle.Information)
-            If Impresoras.ShowDialog(Me) Then
+            If Impresoras.ShowDialog(Me) = DialogResult.OK Then
                 'Almacenamos en el registro
                 Dim reg As RegistryKey
                 reg = Registry.CurrentUser.OpenSubKey("SOFTWARE\\Quavoria Technology\\GestServicios\\Impresoras", True)
