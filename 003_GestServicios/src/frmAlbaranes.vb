@@ -112,7 +112,7 @@ Public Class frmAlbaranes
         Else
             'comprobar si existe algún albarán no validado
             For i = 0 To Tabla.SelectedItems.Count - 1
-                If Tabla.SelectedItems(i).BackColor = Color.LightPink Then
+                If Tabla.SelectedItems(i).BackColor.ToArgb() = Color.LightPink.ToArgb() Then
                     Seleccionado = True
                     Exit For
                 End If
@@ -418,7 +418,7 @@ Public Class frmAlbaranes
         ' this mode.
         Me.Archivado = True
         btnArchivar.Visible = False
-        btnDesarchivar.Visible = True
+        btnDesarchivar.Visible = Not ValidarPermiso("ALBARANES CLIENTES", "SOLO LECTURA", False)
         btnArchivado.Visible = False
         btnNoArchivado.Visible = True
         Me.Text = "Albaranes Archivados"
@@ -441,7 +441,7 @@ Public Class frmAlbaranes
         ' Archivado is cleared first, so unticking chFechaInicio can already filter. Filtrar is
         ' then called again to cover the case where it was not ticked.
         Archivado = False
-        btnArchivar.Visible = True
+        btnArchivar.Visible = Not ValidarPermiso("ALBARANES CLIENTES", "SOLO LECTURA", False)
         btnDesarchivar.Visible = False
         btnArchivado.Visible = True
         btnNoArchivado.Visible = False
