@@ -122,7 +122,7 @@ Public Class frmAlbaranesAviso
         tabla4.BeginUpdate()
 
         ' Filtro is inserted into both UNION branches, so it may only reference Albaranes columns.
-        ' UNION removes identical rows across the two detail tables before they are summed. The
+        ' UNION ALL keeps every row from the two detail tables before they are summed. The
         ' GROUP BY then adds quantities and amounts for lines that share reference, concept, price
         ' and discounts. A reference sold at two prices stays as two lines.
         SQL = " Select nalbaran,validado, referencia,concepto,sum(cantidad) as cantidad,precio,dto," & _
@@ -134,7 +134,7 @@ Public Class frmAlbaranesAviso
               " FROM Albaranes INNER JOIN " & _
               "DetalleAlbaran ON Albaranes.NAlbaran = DetalleAlbaran.NAlbaran where 1=1 " & _
                Filtro & _
-              "  union SELECT Albaranes.Validado, Albaranes.NAlbaran, DetalleAlbaran2.Referencia, DetalleAlbaran2.Operario AS Concepto, " & _
+              "  union all SELECT Albaranes.Validado, Albaranes.NAlbaran, DetalleAlbaran2.Referencia, DetalleAlbaran2.Operario AS Concepto, " & _
               "DetalleAlbaran2.Cantidad, DetalleAlbaran2.Precio, " & _
               " DetalleAlbaran2.Dto, DetalleAlbaran2.Importe,DetalleAlbaran2.neto,DetalleAlbaran2.dtoNeto,DetalleAlbaran2.ImporteNeto,Albaranes.NFactura,Albaranes.Archivado " & _
               " FROM Albaranes INNER JOIN " & _
@@ -159,10 +159,8 @@ Public Class frmAlbaranesAviso
 
             tabla4.Items(tabla4.Items.Count - 1).SubItems.Add(ExtraeCampo(FilaDS("Dto"), ""))
             tabla4.Items(tabla4.Items.Count - 1).SubItems.Add(ExtraeCampo(FilaDS("DtoNeto"), ""))
-            ' With "#,##00.00" a value below 10 gets a leading zero, so 5 shows as "05.00", while
-            ' the totals show "5.00".
-            tabla4.Items(tabla4.Items.Count - 1).SubItems.Add(Format(ExtraeCampo(FilaDS("Importe"), ""), "#,##00.00"))
-            tabla4.Items(tabla4.Items.Count - 1).SubItems.Add(Format(ExtraeCampo(FilaDS("ImporteNeto"), ""), "#,##00.00"))
+            tabla4.Items(tabla4.Items.Count - 1).SubItems.Add(Format(ExtraeCampo(FilaDS("Importe"), ""), "#,##0.00"))
+            tabla4.Items(tabla4.Items.Count - 1).SubItems.Add(Format(ExtraeCampo(FilaDS("ImporteNeto"), ""), "#,##0.00"))
             tabla4.Items(tabla4.Items.Count - 1).SubItems.Add(ExtraeCampo(FilaDS("NFactura"), ""))
             tabla4.Items(tabla4.Items.Count - 1).Tag = IIf(ExtraeCampo(FilaDS("Archivado"), False) = True, "SI", "NO")
 
