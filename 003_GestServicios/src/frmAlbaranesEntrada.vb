@@ -178,8 +178,10 @@ Public Class frmAlbaranesEntrada
                     ' NArticulo as stock minus the line quantity.
                     ConsultaSQL("SELECT * FROM Articulos WHERE Referencia='" + Replace(ExtraeCampo(DR.Item("Referencia"), ""), "'", "''") + "'", D2)
                     Dim Stock As Double
-                    If D2.Tables(0).Rows.Count > 0 Then Stock = ExtraeCampo(D2.Tables(0).Rows(0).Item("Stock"), 0)
-                    EjecutaSQL("UPDATE Articulos SET Stock='" & Replace(Stock - ExtraeCampo(DR.Item("Cantidad"), 0), ",", ".") & "' WHERE NArticulo='" & Replace(ExtraeCampo(DR.Item("NArticulo"), ""), "'", "''") & "'")
+                    If D2.Tables(0).Rows.Count > 0 Then
+                        Stock = ExtraeCampo(D2.Tables(0).Rows(0).Item("Stock"), 0)
+                        EjecutaSQL("UPDATE Articulos SET Stock='" & Replace(Stock - ExtraeCampo(DR.Item("Cantidad"), 0), ",", ".") & "' WHERE NArticulo='" & Replace(ExtraeCampo(DR.Item("NArticulo"), ""), "'", "''") & "'")
+                    End If
                 Next
                 EjecutaSQL("DELETE FROM AlbaranesEntrada WHERE NAlbaran='" & NAlb & "'")
                 EjecutaSQL("DELETE FROM DetalleAlbaranEntrada WHERE NAlbaran='" & NAlb & "'")
@@ -370,7 +372,7 @@ Public Class frmAlbaranesEntrada
     Private Sub VerArchivados()
         Archivado = True
         btnArchivar.Visible = False
-        btnDesarchivar.Visible = True
+        btnDesarchivar.Visible = Not ValidarPermiso("ALBARANES PROVEEDORES", "SOLO LECTURA", False)
         btnArchivado.Visible = False
         btnNoArchivado.Visible = True
         Text = "Albaranes de Entrada Archivados"
@@ -389,7 +391,7 @@ Public Class frmAlbaranesEntrada
     ''' </summary>
     Private Sub VerNoArchivados()
         Archivado = False
-        btnArchivar.Visible = True
+        btnArchivar.Visible = Not ValidarPermiso("ALBARANES PROVEEDORES", "SOLO LECTURA", False)
         btnDesarchivar.Visible = False
         btnArchivado.Visible = True
         btnNoArchivado.Visible = False
