@@ -226,12 +226,7 @@ Public Class frmAlbaranesInternos
     Private Sub Tabla2_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Tabla.KeyDown
         Dim Detalle As frmDetalleAlbaranEntrada
         If e.KeyCode = Keys.Enter AndAlso Tabla.SelectedItems.Count > 0 Then
-            Detalle = New frmDetalleAlbaranEntrada
-            Detalle.NAlbaran = Tabla.SelectedItems(0).Text
-            Detalle.Owner = Me.ParentForm
-            Detalle.MdiParent = Me.ParentForm
-            Detalle.Archivado = Archivado
-            Detalle.Show()
+            Ver()
         End If
     End Sub
     ''' <summary>
