@@ -96,7 +96,7 @@ Public Class frmAlbaranesPorOrden
         tabla4.BeginUpdate()
         ' This merges DetalleAlbaran with DetalleAlbaran2 (Operario shown as Concepto). Lines of
         ' one albarán with the same reference, concept, prices and discounts are grouped and
-        ' summed, so quantities 2 and 3 appear as one line of 5. UNION drops rows that are
+        ' summed, so quantities 2 and 3 appear as one line of 5. UNION ALL keeps rows that are
         ' identical in every column before grouping.
         t = " Select nalbaran,validado, referencia,concepto,sum(cantidad) as cantidad,precio,dto,sum(importe) as importe,neto,dtoNeto,sum(ImporteNeto) As "
         t = t & "ImporteNeto,NFactura,Archivado from (SELECT     Albaranes.Validado,Albaranes.NAlbaran, DetalleAlbaran.Referencia, "
@@ -104,7 +104,7 @@ Public Class frmAlbaranesPorOrden
         t = t & "DetalleAlbaran.neto,DetalleAlbaran.dtoNeto,DetalleAlbaran.ImporteNeto,Albaranes.NFactura,Albaranes.Archivado  FROM Albaranes INNER JOIN "
         t = t & "DetalleAlbaran ON Albaranes.NAlbaran = DetalleAlbaran.NAlbaran where 1=1 "
         t = t & Filtro
-        t = t & "  union SELECT Albaranes.Validado, Albaranes.NAlbaran, DetalleAlbaran2.Referencia, "
+        t = t & "  union all SELECT Albaranes.Validado, Albaranes.NAlbaran, DetalleAlbaran2.Referencia, "
         t = t & "DetalleAlbaran2.Operario AS Concepto, DetalleAlbaran2.Cantidad, DetalleAlbaran2.Precio, "
         t = t & " DetalleAlbaran2.Dto, DetalleAlbaran2.Importe,DetalleAlbaran2.neto,DetalleAlbaran2.dtoNeto,DetalleAlbaran2.ImporteNeto,Albaranes.NFactura,Albaranes.Archivado "
         t = t & " FROM Albaranes INNER JOIN  DetalleAlbaran2 ON Albaranes.NAlbaran = DetalleAlbaran2.NAlbaran where 1=1 "
@@ -130,8 +130,8 @@ Public Class frmAlbaranesPorOrden
             tabla4.Items.Item(tabla4.Items.Count - 1).SubItems.Add(Format(ExtraeCampo(Fila("neto"), ""), "#,##0.00"))
             tabla4.Items.Item(tabla4.Items.Count - 1).SubItems.Add(ExtraeCampo(Fila("Dto"), ""))
             tabla4.Items.Item(tabla4.Items.Count - 1).SubItems.Add(ExtraeCampo(Fila("DtoNeto"), ""))
-            tabla4.Items.Item(tabla4.Items.Count - 1).SubItems.Add(Format(ExtraeCampo(Fila("Importe"), ""), "#,##00.00"))
-            tabla4.Items.Item(tabla4.Items.Count - 1).SubItems.Add(Format(ExtraeCampo(Fila("ImporteNeto"), ""), "#,##00.00"))
+            tabla4.Items.Item(tabla4.Items.Count - 1).SubItems.Add(Format(ExtraeCampo(Fila("Importe"), ""), "#,##0.00"))
+            tabla4.Items.Item(tabla4.Items.Count - 1).SubItems.Add(Format(ExtraeCampo(Fila("ImporteNeto"), ""), "#,##0.00"))
             tabla4.Items.Item(tabla4.Items.Count - 1).SubItems.Add(ExtraeCampo(Fila("NFactura"), ""))
 
             tabla4.Items.Item(tabla4.Items.Count - 1).Tag = IIf(ExtraeCampo(Fila("Archivado"), False) = True, "SI", "NO")
