@@ -91,7 +91,7 @@ Public Class frmAlbaranesReparacion
         tabla3.ListViewItemSorter = OrdenarFilas
         tabla4.ListViewItemSorter = Nothing
         tabla4.BeginUpdate()
-        ' UNION drops rows identical in every column before the SUM. Grouping then merges lines
+        ' UNION ALL keeps rows identical in every column for the SUM. Grouping then merges lines
         ' with equal reference, concept, prices and discounts. For example, lines of 2 and 3 units
         ' at the same price become one row of 5.
         cad = " Select nalbaran,validado, referencia,concepto,sum(cantidad) as cantidad,precio,dto,sum(importe) as importe,neto,dtoNeto,sum(ImporteNeto) As ImporteNeto,NFactura,Archivado from (" & _
@@ -99,7 +99,7 @@ Public Class frmAlbaranesReparacion
                 "DetalleAlbaran.Dto,  DetalleAlbaran.Importe,DetalleAlbaran.neto,DetalleAlbaran.dtoNeto,DetalleAlbaran.ImporteNeto,Albaranes.NFactura,Albaranes.Archivado  " & _
             "FROM Albaranes INNER JOIN " & _
                 "DetalleAlbaran ON Albaranes.NAlbaran = DetalleAlbaran.NAlbaran where 1=1 " & Filtro & _
-            "  union " & _
+            "  union all " & _
             "SELECT Albaranes.Validado, Albaranes.NAlbaran, DetalleAlbaran2.Referencia, DetalleAlbaran2.Operario AS Concepto, DetalleAlbaran2.Cantidad, DetalleAlbaran2.Precio, " & _
             " DetalleAlbaran2.Dto, DetalleAlbaran2.Importe,DetalleAlbaran2.neto,DetalleAlbaran2.dtoNeto,DetalleAlbaran2.ImporteNeto,Albaranes.NFactura,Albaranes.Archivado  " & _
             "FROM Albaranes INNER JOIN  " & _
@@ -119,9 +119,8 @@ Public Class frmAlbaranesReparacion
             tabla4.Items(tabla4.Items.Count - 1).subitems.Add(Format(ExtraeCampo(fila("neto"), ""), "#,##0.00"))
             tabla4.Items(tabla4.Items.Count - 1).subitems.Add(ExtraeCampo(fila("Dto"), ""))
             tabla4.Items(tabla4.Items.Count - 1).subitems.Add(ExtraeCampo(fila("DtoNeto"), ""))
-            ' "#,##00.00" keeps two integer digits, so 5 shows as "05.00".
-            tabla4.Items(tabla4.Items.Count - 1).subitems.Add(Format(ExtraeCampo(fila("Importe"), ""), "#,##00.00"))
-            tabla4.Items(tabla4.Items.Count - 1).subitems.Add(Format(ExtraeCampo(fila("ImporteNeto"), ""), "#,##00.00"))
+            tabla4.Items(tabla4.Items.Count - 1).subitems.Add(Format(ExtraeCampo(fila("Importe"), ""), "#,##0.00"))
+            tabla4.Items(tabla4.Items.Count - 1).subitems.Add(Format(ExtraeCampo(fila("ImporteNeto"), ""), "#,##0.00"))
             tabla4.Items(tabla4.Items.Count - 1).subitems.Add(ExtraeCampo(fila("NFactura"), ""))
             tabla4.Items(tabla4.Items.Count - 1).tag = IIf(ExtraeCampo(fila("Archivado"), False) = True, "SI", "NO")
             If ExtraeCampo(fila("Validado"), False) Then
