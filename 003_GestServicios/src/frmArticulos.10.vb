@@ -21,11 +21,12 @@ Partial Public Class frmArticulos
         ' calcula la prueba suma factorial
         ' multiplicar a: alterar los pesos 1 y 3
         strFaktor = "131313131313"
+        If Len(codigo) = 7 Then strFaktor = "3131313"
         ' inicializar la variable Sum
         Summe = 0
         ' en el bluce for next calcular la suma ponderada
         For intFakt = 1 To Len(codigo)
-            ' Weights alternate 1,3 from the leftmost digit. A character that is not a digit
+            ' Weights alternate 1,3 from the leftmost digit, or 3,1 for a 7-digit code. A character that is not a digit
             ' counts as 0 through Val. Example: 400638133393 gives a sum of 89.
             Summe = Summe + Val(Mid(codigo, intFakt, 1)) * Val(Mid(strFaktor, intFakt, 1))
         Next intFakt
@@ -153,9 +154,9 @@ Partial Public Class frmArticulos
                     If CalculoFijarBeneficio <> 1 Then
                         txtPrecio.Text = Format(Coste / (1 - Benef / 100), "0.0000")
                     End If
-                    If CalculoFijarBeneficio <> 0 Then txtBeneficio.Text = Format(txtPrecio.Text - Coste, "0.00")
+                    If CalculoFijarBeneficio <> 0 Then txtBeneficio.Text = Format(Precio - Coste, "0.00")
                 Else
-                    If CalculoFijarBeneficio <> 0 Then txtBeneficio.Text = Format(Precio - txtPrecioCoste.Text, "0.0000")
+                    If CalculoFijarBeneficio <> 0 Then txtBeneficio.Text = Format(Precio - Coste, "0.0000")
                     If CalculoFijarBeneficio <> 1 Then
                         txtPrecio.Text = Format(Coste / (1 - Benef / 100), "0.0000")
                     End If
@@ -173,7 +174,7 @@ Partial Public Class frmArticulos
                     End If
                     If CalculoFijarBeneficio <> 0 Then txtBeneficio1.Text = Format((txtPrecio.Text - Coste) / Precio * 100, "0.00")
                     If txtPrecioCoste.Text <> "" Then
-                        txtBeneficio1.Text = Format((Precio - txtPrecioCoste.Text) / Precio * 100, "0.00")
+                        If CDbl(txtPrecio.Text) <> 0 Then txtBeneficio1.Text = Format((txtPrecio.Text - txtPrecioCoste.Text) / txtPrecio.Text * 100, "0.00")
                     Else
                         txtBeneficio1.Text = "100.00"
                     End If
@@ -182,14 +183,14 @@ Partial Public Class frmArticulos
         ElseIf tipoC = 1 Then
             If Tipo = 0 Then
                 If Precio <> 0 Then
-                    txtBeneficio1.Text = Format((Precio / Coste - 1) * 100, "0.00")
+                    If Coste <> 0 Then txtBeneficio1.Text = Format((Precio / Coste - 1) * 100, "0.00")
                     If txtPrecioCoste.Text <> "" Then
                         txtBeneficio.Text = Format(txtPrecio.Text - txtPrecioCoste.Text, "0.0000")
                     End If
                 End If
             ElseIf Tipo = 1 Then
                 If Precio <> 0 Then
-                    If CalculoFijarBeneficio <> 0 Then txtBeneficio1.Text = Format((Precio / Coste - 1) * 100, "0.00")
+                    If CalculoFijarBeneficio <> 0 And Coste <> 0 Then txtBeneficio1.Text = Format((Precio / Coste - 1) * 100, "0.00")
                     ' Markup on cost: cost 60 at 25% gives 60 * 1.25 = 75.0000.
                     If CalculoFijarBeneficio <> 1 Then txtPrecio.Text = Format(Coste * (Benef / 100 + 1), "0.0000")
                     If txtPrecio.Text <> "" And txtPrecioCoste.Text <> "" Then
@@ -203,8 +204,9 @@ Partial Public Class frmArticulos
             ElseIf Tipo = 2 Then
                 If CalculoFijarBeneficio <> 1 Then
                     txtPrecio.Text = Format(Coste * (Benef / 100 + 1), "0.0000")
+                    Precio = txtPrecio.Text
                 End If
-                txtBeneficio.Text = Format(txtPrecio.Text - Coste, "0.00")
+                txtBeneficio.Text = Format(Precio - Coste, "0.00")
             ElseIf Tipo = 3 Then
                 ' Cost is the divisor in the markup below, so both values must be non-zero before
                 ' anything is written.
