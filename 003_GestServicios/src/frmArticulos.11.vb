@@ -55,8 +55,8 @@ Partial Public Class frmArticulos
             TablaFraEntrada.Items(TablaFraEntrada.Items.Count - 1).SubItems.Add(Format(ExtraeCampo(TR("Importe"), 0), "0.00"))
 
             'las acumulaciones
-            Total += ExtraeCampo(TR("Cantidad"), "")
-            ImporteTotal += ExtraeCampo(TR("Importe"), "")
+            Total += ExtraeCampo(TR("Cantidad"), 0)
+            ImporteTotal += ExtraeCampo(TR("Importe"), 0)
         Next
         'al finalizar cargar las filas cambiamos el tipo de ordenacion 
         TablaFraEntrada.ListViewItemSorter = OrdenarFilas
@@ -164,7 +164,7 @@ Partial Public Class frmArticulos
             ' NMAnual is the last column, after the amount, unlike its place in the SELECT list.
             TablaAlbSalida.Items(TablaAlbSalida.Items.Count - 1).SubItems.Add(ExtraeCampo(TR("NMAnual"), ""))
             'las acumulaciones
-            Total = Total + ExtraeCampo(TR("Cantidad"), "") - ExtraeCampo(TR("Abono"), 0)
+            Total = Total + ExtraeCampo(TR("Cantidad"), 0) - ExtraeCampo(TR("Abono"), 0)
             ImporteTotal += ExtraeCampo(TR("Importe"), 0)
         Next
         'al finalizar cargar las filas cambiamos el tipo de ordenacion 
