@@ -48,8 +48,8 @@ Partial Public Class frmArticulos
             TablaPedido.Items(TablaPedido.Items.Count - 1).SubItems.Add(Format(ExtraeCampo(drFila.Item("Importe"), 0), "0.00"))
             ' The totals add the stored Cantidad and Importe of each line. They are not rebuilt
             ' from the discounted price shown in the table.
-            total = total + ExtraeCampo(drFila.Item("Cantidad"), "")
-            importe = importe + ExtraeCampo(drFila.Item("Importe"), "")
+            total = total + ExtraeCampo(drFila.Item("Cantidad"), 0)
+            importe = importe + ExtraeCampo(drFila.Item("Importe"), 0)
         Next
         TablaPedido.ListViewItemSorter = OrdenarFilas
 
@@ -262,9 +262,8 @@ Partial Public Class frmArticulos
                             Dss.Articulos.AddArticulosRow(ExtraeCampo(Ds.Tables(0).Rows(0).Item("NArticulo"), ""), ExtraeCampo(Ds.Tables(0).Rows(0).Item("Referencia"), ""), ExtraeCampo(Ds.Tables(0).Rows(0).Item("Nombre"), ""), ExtraeCampo(Ds.Tables(0).Rows(0).Item("NFamilia"), ""), Replace(tipoIva, ",", "."), Replace(precioconIva, ",", "."), Replace(ExtraeCampo(Ds.Tables(0).Rows(0).Item("Beneficio"), 0), ",", "."), Replace(precio, ",", "."), Replace(ExtraeCampo(Ds.Tables(0).Rows(0).Item("CosteSinIva"), 0), ",", "."), ExtraeCampo(Ds.Tables(0).Rows(0).Item("Familia"), ""))
                         End If
                     Next
-                    save.ShowDialog()
                     ' An empty file name skips writing, and the data set is still disposed.
-                    If save.FileName <> "" Then
+                    If save.ShowDialog() = System.Windows.Forms.DialogResult.OK AndAlso save.FileName <> "" Then
                         Dss.WriteXml(save.FileName)
                     End If
                     Dss.Dispose()
@@ -310,8 +309,7 @@ Partial Public Class frmArticulos
                         End Try
 
                     Next
-                    save.ShowDialog()
-                    If save.FileName <> "" Then
+                    If save.ShowDialog() = System.Windows.Forms.DialogResult.OK AndAlso save.FileName <> "" Then
                         Dss.WriteXml(save.FileName)
                     End If
                     Dss.Dispose()
