@@ -52,8 +52,8 @@ Partial Public Class frmArticulos
             TablaPresupuesto.Items(TablaPresupuesto.Items.Count - 1).SubItems.Add(Format(Precio, "0.0000"))
             TablaPresupuesto.Items(TablaPresupuesto.Items.Count - 1).SubItems.Add(Format(ExtraeCampo(Fila("Importe"), 0), "0.00"))
 
-            Cantidad = Cantidad + ExtraeCampo(Fila("Cantidad"), "")
-            Total = Total + ExtraeCampo(Fila("Importe"), "")
+            Cantidad = Cantidad + ExtraeCampo(Fila("Cantidad"), 0)
+            Total = Total + ExtraeCampo(Fila("Importe"), 0)
         Next
         TablaPresupuesto.ListViewItemSorter = OrdenarFilas
         ' This label shows the summed quantity of all listed lines, not a count of quotes.
