@@ -112,8 +112,11 @@ Partial Public Class frmArticulos
             DatosSeleccion = Mostrar.DatoOrd
             DatosSeleccion2 = Mostrar.Tabla
             NSeleccion = Mostrar.NSeleccion
+            ' The kept list is taken out of the dialog so it outlives the dialog.
+            If DatosSeleccion2 IsNot Nothing Then DatosSeleccion2.Parent = Nothing
 
         End If
+        Mostrar.Dispose()
         tmrEscaner.Start()
         tmrEscaner.Enabled = True
     End Sub
@@ -364,7 +367,9 @@ Partial Public Class frmArticulos
             ' The image is loaded only when Url_Imagen names an existing file; otherwise imagenArt
             ' is not set here.
             If System.IO.File.Exists(imgWeb.Tag) Then
-                imagenArt = Image.FromFile(imgWeb.Tag)
+                Using fic As Image = Image.FromFile(imgWeb.Tag)
+                    imagenArt = New Bitmap(fic)
+                End Using
             End If
             ' Only values 0 to 3 select an update mode. Any other value leaves all four options as
             ' they were.
