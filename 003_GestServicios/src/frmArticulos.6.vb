@@ -336,6 +336,7 @@ Partial Public Class frmArticulos
                 imagenArt = Nothing
             Catch ex As Exception
                 descargando = False
+                imagenArt = Nothing
             End Try
 
             Try
@@ -352,6 +353,7 @@ Partial Public Class frmArticulos
                 Exit Sub
             Catch ex As Exception
                 descargando = False
+                imagenMarca = Nothing
             End Try
             Try
                 CargarRelacionados(NArticuloOnline)
