@@ -43,6 +43,7 @@ Partial Public Class frmArticulos
         dtChild = ds.Tables("ProductFeature")
 
         car.Caracteristicas.Rows.Clear()
+        If dtChild IsNot Nothing Then
         For Each drPadre As System.Data.DataRow In dtChild.Rows
             ' Features named "Source data-sheet" are skipped; only the first Feature and first
             ' Feature_Name child of each row are read.
@@ -52,12 +53,15 @@ Partial Public Class frmArticulos
 
 
         Next
+        End If
 
         dtChild = ds.Tables("CategoryFeatureGroup")
         car.Grupos.Rows.Clear()
+        If dtChild IsNot Nothing Then
         For Each drPadre As System.Data.DataRow In dtChild.Rows
             car.Grupos.AddGruposRow(ModuloComun.ExtraeCampo(drPadre("ID"), ""), ModuloComun.ExtraeCampo(drPadre.GetChildRows("CategoryFeatureGroup_FeatureGroup")(0).GetChildRows("FeatureGroup_Name")(0)("Value"), ""))
         Next
+        End If
         cargandoCaracteristicas = False
 
         'Referencia
@@ -86,9 +90,9 @@ Partial Public Class frmArticulos
                 If rst.Tables(0).Rows.Count > 0 Then
                     rel.AddRelacionadosRow(ModuloComun.ExtraeCampo(rst.Tables(0).Rows(0)("NArticulo"), ""), ModuloComun.ExtraeCampo(rst.Tables(0).Rows(0)("Referencia"), ""), ModuloComun.ExtraeCampo(rst.Tables(0).Rows(0)("Nombre"), ""), EsPrincipal, "", ModuloComun.ExtraeCampo(rst.Tables(0).Rows(0)("NFamilia"), ""), ModuloComun.ExtraeCampo(rst.Tables(0).Rows(0)("NSubfamilia"), ""), ModuloComun.ExtraeCampo(rst.Tables(0).Rows(0)("NGrupo"), ""), ModuloComun.ExtraeCampo(rst.Tables(0).Rows(0)("Marca"), ""))
                     ' Builds a quoted, comma-separated list, e.g. F1 then F2 gives "'F1','F2',".
-                    If Not familias.Contains(ModuloComun.ExtraeCampo(rst.Tables(0).Rows(0)("NFamilia"), "")) Then familias = familias & "'" & ModuloComun.ExtraeCampo(rst.Tables(0).Rows(0)("NFamilia"), "") & "',"
-                    If Not subfamilias.Contains(ModuloComun.ExtraeCampo(rst.Tables(0).Rows(0)("NSubfamilia"), "")) Then subfamilias = subfamilias & "'" & ModuloComun.ExtraeCampo(rst.Tables(0).Rows(0)("NSubfamilia"), "") & "',"
-                    If Not grupos.Contains(ModuloComun.ExtraeCampo(rst.Tables(0).Rows(0)("NGrupo"), "")) Then grupos = grupos & "'" & ModuloComun.ExtraeCampo(rst.Tables(0).Rows(0)("NGrupo"), "") & "',"
+                    If Not familias.Contains("'" & ModuloComun.ExtraeCampo(rst.Tables(0).Rows(0)("NFamilia"), "") & "'") Then familias = familias & "'" & ModuloComun.ExtraeCampo(rst.Tables(0).Rows(0)("NFamilia"), "") & "',"
+                    If Not subfamilias.Contains("'" & ModuloComun.ExtraeCampo(rst.Tables(0).Rows(0)("NSubfamilia"), "") & "'") Then subfamilias = subfamilias & "'" & ModuloComun.ExtraeCampo(rst.Tables(0).Rows(0)("NSubfamilia"), "") & "',"
+                    If Not grupos.Contains("'" & ModuloComun.ExtraeCampo(rst.Tables(0).Rows(0)("NGrupo"), "") & "'") Then grupos = grupos & "'" & ModuloComun.ExtraeCampo(rst.Tables(0).Rows(0)("NGrupo"), "") & "',"
                 End If
 
 
@@ -125,10 +129,10 @@ Partial Public Class frmArticulos
             dgReferencias.Rows(dgReferencias.Rows.Count - 1).Cells(2).Value = ModuloComun.ExtraeCampo(dr("Referencia"), "")
 
 
-            ' Returns one row per invoice of this article from this supplier; row 0 supplies both
-            ' the date and the invoice used for the price.
+            ' Returns one row per invoice of this article from this supplier, newest first; row 0
+            ' supplies both the date and the invoice used for the price.
             ModuloComun.ConsultaSQL("Select  Max(FacturasProveedor.Fecha) AS UltFact,FacturasProveedor.NFactura from FacturasProveedor LEFT OUTER JOIN DetalleFacturaProveedor" & _
-                                    " ON DetalleFacturaProveedor.NFactura=FacturasProveedor.NFactura Where NArticulo='" & Replace(NArticulo, "'", "''") & "' and NProveedor='" & Replace(CStr(ModuloComun.ExtraeCampo(dr("NProveedor"), "")), "'", "''") & "' Group By FacturasProveedor.NFactura", ultFac)
+                                    " ON DetalleFacturaProveedor.NFactura=FacturasProveedor.NFactura Where NArticulo='" & Replace(NArticulo, "'", "''") & "' and NProveedor='" & Replace(CStr(ModuloComun.ExtraeCampo(dr("NProveedor"), "")), "'", "''") & "' Group By FacturasProveedor.NFactura Order By Max(FacturasProveedor.Fecha) DESC", ultFac)
             If ultFac.Tables(0).Rows.Count > 0 Then
                 ModuloComun.ConsultaSQL("Select Precio,Dto from DetalleFacturaProveedor Where NFactura='" & Replace(CStr(ModuloComun.ExtraeCampo(ultFac.Tables(0).Rows(0)("NFactura"), "")), "'", "''") & "' and NArticulo='" & Replace(NArticulo, "'", "''") & "'", rstPrecios)
                 ' If the invoice has no detail line for the article, the price and date cells stay
