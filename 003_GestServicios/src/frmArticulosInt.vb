@@ -233,7 +233,7 @@ Public Class frmArticulosInt
         End If
 
         'Si la referencia ya existe, aviso
-        ConsultaSQL("SELECT * FROM Articulos WHERE Referencia='" & Comillas(txtReferencia.Text) & "' AND NArticulo<>'" & Comillas(lbCodigo.Text) & "'", DS)
+        ConsultaSQL("SELECT * FROM ArticulosInternos WHERE Referencia='" & Comillas(txtReferencia.Text) & "' AND NArticulo<>'" & Comillas(lbCodigo.Text) & "'", DS)
         If DS.Tables(0).Rows.Count > 0 Then
             MsgBox("Ya existe esta referencia para otro artículo", MsgBoxStyle.Exclamation)
             txtReferencia.Focus()
