@@ -74,6 +74,7 @@ Public Class frmAvisos
                 End If
             Next
         End If
+        bd.Dispose()
     End Sub
 
     Private Sub Archivar()
@@ -106,6 +107,7 @@ Public Class frmAvisos
 
         aviso.Owner = Me
         aviso.ShowDialog()
+        aviso.Dispose()
 
         Filtrar()
     End Sub
@@ -122,6 +124,7 @@ Public Class frmAvisos
         aviso.Archivado = Archivado
         aviso.Text = "Aviso " & Tabla.SelectedItems(0).SubItems(1).Text
         aviso.ShowDialog()
+        aviso.Dispose()
 
         Filtrar()
     End Sub
@@ -472,7 +475,7 @@ Public Class frmAvisos
         End If
 
         ' Index 0 " - TODAS -" adds no condition, and the last, empty item filters on Estado=''.
-        If cbEstado.SelectedIndex > 0 Then
+        If cbEstado.SelectedIndex > 0 And Not Archivado Then
             BusEstado = " AND Estado='" & Literal(cbEstado.Text) & "' "
         End If
 
@@ -537,6 +540,7 @@ Public Class frmAvisos
             ' here as well.
             If Not Archivado Then Filtrar()
         End If
+        bd.Dispose()
     End Sub
 
     Private Sub txtCodigo_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCodigo.TextChanged
@@ -709,6 +713,7 @@ Public Class frmAvisos
                 End Select
             Next
         End If
+        cambioEstado.Dispose()
 
         Filtrar()
     End Sub
@@ -913,6 +918,7 @@ Public Class frmAvisos
         TPV.NCliente = ds.Tables(0).Rows(0).Item("NCliente")
         TPV.ProcedeReparacion = True
         TPV.ShowDialog()
+        TPV.Dispose()
         Filtrar()
     End Sub
 
