@@ -34,7 +34,7 @@ Public Class frmBusArt1
             ' columns still match '%%' when their box is empty. A NULL Descatalogado counts as not
             ' discontinued.
             SQL = "SELECT TOP 500  " & _
-                        "Articulos.CodArticulo as [Cod.Art],Nombre, Articulos.CodigoBarras as [Cod.Propio], CodigosBarras.CodigoBarras as [Cod.Barras],Descripcion as [Descripcion],RefFab as [Ref. Fab.],Familias.Familia as Familia,Marcas.Marca as Marca " & _
+                        "Articulos.CodArticulo as [Cod.Art],Articulos.Nombre, Articulos.CodigoBarras as [Cod.Propio], CodigosBarras.CodigoBarras as [Cod.Barras],Descripcion as [Descripcion],RefFab as [Ref. Fab.],Familias.Familia as Familia,Marcas.Marca as Marca " & _
                       "FROM  " & _
                         "Articulos LEFT OUTER JOIN " & _
                             " Marcas ON " & _
@@ -50,20 +50,20 @@ Public Class frmBusArt1
         ElseIf cbFamilia.SelectedIndex > 0 And cbMarca.SelectedIndex <= 0 Then
             ' Comparing Familias.Familia in the WHERE drops articles with no family. In this
             ' branch a LEFT JOIN miss never matches.
-            SQL = "SELECT TOP 500 Articulos.CodArticulo as [Cod.Art],Nombre,Articulos.CodigoBarras as [Cod.Propio], " & _
+            SQL = "SELECT TOP 500 Articulos.CodArticulo as [Cod.Art],Articulos.Nombre,Articulos.CodigoBarras as [Cod.Propio], " & _
                      "CodigosBarras.CodigoBarras as [Cod.Barras],Descripcion as [Descripcion],RefFab as [Ref. Fab.]," & _
                     "Familias.Familia as Familia,Marcas.Marca as Marca FROM Articulos LEFT OUTER JOIN Marcas ON" & _
                             " Articulos.CodigoMarca = " & _
                             "Marcas.Codigo LEFT OUTER JOIN Familias ON Articulos.CodigoFam = " & _
                             "Familias.Codigo LEFT OUTER JOIN  CodigosBarras ON  Articulos.CodArticulo =  CodigosBarras.CodArticulo " & _
               "WHERE Articulos.CodArticulo like '%" & SqlStr(txtCodArticulo.Text) & "%' " & _
-                    "and nombre like '%" & SqlStr(txtArticulo.Text) & "%' and Descripcion like '%" & SqlStr(txtRefFab.Text) & "%' " & _
+                    "and Articulos.nombre like '%" & SqlStr(txtArticulo.Text) & "%' and Descripcion like '%" & SqlStr(txtRefFab.Text) & "%' " & _
                     "and isnull( Articulos.CodigoBarras,'') like '%" & SqlStr(txtCodPropio.Text) & "%' " & _
                     "and isnull( CodigosBarras.CodigoBarras,'') like '%" & SqlStr(txtCodBarras.Text) & "%' " & _
                     "and Familias.Familia like '%" & SqlStr(IIf(cbFamilia.SelectedIndex <= 0, "", cbFamilia.Text)) & "%' " & _
                     "and isnull( Articulos.RefFab,'') like '%" & SqlStr(txtReferencia.Text) & "%' " & IIf(Descatalogados = True, "", "and isnull( Articulos.Descatalogado,0)='0'") & " ORDER BY Articulos.CodArticulo"
         ElseIf cbFamilia.SelectedIndex <= 0 And cbMarca.SelectedIndex > 0 Then
-            SQL = "SELECT TOP 500 Articulos.CodArticulo as [Cod.Art],Nombre,Articulos.CodigoBarras as [Cod.Propio], " & _
+            SQL = "SELECT TOP 500 Articulos.CodArticulo as [Cod.Art],Articulos.Nombre,Articulos.CodigoBarras as [Cod.Propio], " & _
                     "CodigosBarras.CodigoBarras as [Cod.Barras],Descripcion as [Descripcion],RefFab as [Ref. Fab.]," & _
                     "Familias.Familia as Familia,Marcas.Marca as Marca " & _
                     "FROM Articulos LEFT OUTER JOIN Marcas ON" & _
@@ -71,20 +71,20 @@ Public Class frmBusArt1
                             "Marcas.Codigo LEFT OUTER JOIN Familias ON Articulos.CodigoFam = " & _
                             "Familias.Codigo LEFT OUTER JOIN  CodigosBarras ON  Articulos.CodArticulo =  CodigosBarras.CodArticulo " & _
                     "WHERE Articulos.CodArticulo like '%" & SqlStr(txtCodArticulo.Text) & "%' " & _
-                    "and nombre like '%" & SqlStr(txtArticulo.Text) & "%' and Descripcion like '%" & SqlStr(txtRefFab.Text) & "%' " & _
+                    "and Articulos.nombre like '%" & SqlStr(txtArticulo.Text) & "%' and Descripcion like '%" & SqlStr(txtRefFab.Text) & "%' " & _
                     "and isnull( Articulos.CodigoBarras,'') like '%" & SqlStr(txtCodPropio.Text) & "%' and isnull( CodigosBarras.CodigoBarras,'') like '%" & SqlStr(txtCodBarras.Text) & "%' " & _
                     "and Marcas.Marca like '%" & SqlStr(IIf(cbMarca.SelectedIndex <= 0, "", cbMarca.Text)) & "%' " & _
                     "and isnull( Articulos.RefFab,'') like '%" & SqlStr(txtReferencia.Text) & "%' " & IIf(Descatalogados = True, "", "and isnull( Articulos.Descatalogado,0)='0'") & " ORDER BY Articulos.CodArticulo"
 
         ElseIf cbFamilia.SelectedIndex > 0 And cbMarca.SelectedIndex > 0 Then
-            SQL = "SELECT TOP 500 Articulos.CodArticulo as [Cod.Art],Nombre,Articulos.CodigoBarras as [Cod.Propio], " & _
+            SQL = "SELECT TOP 500 Articulos.CodArticulo as [Cod.Art],Articulos.Nombre,Articulos.CodigoBarras as [Cod.Propio], " & _
                     "CodigosBarras.CodigoBarras as [Cod.Barras],Descripcion as [Descripcion],RefFab as [Ref. Fab.]," & _
                     "Familias.Familia as Familia,Marcas.Marca as Marca FROM Articulos LEFT OUTER JOIN Marcas ON" & _
                             " Articulos.CodigoMarca = " & _
                             "Marcas.Codigo LEFT OUTER JOIN Familias ON Articulos.CodigoFam = " & _
                             "Familias.Codigo LEFT OUTER JOIN  CodigosBarras ON  Articulos.CodArticulo =  CodigosBarras.CodArticulo " & _
                 "WHERE Articulos.CodArticulo like '%" & SqlStr(txtCodArticulo.Text) & "%' " & _
-                 "and nombre like '%" & SqlStr(txtArticulo.Text) & "%' and Descripcion like '%" & SqlStr(txtRefFab.Text) & "%' " & _
+                 "and Articulos.nombre like '%" & SqlStr(txtArticulo.Text) & "%' and Descripcion like '%" & SqlStr(txtRefFab.Text) & "%' " & _
                  "and isnull( Articulos.CodigoBarras,'') like '%" & SqlStr(txtCodPropio.Text) & "%' and isnull( CodigosBarras.CodigoBarras,'') like '%" & SqlStr(txtCodBarras.Text) & "%' " & _
                     "and Marcas.Marca like '%" & SqlStr(IIf(cbMarca.SelectedIndex <= 0, "", cbMarca.Text)) & "%' " & _
                     "and Familias.Familia like '%" & SqlStr(IIf(cbFamilia.SelectedIndex <= 0, "", cbFamilia.Text)) & "%' " & _
