@@ -92,7 +92,7 @@ Public Class frmCierre
         lbCountTickets.Text = "0"
         For Each rs In DTaux.Tables(0).Rows
             lbSumTickets.Text = Format(ExtraeCampo(rs.Item(0), 0), "0.00")
-            lbCountTickets.Text = Format(ExtraeCampo(rs.Item(1), 0), "0.00")
+            lbCountTickets.Text = Format(ExtraeCampo(rs.Item(1), 0), "0")
         Next
 
         DTaux.Clear()
@@ -152,7 +152,7 @@ Public Class frmCierre
             "AND operacion='5' " & _
              "AND CodTerminal='" & CodigoTerminal & "' " & _
              "AND isnull(Caja,'T')='" & CajaActual & "' and ISNULL(CodCajon,'01')='" & CodigoCajon & "' " & _
-             "AND Pago='1'", DTaux)
+             "AND ISNULL(Pago,'1')='1'", DTaux)
         Suma3 = 0
         For Each rs In DTaux.Tables(0).Rows
             Suma3 = Math.Round(ExtraeCampo(rs.Item(0), 0), 2)
