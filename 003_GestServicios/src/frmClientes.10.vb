@@ -40,20 +40,25 @@ Partial Public Class frmClientes
                 ConsultaSQL("SELECT * FROM Articulos WHERE NArticulo='" & Replace(ExtraeCampo(Registro!Codigo, ""), "'", "''") & "'", DatosArtDtoGrp)
                 ' Only articles have a reference. The other types fill column 2 with an empty
                 ' string to keep the indexes aligned.
-                TablaDescuentos.Items(TablaDescuentos.Items.Count - 1).SubItems.Add(ExtraeCampo(DatosArtDtoGrp.Tables(0).Rows(0).Item("Referencia"), ""))
-                TablaDescuentos.Items(TablaDescuentos.Items.Count - 1).SubItems.Add(ExtraeCampo(DatosArtDtoGrp.Tables(0).Rows(0).Item("Nombre"), ""))
+                If DatosArtDtoGrp.Tables(0).Rows.Count > 0 Then
+                    TablaDescuentos.Items(TablaDescuentos.Items.Count - 1).SubItems.Add(ExtraeCampo(DatosArtDtoGrp.Tables(0).Rows(0).Item("Referencia"), ""))
+                    TablaDescuentos.Items(TablaDescuentos.Items.Count - 1).SubItems.Add(ExtraeCampo(DatosArtDtoGrp.Tables(0).Rows(0).Item("Nombre"), ""))
+                Else
+                    TablaDescuentos.Items(TablaDescuentos.Items.Count - 1).SubItems.Add("")
+                    TablaDescuentos.Items(TablaDescuentos.Items.Count - 1).SubItems.Add("")
+                End If
             ElseIf ExtraeCampo(Registro!Tip, "") = "Grupo" Then
                 ConsultaSQL("SELECT * FROM Grupos WHERE NGrupo='" & Replace(ExtraeCampo(Registro!Codigo, ""), "'", "''") & "'", DatosArtDtoGrp)
                 TablaDescuentos.Items(TablaDescuentos.Items.Count - 1).SubItems.Add("")
-                TablaDescuentos.Items(TablaDescuentos.Items.Count - 1).SubItems.Add(ExtraeCampo(DatosArtDtoGrp.Tables(0).Rows(0).Item("Nombre"), ""))
+                If DatosArtDtoGrp.Tables(0).Rows.Count > 0 Then TablaDescuentos.Items(TablaDescuentos.Items.Count - 1).SubItems.Add(ExtraeCampo(DatosArtDtoGrp.Tables(0).Rows(0).Item("Nombre"), "")) Else TablaDescuentos.Items(TablaDescuentos.Items.Count - 1).SubItems.Add("")
             ElseIf ExtraeCampo(Registro!Tip, "") = "Subfamilia" Then
                 ConsultaSQL("SELECT * FROM Subfamilias WHERE NSubfamilia='" & Replace(ExtraeCampo(Registro!Codigo, ""), "'", "''") & "'", DatosArtDtoGrp)
                 TablaDescuentos.Items(TablaDescuentos.Items.Count - 1).SubItems.Add("")
-                TablaDescuentos.Items(TablaDescuentos.Items.Count - 1).SubItems.Add(ExtraeCampo(DatosArtDtoGrp.Tables(0).Rows(0).Item("Nombre"), ""))
+                If DatosArtDtoGrp.Tables(0).Rows.Count > 0 Then TablaDescuentos.Items(TablaDescuentos.Items.Count - 1).SubItems.Add(ExtraeCampo(DatosArtDtoGrp.Tables(0).Rows(0).Item("Nombre"), "")) Else TablaDescuentos.Items(TablaDescuentos.Items.Count - 1).SubItems.Add("")
             Else
                 ConsultaSQL("SELECT * FROM Familias WHERE NFamilia='" & Replace(ExtraeCampo(Registro!Codigo, ""), "'", "''") & "'", DatosArtDtoGrp)
                 TablaDescuentos.Items(TablaDescuentos.Items.Count - 1).SubItems.Add("")
-                TablaDescuentos.Items(TablaDescuentos.Items.Count - 1).SubItems.Add(ExtraeCampo(DatosArtDtoGrp.Tables(0).Rows(0).Item("Nombre"), ""))
+                If DatosArtDtoGrp.Tables(0).Rows.Count > 0 Then TablaDescuentos.Items(TablaDescuentos.Items.Count - 1).SubItems.Add(ExtraeCampo(DatosArtDtoGrp.Tables(0).Rows(0).Item("Nombre"), "")) Else TablaDescuentos.Items(TablaDescuentos.Items.Count - 1).SubItems.Add("")
             End If
             ' Price mode 0 shows as blank, 1 as "PVP", and any other value as "Neto". The save
             ' handlers map these back the same way.
@@ -169,7 +174,7 @@ Partial Public Class frmClientes
         For Each Registro As DataRow In DatosDtoGrp.Tables(0).Rows
             TablaDescuentos2.Items.Add(ExtraeCampo(Registro!Codigo, ""))
             ConsultaSQL("SELECT * FROM Operarios WHERE NOperario='" & Replace(ExtraeCampo(Registro!Codigo, ""), "'", "''") & "'", DatosOpDtoGrp)
-            TablaDescuentos2.Items(TablaDescuentos2.Items.Count - 1).SubItems.Add(ExtraeCampo(DatosOpDtoGrp.Tables(0).Rows(0).Item("Nombre"), ""))
+            If DatosOpDtoGrp.Tables(0).Rows.Count > 0 Then TablaDescuentos2.Items(TablaDescuentos2.Items.Count - 1).SubItems.Add(ExtraeCampo(DatosOpDtoGrp.Tables(0).Rows(0).Item("Nombre"), "")) Else TablaDescuentos2.Items(TablaDescuentos2.Items.Count - 1).SubItems.Add("")
             If ExtraeCampo(Registro!PVP, 0) = 0 Then
                 TablaDescuentos2.Items(TablaDescuentos2.Items.Count - 1).SubItems.Add("")
             ElseIf ExtraeCampo(Registro!PVP, 0) = 1 Then
