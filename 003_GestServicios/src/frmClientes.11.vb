@@ -183,6 +183,7 @@ Partial Public Class frmClientes
             Next
             If lista_carga Then
                 MsgBox("Ya existe un descuento para este " & TablaDescuentos.Items(j).Text.ToLower, MsgBoxStyle.Exclamation)
+                TablaDescuentos.ListViewItemSorter = OrdenarFilas
                 Exit Sub
             Else
                 TablaDescuentos.Items.Add(DLG.Tipo)
