@@ -299,9 +299,13 @@ Partial Public Class frmClientes
         BloquearMant(True)
         nuevoMant = True
         TablaMantenimientos.Enabled = False
-        ' The new number is one more than the rows currently in memory. Example: 3 rows gives
-        ' contract 4.
-        lbNMantenimiento.Text = dsMant.MantenimientosClientes.Rows.Count + 1
+        ' The new number is one more than the highest number currently in memory. Example:
+        ' numbers 1, 2 and 5 give contract 6.
+        Dim MaxNum As Integer = 0
+        For Each R As DataRow In dsMant.MantenimientosClientes.Rows
+            If R.RowState <> DataRowState.Deleted AndAlso Val(ExtraeCampo(R.Item("NMantenimiento"), "")) > MaxNum Then MaxNum = Val(ExtraeCampo(R.Item("NMantenimiento"), ""))
+        Next
+        lbNMantenimiento.Text = MaxNum + 1
     End Sub
 
     Private Sub BloquearMant(ByVal Activo As Boolean)
@@ -436,8 +440,9 @@ Partial Public Class frmClientes
         If Ds.Tables(0).Rows.Count > 0 Then
             For Each R As DataRow In Ds.Tables(0).Rows
                 TablaAdjuntos.Items.Add(ExtraeCampo(R.Item("Nombre"), ""))
-                Dim Bytes As Byte() = ExtraeCampo(R.Item("Documento"), "")
-                Dim Tam As Integer = Bytes.Length
+                Dim Bytes As Byte() = ExtraeCampo(R.Item("Documento"), Nothing)
+                Dim Tam As Integer = 0
+                If Not IsNothing(Bytes) Then Tam = Bytes.Length
                 ' The attachment bytes are kept in the item's Tag, so opening or e-mailing them
                 ' needs no further query.
                 TablaAdjuntos.Items(TablaAdjuntos.Items.Count - 1).Tag = Bytes
@@ -453,6 +458,7 @@ Partial Public Class frmClientes
         OpenFileDialog1.FileName = ""
         OpenFileDialog1.ShowDialog()
         If OpenFileDialog1.FileName <> "" Then
+            Dim NItems As Integer = TablaAdjuntos.Items.Count
             Try
                 'Leemos el archivo y lo guardamos en el tag del Item de la tabla
                 Dim Lector As System.IO.FileStream
@@ -473,7 +479,8 @@ Partial Public Class frmClientes
                 Lector.Read(Bytes, 0, Lector.Length)
                 Lector.Close() ' close file reader
             Catch
-
+                If TablaAdjuntos.Items.Count > NItems Then TablaAdjuntos.Items.RemoveAt(NItems)
+                MsgBox("No se puede tener acceso al archivo seleccionado", MsgBoxStyle.Information)
             End Try
         End If
 
@@ -530,15 +537,29 @@ Partial Public Class frmClientes
         ' mail form opens. With no selection the array is empty, and the form is opened with no
         ' files.
         For Each Item As ListViewItem In TablaAdjuntos.SelectedItems
+            Dim Adjunto As System.IO.FileStream = Nothing
             Try
                 ArrayRutas(i) = Application.StartupPath & "\" & Item.Text
                 Dim NombreArchivo As String = ArrayRutas(i)
                 Dim Bytes As Byte() = Item.Tag
-                Dim Adjunto As New System.IO.FileStream(NombreArchivo, IO.FileMode.Create)
+                Adjunto = New System.IO.FileStream(NombreArchivo, IO.FileMode.Create)
                 Adjunto.Write(Bytes, 0, Convert.ToInt32(Bytes.Length))
                 Adjunto.Close()
                 i += 1
             Catch
+                If Not Adjunto Is Nothing Then
+                    Try
+                        Adjunto.Close()
+                    Catch
+                    End Try
+                    i += 1
+                End If
+                For j As Integer = 0 To i - 1
+                    Try
+                        System.IO.File.Delete(ArrayRutas(j))
+                    Catch
+                    End Try
+                Next
                 MsgBox("No se puede tener acceso al adjunto " & Item.Text, MsgBoxStyle.Information)
                 Exit Sub
             End Try
