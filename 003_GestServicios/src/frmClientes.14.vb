@@ -81,10 +81,13 @@ Partial Public Class frmClientes
         ' The shared connection is opened and closed around each statement; it must be closed on
         ' entry or Open throws InvalidOperationException.
         Conexion.Open()
-        comando.CommandText = sentenciaSQL
-        comando.ExecuteNonQuery()
-        comando.Parameters.Clear()
-        Conexion.Close()
+        Try
+            comando.CommandText = sentenciaSQL
+            comando.ExecuteNonQuery()
+        Finally
+            comando.Parameters.Clear()
+            Conexion.Close()
+        End Try
 
         ' All attachments of this note are removed first, so the list on screen becomes the
         ' complete set stored in the database.
@@ -113,10 +116,13 @@ Partial Public Class frmClientes
             comando.Parameters.Add(Param4)
             comando.Parameters.Add(Param5)
             Conexion.Open()
-            comando.CommandText = sentenciaSQL
-            comando.ExecuteNonQuery()
-            comando.Parameters.Clear()
-            Conexion.Close()
+            Try
+                comando.CommandText = sentenciaSQL
+                comando.ExecuteNonQuery()
+            Finally
+                comando.Parameters.Clear()
+                Conexion.Close()
+            End Try
             ContDoc += 1
         Next
 
@@ -331,7 +337,10 @@ Partial Public Class frmClientes
         Try
             Dim ArchivoIMG As String = OpenFileDialog1.FileName
             ' A file that cannot be read as an image throws here and ends in the message below.
-            Dim imagen As Image = Image.FromFile(ArchivoIMG)
+            Dim imagen As Image
+            Using origen As Image = Image.FromFile(ArchivoIMG)
+                imagen = New Bitmap(origen)
+            End Using
             Clipboard.SetDataObject(imagen)
             Dim dob As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
             If rtbDoc.CanPaste(dob) Then
@@ -473,12 +482,16 @@ Partial Public Class frmClientes
                 HabilitarMantenimiento(True)
                 BloquearMant(True)
                 TablaMantenimientos.Enabled = False
-                ' The table is reloaded before counting its rows so the new number is one past the
-                ' current count, e.g. 3 vouchers give number 4.
+                ' The table is reloaded before taking the highest number so the new number is one
+                ' past it, e.g. numbers 1, 2 and 5 give number 6.
                 CargaTablaMantenimientos()
                 ' Passing the short date string drops the time of day.
                 dtInicio.Value = Now.ToShortDateString
-                lbNMantenimiento.Text = dsMant.MantenimientosClientes.Rows.Count + 1
+                Dim MaxNum As Integer = 0
+                For Each R As DataRow In dsMant.MantenimientosClientes.Rows
+                    If Val(ExtraeCampo(R.Item("NMantenimiento"), "")) > MaxNum Then MaxNum = Val(ExtraeCampo(R.Item("NMantenimiento"), ""))
+                Next
+                lbNMantenimiento.Text = MaxNum + 1
                 ' The renewed voucher starts with no hours used.
                 txtHorasAct.Text = "0"
             End If
