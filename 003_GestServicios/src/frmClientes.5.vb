@@ -82,6 +82,7 @@ Partial Public Class frmClientes
             btnEliminar.Enabled = False
             Limpiar()
             CargarContactos("")
+            CargarCuentasBancarias("")
             CargarDirecciones("")
         End If
 
