@@ -58,6 +58,9 @@ Partial Public Class frmClientes
                     TablaDescuentos.Items(TablaDescuentos.Items.Count - 1).SubItems.Add(ExtraeCampo(tablaAux.Tables(0).Rows(0)("Nombre"), ""))
                 End If
             End If
+            Do While TablaDescuentos.Items(TablaDescuentos.Items.Count - 1).SubItems.Count < 4
+                TablaDescuentos.Items(TablaDescuentos.Items.Count - 1).SubItems.Add("")
+            Loop
 
             ' PVP 0 gives a blank, 1 gives PVP, and any other value gives Neto. A non-zero
             ' discount adds "/PVP" to the label.
@@ -114,7 +117,11 @@ Partial Public Class frmClientes
 
             Dim tablaAux As DataSet
             ConsultaSQL("SELECT * FROM Operarios WHERE NOperario='" & Replace(ExtraeCampo(Campo("Codigo"), ""), "'", "''") & "'", tablaAux)
-            TablaDescuentos2.Items(TablaDescuentos2.Items.Count - 1).SubItems.Add(ExtraeCampo(tablaAux.Tables(0).Rows(0)("Nombre"), ""))
+            If tablaAux.Tables(0).Rows.Count > 0 Then
+                TablaDescuentos2.Items(TablaDescuentos2.Items.Count - 1).SubItems.Add(ExtraeCampo(tablaAux.Tables(0).Rows(0)("Nombre"), ""))
+            Else
+                TablaDescuentos2.Items(TablaDescuentos2.Items.Count - 1).SubItems.Add("")
+            End If
 
 
             ' Labour rules use the same PVP codes but never add the discount suffix.
