@@ -210,7 +210,7 @@ Partial Public Class frmClientes
     ''' database.
     ''' </summary>
     Private Sub btnAñadirContacto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAñadirContacto.Click
-        Dim NuevoContacto As New dlgAñadirContacto
+        Using NuevoContacto As New dlgAñadirContacto
         Dim Contacto As String
         Dim Existe As Boolean
         Dim j As Integer
@@ -258,6 +258,7 @@ Partial Public Class frmClientes
 
             End If
         End With
+        End Using
     End Sub
 
     Private Sub btnModificarContacto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnModificarContacto.Click
@@ -268,6 +269,7 @@ Partial Public Class frmClientes
 
         If ListaContactos.SelectedItems.Count > 0 Then
             Modificar_Contacto = New dlgAñadirContacto
+            Using Modificar_Contacto
             With Modificar_Contacto
                 .Nombre = Me.ListaContactos.SelectedItems.Item(0).SubItems(1).Text
                 .Dpto = Me.ListaContactos.SelectedItems.Item(0).SubItems(2).Text
@@ -310,6 +312,7 @@ Partial Public Class frmClientes
                 Me.ListaContactos.SelectedItems.Item(0).SubItems(5).Text = Modificar_Contacto.EMail
 
             End If
+            End Using
 
         End If
     End Sub
