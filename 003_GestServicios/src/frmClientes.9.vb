@@ -32,12 +32,6 @@ Partial Public Class frmClientes
                     If TablaCuentas.Items(i).SubItems(1).Text = dlg.Nombre And TablaCuentas.Items(i).Text <> TablaCuentas.SelectedItems(0).Text Then
                         Encontrado = True
                     End If
-                    ' When the edited account becomes default, every row is set to white, the
-                    ' selected one included. The selected row is painted green again further down,
-                    ' so at most one row stays green.
-                    If dlg.predeterminada = True Then
-                        TablaCuentas.Items(i).BackColor = Color.White
-                    End If
                 Next
                 If Encontrado Then
                     MsgBox("Ya existe una cuenta bancaria con el mismo nombre", vbExclamation)
@@ -48,6 +42,12 @@ Partial Public Class frmClientes
                 TablaCuentas.SelectedItems(0).SubItems(3).Text = dlg.Entidad & "-" & dlg.Oficina & "-" & dlg.DC & "-" & dlg.Cuenta
 
                 If dlg.predeterminada = True Then
+                    ' When the edited account becomes default, every row is set to white, the
+                    ' selected one included. The selected row is then painted green, so at most one
+                    ' row stays green.
+                    For i = 0 To TablaCuentas.Items.Count - 1
+                        TablaCuentas.Items(i).BackColor = Color.White
+                    Next
                     TablaCuentas.SelectedItems(0).BackColor = Color.LightGreen
                 Else
                     TablaCuentas.SelectedItems(0).BackColor = Color.White
@@ -75,14 +75,11 @@ Partial Public Class frmClientes
                 NumCuenta = Format(TablaCuentas.Items(TablaCuentas.Items.Count - 1).Text + 1, "00")
             End If
             Dim Encontrado As Boolean = False
-            ' If the new account is marked default, every existing row loses its green color here.
-            ' The new row is then the only default.
+            ' If the new account is marked default, every existing row loses its green color once
+            ' the row is added. The new row is then the only default.
             For i As Integer = 0 To TablaCuentas.Items.Count - 1
                 If TablaCuentas.Items(i).SubItems(1).Text = dlg.Nombre Then
                     Encontrado = True
-                End If
-                If dlg.predeterminada = True Then
-                    TablaCuentas.Items(i).BackColor = Color.White
                 End If
             Next
 
@@ -96,6 +93,9 @@ Partial Public Class frmClientes
             TablaCuentas.Items(TablaCuentas.Items.Count - 1).SubItems.Add(dlg.Entidad & "-" & dlg.Oficina & "-" & dlg.DC & "-" & dlg.Cuenta)
 
             If dlg.predeterminada = True Then
+                For i As Integer = 0 To TablaCuentas.Items.Count - 1
+                    TablaCuentas.Items(i).BackColor = Color.White
+                Next
                 TablaCuentas.Items(TablaCuentas.Items.Count - 1).BackColor = Color.LightGreen
             Else
                 TablaCuentas.Items(TablaCuentas.Items.Count - 1).BackColor = Color.White
