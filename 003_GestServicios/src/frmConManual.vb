@@ -38,7 +38,7 @@ Public Class frmConManual
             End If
             CalOperaciones = False
         End If
-        If txtPrecio.Text <> "" Then
+        If IsNumeric(txtPrecio.Text) Then
             ' Price before VAT is price / (1 + rate/100), e.g. 12.10 at 21 gives 10.0000.
             lblBaseImp.Text = Format(CDbl(txtPrecio.Text) / (1 + CDbl(ExtraeValorIVA(cmbTipoIVA.Text)) / 100), "0.0000")
         Else
@@ -66,7 +66,7 @@ Public Class frmConManual
     Private Sub btnAceptar_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAceptar.Click
         If txtCantidad.Text = "" Then
             MsgBox("INTRODUCE UNA CANTIDAD PARA ACEPTAR", MsgBoxStyle.Exclamation)
-        ElseIf txtCantidad.Text = "0" Or IsNumeric(txtCantidad.Text) = False Then
+        ElseIf IsNumeric(txtCantidad.Text) = False OrElse CDbl(txtCantidad.Text) = 0 Then
             MsgBox("INTRODUCE UNA CANTIDAD MAYOR QUE 0 PARA ACEPTAR", MsgBoxStyle.Exclamation)
         ElseIf txtConcepto.Text = "" Then
             MsgBox("INTRODUCE UN CONCEPTO PARA ACEPTAR", MsgBoxStyle.Exclamation)
@@ -121,6 +121,10 @@ Public Class frmConManual
     End Sub
 
     Private Sub cmbTipoIVA_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbTipoIVA.SelectedIndexChanged
-
+        If IsNumeric(txtPrecio.Text) Then
+            lblBaseImp.Text = Format(CDbl(txtPrecio.Text) / (1 + CDbl(ExtraeValorIVA(cmbTipoIVA.Text)) / 100), "0.0000")
+        Else
+            lblBaseImp.Text = 0
+        End If
     End Sub
 End Class
