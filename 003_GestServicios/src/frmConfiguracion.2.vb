@@ -223,6 +223,8 @@ Partial Public Class frmConfiguracion
                 ' bottom. Drawing outside the bitmap is clipped, so the result stays bm.Width x
                 ' bm.Height.
                 gr.DrawImage(bm0, 0, 0, bm.Width + 1, bm.Height + 1)
+                gr.Dispose()
+                bm0.Dispose()
                 Imagen.Image = bm
                 Imagen.Show()
             Catch ex As Exception
