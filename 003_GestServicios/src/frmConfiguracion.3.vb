@@ -229,6 +229,7 @@ Partial Public Class frmConfiguracion
             ' This vertical separator is redrawn on every paint, from (270,10) to (270,180).
             .DrawLine(LapizGris, 270, 10, 270, 180)
         End With
+        LapizGris.Dispose()
     End Sub
     Private Sub ckFamilia_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckFamilia.CheckedChanged
         Ejemplo()
