@@ -207,6 +207,12 @@ Partial Public Class frmConfiguracion
                     Dim imaBmpOut As Bitmap
                     Dim imBmp As Bitmap
 
+                    Dim imagenAnterior As Image = Imagen.Image
+                    Imagen.Image = Nothing
+                    If imagenAnterior IsNot Nothing Then imagenAnterior.Dispose()
+                    If Imagen1 IsNot Nothing Then Imagen1.Dispose()
+                    Imagen1 = Nothing
+
                     ' Image.FromFile keeps the file open for as long as the image is alive.
                     Imagen1 = Image.FromFile(AbrirImagen.FileName)
 
@@ -228,6 +234,8 @@ Partial Public Class frmConfiguracion
                     ' reaches the last row and column of the bitmap. Drawing at the exact size can
                     ' leave a thin blank edge.
                     gr.DrawImage(imBmp, 0, 0, imaBmpOut.Width + 1, imaBmpOut.Height + 1)
+                    gr.Dispose()
+                    imBmp.Dispose()
 
                     Imagen.Image = imaBmpOut
                     Imagen.Show()
@@ -237,6 +245,7 @@ Partial Public Class frmConfiguracion
                     MsgBox("Error cargando la imagen seleccionada." & vbCrLf & _
                            "Verifique que el archivo sea una imagen válida", MsgBoxStyle.Critical)
                     Imagen.Image = Nothing
+                    If Imagen1 IsNot Nothing Then Imagen1.Dispose()
                     Imagen1 = Nothing
                 End Try
                 ' Cleared after every attempt, whether it worked or not, so the next dialog does
@@ -251,8 +260,11 @@ Partial Public Class frmConfiguracion
     ''' logo.
     ''' </summary>
     Private Sub btnBorrarImagen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBorrarImagen.Click
+        If Imagen1 IsNot Nothing Then Imagen1.Dispose()
         Imagen1 = Nothing
+        Dim imagenAnterior As Image = Imagen.Image
         Imagen.Image = Nothing
+        If imagenAnterior IsNot Nothing Then imagenAnterior.Dispose()
     End Sub
 
     ''' <summary>
