@@ -55,7 +55,7 @@ Partial Public Class frmContabilidad
                 ' checked rows are flipped back to not posted. The result is False only when one
                 ' of the updates throws.
                 r = DescontabilizarFacturasProveedor()
-                If Not r Then
+                If resultado <> "" Then
                     MsgBox("No se ha podido generar el fichero de transpaso." + vbCrLf + "Error: " & resultado, MsgBoxStyle.Critical)
                 End If
             End If
@@ -87,7 +87,7 @@ Partial Public Class frmContabilidad
             Else
                 Dim r As Boolean = True
                 r = DescontabilizarFacturasProveedor()
-                If Not r Then
+                If resultado <> "" Then
                     MsgBox("No se ha podido generar el fichero de transpaso." + vbCrLf + "Error: " & resultado, MsgBoxStyle.Critical)
                 End If
             End If
@@ -138,8 +138,8 @@ Partial Public Class frmContabilidad
                 MsgBox("El archivo ha sido generado con éxito", MsgBoxStyle.Information)
             Else
                 Dim r As Boolean = True
-                r = DescontabilizarIngresos()
-                If Not r Then
+                r = DescontabilizarDevoluciones()
+                If resultado <> "" Then
                     MsgBox("No se ha podido generar el fichero de transpaso." + vbCrLf + "Error: " & resultado, MsgBoxStyle.Critical)
                 End If
             End If
@@ -163,7 +163,7 @@ Partial Public Class frmContabilidad
             Else
                 Dim r As Boolean = True
                 r = DescontabilizarPagos()
-                If Not r Then
+                If resultado <> "" Then
                     MsgBox("No se ha podido generar el fichero de transpaso." + vbCrLf + "Error: " & resultado, MsgBoxStyle.Critical)
                 End If
             End If
@@ -189,7 +189,7 @@ Partial Public Class frmContabilidad
             Else
                 Dim r As Boolean = True
                 r = DescontabilizarPagos()
-                If Not r Then
+                If resultado <> "" Then
                     MsgBox("No se ha podido generar el fichero de transpaso." + vbCrLf + "Error: " & resultado, MsgBoxStyle.Critical)
                 End If
             End If
