@@ -109,14 +109,14 @@ Partial Public Class frmCuadranteHoras
         ' hours move to EX1 or EX2.
         ConsultaSQL("SELECT * FROM GruposOperarios INNER JOIN Operarios ON GruposOperarios.Codigo = Operarios.NGrupo WHERE NOperario='" & TextoSQL(NOperario) & "'", ds)
         If ds.Tables(0).Rows.Count > 0 Then
-            SabDe1 = ExtraeCampo(ds.Tables(0).Rows(0).Item("SabDe1"), "")
-            SabHasta1 = ExtraeCampo(ds.Tables(0).Rows(0).Item("SabHasta1"), "")
-            RLaboralesDe1 = ExtraeCampo(ds.Tables(0).Rows(0).Item("LabDe1"), "")
-            RLaboralesHasta1 = ExtraeCampo(ds.Tables(0).Rows(0).Item("LabHasta1"), "")
-            RLaboralesDe2 = ExtraeCampo(ds.Tables(0).Rows(0).Item("LabDe2"), "")
-            RLaboralesHasta2 = ExtraeCampo(ds.Tables(0).Rows(0).Item("LabHasta2"), "")
-            RLaboralesDe3 = ExtraeCampo(ds.Tables(0).Rows(0).Item("LabDe3"), "")
-            RLaboralesHasta3 = ExtraeCampo(ds.Tables(0).Rows(0).Item("LabHasta3"), "")
+            SabDe1 = ExtraeCampo(ds.Tables(0).Rows(0).Item("SabDe1"), 0)
+            SabHasta1 = ExtraeCampo(ds.Tables(0).Rows(0).Item("SabHasta1"), 0)
+            RLaboralesDe1 = ExtraeCampo(ds.Tables(0).Rows(0).Item("LabDe1"), 0)
+            RLaboralesHasta1 = ExtraeCampo(ds.Tables(0).Rows(0).Item("LabHasta1"), 0)
+            RLaboralesDe2 = ExtraeCampo(ds.Tables(0).Rows(0).Item("LabDe2"), 0)
+            RLaboralesHasta2 = ExtraeCampo(ds.Tables(0).Rows(0).Item("LabHasta2"), 0)
+            RLaboralesDe3 = ExtraeCampo(ds.Tables(0).Rows(0).Item("LabDe3"), 0)
+            RLaboralesHasta3 = ExtraeCampo(ds.Tables(0).Rows(0).Item("LabHasta3"), 0)
             LabDe1 = ExtraeCampo(ds.Tables(0).Rows(0).Item("Lab1"), False)
             LabDe2 = ExtraeCampo(ds.Tables(0).Rows(0).Item("Lab2"), False)
             LabDe3 = ExtraeCampo(ds.Tables(0).Rows(0).Item("Lab3"), False)
@@ -458,13 +458,13 @@ Partial Public Class frmCuadranteHoras
         Dim Salario As Double
 
         ' Delete then insert keeps one salary row per worker, month and year.
-        EjecutaSQL("Delete MensualidadesOperarios Where NOperario='" & TextoSQL(Microsoft.VisualBasic.Right(cbOperario.Text, 4)) & "' and Mes='" & udMes.Value & "' and Año='" & udAño.Value & "'")
         If CStr(txtSalario.Text) = "" Then
             Salario = 0
         Else
             ' CDbl reads the text with the current culture's decimal separator.
             Salario = CDbl(txtSalario.Text)
         End If
+        EjecutaSQL("Delete MensualidadesOperarios Where NOperario='" & TextoSQL(Microsoft.VisualBasic.Right(cbOperario.Text, 4)) & "' and Mes='" & udMes.Value & "' and Año='" & udAño.Value & "'")
 
         ' The value becomes text in the current culture, and a comma is swapped for a dot for the
         ' SQL literal. Example: 1234,5 is stored as '1234.5'.
