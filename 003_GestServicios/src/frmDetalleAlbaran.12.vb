@@ -165,7 +165,7 @@ Partial Public Class frmDetalleAlbaran
                 Else
                     TipoAlbaran(J + I).Precio = QuitarAcentos(Replace(Format(Precio, "0.0000"), ".", ""))
                 End If
-                TipoAlbaran(J + I).Importe = QuitarAcentos(Format(ExtraeCampo(DatosAlbaran2.Tables(0).Rows(J).Item("Importe"), "0.00"), ""))
+                TipoAlbaran(J + I).Importe = QuitarAcentos(Format(ExtraeCampo(DatosAlbaran2.Tables(0).Rows(J).Item("Importe"), ""), "0.00"))
             Else
                 Precio = ExtraeCampo(DatosAlbaran2.Tables(0).Rows(J).Item("Neto"), 0) - ((ExtraeCampo(DatosAlbaran2.Tables(0).Rows(J).Item("Dto"), 0) * ExtraeCampo(DatosAlbaran2.Tables(0).Rows(J).Item("ImporteNeto"), 0)) / 100)
                 If (chOcultarImporte.Checked = False) And (chImprimirDto.Checked = True) Then
@@ -173,7 +173,7 @@ Partial Public Class frmDetalleAlbaran
                 Else
                     TipoAlbaran(J + I).Precio = QuitarAcentos(Replace(Format(Precio, "0.0000"), ".", ""))
                 End If
-                TipoAlbaran(J + I).Importe = QuitarAcentos(Format(ExtraeCampo(DatosAlbaran2.Tables(0).Rows(J).Item("Importe"), "0.00"), ""))
+                TipoAlbaran(J + I).Importe = QuitarAcentos(Format(ExtraeCampo(DatosAlbaran2.Tables(0).Rows(J).Item("Importe"), ""), "0.00"))
             End If
         Next
 
