@@ -52,13 +52,14 @@ Partial Public Class frmDetalleAlbaran
     ' Insertar Precios_Especiales
     If cBoton2.Name = dgTrabajos.Columns(e.ColumnIndex).Name Then
       If MsgBox("¿Desea guardar el precio como precio especial del cliente?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-        ' Deleting before the insert leaves at most one special-price row per NCliente and Codigo.
-        EjecutaSQL("Delete DescuentosClientesManoObra Where NCliente='" & Replace(txtNCliente.Text, "'", "''") & "' and Codigo='" & Replace(dgTrabajos.Item(cRefTrabajo.Index, e.RowIndex).Value, "'", "''") & "'")
         ' Format "0.0000" writes the decimal comma of the current culture and no group separator.
         ' Turning the comma into a dot and parsing invariantly reads "12,5000" as 12.5, and the
-        ' invariant ToString below puts "12.5" into the SQL. An empty price cell makes the parse
-        ' throw.
-        Dim PrecioEspecial As Decimal = Decimal.Parse(Replace(dgTrabajos.Rows(e.RowIndex).Cells(cPrecioTrabajo.Name).Value, ",", "."), System.Globalization.NumberStyles.Float, System.Globalization.CultureInfo.InvariantCulture)
+        ' invariant ToString below puts "12.5" into the SQL. An empty price cell leaves the stored
+        ' special price as it was.
+        Dim PrecioEspecial As Decimal
+        If Not Decimal.TryParse(Replace(dgTrabajos.Rows(e.RowIndex).Cells(cPrecioTrabajo.Name).Value, ",", "."), System.Globalization.NumberStyles.Float, System.Globalization.CultureInfo.InvariantCulture, PrecioEspecial) Then Exit Sub
+        ' Deleting before the insert leaves at most one special-price row per NCliente and Codigo.
+        EjecutaSQL("Delete DescuentosClientesManoObra Where NCliente='" & Replace(txtNCliente.Text, "'", "''") & "' and Codigo='" & Replace(dgTrabajos.Item(cRefTrabajo.Index, e.RowIndex).Value, "'", "''") & "'")
         ' The row carries only the Neto price; Descuento and Aumento stay null.
         EjecutaSQL("INSERT INTO DescuentosClientesManoObra(NCliente,Codigo,PVP,Descuento,Aumento,Neto) VALUES ('" & Replace(txtNCliente.Text, "'", "''") & "','" & Replace(dgTrabajos.Item(cRefTrabajo.Index, e.RowIndex).Value, "'", "''") & "','1',null,null," & PrecioEspecial.ToString(System.Globalization.CultureInfo.InvariantCulture) & ")")
         MsgBox("Precio especial insertado correctamente.", MsgBoxStyle.Information)
@@ -87,10 +88,10 @@ Partial Public Class frmDetalleAlbaran
       Case dgTrabajos.Columns(cRefTrabajo.Name).Index
         Rs = New DataSet
         If dgTrabajos.Item(e.ColumnIndex, e.RowIndex).Value <> "" Then
-          ' The leading % matches any code ending in the typed text, and the first row returned
-          ' wins. Typing "5" can pick "15" or "105", and the cell is then rewritten with the full
-          ' code found.
-          ConsultaSQL("SELECT * FROM Operarios WHERE NOperario LIKE '%" & Replace(Trim(dgTrabajos.Item(e.ColumnIndex, e.RowIndex).Value), "'", "''") & "'", Rs)
+          ' The leading % matches any code ending in the typed text; an exact code is returned
+          ' first, otherwise the first row returned wins. Typing "5" can pick "15" or "105" when no
+          ' code "5" exists, and the cell is then rewritten with the full code found.
+          ConsultaSQL("SELECT * FROM Operarios WHERE NOperario LIKE '%" & Replace(Trim(dgTrabajos.Item(e.ColumnIndex, e.RowIndex).Value), "'", "''") & "' ORDER BY CASE WHEN NOperario='" & Replace(Trim(dgTrabajos.Item(e.ColumnIndex, e.RowIndex).Value), "'", "''") & "' THEN 0 ELSE 1 END", Rs)
           If Rs.Tables(0).Rows.Count > 0 Then
             dgTrabajos.Item(cRefTrabajo.Name, e.RowIndex).Value = ExtraeCampo(Rs.Tables(0).Rows(0).Item("NOperario"), "")
             dgTrabajos.Item(cConceptoTrabajo.Name, e.RowIndex).Value = ExtraeCampo(Rs.Tables(0).Rows(0).Item("NombreVenta"), "")
@@ -302,6 +303,7 @@ Partial Public Class frmDetalleAlbaran
 
     End If
 
+    dlgConsulta.Dispose()
     Editar = True
   End Sub
 #End Region
