@@ -174,11 +174,11 @@ Partial Public Class frmDetalleAlbaran
         txtNCliente.Focus()
 
         'Asignar Nº ALBARAN
+        NuevoAlbaran = True
         lbNAlbaran.Text = AsignarCodigoAlbaran()
         ' The full note number is the series followed by the six characters from
         ' AsignarCodigoAlbaran.
         NAlbaran = cbSerie.Text & lbNAlbaran.Text
-        NuevoAlbaran = True
 
         'Las fórmulas las calculo directamente el DataGridView
         Valoracion()
