@@ -182,6 +182,8 @@ Partial Public Class frmDetalleAlbaran
             If CStr(Fila.Cells(cFacturarTrabajo.Name).Value) = "Sí" Or Fila.Cells(cFacturarTrabajo.Name).Value Is Nothing Then
                 If opPVP.Checked Then
                     Total = Total + TextoNumerico(Fila.Cells(cImporteTrabajo.Name).Value, "0")
+                Else
+                    Total = Total + TextoNumerico(Fila.Cells(cImpNetoTrabajo.Name).Value, "0")
                 End If
 
             End If
