@@ -101,6 +101,7 @@ Partial Public Class frmDetalleAlbaran
 
                         Case 2
                         Case 3
+                            Dim precioEspecial As String = CDbl(dgMateriales.Rows(e.RowIndex).Cells(cPrecioMaterial.Name).Value).ToString(System.Globalization.CultureInfo.InvariantCulture)
                             'Elimina el precio especial
                             EjecutaSQL("Delete DescuentosClientes Where NCliente='" & Replace(Me.txtNCliente.Text, "'", "''") & "' and Codigo='" & Replace(dgMateriales.Item(cNArticulo.Index, e.RowIndex).Value & "", "'", "''") & "'")
                             ' The delete and insert together keep at most one special price per
@@ -110,7 +111,7 @@ Partial Public Class frmDetalleAlbaran
                             EjecutaSQL("INSERT INTO DescuentosClientes(NCliente,Tipo,Codigo,PVP,Descuento,Aumento,Neto) VALUES ('" & Replace(Me.txtNCliente.Text, "'", "''") & "'," & _
                                        "'0'," & _
                                        "'" & Replace(dgMateriales.Item(cNArticulo.Index, e.RowIndex).Value & "", "'", "''") & "','1',null,null," & _
-                                       CDbl(dgMateriales.Rows(e.RowIndex).Cells(cPrecioMaterial.Name).Value).ToString(System.Globalization.CultureInfo.InvariantCulture) & ")")
+                                       precioEspecial & ")")
                             MsgBox("Precio especial insertado correctamente.", MsgBoxStyle.Information)
                     End Select
                 End If
