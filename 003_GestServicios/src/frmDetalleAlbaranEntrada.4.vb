@@ -48,6 +48,7 @@ Partial Public Class frmDetalleAlbaranEntrada
         EjecutaSQL("DELETE FROM AlbaranesEntrada WHERE NAlbaran='" & lbNAlbaran.Text & "'")
         ' Header, lines and fees are deleted and reinserted, so saving an existing note replaces
         ' them entirely.
+        Dim PedidosPrevios As DataTable = ConsultaSQLParametros("SELECT DISTINCT NPedido FROM DetalleAlbaranEntrada WHERE NAlbaran=@p0", lbNAlbaran.Text)
         EjecutaSQL("DELETE FROM DetalleAlbaranEntrada WHERE NAlbaran='" & lbNAlbaran.Text & "'")
         EjecutaSQL("DELETE FROM TasasAlbaranEntrada WHERE NAlbaran='" & lbNAlbaran.Text & "'")
         EjecutaSQL("INSERT INTO AlbaranesEntrada (NAlbaran,AlbaranProveedor,Fecha,NProveedor,Observaciones)" & _
@@ -156,9 +157,12 @@ Partial Public Class frmDetalleAlbaranEntrada
 
         '-Actualizar el campo del estado de los albaranes de entrada
         Dim Pendiente As Integer = 0
-        ' Each order referenced by the lines has its Estado recomputed from the quantities on all
-        ' notes, not only this one.
+        ' Each order referenced by the lines, before or after the edit, has its Estado recomputed
+        ' from the quantities on all notes, not only this one.
         ConsultaSQL("SELECT DISTINCT NPedido FROM DetalleAlbaranEntrada WHERE NAlbaran='" & lbNAlbaran.Text & "'", Datos)
+        For Each previo As DataRow In PedidosPrevios.Rows
+            Datos.Tables(0).ImportRow(previo)
+        Next
         For Each row As DataRow In Datos.Tables(0).Rows
             Dim Pend As Boolean = False
             If ExtraeCampo(row.Item("NPedido"), "") <> "" Then
@@ -181,6 +185,9 @@ Partial Public Class frmDetalleAlbaranEntrada
                         Exit For
                     End If
                 Next
+                If Pendiente = 0 Then
+                    EjecutaSQLParametros("Update DetallePedidoEntrada set Recibido=0 WHERE NPedido=@p0", ExtraeCampo(row.Item("NPedido"), ""))
+                End If
                 'Si hay productos sin recepcionar habra que comprobar que han sido por un error a la hora de introducir los albaranes
                 'y actualizar la cuantia de los servicios recepcionados
                 If Pendiente = 1 Then
@@ -267,7 +274,7 @@ Partial Public Class frmDetalleAlbaranEntrada
                                 Precio = TextoNumerico(rowArticulo.Cells(cPrecio.Name).Value, "0")
                                 Dto = TextoNumerico(rowArticulo.Cells(cDto.Name).Value, "0")
                                 Precio = Precio - (Precio * Dto / 100)
-                                If Not beneficio = 100 And Not Precio = 0 Then
+                                If Not Precio = 0 Then
                                     ' Percentage on cost. Cost 45 at 30 gives 58.5, margin 13.5.
                                     PrecioVta = Precio * ((beneficio / 100) + 1)
                                     Margen = PrecioVta - Precio
