@@ -9,10 +9,10 @@ Partial Public Class frmDetalleAlbaranEntrada
         If Not txtNProveedor.Text = "" Then
             Dim Cliente As DataSet
             ' The LIKE pattern has only a leading %, so it matches any active supplier whose code
-            ' ends with the typed text, and the first row returned wins. For example, "12" matches
-            ' both "0012" and "112". Suppliers with Baja set are excluded, and single quotes are
-            ' doubled.
-            ConsultaSQL("SELECT NProveedor as Codigo, Proveedores.Nombre, Proveedores.MostrarObservacionesAlb, Proveedores.ObservacionesAlb FROM Proveedores WHERE (Baja=0 OR Baja IS NULL) AND NProveedor LIKE '%" & Replace(Trim(txtNProveedor.Text), "'", "''") & "'", Cliente)
+            ' ends with the typed text; an exact code comes first, otherwise the first row returned
+            ' wins. For example, "12" matches both "0012" and "112". Suppliers with Baja set are
+            ' excluded, and single quotes are doubled.
+            ConsultaSQL("SELECT NProveedor as Codigo, Proveedores.Nombre, Proveedores.MostrarObservacionesAlb, Proveedores.ObservacionesAlb FROM Proveedores WHERE (Baja=0 OR Baja IS NULL) AND NProveedor LIKE '%" & Replace(Trim(txtNProveedor.Text), "'", "''") & "' ORDER BY CASE WHEN NProveedor='" & Replace(Trim(txtNProveedor.Text), "'", "''") & "' THEN 0 ELSE 1 END", Cliente)
             If Cliente.Tables(0).Rows.Count > 0 Then
                 txtNProveedor.Text = ExtraeCampo(Cliente.Tables(0).Rows(0).Item("Codigo"), "")
                 lbProveedor.Text = ExtraeCampo(Cliente.Tables(0).Rows(0).Item("Nombre"), "")
@@ -240,8 +240,8 @@ Partial Public Class frmDetalleAlbaranEntrada
                 cant = ExtraeCampo(Detalle.Tables(0).Rows(j).Item("Cantidad"), 0)
                 ' Only order lines with an outstanding quantity are listed, and the quantity
                 ' offered is the remainder. For example, 10 ordered and 4 received gives 6,00. A
-                ' line received beyond its order gives a negative remainder and is also listed.
-                If cant - rec <> 0 Then
+                ' line received beyond its order gives a negative remainder and is not listed.
+                If cant - rec > 0 Then
                     Fila = dgConceptos.Rows.Add()
                     dgConceptos.Rows(Fila).Cells(cCantidad.Name).Value = Format(cant - rec, "0.00")
                     dgConceptos.Rows(Fila).Cells(cReferencia.Name).Value = ExtraeCampo(Detalle.Tables(0).Rows(j).Item("Referencia"), "")
