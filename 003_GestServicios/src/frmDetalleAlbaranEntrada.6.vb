@@ -87,7 +87,7 @@ Partial Public Class frmDetalleAlbaranEntrada
           Dim Actual As Double
           Nombre = ExtraeCampo(Reg("NombreArt"), "")
           Referencia = ExtraeCampo(Reg("Referencia"), "")
-          PVP = Format(ExtraeCampo(Reg("CosteSinIva"), ""), "0.0000")
+          PVP = Format(ExtraeCampo(Reg("CosteSinIva"), 0), "0.0000")
           Minimo = ExtraeCampo(Reg("StockMinimo"), 0)
           Actual = ExtraeCampo(Reg("Stock"), 0)
           TextoToolTip = "Referencia:" & vbCrLf & Referencia & vbCrLf & vbCrLf & "Nombre:" & vbCrLf & Nombre & vbCrLf & vbCrLf & "PVP: " & Format(PVP, "#,##0.0000") & vbCrLf & "Stock Actual: " & Format(Actual, "#,##0.00") & "   Stock Mínimo: " & Format(Minimo, "#,##0.00")
@@ -159,7 +159,7 @@ Partial Public Class frmDetalleAlbaranEntrada
     Importe = Importe - (Importe * Dto / 100)
 
     dgConceptos.Rows(Fila).Cells(cImporte.Name).Value = Format(Importe, "0.00")
-    dgConceptos.Rows(Fila).Cells(cPrecioDto.Name).Value = Format(PrecioDto, "0.00")
+    dgConceptos.Rows(Fila).Cells(cPrecioDto.Name).Value = Format(PrecioDto, "0.0000")
   End Sub
 
   Private Sub CalcularTotalMateriales()
