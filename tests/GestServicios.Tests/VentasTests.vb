@@ -709,6 +709,24 @@ Public Class VentasTests
         Assert.Equal(29.1, CDbl(vtos.Rows(0)("Total")) + CDbl(vtos.Rows(1)("Total")), 2)
     End Sub
 
+    ''' <summary>The due dates of a customer with fixed payment days (5 and 20): each instalment moves to the first
+    ''' payment day not before its own date, so an invoice of 01/03 at 30 and 60 days falls due on 05/04 and 05/05.</summary>
+    <Fact>
+    Public Sub VencimientosEnDiasDePagoFijos()
+        Ejecuta("UPDATE Clientes SET DiaPago1=5, DiaPago2=20 WHERE NCliente='000002'")
+        Try
+            Using f As New frmDetalleFactura
+                Abrir(f)
+                Cliente(f, "000002")
+                Ctl(Of DateTimePicker)(f, "dpFecha").Value = #3/1/2026#
+                Dim Vtos = Ctl(Of DataGridView)(f, "dgVencimientos2")
+                Assert.Equal({"05/04/2026", "05/05/2026"}, Vtos.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("cFecha").Value)).ToArray)
+            End Using
+        Finally
+            Ejecuta("UPDATE Clientes SET DiaPago1=NULL, DiaPago2=NULL WHERE NCliente='000002'")
+        End Try
+    End Sub
+
     ''' <summary>The invoice's due dates changed by hand: with one of them removed the sum no longer matches the
     ''' total and the invoice is not saved; with the rest put on the other, it is saved with that one due date.</summary>
     <Fact>
