@@ -483,6 +483,25 @@ Public Class ArticulosTests
     End Sub
 
 
+    ''' <summary>A new article (dlgAgregarArticulo2) whose number another user took while the dialog was open: the
+    ''' save is refused and the other user's article stays.</summary>
+    <Fact>
+    Public Sub ArticuloNuevoConNumeroYaTomado()
+        Using v As New dlgAgregarArticulo2 With {.Referencia = "CIN-1", .Concepto = "CINTA AISLANTE", .NCliente = "000001", .Cliente = "BAR PEPE", .Precio = 2.5}
+            Responder(Of dlgAgregarArticulo2)(Sub(d)
+                                                  TeclearFamilia(d)
+                                                  Ejecuta("INSERT INTO Articulos (NArticulo, Nombre, Referencia) VALUES (" & Texto(d, "lbCodigo") & ", 'BROCA 6MM', 'BRO-1')")
+                                                  Contestar(DialogResult.Yes)
+                                                  Barra(d, "btnCerrar")
+                                                  Contestar(DialogResult.No)
+                                                  Barra(d, "btnCerrar")
+                                              End Sub)
+            v.ShowDialog()
+        End Using
+        Assert.Contains("Ya existe este codigo para otro artículo", Mensajes)
+        Assert.Equal({"BRO-1"}, Consulta("SELECT Referencia FROM Articulos").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))).ToArray)
+    End Sub
+
     Private Shared Function Texto(ByVal f As Form, ByVal Caja As String) As String
         Return Ctl(Of Control)(f, Caja).Text
     End Function
