@@ -278,6 +278,17 @@ Public Class ComprasTests
         Assert.Empty(Mensajes)
     End Sub
 
+    ''' <summary>The finder of orders (dlgBuscador) lists the supplier's order.</summary>
+    <Fact>
+    Public Sub PedidoEnElBuscador()
+        Ejecuta("INSERT INTO PedidosEntrada (NPedido, NProveedor) VALUES ('A260001', '000001')")
+        Using b As New dlgBuscador With {.TipoBuscador = 14}
+            b.Show()
+            Assert.Equal({"A260001"}, Ctl(Of ListView)(b, "Tabla").Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
+        End Using
+        Assert.Empty(Mensajes)
+    End Sub
+
     ''' <summary>From the invoice list, the selected invoice's dates changed (dlgCambioFechasFactProveedor), its
     ''' accounting number renumbered (dlgRenumeracionNumCont) and the list printed (preview).</summary>
     <Fact>
