@@ -447,6 +447,22 @@ Public Class MaestrosTests
         Assert.Equal({"01|MARTA|marta@example.com", "02|JORGE|jorge@example.com"}, Filas("SELECT NContacto, Nombre, EMail FROM ContactosProveedor WHERE NProveedor='000005' ORDER BY NContacto"))
     End Sub
 
+    ''' <summary>A contact whose code another one took meanwhile stays on screen with the next code and is saved
+    ''' with it.</summary>
+    <Fact>
+    Public Sub ContactoDelProveedorConSuCodigoYaTomado()
+        Ejecuta("DELETE FROM ContactosProveedor")
+        Using d As New dlgContactosProveedor With {.NProveedor = "000005"}
+            d.Show()
+            Herramienta(d, "btnNuevo")
+            Ejecuta("INSERT INTO ContactosProveedor (NProveedor, NContacto, Nombre) VALUES ('000005', '01', 'ANA')")
+            Escribir(d, "txtNombre", "LUIS")
+            Herramienta(d, "btnGuardar")
+            Herramienta(d, "btnGuardar")
+        End Using
+        Assert.Equal({"01|ANA", "02|LUIS"}, Filas("SELECT NContacto, Nombre FROM ContactosProveedor WHERE NProveedor='000005' ORDER BY NContacto"))
+    End Sub
+
     ''' <summary>A new operator (refused first without its sales name), with two holidays (one by hours refused
     ''' first without them), a sick leave and a mail account, is saved with them in its group; then the list is printed.</summary>
     <Fact>
