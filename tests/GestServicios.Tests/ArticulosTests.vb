@@ -761,6 +761,31 @@ Public Class ArticulosTests
         Assert.Equal(50.0, Valor("SELECT Precio FROM Articulos WHERE NArticulo=2"))
     End Sub
 
+    ''' <summary>As above, with the margin taken on the sale price (Rspcto. Pvp): cost 8 at a fixed 50 % gives
+    ''' a price of 16.</summary>
+    <Fact>
+    Public Sub MargenSobreElPvpFijadoEnLaListaDeArticulos()
+        DosArticulos()
+        Ejecuta("UPDATE Articulos SET CalculoMargenPvp=1 WHERE NArticulo=1")
+        Using d As New dlgFamiliasActPrecios
+            d.Show()
+            Dim Arbol = Ctl(Of TreeView)(d, "Arbol")
+            Arbol.SelectedNode = Arbol.Nodes(0)
+            Arbol.SelectedNode = Arbol.Nodes(0).Nodes(0)
+            Arbol.SelectedNode = Arbol.Nodes(0).Nodes(0).Nodes(0)
+            Pulsar(d, "btnVerArticulos")
+            Dim Lista = Ctl(Of DataGridView)(d, "dgArticulos")
+            Barra(d, "btnModificar")
+            For Each c In {({"cTipoAct", "Fijar Margen"}), ({"cMargenPorc", "50"})}
+                Lista.Rows(0).Cells(c(0)).Value = c(1)
+                Llamar(d, "dgArticulos_CellEndEdit", Lista, New DataGridViewCellEventArgs(Lista.Columns(c(0)).Index, 0))
+            Next
+            Contestar(DialogResult.Yes)
+            Barra(d, "btnGuardar")
+        End Using
+        Assert.Equal({16.0, 50.0}, Consulta("SELECT Precio, Beneficio1 FROM Articulos WHERE NArticulo=1").Rows(0).ItemArray.Select(Function(v) CDbl(v)))
+    End Sub
+
     ''' <summary>Labels from a template with variables, sent to the label printer of PuertoImpresora (the Ezttnt
     ''' stand-in writes what port 1 is sent): two of an article from frmArticulos (first asked with a count that is not
     ''' a number, which prints nothing), then those of a purchase delivery note's lines (dlgImpresionEtiquetas), where
