@@ -142,6 +142,9 @@ Public Class MaestrosTests
             Next
             Pestaña(f, "Excepciones")
             Responder(Of dlgExcepcionCliente)(Sub(d)
+                                                  ' A quantity of a lone minus sign is refused.
+                                                  Escribir(d, "txtCantidad", "-", "txtConcepto", "DESPLAZAMIENTO", "txtPVP", "30")
+                                                  Pulsar(d, "btnAceptar")
                                                   Escribir(d, "txtCantidad", "1", "txtConcepto", "DESPLAZAMIENTO", "txtPVP", "30")
                                                   Pulsar(d, "btnAceptar")
                                               End Sub)
@@ -165,6 +168,7 @@ Public Class MaestrosTests
             Herramienta(f, "btnGuardar")
         End Using
         Assert.Contains("Debe establecer un valor para el descuento", Mensajes)
+        Assert.Contains("Debe introducir un valor numérico", Mensajes)
         Assert.Equal({"3|01|10|1", "3|02|5,5|1"}, Filas("SELECT Tipo, Codigo, Descuento, PVP FROM DescuentosClientes WHERE NCliente='000001' ORDER BY Codigo"))
         Assert.Equal({"1|DESPLAZAMIENTO|30"}, Filas("SELECT Cantidad, Concepto, PVP FROM ExcepcionesCliente WHERE NCliente='000001'"))
         Assert.Equal({"01|3|01|10", "01|3|02|5,5"}, Filas("SELECT NGrupo, Tipo, Codigo, Descuento FROM DetalleGrupoDescuento ORDER BY Codigo"))
