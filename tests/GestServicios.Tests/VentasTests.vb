@@ -1083,6 +1083,14 @@ Public Class VentasTests
             Ctl(Of CheckBox)(s, "chDetalleCliente").Checked = True
             Pulsar(s, "btnFiltrar")
             Assert.Equal({" | TALLERES SUR SL | ", "MAR | MARTILLO | 2,00"}, Filas("lstConsumos"))
+            ' Filtered by this tab's dates (March, the invoice's month); the first tab's dates are elsewhere.
+            Ctl(Of DateTimePicker)(s, "dtDesde").Value = #1/1/2020#
+            Ctl(Of DateTimePicker)(s, "dtHasta").Value = #1/1/2020#
+            Ctl(Of CheckBox)(s, "chFechaInicio").Checked = True
+            Ctl(Of DateTimePicker)(s, "dtDesde2").Value = #3/1/2026#
+            Ctl(Of DateTimePicker)(s, "dtHasta2").Value = #3/31/2026#
+            Pulsar(s, "btnFiltrar")
+            Assert.Equal({" | TALLERES SUR SL | ", "MAR | MARTILLO | 2,00"}, Filas("lstConsumos"))
 
             ' The year's sales of each article by month (Ventas Artículos Mensuales) and their summary, printed, with the
             ' month and year the tab starts at (today's).
