@@ -734,6 +734,30 @@ Public Class ArticulosTests
     End Sub
 
 
+    ''' <summary>A supplier's price file with a price and no cost for one article (its cost stays), and a cost and no
+    ''' price for another whose margin of 25 % is on the sale price (its price follows: 45 / 0,75).</summary>
+    <Fact>
+    Public Sub PreciosImportadosConCampoVacio()
+        DosArticulos()
+        Ejecuta("UPDATE Articulos SET CalculoMargenPvp=1, Beneficio1=25 WHERE NArticulo=2")
+        Dim Fichero = Path.Combine(Path.GetTempPath(), "precios-incompletos.csv")
+        File.WriteAllLines(Fichero, {"MAR-1;12;", "TAL-1;;45"})
+        Using i As New dlgImportacionPrecios
+            i.Show()
+            Ctl(Of ComboBox)(i, "cbTipoArchivo").SelectedIndex = 0
+            For Each c In {({"txtRuta", Fichero}), ({"txtSeparador", ";"}), ({"txtReferencia", "1"}), ({"txtPrecioV", "2"}), ({"txtPrecioC", "3"}), ({"txtCodBarras", ""})}
+                Ctl(Of TextBox)(i, c(0)).Text = c(1)
+            Next
+            Ctl(Of CheckBox)(i, "chEncabezados").Checked = False
+            Pulsar(i, "btnVer")
+            Contestar(DialogResult.Yes)
+            Pulsar(i, "btnImportar")
+        End Using
+        File.Delete(Fichero)
+        Dim a = Consulta("SELECT CosteSinIVA, Precio FROM Articulos ORDER BY NArticulo")
+        Assert.Equal({8.0, 12.0, 45.0, 60.0}, {CDbl(a.Rows(0)(0)), CDbl(a.Rows(0)(1)), CDbl(a.Rows(1)(0)), CDbl(a.Rows(1)(1))})
+    End Sub
+
     ''' <summary>In dlgFamiliasActPrecios a group's articles listed (Ver artículos), one given a fixed margin of
     ''' 50 % in the list (Modificar, then Guardar): its price follows from its cost.</summary>
     <Fact>
