@@ -1110,7 +1110,7 @@ Public Class VentasTests
     End Sub
 
     ''' <summary>The day's TPV tickets imported as an invoice (Importar Ventas TPV): a ticket of two hammers becomes
-    ''' an invoice with its line, tax and a collected due date.</summary>
+    ''' an invoice with its line, tax and a collected due date; exported again, it is not invoiced twice.</summary>
     <Fact>
     Public Sub VentasDelTPVImportadas()
         ' The point of sale's own database (an outside system's): the tables the import reads.
@@ -1129,6 +1129,8 @@ Public Class VentasTests
         Using l As New frmFacturas
             Abrir(l)
             Responder(Of dlgImportarVentasTPV)(Sub(d)
+                                                   Pulsar(d, "btnExportar")
+                                                   ' Exported again: the ticket already invoiced is not invoiced twice.
                                                    Pulsar(d, "btnExportar")
                                                    Pulsar(d, "btnCancelar")
                                                End Sub)
