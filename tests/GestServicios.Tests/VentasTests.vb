@@ -654,6 +654,20 @@ Public Class VentasTests
         Assert.Equal("1", CStr(Consulta("SELECT NCuenta FROM DetalleFactura WHERE Referencia='MAR'").Rows(0)(0)))
     End Sub
 
+    ''' <summary>A delivery note not validated is refused by Facturar in the list: no invoice is opened.</summary>
+    <Fact>
+    Public Sub AlbaranNoValidadoNoSeFactura()
+        AlbaranGuardado()
+        Ejecuta("UPDATE Albaranes SET Validado=0")
+        Using l As New frmAlbaranes
+            Abrir(l)
+            Seleccionar(Ctl(Of ListView)(l, "Tabla"), "A00001")
+            Boton(l, "btnFacturar")
+            Assert.Single(Ventana.MdiChildren)
+        End Using
+        Assert.Contains("No se pueden facturar albaranes no validados.", Mensajes)
+    End Sub
+
     ''' <summary>Asociar Factura joins a delivery note to an invoice of its customer picked in dlgAsociarFactura.</summary>
     <Fact>
     Public Sub AlbaranAsociadoAFactura()
