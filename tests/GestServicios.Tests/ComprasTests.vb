@@ -219,6 +219,19 @@ Public Class ComprasTests
         Assert.Empty(Mensajes)
     End Sub
 
+    ''' <summary>A due date with no paid amount yet (as the invoice's own form saves it) is listed as 0,00 paid
+    ''' and counts as unpaid in the totals.</summary>
+    <Fact>
+    Public Sub VencimientoSinCantidadCobrada()
+        Ejecuta("INSERT INTO FacturasProveedor (NFactura, FacturaProveedor, NProveedor, Fecha, Total) VALUES ('C0001', 'F-78', '000001', '02/03/2026', 60.5)")
+        Ejecuta("INSERT INTO VencimientosFacturasProveedor (NFactura, Numero, Fecha, Clase, Total) VALUES ('C0001', 1, '01/04/2026', 0, 60.5)")
+        Using Vencimientos As New dlgVencimientosFacturasProveedor With {.NFactura = "C0001"}
+            Vencimientos.Show()
+            Assert.Equal("0,00", Ctl(Of ListView)(Vencimientos, "Tabla").Items(0).SubItems(8).Text)
+            Assert.Equal("60,50", Ctl(Of Label)(Vencimientos, "lblTotalNoCobrado").Text)
+        End Using
+    End Sub
+
     ''' <summary>The saved order previewed (the Pedido report with its lines) and sent by e-mail: the order
     ''' goes as a PDF named after it, to the supplier's address, through dlgCorreo.</summary>
     <Fact>
