@@ -329,6 +329,17 @@ Public Class ServiciosTests
         Return Abierta(Of frmDetalleOrden)()
     End Function
 
+    ''' <summary>Two equal lines of the order's delivery note are both summed in the detail of its notes.</summary>
+    <Fact>
+    Public Sub AlbaranDeLaOrdenConDosLineasIguales()
+        Dim Orden = OrdenAbierta()
+        Ejecuta("INSERT INTO DetalleAlbaran (NAlbaran, NConcepto, Referencia, Concepto, Cantidad, Abono, Precio, Importe, Neto, ImporteNeto) VALUES ('A1', 1, 'MAR', 'MARTILLO', 2, 0, 10, 20, 6, 12)")
+        Herramienta(Orden, "AlbaranesToolStripMenuItem")
+        Dim Lineas = Ctl(Of ListView)(Abierta(Of frmAlbaranesPorOrden)(), "tabla4").Items.Cast(Of ListViewItem)
+        Dim Martillo = Lineas.Single(Function(i) i.SubItems(1).Text = "MAR")
+        Assert.Equal({"4", "40,00"}, {Martillo.SubItems(3).Text, Martillo.SubItems(8).Text})
+    End Sub
+
     ''' <summary>The order's Resumen menu lists its delivery note (opened with Ver) and its invoice (printed),
     ''' and totals its costs and income (parts, and hours at the operator's prices), printed too.</summary>
     <Fact>
