@@ -478,6 +478,8 @@ Public Class VentasTests
         Assert.Equal(1, Tasa.Rows.Count)
         Assert.Equal({"0", "1", "1", "0,5"}, Tasa.Rows(0).ItemArray.Select(Function(c) CStr(c)).ToArray)
 
+        ' Only a validated note is invoiced.
+        Ejecuta("UPDATE Albaranes SET Validado=1")
         Using l As New frmAlbaranes
             Abrir(l)
             Seleccionar(Ctl(Of ListView)(l, "Tabla"), Consulta("SELECT NAlbaran FROM Albaranes").Rows(0)(0))
