@@ -323,4 +323,23 @@ Public Class TPVTests
         Assert.Equal(0, Consulta("SELECT * FROM CabTicket").Rows.Count)
     End Sub
 
+    ''' <summary>A manual line (frmConManual) at 12,10 with VAT: the base it shows, which becomes the line's price,
+    ''' follows the VAT type chosen after the price.</summary>
+    <Fact>
+    Public Sub ConceptoManualConOtroTipoDeIVA()
+        Ejecuta("INSERT INTO TiposIVA (NIVA, Nombre, Valor, ValorRecargo, Predefinido, Ventas) VALUES ('91', 'VENTA 21', 21, 0, 0, 1), ('92', 'VENTA 10', 10, 0, 0, 1)")
+        Try
+            Using f As New frmConManual
+                f.Show()
+                Dim Tipo = Ctl(Of ComboBox)(f, "cmbTipoIVA")
+                Tipo.SelectedItem = "VENTA 21"
+                Ctl(Of TextBox)(f, "txtPrecio").Text = "12,10"
+                Tipo.SelectedItem = "VENTA 10"
+                Assert.Equal("11,0000", Ctl(Of Label)(f, "lblBaseImp").Text)
+            End Using
+        Finally
+            Ejecuta("DELETE FROM TiposIVA WHERE NIVA IN ('91', '92')")
+        End Try
+    End Sub
+
 End Class
