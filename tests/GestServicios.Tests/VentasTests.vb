@@ -451,6 +451,28 @@ Public Class VentasTests
         Assert.Equal(8.0, Valor("SELECT Stock FROM Articulos WHERE NArticulo=1"))
     End Sub
 
+    ''' <summary>A delivery note valued at net prices (opNeto) with a labour line: its prices recalculated (RecalcularPrecios,
+    ''' as a change of customer does) put the labour's net amount into the taxable base, as the materials' go.</summary>
+    <Fact>
+    Public Sub AlbaranNetoConManoDeObra()
+        Ejecuta("UPDATE Operarios SET PrecioNeto=18 WHERE NOperario='0001'")
+        Try
+            Using a As New frmDetalleAlbaran
+                Abrir(a)
+                Cliente(a, "000001")
+                Ctl(Of CheckBox)(a, "chValorado").Checked = True
+                Ctl(Of RadioButton)(a, "opNeto").Checked = True
+                Dim dg = Ctl(Of DataGridView)(a, "dgTrabajos")
+                Escribir(dg, 0, "cRefTrabajo", "0001")
+                Escribir(dg, 0, "cCantidadTrabajo", "2")
+                Llamar(a, "RecalcularPrecios", a, EventArgs.Empty)
+                Assert.Equal("36,00", Ctl(Of Label)(a, "lbBaseImponible").Text)
+            End Using
+        Finally
+            Ejecuta("UPDATE Operarios SET PrecioNeto=NULL WHERE NOperario='0001'")
+        End Try
+    End Sub
+
     ''' <summary>The fees of a delivery note line (dlgTasasFactura, offered at the article's fee price) are saved
     ''' with the note and go on to the invoice made from it.</summary>
     <Fact>
