@@ -535,6 +535,8 @@ Public Class ArticulosTests
             Assert.Equal({"80,0000", "96,8000", "20,0000"}, {Texto(f, "txtPrecio"), Texto(f, "txtPVP"), Texto(f, "txtBeneficio")})
             Ctl(Of Control)(f, "txtPVP").Text = "121"
             Assert.Equal({"100,0000", "40,00"}, {Texto(f, "txtPrecio"), Texto(f, "txtBeneficio1")})
+            Ctl(Of Control)(f, "txtBeneficio").Text = "60"
+            Assert.Equal({"120,0000", "50,00"}, {Texto(f, "txtPrecio"), Texto(f, "txtBeneficio1")})
         End Using
     End Sub
 
