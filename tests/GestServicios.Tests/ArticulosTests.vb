@@ -332,6 +332,7 @@ Public Class ArticulosTests
         DosArticulos()
         Ejecuta("DELETE FROM AlbaranesEntrada; DELETE FROM DetalleAlbaranEntrada")
         ModuloComun.DatosPermisos.Rows.Add("7", "ALBARANES PROVEEDORES", True)
+        ModuloComun.DatosPermisos.Rows.Add("8", "FACTURAS PROVEEDORES", True)
         For Each a In {({"E-1", "10/06/" & (Now.Year - 1), "2"}), ({"E-2", "01/01/" & Now.Year, "3"})}
             Ejecuta("INSERT INTO AlbaranesEntrada (NAlbaran, AlbaranProveedor, Fecha, NProveedor) VALUES ('" & a(0) & "', 'P" & a(0) & "', '" & a(1) & "', '000001')")
             Ejecuta("INSERT INTO DetalleAlbaranEntrada (NAlbaran, Linea, Referencia, Cantidad, Precio, Dto, Importe) VALUES ('" & a(0) & "', 1, 'MAR-1', " & a(2) & ", 8, 0, " & a(2) & " * 8)")
@@ -347,6 +348,12 @@ Public Class ArticulosTests
             Assert.Equal({"E-1", "E-2"}, Lista.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
             Lista.Items(1).Selected = True
             Assert.Equal("E-2", EnLaVentanaPrincipal(Of frmDetalleAlbaranEntrada)(Sub() Pulsar(f, "btnVerAlbaranEntrada")).NAlbaran)
+            ' A supplier invoice line with no quantity still lists, and counts 0.
+            Ejecuta("DELETE FROM FacturasProveedor; DELETE FROM DetalleFacturaProveedor")
+            Ejecuta("INSERT INTO FacturasProveedor (NFactura, FacturaProveedor, Fecha, NProveedor) VALUES ('F-1', 'PF-1', '01/01/" & Now.Year & "', '000001'); INSERT INTO DetalleFacturaProveedor (NFactura, Referencia, Precio, Dto, Importe) VALUES ('F-1', 'MAR-1', 8, 0, 16)")
+            CType(Campo(f, "chFechaFraEntrada"), CheckBox).Checked = False
+            Assert.Equal({"F-1"}, Ctl(Of ListView)(f, "TablaFraEntrada").Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+            Assert.Equal({"0", "16,00"}, {CType(Campo(f, "lbTotalFraEntrada"), Label).Text, Texto(f, "lbImporteFraEntrada")})
         End Using
     End Sub
 
