@@ -588,9 +588,15 @@ Public Class ArticulosTests
                 Ctl(Of TextBox)(f, "txtStockActual").Text = "10"
                 Barra(f, "btnGuardar")
             Next
+            ' A third one with the first's reference is refused.
+            Barra(f, "btnNuevo")
+            Ctl(Of TextBox)(f, "txtReferencia").Text = "GUA-1"
+            Ctl(Of TextBox)(f, "txtNombre").Text = "GUANTES 2"
+            Barra(f, "btnGuardar")
         End Using
-        Assert.Equal({"Debe introducir un nombre para el artículo"}, Mensajes)
+        Assert.Equal({"Debe introducir un nombre para el artículo", "Ya existe esta referencia para otro artículo"}, Mensajes)
         Dim t = Consulta("SELECT NArticulo, Referencia, Nombre, Precio, Stock FROM ArticulosInternos ORDER BY NArticulo")
+        Assert.Equal(2, t.Rows.Count)
         Assert.Equal({"000001", "GUA-1", "GUANTES", "3,5", "10"}, t.Rows(0).ItemArray.Select(Function(v) CStr(v)))
         Assert.Equal({"000002", "CAS-1", "CASCO"}, t.Rows(1).ItemArray.Take(3).Select(Function(v) CStr(v)))
     End Sub
