@@ -199,6 +199,19 @@ Public Class MaestrosTests
         Assert.Contains("Debe indicar el tipo de facturación para poder guardar.", Mensajes)
         Assert.Equal({"1|REVISION ASCENSOR|1|True", "2|BONO 10 HORAS|4|False"}, Filas("SELECT NMantenimiento, Nombre, Facturacion, CuotaFija FROM MantenimientosClientes WHERE NCliente='000007' ORDER BY NMantenimiento"))
         Assert.Equal({"1|CUOTA MENSUAL|1|50"}, Filas("SELECT NMantenimiento, Concepto, Cantidad, Precio FROM ConceptosMantenimientos WHERE NCliente='000007'"))
+        ' The first taken off, a new one gets the number after the highest (3), not the bono's.
+        Using f = AbrirClientes("000007")
+            Herramienta(f, "btnModificar")
+            Pestaña(f, "Mantenimientos")
+            Ctl(Of ListView)(f, "TablaMantenimientos").Items(0).Selected = True
+            Herramienta(f, "btnEliminarMantenimiento")
+            Herramienta(f, "btnAñadirMantenimiento")
+            Escribir(f, "txtNombreMant", "LIMPIEZA")
+            Ctl(Of ComboBox)(f, "cbFacturacion").SelectedItem = "Mensual"
+            Herramienta(f, "btnGuardarDatos")
+            Herramienta(f, "btnGuardar")
+        End Using
+        Assert.Equal({"2|BONO 10 HORAS", "3|LIMPIEZA"}, Filas("SELECT NMantenimiento, Nombre FROM MantenimientosClientes WHERE NCliente='000007' ORDER BY NMantenimiento"))
     End Sub
 
     ''' <summary>Two follow-up notes are saved; the first's attachment is mailed through the SMTP server of the
