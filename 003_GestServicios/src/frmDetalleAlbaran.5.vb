@@ -201,12 +201,12 @@ Partial Public Class frmDetalleAlbaran
         Bloquear(True)
         txtNCliente.Focus()
         ' The number is assigned only after the grids and header are filled.
+        NuevoAlbaran = True
         lbNAlbaran.Text = AsignarCodigoAlbaran()
 
         ' The stored note number is the series prefix followed by the assigned number, e.g. "A"
         ' and "000123" give "A000123".
         NAlbaran = cbSerie.Text & lbNAlbaran.Text
-        NuevoAlbaran = True
 
         ' Valoracion and Validar run last, once the grids, header, number and the new-note flag
         ' are in place.
