@@ -85,7 +85,7 @@ Partial Public Class frmDetalleFacturaProveedor
                             Else 'Tiene días fijos
                                 ' FechaFactura itself is moved by Dias here, so the checks below
                                 ' work on the shifted date.
-                                FechaFactura = FechaFactura.AddDays(CInt(Dias))
+                                FechaFactura = FechaFactura.AddDays(CInt(TextoNumerico(Dias, "0")))
                                 Dim Vencimiento As Date
 
                                 ' Fixed-day rule: take the first of DiaPago1, DiaPago2, DiaPago3
@@ -216,21 +216,20 @@ Partial Public Class frmDetalleFacturaProveedor
 
                                         FechaVto = FechaFactura.AddDays(DiasAcum)
 
-                                        ' The fixed-day slot is chosen from the day of the invoice
-                                        ' date, not of each instalment, so every instalment uses
-                                        ' the same slot. Only the month and year come from FechaVto.
-                                        If FechaFactura.Day <= Vinicio Then 'Vinicio
+                                        ' The fixed-day slot is chosen from each instalment's own
+                                        ' day: the first fixed payment day that is not before it.
+                                        If FechaVto.Day <= Vinicio Then 'Vinicio
                                             Do While DateTime.DaysInMonth(FechaVto.Year, FechaVto.Month) < Vinicio
                                                 FechaVto = FechaVto.AddMonths(1)
                                             Loop
                                             FechaVto = Vinicio & "/" & FechaVto.Month & "/" & FechaVto.Year
 
-                                        ElseIf FechaFactura.Day <= VMedio Then 'VMedio
+                                        ElseIf FechaVto.Day <= VMedio Then 'VMedio
                                             Do While DateTime.DaysInMonth(FechaVto.Year, FechaVto.Month) < VMedio
                                                 FechaVto = FechaVto.AddMonths(1)
                                             Loop
                                             FechaVto = VMedio & "/" & FechaVto.Month & "/" & FechaVto.Year
-                                        ElseIf FechaFactura.Day <= VFinal Then 'VFin
+                                        ElseIf FechaVto.Day <= VFinal Then 'VFin
                                             Do While DateTime.DaysInMonth(FechaVto.Year, FechaVto.Month) < VFinal
                                                 FechaVto = FechaVto.AddMonths(1)
                                             Loop
