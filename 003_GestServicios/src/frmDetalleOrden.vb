@@ -45,6 +45,8 @@ Partial Public Class frmDetalleOrden
     Private Sub CargarDatosCliente()
         If txtNCliente.Text <> "" Then
             Dim ds As DataSet
+            Dim Fila As Integer
+            Dim j As Integer
             ConsultaSQL("SELECT NCliente as Codigo, Clientes.Nombre, TiposIVA.Nombre AS NombreIVA, FormasPago.Descripcion as FormaPago, FormasPago.CPago,Clientes.FPago" & _
             " FROM Clientes LEFT OUTER JOIN" & _
             " FormasPago ON Clientes.CPago = FormasPago.CPago LEFT OUTER JOIN" & _
@@ -52,8 +54,16 @@ Partial Public Class frmDetalleOrden
             " WHERE (Baja=0 OR Baja IS NULL) AND NCliente LIKE '%" & Replace(Trim(txtNCliente.Text), "'", "''") & "'", ds)
 
             If ds.Tables(0).Rows.Count > 0 Then
-                txtNCliente.Text = ExtraeCampo(ds.Tables(0).Rows(0)("Codigo"), "")
-                lbCliente.Text = ExtraeCampo(ds.Tables(0).Rows(0)("Nombre"), "")
+                ' The row whose code is the typed one is taken, else the first matching row.
+                Fila = 0
+                For j = 0 To ds.Tables(0).Rows.Count - 1
+                    If CStr(ExtraeCampo(ds.Tables(0).Rows(j)("Codigo"), "")) = Trim(txtNCliente.Text) Then
+                        Fila = j
+                        Exit For
+                    End If
+                Next j
+                txtNCliente.Text = ExtraeCampo(ds.Tables(0).Rows(Fila)("Codigo"), "")
+                lbCliente.Text = ExtraeCampo(ds.Tables(0).Rows(Fila)("Nombre"), "")
             Else
                 ' No active client matches. The name is cleared but the typed code is left in
                 ' place.
