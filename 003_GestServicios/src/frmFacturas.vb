@@ -570,7 +570,7 @@ Partial Public Class frmFacturas
     Private Sub VerArchivados()
         Archivado = True
         btnArchivar.Visible = False
-        btnDesarchivar.Visible = True
+        btnDesarchivar.Visible = Not ValidarPermiso("FACTURAS CLIENTES", "SOLO LECTURA", False)
         btnArchivado.Visible = False
         btnNoArchivado.Visible = True
         Me.Text = "Facturas Archivadas"
@@ -592,7 +592,7 @@ Partial Public Class frmFacturas
     ''' </summary>
     Private Sub VerNoArchivados()
         Archivado = False
-        btnArchivar.Visible = True
+        btnArchivar.Visible = Not ValidarPermiso("FACTURAS CLIENTES", "SOLO LECTURA", False)
         btnDesarchivar.Visible = False
         btnArchivado.Visible = True
         btnNoArchivado.Visible = False
