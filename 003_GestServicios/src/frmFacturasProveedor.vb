@@ -514,7 +514,7 @@ Public Class frmFacturasProveedor
     Private Sub VerArchivados()
         Archivado = True
         btnArchivar.Visible = False
-        btnDesarchivar.Visible = True
+        btnDesarchivar.Visible = Not ValidarPermiso("FACTURAS PROVEEDORES", "SOLO LECTURA", False)
         btnArchivado.Visible = False
         btnNoArchivado.Visible = True
         Text = "Facturas de Compras Archivadas"
@@ -531,7 +531,7 @@ Public Class frmFacturasProveedor
     End Sub
     Private Sub VerNoArchivados()
         Archivado = False
-        btnArchivar.Visible = True
+        btnArchivar.Visible = Not ValidarPermiso("FACTURAS PROVEEDORES", "SOLO LECTURA", False)
         btnDesarchivar.Visible = False
         btnArchivado.Visible = True
         btnNoArchivado.Visible = False
