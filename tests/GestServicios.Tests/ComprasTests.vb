@@ -432,6 +432,30 @@ Public Class ComprasTests
         Assert.Equal(0.0, Valor("SELECT Estado FROM PedidosEntrada"))
     End Sub
 
+    ''' <summary>The due dates of a supplier with fixed payment days (5 and 20) paying at 30 and 60 days: each
+    ''' instalment moves to the first payment day not before its own date, so an invoice of 01/03 falls due on 05/04
+    ''' and 05/05.</summary>
+    <Fact>
+    Public Sub VencimientosEnDiasDePagoFijos()
+        Ejecuta("INSERT INTO FormasPago (CPago, Descripcion, Dias, Tipo, Clase) VALUES ('R3060', 'RECIBO 30-60', '30,60', 2, 2)")
+        Ejecuta("UPDATE Proveedores SET DiaPago1=5, DiaPago2=20, FPago=1, CPago='R3060' WHERE NProveedor='000001'")
+        Try
+            Using Facturas As New frmFacturasProveedor
+                Facturas.Show()
+                Herramienta(Facturas, "btnNuevo")
+            End Using
+            Dim Factura = Abierta(Of frmDetalleFacturaProveedor)()
+            Ctl(Of TextBox)(Factura, "txtFechaFactura").Text = "01/03/2026"
+            Ctl(Of TextBox)(Factura, "txtNCliente").Text = "000001"
+            Llamar(Factura, "txtNCliente_KeyDown", Nothing, New KeyEventArgs(Keys.Enter))
+            Dim Vtos = Ctl(Of DataGridView)(Factura, "dgVencimientos2")
+            Assert.Equal({"05/04/2026", "05/05/2026"}, Vtos.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("cFecha").Value)).ToArray)
+        Finally
+            Ejecuta("UPDATE Proveedores SET DiaPago1=NULL, DiaPago2=NULL, FPago=NULL, CPago=NULL WHERE NProveedor='000001'")
+            Ejecuta("DELETE FROM FormasPago")
+        End Try
+    End Sub
+
     ''' <summary>A new supplier invoice from the invoice list, its supplier typed, the supplier's pending
     ''' goods-received notes brought in (dlgBuscarAlbaranesProveedor): the invoice takes their lines and marks them
     ''' invoiced. The hammers are invoiced at 120, and two pliers more typed by reference into the grid's new row: a
