@@ -382,7 +382,7 @@ Public Class dlgTickets
         If IsNothing(ComunTPV.ImpresorasDef.Tickets) Then
             Impresoras.PrinterSettings = New System.Drawing.Printing.PrinterSettings
             MsgBox("NO HAY UNA IMPRESORA DE TICKETS PREDETERMINADA, SELECCIONELA PARA IMPRIMIR EL TICKET", MsgBoxStyle.Information)
-            If Impresoras.ShowDialog(Me) Then
+            If Impresoras.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
                 RegImpresoras = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(ComunTPV.RegKeyTPV & "\Impresoras", True)
                 If RegImpresoras Is Nothing Then RegImpresoras = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(ComunTPV.RegKeyTPV & "\Impresoras")
                 If Not RegImpresoras Is Nothing Then
@@ -594,7 +594,7 @@ Public Class dlgTickets
         If IsNothing(ComunTPV.ImpresorasDef.Tickets) Then
             Impresoras.PrinterSettings = New System.Drawing.Printing.PrinterSettings
             MsgBox("NO HAY UNA IMPRESORA DE TICKETS PREDETERMINADA, SELECCIONELA PARA IMPRIMIR EL TICKET", MsgBoxStyle.Information)
-            If Impresoras.ShowDialog(Me) Then
+            If Impresoras.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
                 RegImpresoras = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(ComunTPV.RegKeyTPV & "\Impresoras", True)
                 If RegImpresoras Is Nothing Then RegImpresoras = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(ComunTPV.RegKeyTPV & "\Impresoras")
                 If Not RegImpresoras Is Nothing Then
