@@ -513,7 +513,7 @@ Public Class frmDevolucion
         If IsNothing(ComunTPV.ImpresorasDef.Tickets) Then
             Impresoras.PrinterSettings = New Drawing.Printing.PrinterSettings
             MsgBox("NO HAY UNA IMPRESORA DE TICKETS PREDETERMINADA, SELECCIONELA PARA IMPRIMIR EL TICKET", MsgBoxStyle.Information)
-            If Impresoras.ShowDialog(Me) Then
+            If Impresoras.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
                 ' The chosen printer is stored under the current user's key, so the prompt appears
                 ' only while no ticket printer is set.
                 Dim RegImp As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("SOFTWARE\\Quavoria Technology\\GestServicios\\Impresoras", True)
@@ -611,7 +611,7 @@ Public Class frmDevolucion
         If IsNothing(ComunTPV.ImpresorasDef.Tickets) Then
             Impresoras.PrinterSettings = New Drawing.Printing.PrinterSettings
             MsgBox("NO HAY UNA IMPRESORA DE TICKETS PREDETERMINADA, SELECCIONELA PARA IMPRIMIR EL TICKET", MsgBoxStyle.Information)
-            If Impresoras.ShowDialog(Me) Then
+            If Impresoras.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
                 Dim RegImp As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("SOFTWARE\\Quavoria Technology\\GestServicios\\Impresoras", True)
                 If RegImp Is Nothing Then RegImp = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("SOFTWARE\\Quavoria Technology\\GestServicios\\Impresoras")
                 If Not RegImp Is Nothing Then
