@@ -451,7 +451,7 @@ Partial Public Class frmTPV
             Impresoras.PrinterSettings = New Drawing.Printing.PrinterSettings
             MsgBox("NO HAY UNA IMPRESORA DE TICKETS PREDETERMINADA, SELECCIONELA PARA IMPRIMIR EL TICKET", MsgBoxStyle.Information)
 
-            If Impresoras.ShowDialog(Me) Then
+            If Impresoras.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
                 ' The chosen printer replaces any stored rows and becomes the default for later
                 ' receipts.
                 dsTPV.Impresoras.Rows.Clear()
