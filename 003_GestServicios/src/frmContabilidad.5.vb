@@ -256,11 +256,9 @@ Partial Public Class frmContabilidad
 
                 problema = True
 
-                problema = DescontabilizarIngresos()
+                problema = DescontabilizarTickets()
 
-                ' Here the error message appears only when DescontabilizarIngresos returns False.
-                ' A True result shows nothing.
-                If Not problema Then MsgBox("No se ha podido generar el fichero de transpaso." & vbCrLf & "Error: " & Respuesta, MsgBoxStyle.Critical)
+                If Respuesta <> "" Then MsgBox("No se ha podido generar el fichero de transpaso." & vbCrLf & "Error: " & Respuesta, MsgBoxStyle.Critical)
 
             End If
 
@@ -299,7 +297,7 @@ Partial Public Class frmContabilidad
 
                 problema = DescontabilizarIngresos()
 
-                If Not problema Then MsgBox("No se ha podido generar el fichero de transpaso." & vbCrLf & "Error: " & Respuesta, MsgBoxStyle.Critical)
+                If Respuesta <> "" Then MsgBox("No se ha podido generar el fichero de transpaso." & vbCrLf & "Error: " & Respuesta, MsgBoxStyle.Critical)
 
             End If
 
@@ -334,7 +332,7 @@ Partial Public Class frmContabilidad
 
                 problema = DescontabilizarIngresos()
 
-                If Not problema Then MsgBox("No se ha podido generar el fichero de transpaso." & vbCrLf & "Error: " & Respuesta, MsgBoxStyle.Critical)
+                If Respuesta <> "" Then MsgBox("No se ha podido generar el fichero de transpaso." & vbCrLf & "Error: " & Respuesta, MsgBoxStyle.Critical)
 
             End If
 
@@ -450,11 +448,10 @@ Partial Public Class frmContabilidad
             Else
                 problema = True
 
-                ' problema is overwritten at once by the result of DescontabilizarCobros. Only
-                ' that result decides whether the message is shown.
+                ' problema is overwritten at once by the result of DescontabilizarCobros.
                 problema = DescontabilizarCobros()
 
-                If Not problema Then MsgBox("No se ha podido generar el fichero de transpaso." & vbCrLf & "Error: " & Respuesta, MsgBoxStyle.Critical)
+                If Respuesta <> "" Then MsgBox("No se ha podido generar el fichero de transpaso." & vbCrLf & "Error: " & Respuesta, MsgBoxStyle.Critical)
 
 
             End If
@@ -493,7 +490,7 @@ Partial Public Class frmContabilidad
 
                 problema = DescontabilizarCobros()
 
-                If Not problema Then MsgBox("No se ha podido generar el fichero de transpaso." & vbCrLf & "Error: " & Respuesta, MsgBoxStyle.Critical)
+                If Respuesta <> "" Then MsgBox("No se ha podido generar el fichero de transpaso." & vbCrLf & "Error: " & Respuesta, MsgBoxStyle.Critical)
 
 
             End If
