@@ -144,6 +144,14 @@ Public Class ContabilidadTests
         Dim respuesta = ModuloComun.Contabilizar(lista, Path.Combine(Carpeta, "xDiario.txt"), Path.Combine(Carpeta, "Coment.txt"))
         Assert.Equal("No hay subcuenta contable para el cliente Juan Ruiz. Revise la configuración de contabilidad.", respuesta)
         Assert.Equal(2, Consulta("SELECT * FROM Facturas WHERE isnull(Contabilizada,0)=0").Rows.Count)
+        ' Through the form the user is told the file was not made.
+        Using f As New frmContabilidad
+            f.Show()
+            Ctl(Of Label)(f, "lblRuta").Text = Path.Combine(Carpeta, "xDiario.txt") : Ctl(Of Label)(f, "lblRuta3").Text = Path.Combine(Carpeta, "Coment.txt")
+            Contestar(DialogResult.Yes)
+            Pulsar(f, "btnAceptar")
+            Assert.StartsWith("No se ha podido generar el fichero de transpaso.", Mensajes.Last)
+        End Using
     End Sub
 
     ''' <summary>The accounting settings; too few digits is refused, the rest saved and read back.</summary>
