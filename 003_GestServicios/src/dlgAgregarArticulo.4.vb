@@ -118,13 +118,14 @@ Partial Public Class dlgAgregarArticulo
                 If MsgBox("¿Desea guardar la referencia del proveedor?", MsgBoxStyle.YesNo) = vbYes Then EjecutaSQL("Insert into ReferenciasProveedores (NArticulo,NProveedor,Referencia) values ('" & ComillasSQL(lbCodigo.Text) & "','" & ComillasSQL(NProveedor) & "','" & ComillasSQL(RefFabricante) & "')")
             End If
         Else
-            EjecutaSQL("DELETE DescuentosArticulos WHERE NArticulo='" & ComillasSQL(lbCodigo.Text) & "'")
-            EjecutaSQL("DELETE Articulos WHERE NArticulo='" & ComillasSQL(lbCodigo.Text) & "'")
+            ConsultaSQL("SELECT * FROM Articulos WHERE NArticulo='" & ComillasSQL(lbCodigo.Text) & "'", DS)
             If DS.Tables(0).Rows.Count > 0 Then
                 MsgBox("Ya existe este codigo para otro artículo", MsgBoxStyle.Exclamation)
                 lbCodigo.Focus()
                 Exit Sub
             End If
+            EjecutaSQL("DELETE DescuentosArticulos WHERE NArticulo='" & ComillasSQL(lbCodigo.Text) & "'")
+            EjecutaSQL("DELETE Articulos WHERE NArticulo='" & ComillasSQL(lbCodigo.Text) & "'")
             EjecutaSQL("INSERT INTO Articulos (NArticulo,Referencia,RefAsociada,Nombre,NFamilia,NSubfamilia,NGrupo,NMarca,NModelo,Descripcion,CosteSinIVA,Beneficio1,Beneficio,Precio,NIVA,ObligarNumSerie,CalculoMargenPvp,TipoActualizacion,NCuenta,Medida) VALUES ('" & ComillasSQL(lbCodigo.Text) & "','" & ComillasSQL(txtReferencia.Text) & "','" & ComillasSQL(txtRefProp.Text) & "','" & ComillasSQL(txtNombre.Text) & "','" & ComillasSQL(lbNFamilia.Text) & "','" & ComillasSQL(lbNSubfamilia.Text) & "','" & ComillasSQL(lbNGrupo.Text) & "'," & NMarca & "," & "'" & ComillasSQL(Modelo) & "','" & ComillasSQL(txtDescripcion.Text) & "'," & "'" & ComillasSQL(Replace(txtPrecioCoste.Text, ",", ".")) & "','" & ComillasSQL(Replace(txtBeneficio1.Text, ",", ".")) & "','" & ComillasSQL(Replace(txtBeneficio.Text, ",", ".")) & "','" & ComillasSQL(Replace(txtPrecio.Text, ",", ".")) & "','" & ExtraeCodigoIVA(cbTipoIVA.Text) & "','" & IIf(chObligar.Checked, "True", "false") & "','" & IIf(rbPvp.Checked, 1, 0) & "','" & tipoActualizacion & "'," & subcuentaVentas & ",'" & ComillasSQL(cmbMedida.Text) & "')")
             If NProveedor <> "" And RefFabricante <> "" Then
                 If MsgBox("¿Desea guardar la referencia del proveedor?", MsgBoxStyle.YesNo) = vbYes Then
@@ -173,6 +174,7 @@ Partial Public Class dlgAgregarArticulo
         End If
 
         Dig1 = "131313131313"
+        If Len(codigo) = 7 Then Dig1 = "3131313"
 
         Total = 0
         For i = 1 To Len(codigo)
@@ -262,7 +264,7 @@ Partial Public Class dlgAgregarArticulo
             End If
             Dim DS As DataSet
             ' The group must belong to both the current subfamily and the current family.
-            ConsultaSQL("Select NGrupo,Nombre from Grupos Where NGrupo like '%" & ComillasSQL(lbNGrupo.Text) & "%' and NSubFamilia ='" & ComillasSQL(lbNSubfamilia.Text) & "' and NFamilia='" & ComillasSQL(lbNFamilia.Text) & "' order by NSubFamilia", DS)
+            ConsultaSQL("Select NGrupo,Nombre from Grupos Where NGrupo like '%" & ComillasSQL(lbNGrupo.Text) & "%' and NSubFamilia ='" & ComillasSQL(lbNSubfamilia.Text) & "' and NFamilia='" & ComillasSQL(lbNFamilia.Text) & "' order by NGrupo", DS)
             If DS.Tables(0).Rows.Count > 0 Then
                 lbNGrupo.Text = ExtraeCampo(DS.Tables(0).Rows(0).Item("NGrupo"), "")
                 lbGrupo.Text = ExtraeCampo(DS.Tables(0).Rows(0).Item("Nombre"), "")
