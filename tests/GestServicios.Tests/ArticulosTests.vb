@@ -490,7 +490,7 @@ Public Class ArticulosTests
     End Sub
 
 
-    ''' <summary>A new article (dlgAgregarArticulo2) whose number another user took while the dialog was open: the
+    ''' <summary>A new article (dlgAgregarArticulo2, then dlgAgregarArticulo) whose number another user took while the dialog was open: the
     ''' save is refused and the other user's article stays.</summary>
     <Fact>
     Public Sub ArticuloNuevoConNumeroYaTomado()
@@ -505,8 +505,19 @@ Public Class ArticulosTests
                                               End Sub)
             v.ShowDialog()
         End Using
+        Using c As New dlgAgregarArticulo With {.Referencia = "TAL-1", .Concepto = "TALADRO", .Precio = 40}
+            Responder(Of dlgAgregarArticulo)(Sub(d)
+                                                 TeclearFamilia(d)
+                                                 Ejecuta("INSERT INTO Articulos (NArticulo, Nombre, Referencia) VALUES (" & Texto(d, "lbCodigo") & ", 'BROCA 8MM', 'BRO-2')")
+                                                 Contestar(DialogResult.Yes)
+                                                 Barra(d, "btnCerrar")
+                                                 Contestar(DialogResult.No)
+                                                 Barra(d, "btnCerrar")
+                                             End Sub)
+            c.ShowDialog()
+        End Using
         Assert.Contains("Ya existe este codigo para otro artículo", Mensajes)
-        Assert.Equal({"BRO-1"}, Consulta("SELECT Referencia FROM Articulos").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))).ToArray)
+        Assert.Equal({"BRO-1", "BRO-2"}, Consulta("SELECT Referencia FROM Articulos ORDER BY Referencia").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))).ToArray)
     End Sub
 
     Private Shared Function Texto(ByVal f As Form, ByVal Caja As String) As String
