@@ -244,9 +244,9 @@ Partial Public Class dlgEstadisticas
         f.Owner = Me
         f.ShowDialog()
         If f.NArticulo <> "" Then
-            ' This is a contains-match on the chosen code, and only the first row in NArticulo
-            ' order is used. An empty code from the dialog leaves the current text unchanged.
-            ConsultaSQL("Select NArticulo,Nombre From Articulos Where NArticulo like '%" & Replace(f.NArticulo, "'", "''") & "%' order by NArticulo", DS)
+            ' The chosen code is matched exactly, so only that article is returned. An empty code
+            ' from the dialog leaves the current text unchanged.
+            ConsultaSQL("Select NArticulo,Nombre From Articulos Where NArticulo = '" & Replace(f.NArticulo, "'", "''") & "' order by NArticulo", DS)
             If DS.Tables(0).Rows.Count > 0 Then
                 txtArticulo.Text = ExtraeCampo(DS.Tables(0).Rows(0).Item("NArticulo"), "")
                 lblNombre.Text = ExtraeCampo(DS.Tables(0).Rows(0).Item("Nombre"), "")
@@ -444,7 +444,7 @@ Partial Public Class dlgEstadisticas
         f.Owner = Me
         f.ShowDialog()
         If f.NArticulo <> "" Then
-            ConsultaSQL("Select NArticulo,Nombre From Articulos Where NArticulo like '%" & Replace(f.NArticulo, "'", "''") & "%' order by NArticulo", DS)
+            ConsultaSQL("Select NArticulo,Nombre From Articulos Where NArticulo = '" & Replace(f.NArticulo, "'", "''") & "' order by NArticulo", DS)
             If DS.Tables(0).Rows.Count > 0 Then
                 ' The list on this tab filters by name, so the lookup fills in the article's name
                 ' rather than its code.
@@ -510,7 +510,7 @@ Partial Public Class dlgEstadisticas
         f.Owner = Me
         f.ShowDialog()
         If f.NArticulo <> "" Then
-            ConsultaSQL("Select NArticulo,Nombre From Articulos Where NArticulo like '%" & Replace(f.NArticulo, "'", "''") & "%' order by NArticulo", DS)
+            ConsultaSQL("Select NArticulo,Nombre From Articulos Where NArticulo = '" & Replace(f.NArticulo, "'", "''") & "' order by NArticulo", DS)
             If DS.Tables(0).Rows.Count > 0 Then
                 ' This box holds a name, so only Nombre from the first matching row is copied.
                 txtNombreArt.Text = ExtraeCampo(DS.Tables(0).Rows(0).Item("Nombre"), "")
