@@ -451,7 +451,7 @@ Public NotInheritable Class frmSplash
         If Not sincroTPV Then Exit Sub
 
         Dim cadenaConexion2 As String
-        cadenaConexion2 = "workstation id=" + serverTPV + ";packet size=4096" + ";data source=" + serverTPV + ";user id=" + UsuarioTPV + ";pwd=" + ContraseñaTPV + ";Connect Timeout=30" + ";initial catalog=" + baseTPV + ";"
+        cadenaConexion2 = CadenaConexionSQL(serverTPV, UsuarioTPV, ContraseñaTPV, baseTPV, 30)
         Dim noexiste As Boolean = False
         Dim cadenaerror As String = ""
         Try
@@ -490,6 +490,22 @@ Public NotInheritable Class frmSplash
 
     End Sub
 
+    ''' <summary>
+    ''' La cadena de conexión hecha con SqlConnectionStringBuilder, que entrecomilla un valor con ";" (p. ej. la
+    ''' contraseña); timeout 0 deja el Connect Timeout por defecto.
+    ''' </summary>
+    Private Function CadenaConexionSQL(ByVal servidor As String, ByVal usuario As String, ByVal contraseña As String, ByVal nombreBase As String, ByVal timeout As Integer) As String
+        Dim cb As New SqlConnectionStringBuilder()
+        cb.WorkstationID = servidor
+        cb.PacketSize = 4096
+        cb.DataSource = servidor
+        cb.UserID = usuario
+        cb.Password = contraseña
+        If timeout > 0 Then cb.ConnectTimeout = timeout
+        cb.InitialCatalog = nombreBase
+        Return cb.ConnectionString
+    End Function
+
     Private Sub CargaConexionPrincipal()
 
         Dim servidor As String
@@ -513,7 +529,7 @@ Public NotInheritable Class frmSplash
         BaseDatosApli = nombreBase
 
         Dim cadenaConex As String
-        cadenaConex = "workstation id=" & servidor & ";packet size=4096" & ";data source=" & servidor & ";user id=" & usuarioSQL & ";pwd=" & contraseña & ";initial catalog=" & nombreBase & ";"
+        cadenaConex = CadenaConexionSQL(servidor, usuarioSQL, contraseña, nombreBase, 0)
 
         Dim conectado As Boolean = False
         Dim ErrorConexion As String = ""
@@ -684,7 +700,7 @@ Public NotInheritable Class frmSplash
         BaseConectada = nombreBase
 
         Dim cadenaConex As String
-        cadenaConex = "workstation id=" & servidor & ";packet size=4096" & ";data source=" & servidor & ";user id=" & usuarioSQL & ";pwd=" & contraseña & ";Connect Timeout=30" & ";initial catalog=" & nombreBase & ";"
+        cadenaConex = CadenaConexionSQL(servidor, usuarioSQL, contraseña, nombreBase, 30)
 
         CadenaConexion = cadenaConex
         Dim noexiste As Boolean = False
