@@ -68,7 +68,15 @@ Public Class dlgConfigSQLTPV
         Dim ocurrioError As Boolean = False
         Dim msgError As String = ""
         Try
-            ConexionTPV = New SqlClient.SqlConnection("workstation id=" & txtServidor.Text & ";packet size=4096;data source=" & txtServidor.Text & ";user id=" & txtUsuario.Text & ";pwd=" & txtContraseña.Text & ";Connect Timeout=30;initial catalog=" & txtBaseDatos.Text & ";")
+            Dim cb As New SqlClient.SqlConnectionStringBuilder()
+            cb.WorkstationID = txtServidor.Text
+            cb.PacketSize = 4096
+            cb.DataSource = txtServidor.Text
+            cb.UserID = txtUsuario.Text
+            cb.Password = txtContraseña.Text
+            cb.ConnectTimeout = 30
+            cb.InitialCatalog = txtBaseDatos.Text
+            ConexionTPV = New SqlClient.SqlConnection(cb.ConnectionString)
             ConexionTPV.Open()
             ConexionTPV.Close()
         Catch ex As Exception
