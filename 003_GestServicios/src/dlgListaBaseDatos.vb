@@ -26,9 +26,16 @@ Public Class dlgListaBaseDatos
 
     Private Sub CargarBases()
         Dim ds As New DataSet
-        Dim cnCadena As String = "workstation id=" & Servidor & ";packet size=4096;data source=" & Servidor & _
-            ";user id=" & TextoPropietario("txtUsuario", "sa") & ";pwd=" & TextoPropietario("txtContraseña", "") & _
-            ";Connect Timeout=30;Pooling= false;initial catalog=master;"
+        Dim cb As New SqlClient.SqlConnectionStringBuilder()
+        cb.WorkstationID = Servidor
+        cb.PacketSize = 4096
+        cb.DataSource = Servidor
+        cb.UserID = TextoPropietario("txtUsuario", "sa")
+        cb.Password = TextoPropietario("txtContraseña", "")
+        cb.ConnectTimeout = 30
+        cb.Pooling = False
+        cb.InitialCatalog = "master"
+        Dim cnCadena As String = cb.ConnectionString
         lstBases.Items.Clear()
         Try
             Dim da As New SqlClient.SqlDataAdapter("SELECT name FROM master.dbo.sysdatabases ORDER BY name", cnCadena)
