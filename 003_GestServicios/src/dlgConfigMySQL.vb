@@ -55,7 +55,12 @@ Public Class dlgConfigMySQL
         Dim ocurrioError As Boolean = False
         Dim msgError As String = ""
         Try
-            MSConexion = New MySql.Data.MySqlClient.MySqlConnection("server=" & txtServidor.Text & ";user id=" & txtUsuario.Text & ";password=" & txtContraseña.Text & ";database=" & txtBaseDatos.Text)
+            Dim csb As New MySql.Data.MySqlClient.MySqlConnectionStringBuilder
+            csb.Server = txtServidor.Text
+            csb.UserID = txtUsuario.Text
+            csb.Password = txtContraseña.Text
+            csb.Database = txtBaseDatos.Text
+            MSConexion = New MySql.Data.MySqlClient.MySqlConnection(csb.ConnectionString)
             MSConexion.Open()
             MSConexion.Close()
         Catch ex As Exception
