@@ -173,6 +173,24 @@ Public Class ArranqueTests
     End Sub
 
     <Fact>
+    Public Sub UnaContraseñaDelServidorConPuntoYComaConecta()
+        ' The password saved by the connection dialog holds ";" (the stand-in accepts any login).
+        Dim archivo = Path.Combine(Application.StartupPath, "conexiones.xml")
+        Dim datos As New dsConexion
+        datos.ConexionSQL.AddConexionSQLRow("(local)\QUAVORIA", "", "sa", "12;34", "GestServicios")
+        datos.WriteXml(archivo)
+        Try
+            Dim splash = Entrar("demo", "demo", True)
+
+            Assert.Empty(Errores)
+            Assert.DoesNotContain(Mensajes, Function(m) m.StartsWith("No se ha podido acceder"))
+            Assert.True(splash.OK)
+        Finally
+            File.Delete(archivo)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub UnaContraseñaEquivocadaNoEntra()
         Dim splash = Entrar("demo", "otra", True)
 
