@@ -371,10 +371,9 @@ Public Class frmStock
         dlgBuscarArt.ShowDialog()
 
         Dim ds As DataSet
-        ' The code is matched with LIKE, and the first hit in NArticulo order fills the name box.
-        ' That may be a different article when one code contains another.
+        ' The chosen code is matched exactly, so its own name fills the name box.
         If dlgBuscarArt.NArticulo <> "" Then
-            ConsultaSQL("Select NArticulo,Nombre From Articulos Where NArticulo like '%" & Replace(dlgBuscarArt.NArticulo, "'", "''") & "%' order by NArticulo", ds)
+            ConsultaSQL("Select NArticulo,Nombre From Articulos Where NArticulo = '" & Replace(dlgBuscarArt.NArticulo, "'", "''") & "' order by NArticulo", ds)
             If ds.Tables(0).Rows.Count > 0 Then
                 txtArticulo.Text = ExtraeCampo(ds.Tables(0).Rows(0).Item("Nombre"), "")
             Else
