@@ -33,6 +33,23 @@ Partial Public Module ModuloComun
     ' Referencias y nombres de los artículos para autocompletar las líneas de los documentos.
     Public dtReferencias As DataSet
     Public dtArticulos As DataSet
+
+    ''' <summary>
+    ''' Cadena de conexión a SQL Server hecha con SqlConnectionStringBuilder, que entrecomilla un valor con ";"
+    ''' (p. ej. la contraseña). Timeout 0 deja el Connect Timeout por defecto; pooling False lo desactiva.
+    ''' </summary>
+    Public Function CadenaConexionSQL(ByVal servidor As String, ByVal usuario As String, ByVal contraseña As String, ByVal baseDatos As String, Optional ByVal timeout As Integer = 0, Optional ByVal pooling As Boolean = True) As String
+        Dim cb As New SqlConnectionStringBuilder()
+        cb.WorkstationID = servidor
+        cb.PacketSize = 4096
+        cb.DataSource = servidor
+        cb.UserID = usuario
+        cb.Password = contraseña
+        If timeout > 0 Then cb.ConnectTimeout = timeout
+        If Not pooling Then cb.Pooling = False
+        cb.InitialCatalog = baseDatos
+        Return cb.ConnectionString
+    End Function
 #End Region
 
 #Region "Empresa y versión"

@@ -90,16 +90,7 @@ Public Class dlgConfigSQL
         Dim CadConex As String
         ' Pooling=false makes Open create a new physical connection, so the test cannot pass on a
         ' pooled one; Connect Timeout=30 can keep the form waiting up to 30 seconds.
-        Dim cb As New SqlConnectionStringBuilder()
-        cb.WorkstationID = txtServidor.Text
-        cb.PacketSize = 4096
-        cb.DataSource = txtServidor.Text
-        cb.UserID = txtUsuario.Text
-        cb.Password = txtContraseña.Text
-        cb.ConnectTimeout = 30
-        cb.Pooling = False
-        cb.InitialCatalog = txtBaseDatos.Text
-        CadConex = cb.ConnectionString
+        CadConex = CadenaConexionSQL(txtServidor.Text, txtUsuario.Text, txtContraseña.Text, txtBaseDatos.Text, 30, False)
         ' These globals change before the test, so they hold the new name even if the connection
         ' fails.
         BaseDatosApli = txtBaseDatos.Text
@@ -160,16 +151,7 @@ Public Class dlgConfigSQL
         Dim CadConex As String
         ' Connecting to Master means the check does not depend on the typed database existing on
         ' the server.
-        Dim cb As New SqlConnectionStringBuilder()
-        cb.WorkstationID = txtServidor.Text
-        cb.PacketSize = 4096
-        cb.DataSource = txtServidor.Text
-        cb.UserID = txtUsuario.Text
-        cb.Password = txtContraseña.Text
-        cb.ConnectTimeout = 30
-        cb.Pooling = False
-        cb.InitialCatalog = "Master"
-        CadConex = cb.ConnectionString
+        CadConex = CadenaConexionSQL(txtServidor.Text, txtUsuario.Text, txtContraseña.Text, "Master", 30, False)
         BaseDatosApli = txtBaseDatos.Text
         Dim ocurrioError As Boolean = False
         Dim msgError As String = ""

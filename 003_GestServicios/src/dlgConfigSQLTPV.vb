@@ -68,15 +68,7 @@ Public Class dlgConfigSQLTPV
         Dim ocurrioError As Boolean = False
         Dim msgError As String = ""
         Try
-            Dim cb As New SqlClient.SqlConnectionStringBuilder()
-            cb.WorkstationID = txtServidor.Text
-            cb.PacketSize = 4096
-            cb.DataSource = txtServidor.Text
-            cb.UserID = txtUsuario.Text
-            cb.Password = txtContraseña.Text
-            cb.ConnectTimeout = 30
-            cb.InitialCatalog = txtBaseDatos.Text
-            ConexionTPV = New SqlClient.SqlConnection(cb.ConnectionString)
+            ConexionTPV = New SqlClient.SqlConnection(CadenaConexionSQL(txtServidor.Text, txtUsuario.Text, txtContraseña.Text, txtBaseDatos.Text, 30))
             ConexionTPV.Open()
             ConexionTPV.Close()
         Catch ex As Exception

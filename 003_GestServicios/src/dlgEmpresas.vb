@@ -62,7 +62,7 @@ Public Class dlgEmpresas
 
         ' LA LINEA DE CONEXION QUE SE USA PARA TODAS LLAMADAS A BBDD,
         '  ADEMAS ES EXACTAMENTE LA MISMA QUE SE USA EN EL INSTALADOR PARA EL DTS
-        cnCadena = CadenaConexionSQL(servidor, Usuario, contraseña, baseDatos)
+        cnCadena = CadenaConexionSQL(servidor, Usuario, contraseña, baseDatos, 30, False)
 
         Dim fallo As Boolean = False
         Dim error_ As String = ""
@@ -747,23 +747,6 @@ Public Class dlgEmpresas
 
     End Sub
 
-    ''' <summary>
-    ''' The connection string built with SqlConnectionStringBuilder, which quotes a value holding ";"
-    ''' (e.g. a password).
-    ''' </summary>
-    Private Function CadenaConexionSQL(ByVal servidor As String, ByVal usuario As String, ByVal contraseña As String, ByVal baseDatos As String) As String
-        Dim cb As New SqlConnectionStringBuilder()
-        cb.WorkstationID = servidor
-        cb.PacketSize = 4096
-        cb.DataSource = servidor
-        cb.UserID = usuario
-        cb.Password = contraseña
-        cb.ConnectTimeout = 30
-        cb.Pooling = False
-        cb.InitialCatalog = baseDatos
-        Return cb.ConnectionString
-    End Function
-
     Private Function ConexionSQL() As Boolean
 
         Dim servidor As String
@@ -806,7 +789,7 @@ Public Class dlgEmpresas
 
         ' LA LINEA DE CONEXION QUE SE USA PARA TODAS LLAMADAS A BBDD,
         '  ADEMAS ES EXACTAMENTE LA MISMA QUE SE USA EN EL INSTALADOR PARA EL DTS
-        cnCadena = CadenaConexionSQL(servidor, Usuario, contraseña, baseDatos)
+        cnCadena = CadenaConexionSQL(servidor, Usuario, contraseña, baseDatos, 30, False)
 
         Dim fallo As Boolean = False
         Dim error_ As String = ""

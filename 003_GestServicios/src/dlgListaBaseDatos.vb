@@ -26,16 +26,7 @@ Public Class dlgListaBaseDatos
 
     Private Sub CargarBases()
         Dim ds As New DataSet
-        Dim cb As New SqlClient.SqlConnectionStringBuilder()
-        cb.WorkstationID = Servidor
-        cb.PacketSize = 4096
-        cb.DataSource = Servidor
-        cb.UserID = TextoPropietario("txtUsuario", "sa")
-        cb.Password = TextoPropietario("txtContraseña", "")
-        cb.ConnectTimeout = 30
-        cb.Pooling = False
-        cb.InitialCatalog = "master"
-        Dim cnCadena As String = cb.ConnectionString
+        Dim cnCadena As String = CadenaConexionSQL(Servidor, TextoPropietario("txtUsuario", "sa"), TextoPropietario("txtContraseña", ""), "master", 30, False)
         lstBases.Items.Clear()
         Try
             Dim da As New SqlClient.SqlDataAdapter("SELECT name FROM master.dbo.sysdatabases ORDER BY name", cnCadena)

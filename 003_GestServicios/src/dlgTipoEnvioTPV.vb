@@ -147,15 +147,7 @@ Public Class dlgTipoEnvioTPV
         Dim cadenaConex As String
         ' Pooling is off so Open makes a real new connection with these details instead of reusing
         ' a pooled one.
-        Dim cb As New SqlClient.SqlConnectionStringBuilder()
-        cb.WorkstationID = txtServidor.Text
-        cb.PacketSize = 4096
-        cb.DataSource = txtServidor.Text
-        cb.UserID = txtUsuario.Text
-        cb.Password = txtContraseña.Text
-        cb.Pooling = False
-        cb.InitialCatalog = txtBaseDatos.Text
-        cadenaConex = cb.ConnectionString
+        cadenaConex = CadenaConexionSQL(txtServidor.Text, txtUsuario.Text, txtContraseña.Text, txtBaseDatos.Text, 0, False)
 
         ' DataBaseTPV and ConexionTPV are set before the test and keep these values even if it
         ' fails.

@@ -490,22 +490,6 @@ Public NotInheritable Class frmSplash
 
     End Sub
 
-    ''' <summary>
-    ''' La cadena de conexión hecha con SqlConnectionStringBuilder, que entrecomilla un valor con ";" (p. ej. la
-    ''' contraseña); timeout 0 deja el Connect Timeout por defecto.
-    ''' </summary>
-    Private Function CadenaConexionSQL(ByVal servidor As String, ByVal usuario As String, ByVal contraseña As String, ByVal nombreBase As String, ByVal timeout As Integer) As String
-        Dim cb As New SqlConnectionStringBuilder()
-        cb.WorkstationID = servidor
-        cb.PacketSize = 4096
-        cb.DataSource = servidor
-        cb.UserID = usuario
-        cb.Password = contraseña
-        If timeout > 0 Then cb.ConnectTimeout = timeout
-        cb.InitialCatalog = nombreBase
-        Return cb.ConnectionString
-    End Function
-
     Private Sub CargaConexionPrincipal()
 
         Dim servidor As String
@@ -529,7 +513,7 @@ Public NotInheritable Class frmSplash
         BaseDatosApli = nombreBase
 
         Dim cadenaConex As String
-        cadenaConex = CadenaConexionSQL(servidor, usuarioSQL, contraseña, nombreBase, 0)
+        cadenaConex = CadenaConexionSQL(servidor, usuarioSQL, contraseña, nombreBase)
 
         Dim conectado As Boolean = False
         Dim ErrorConexion As String = ""

@@ -784,11 +784,9 @@ Public Class ArticulosTests
         Assert.Equal({8.0, 12.0, 45.0, 60.0}, {CDbl(a.Rows(0)(0)), CDbl(a.Rows(0)(1)), CDbl(a.Rows(1)(0)), CDbl(a.Rows(1)(1))})
     End Sub
 
-    ''' <summary>In dlgFamiliasActPrecios a group's articles listed (Ver artículos), one given a fixed margin of
-    ''' 50 % in the list (Modificar, then Guardar): its price follows from its cost.</summary>
-    <Fact>
-    Public Sub MargenFijadoEnLaListaDeArticulos()
-        DosArticulos()
+    ''' <summary>Lists the first group's articles in dlgFamiliasActPrecios (Ver artículos), the group's only one, and gives
+    ''' it a fixed margin of 50 % in the list (Modificar, then Guardar).</summary>
+    Private Sub FijarMargenEnLaLista()
         Using d As New dlgFamiliasActPrecios
             d.Show()
             Dim Arbol = Ctl(Of TreeView)(d, "Arbol")
@@ -806,6 +804,14 @@ Public Class ArticulosTests
             Contestar(DialogResult.Yes)
             Barra(d, "btnGuardar")
         End Using
+    End Sub
+
+    ''' <summary>In dlgFamiliasActPrecios a group's articles listed (Ver artículos), one given a fixed margin of
+    ''' 50 % in the list (Modificar, then Guardar): its price follows from its cost.</summary>
+    <Fact>
+    Public Sub MargenFijadoEnLaListaDeArticulos()
+        DosArticulos()
+        FijarMargenEnLaLista()
         Dim a = Consulta("SELECT Precio, Beneficio1, TipoActualizacion FROM Articulos WHERE NArticulo=1").Rows(0)
         Assert.Equal({12.0, 50.0, 1.0}, a.ItemArray.Select(Function(v) CDbl(v)))
         Assert.Equal(50.0, Valor("SELECT Precio FROM Articulos WHERE NArticulo=2"))
@@ -817,22 +823,7 @@ Public Class ArticulosTests
     Public Sub MargenSobreElPvpFijadoEnLaListaDeArticulos()
         DosArticulos()
         Ejecuta("UPDATE Articulos SET CalculoMargenPvp=1 WHERE NArticulo=1")
-        Using d As New dlgFamiliasActPrecios
-            d.Show()
-            Dim Arbol = Ctl(Of TreeView)(d, "Arbol")
-            Arbol.SelectedNode = Arbol.Nodes(0)
-            Arbol.SelectedNode = Arbol.Nodes(0).Nodes(0)
-            Arbol.SelectedNode = Arbol.Nodes(0).Nodes(0).Nodes(0)
-            Pulsar(d, "btnVerArticulos")
-            Dim Lista = Ctl(Of DataGridView)(d, "dgArticulos")
-            Barra(d, "btnModificar")
-            For Each c In {({"cTipoAct", "Fijar Margen"}), ({"cMargenPorc", "50"})}
-                Lista.Rows(0).Cells(c(0)).Value = c(1)
-                Llamar(d, "dgArticulos_CellEndEdit", Lista, New DataGridViewCellEventArgs(Lista.Columns(c(0)).Index, 0))
-            Next
-            Contestar(DialogResult.Yes)
-            Barra(d, "btnGuardar")
-        End Using
+        FijarMargenEnLaLista()
         Assert.Equal({16.0, 50.0}, Consulta("SELECT Precio, Beneficio1 FROM Articulos WHERE NArticulo=1").Rows(0).ItemArray.Select(Function(v) CDbl(v)))
     End Sub
 
