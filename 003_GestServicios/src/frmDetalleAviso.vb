@@ -138,7 +138,6 @@ Public Class frmDetalleAviso
 
         ' The notice is replaced rather than updated: the row under the old number is deleted and
         ' a fresh one inserted, so any column left out of the INSERT below is lost on every save.
-        EjecutaSQL("DELETE FROM Avisos WHERE NAviso='" & NAviso & "'")
 
 
         If dtFechaFin.Checked Then
@@ -165,14 +164,14 @@ Public Class frmDetalleAviso
         ' Validado is concatenated as a Boolean, so it is written as its text form, while
         ' btnValidar_Click writes 1 or 0. The reception date is written with the current culture's
         ' date format.
-        EjecutaSQL("INSERT INTO Avisos (NAviso,FechaRecepcion,FechaInicio,FechaFin,Estado,NCliente,Cliente,Descripcion,NOperario,Observaciones,Validado) VALUES ('" & _
+        EjecutaSQL("SET XACT_ABORT ON; BEGIN TRAN; DELETE FROM Avisos WHERE NAviso='" & NAviso & "'; INSERT INTO Avisos (NAviso,FechaRecepcion,FechaInicio,FechaFin,Estado,NCliente,Cliente,Descripcion,NOperario,Observaciones,Validado) VALUES ('" & _
         lbNAlbaran.Text & "','" & dtFechaRecepcion.Value & "'," & fechaInicio & "," & FechaFin & ",'" & Estado & "','" & _
         Replace(txtNCliente.Text, "'", "''") & "','" & _
         Replace(txtCliente.Text, "'", "''") & "','" & _
         SqlStr(txtDescripcion.Text) & "','" & _
         NOperario & "','" & _
         SqlStr(txtObservaciones.Text) & "','" & _
-        Validado & "')")
+        Validado & "'); COMMIT TRAN")
         ' Set only after the insert so that CargarAlbaran reloads the row just saved, under its
         ' possibly reassigned number.
         NAviso = lbNAlbaran.Text
@@ -183,13 +182,13 @@ Public Class frmDetalleAviso
     End Sub
 
     Private Sub CargarDatosCliente()
-        Dim DatosTemp As DataSet
+        Dim DatosTemp As New DataSet
 
         If txtNCliente.Text <> "" Then
-            ' Matches with LIKE '%code%' among active clients and takes the first row by NCliente,
-            ' so a partial code expands to that client. It also replaces the notes with the
-            ' client's ObservacionesAlb.
-            ConsultaSQL("SELECT MostrarObservacionesAlb,ObservacionesAlb,NCliente as Codigo, Clientes.Nombre,DtoProntoPago, Clientes.OcultarImporteAlb, TiposIVA.Nombre AS NombreIVA,AlbaranValorado,PVP FROM Clientes LEFT OUTER JOIN TiposIVA ON Clientes.NIVA = TiposIVA.NIVA WHERE  (Baja=0 OR Baja IS NULL) AND  NCliente  like '%" & Replace(Trim(txtNCliente.Text), "'", "''") & "%' order by NCliente", DatosTemp)
+            ' Matches with LIKE '%code%' among active clients and takes an exact match first,
+            ' otherwise the first row by NCliente, so a partial code expands to that client. It
+            ' also replaces the notes with the client's ObservacionesAlb.
+            DatosTemp.Tables.Add(ConsultaSQLParametros("SELECT MostrarObservacionesAlb,ObservacionesAlb,NCliente as Codigo, Clientes.Nombre,DtoProntoPago, Clientes.OcultarImporteAlb, TiposIVA.Nombre AS NombreIVA,AlbaranValorado,PVP FROM Clientes LEFT OUTER JOIN TiposIVA ON Clientes.NIVA = TiposIVA.NIVA WHERE  (Baja=0 OR Baja IS NULL) AND  NCliente  like '%" & Replace(Trim(txtNCliente.Text), "'", "''") & "%' order by CASE WHEN NCliente = @p0 THEN 0 ELSE 1 END, NCliente", Trim(txtNCliente.Text)))
             If DatosTemp.Tables(0).Rows.Count > 0 Then
                 txtNCliente.Text = ExtraeCampo(DatosTemp.Tables(0).Rows.Item(0).Item("Codigo"), "")
                 txtCliente.Text = ExtraeCampo(DatosTemp.Tables(0).Rows.Item(0).Item("Nombre"), "")
@@ -393,8 +392,11 @@ Public Class frmDetalleAviso
 
             ' The text is rebuilt in the same "Nombre - NOperario" form used by CargarOperarios so
             ' that it can match a list item.
+            cbOperario.SelectedIndex = 0
             If ExtraeCampo(DatosTemp.Tables(0).Rows(0).Item("Operario"), "") <> "" Then
-                cbOperario.Text = ExtraeCampo(DatosTemp.Tables(0).Rows(0).Item("Operario"), "") & " - " & ExtraeCampo(DatosTemp.Tables(0).Rows(0).Item("NOperario"), "")
+                Dim TextoOperario As String = ExtraeCampo(DatosTemp.Tables(0).Rows(0).Item("Operario"), "") & " - " & ExtraeCampo(DatosTemp.Tables(0).Rows(0).Item("NOperario"), "")
+                If cbOperario.FindStringExact(TextoOperario) < 0 Then cbOperario.Items.Add(TextoOperario)
+                cbOperario.Text = TextoOperario
             End If
             txtObservaciones.Text = ExtraeCampo(DatosTemp.Tables(0).Rows(0).Item("Observaciones"), "")
             txtDescripcion.Text = ExtraeCampo(DatosTemp.Tables(0).Rows(0).Item("Descripcion"), "")
@@ -437,6 +439,7 @@ Public Class frmDetalleAviso
                 CargarDatosCliente()
             End If
         End If
+        Formulario.Dispose()
     End Sub
 
     Private Sub txtNCliente_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtNCliente.KeyDown
@@ -459,6 +462,7 @@ Public Class frmDetalleAviso
                         CargarDatosCliente()
                     End If
                 End If
+                Formulario.Dispose()
             Else
                 ' Both branches do the same thing: a typed code is resolved through
                 ' CargarDatosCliente.

@@ -404,6 +404,27 @@ Public Class ServiciosTests
         Assert.Contains("CALDERA NO ENCIENDE", Parte)
     End Sub
 
+    ''' <summary>A new service call for customer code 1 is his, not 000001's, whose code contains it; an operator
+    ''' picked and then cancelled is not saved with it.</summary>
+    <Fact>
+    Public Sub AvisoDelClienteEscritoYSinOperarioCancelado()
+        Ejecuta("INSERT INTO Clientes (NCliente, Nombre) VALUES ('1', 'BAR PACO')")
+        Using d As New frmDetalleAviso
+            d.Show()
+            Ctl(Of TextBox)(d, "txtNCliente").Text = "1"
+            Llamar(d, "CargarDatosCliente")
+            Herramienta(d, "btnGuardar")
+            Herramienta(d, "btnModificar")
+            Ctl(Of ComboBox)(d, "cbOperario").SelectedIndex = 1
+            Contestar(DialogResult.Yes)
+            Herramienta(d, "btnCancelar")
+            Herramienta(d, "btnModificar")
+            Herramienta(d, "btnGuardar")
+        End Using
+        Ejecuta("DELETE FROM Clientes WHERE NCliente='1'")
+        Assert.Equal({"1", "BAR PACO", ""}, Consulta("SELECT NCliente, Cliente, NOperario FROM Avisos").Rows(0).ItemArray.Select(Function(c) CStr(c)))
+    End Sub
+
     ''' <summary>The internal delivery notes of a service call (Albaranes internos ▸ Ver Albaranes, refused with
     ''' no call chosen; frmAlbaranesAviso) are listed, one opened with Ver and archived; then the call is archived.</summary>
     <Fact>
