@@ -39,7 +39,7 @@ Partial Public Class frmDetalleFactura
         Importe = 0
         ' An empty discount box means no discount.
         Descuento = txtDtoPPago.Text <> ""
-        If Descuento Then DescuentoPorc = CType(txtDtoPPago.Text, Double) Else DescuentoPorc = CType(0, Decimal)
+        If Descuento Then Decimal.TryParse(txtDtoPPago.Text, DescuentoPorc) Else DescuentoPorc = CType(0, Decimal)
 
         Importe = 0
         lstIva.Items.Clear()
