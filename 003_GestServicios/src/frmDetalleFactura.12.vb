@@ -23,11 +23,11 @@ Partial Public Class frmDetalleFactura
 
     Private Sub CargarDatosComercial()
         Dim Existe As Boolean
-        Dim dr As DataSet
-        If txtNCliente.Text <> "" Then
-            ' The leading wildcard matches any operator code that ends with the typed text. Only
-            ' the first row returned is used.
-            ConsultaSQL("SELECT * FROM Operarios WHERE NOperario LIKE '%" & Replace(Trim(txtNComercial.Text), "'", "''") & "'", dr)
+        Dim dr As New DataSet
+        If Trim(txtNComercial.Text) <> "" Then
+            ' The leading wildcard matches any operator code that ends with the typed text; an
+            ' exact code comes first. Only the first row returned is used.
+            dr.Tables.Add(ConsultaSQLParametros("SELECT * FROM Operarios WHERE NOperario LIKE '%" & Replace(Trim(txtNComercial.Text), "'", "''") & "' ORDER BY CASE WHEN NOperario = @p0 THEN 0 ELSE 1 END", Trim(txtNComercial.Text)))
             Existe = dr.Tables(0).Rows.Count > 0
             If Existe Then
                 txtNComercial.Text = ExtraeCampo(dr.Tables(0).Rows(0).Item("NOperario"), "")

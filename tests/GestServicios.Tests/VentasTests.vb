@@ -747,6 +747,19 @@ Public Class VentasTests
         Assert.Equal(29.1, CDbl(vtos.Rows(0)("Total")) + CDbl(vtos.Rows(1)("Total")), 2)
     End Sub
 
+    ''' <summary>The agent typed by the end of his code before the customer is chosen: his code, name and commission
+    ''' are loaded.</summary>
+    <Fact>
+    Public Sub ComercialAntesQueElCliente()
+        Using f As New frmDetalleFactura
+            Abrir(f)
+            Dim txt = Ctl(Of TextBox)(f, "txtNComercial")
+            txt.Text = "1"
+            Llamar(f, "txtNComercial_KeyDown", txt, New KeyEventArgs(Keys.Return))
+            Assert.Equal({"0001", "JUAN", "0,00"}, {txt.Text, Ctl(Of Label)(f, "lbComercial").Text, Ctl(Of TextBox)(f, "txtPorcentaje").Text})
+        End Using
+    End Sub
+
     ''' <summary>The due dates of a customer with fixed payment days (5 and 20): each instalment moves to the first
     ''' payment day not before its own date, so an invoice of 01/03 at 30 and 60 days falls due on 05/04 and 05/05.</summary>
     <Fact>
