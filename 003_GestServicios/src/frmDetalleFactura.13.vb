@@ -27,11 +27,14 @@ Partial Public Class frmDetalleFactura
     Private Sub dgConceptos_CellClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgConceptos.CellClick
         Dim ds As DataSet
 
+        If e.RowIndex < 0 Then Exit Sub
+
         If e.ColumnIndex = dgConceptos.Columns(cBoton.Name).Index Then
             ' The article's presence in Articulos chooses between the options dialog and creating
             ' a new article.
             ConsultaSQL("SELECT * FROM Articulos WHERE NArticulo='" & TextoSQL(dgConceptos.Item(cNArticulo.Index, e.RowIndex).Value) & "'", ds)
             If ds.Tables(0).Rows.Count > 0 Then
+                Dim articuloExistente As String = ExtraeCampo(ds.Tables(0).Rows(0)("NArticulo"), "")
                 ' Saving an article is tied to a customer, so the customer number must exist
                 ' first.
                 ConsultaSQL("Select * from Clientes Where NCliente='" & TextoSQL(txtNCliente.Text) & "'", ds)
@@ -88,7 +91,7 @@ Partial Public Class frmDetalleFactura
                             Case 1 'Ver últimas compras
                                 Dim dlgUltimasCompras As New dlgUltimasCompras
                                 dlgUltimasCompras.Owner = Me
-                                dlgUltimasCompras.NArticulo = ExtraeCampo(ds.Tables(0).Rows(0)("NArticulo"), "")
+                                dlgUltimasCompras.NArticulo = articuloExistente
                                 dlgUltimasCompras.ShowDialog()
                                 If dlgUltimasCompras.ok Then
                                     ' Net prices keep four decimals, while list prices are shown
@@ -101,6 +104,7 @@ Partial Public Class frmDetalleFactura
                                 End If
                             Case 2
                             Case 3 'Precio especial personalizado.
+                                Dim precioEspecial As String = NumeroSQL(dgConceptos.Rows(e.RowIndex).Cells(cPrecio.Name).Value)
                                 'Limpiar Descuento Especial Anterior
                                 EjecutaSQL("Delete DescuentosClientes Where NCliente='" & TextoSQL(txtNCliente.Text) & "' and " & _
                                            "Codigo='" & TextoSQL(dgConceptos.Item(cNArticulo.Index, e.RowIndex).Value) & "'")
@@ -112,7 +116,7 @@ Partial Public Class frmDetalleFactura
                                            "'1'," & _
                                            "null," & _
                                            "null," & _
-                                           "" & NumeroSQL(dgConceptos.Rows(e.RowIndex).Cells(cPrecio.Name).Value) & ")")
+                                           "" & precioEspecial & ")")
 
                                 MsgBox("Precio especial insertado correctamente.", MsgBoxStyle.Information)
                         End Select

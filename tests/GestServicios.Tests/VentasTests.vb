@@ -760,6 +760,29 @@ Public Class VentasTests
         End Using
     End Sub
 
+    ''' <summary>A line's net price taken from the article's last purchase (dlgOpcionesArticulo, dlgUltimasCompras).</summary>
+    <Fact>
+    Public Sub UltimaCompraEnLaFactura()
+        Ejecuta("DELETE FROM FacturasProveedor; DELETE FROM DetalleFacturaProveedor; DELETE FROM Proveedores")
+        Ejecuta("INSERT INTO Proveedores (NProveedor, Nombre) VALUES ('0001', 'SUMINISTROS SA'); INSERT INTO FacturasProveedor (NFactura, FacturaProveedor, Fecha, NProveedor) VALUES ('E260001', 'F-77', '01/02/2026', '0001'); INSERT INTO DetalleFacturaProveedor (NFactura, NConcepto, NArticulo, Cantidad, Dto, Precio, Importe) VALUES ('E260001', 1, '1', 10, 20, 7.5, 60)")
+        Using f As New frmDetalleFactura
+            Abrir(f)
+            Cliente(f, "000002")
+            Dim dg = Ctl(Of DataGridView)(f, "dgConceptos")
+            Escribir(dg, 0, "cReferencia", "MAR")
+            Responder(Of dlgOpcionesArticulo)(Sub(d)
+                                                  Ctl(Of RadioButton)(d, "rbUltimasCompras").Checked = True
+                                                  Responder(Of dlgUltimasCompras)(Sub(u)
+                                                                                     Seleccionar(Ctl(Of ListView)(u, "TablaFraEntrada"), "E260001")
+                                                                                     Pulsar(u, "Button1")
+                                                                                 End Sub)
+                                                  Pulsar(d, "btnAceptar")
+                                              End Sub)
+            Llamar(f, "dgConceptos_CellClick", dg, New DataGridViewCellEventArgs(dg.Columns("cBoton").Index, 0))
+            Assert.Equal("6,0000", dg.Rows(0).Cells("cPrecioNeto").Value)
+        End Using
+    End Sub
+
     ''' <summary>The due dates of a customer with fixed payment days (5 and 20): each instalment moves to the first
     ''' payment day not before its own date, so an invoice of 01/03 at 30 and 60 days falls due on 05/04 and 05/05.</summary>
     <Fact>
