@@ -210,7 +210,7 @@ Partial Public Class frmDetalleFactura
             ' Lines are split on carriage return and columns on tab, and pasting starts at the
             ' current cell. An empty line or the end of the grid stops the whole paste. Columns
             ' past the last one are dropped.
-            Dim sRows$() = Clipboard.GetText().Split(ControlChars.Cr)
+            Dim sRows$() = Clipboard.GetText().Split(New String() {ControlChars.CrLf, ControlChars.Cr}, StringSplitOptions.None)
             Dim sRow As String, sCols() As String, i As Integer = 0
             Dim r As Integer = dgConceptos.CurrentCell.RowIndex
             Dim c As Integer = dgConceptos.CurrentCell.ColumnIndex
