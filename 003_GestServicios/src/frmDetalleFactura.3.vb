@@ -278,7 +278,7 @@ Partial Public Class frmDetalleFactura
                                "'" & EscaparTexto(Row.Cells(cNArticulo.Name).Value) & "'," & _
                                "'" & EscaparTexto(Row.Cells(cTipo.Name).Value) & "'," & _
                                "'" & EscaparTexto(Row.Cells(cReferencia.Name).Value) & "'," & _
-                               "'" & Replace(Row.Cells(cConcepto.Name).Value, "'", "''") & "'," & _
+                               "'" & EscaparTexto(Row.Cells(cConcepto.Name).Value) & "'," & _
                                "" & sCantidad & "," & _
                                "" & sPrecio & "," & _
                                "" & strDto & "," & _
