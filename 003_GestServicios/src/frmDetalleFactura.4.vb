@@ -34,7 +34,7 @@ Partial Public Class frmDetalleFactura
         If vhFecha2 <> "" And vhFecha1 <> "" Then
             ' Both neighbours exist, so the date must lie between the previous invoice's date and
             ' the next invoice's date.
-            If dpFecha.Value < CDate(vhFecha2) Or dpFecha.Value > CDate(vhFecha1) Then
+            If dpFecha.Value < CDate(vhFecha2) Or dpFecha.Value.Date > CDate(vhFecha1) Then
                 If MsgBox("La fecha de la factura debe estar comprendida entre el " & vhFecha2 & " y el " & vhFecha1 & vbCrLf & "¿Está seguro de guardar?", vbYesNo) = vbYes Then ComprobarFecha = True
             Else
                 ComprobarFecha = True
@@ -46,7 +46,7 @@ Partial Public Class frmDetalleFactura
                 ComprobarFecha = True
             End If
         ElseIf vhFecha2 = "" And vhFecha1 <> "" Then
-            If dpFecha.Value > CDate(vhFecha1) Then
+            If dpFecha.Value.Date > CDate(vhFecha1) Then
                 If MsgBox("La fecha de la factura debe ser menor o igual que el " & vhFecha1 & vbCrLf & "¿Está seguro de guardar?", vbYesNo) = vbYes Then ComprobarFecha = True
             Else
                 ComprobarFecha = True
@@ -66,14 +66,15 @@ Partial Public Class frmDetalleFactura
     ''' with the full code.
     ''' </summary>
     Private Sub CargarDatosCliente()
-        Dim dsCliente As DataSet
+        Dim dsCliente As New DataSet
         If txtNCliente.Text <> "" Then
-            ' The match is a substring search, so "12" can pick "0012" or "1200". Ordering by
-            ' NCliente makes the first row the lowest code.
-            ConsultaSQL("SELECT Clientes.MOstrarObservacionesFact,Clientes.ObservacionesFact, NCliente as Codigo, Clientes.DtoProntoPago, Clientes.Nombre, TiposIVA.Nombre AS NombreIVA, FormasPago.Descripcion as FormaPago, FormasPago.CPago,Clientes.FPago " & _
+            ' The match is a substring search, so "12" can pick "0012" or "1200". An exact code
+            ' comes first; otherwise ordering by NCliente makes the first row the lowest code.
+            dsCliente.Tables.Add(ConsultaSQLParametros("SELECT Clientes.MOstrarObservacionesFact,Clientes.ObservacionesFact, NCliente as Codigo, Clientes.DtoProntoPago, Clientes.Nombre, TiposIVA.Nombre AS NombreIVA, FormasPago.Descripcion as FormaPago, FormasPago.CPago,Clientes.FPago " & _
                         "FROM Clientes LEFT OUTER JOIN FormasPago ON Clientes.CPago = FormasPago.CPago " & _
                         "LEFT OUTER JOIN TiposIVA ON Clientes.NIVA = TiposIVA.NIVA " & _
-                        "WHERE (Baja=0 OR Baja IS NULL) AND NCliente like '%" & Replace(Trim(txtNCliente.Text), "'", "''") & "%' order by NCliente", dsCliente)
+                        "WHERE (Baja=0 OR Baja IS NULL) AND NCliente like '%" & Replace(Trim(txtNCliente.Text), "'", "''") & "%' " & _
+                        "order by CASE WHEN NCliente = @p0 THEN 0 ELSE 1 END, NCliente", Trim(txtNCliente.Text)))
             If dsCliente.Tables(0).Rows.Count > 0 Then
                 txtNCliente.Text = ExtraeCampo(dsCliente.Tables(0).Rows(0).Item("Codigo"), "")
                 lblNombre.Text = ExtraeCampo(dsCliente.Tables(0).Rows(0).Item("Nombre"), "")
