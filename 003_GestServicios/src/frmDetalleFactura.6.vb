@@ -148,7 +148,7 @@ Partial Public Class frmDetalleFactura
                           "LEFT OUTER JOIN Operarios ON Operarios.NOperario=DetalleReparacion2.Referencia " & _
                           "WHERE NReparacion='" & Replace(DS2.Tables(0).Rows(fila)("NReparacion"), "'", "''") & "'", DS)
             For Each rw In DS.Tables(0).Rows
-                Importe = ExtraeCampo(rw("Cantidad"), "")
+                Importe = ExtraeCampo(rw("Cantidad"), 0)
                 Facturar = ExtraeCampo(rw("Facturar"), True)
                 If Facturar Then
                     c = dgConceptos.Rows.Add
