@@ -110,6 +110,8 @@ Partial Public Class frmDetalleFacturaProveedor
                         ' four.
                         Me.dgConceptos.Rows(e.RowIndex).Cells(Me.cPrecio.Name).Value = Format(dlgAgregarArticulo.Precio, "0.00")
                         CalcularImporteFila(e.RowIndex)
+                        CalcularImporte()
+                        CalcularTotal()
 
                     End If
                 End If
