@@ -235,7 +235,7 @@ Partial Public Class frmDetalleFacturaProveedor
                 ' first two characters of the invoice number. For example, a date in 2024 gives
                 ' 24, and a number starting "23" gives 23. When they differ, the invoice number,
                 ' the accounting code and the due dates are all regenerated.
-                If Not CType(Mid(CType(CDate(txtFechaFactura.Text).Year, String), 3, 2), Integer) = CType(Mid(lbNFactura.Text, 1, 2), Integer) Then
+                If lbNFactura.Text <> "" AndAlso Not CType(Mid(CType(CDate(txtFechaFactura.Text).Year, String), 3, 2), Integer) = CType(Mid(lbNFactura.Text, 1, 2), Integer) Then
                     lbNFactura.Text = ComprobarHuecos()
                     txtNumCont.Text = AsignaCodigoContable()
                     GenerarVencimientos()
@@ -378,7 +378,7 @@ Partial Public Class frmDetalleFacturaProveedor
             cbTiposGasto.Visible = False
             gastoXLinea = True
             cTipoGasto.Visible = True
-            compruebaIvas()
+            If chIvaXLinea.Checked Then compruebaIvas()
         Else
             cbTiposGasto.Visible = True
             cTipoGasto.Visible = False
