@@ -20,6 +20,7 @@ Partial Public Class frmDetalleFacturaProveedor
         Next
         cadena = Mid(cadena, 1, cadena.Length - 1)
 
+        numerosSerie.Rows.Clear()
         ConsultaSQL("SELECT * FROM AlbaranesEntrada WHERE NAlbaran  IN (" & cadena & ") ORDER BY Fecha,AlbaranProveedor", RsAlbarPro)
         For Each Lalbaran As DataRow In RsAlbarPro.Tables(0).Rows
             FAlbaran = Format(CDate(ExtraeCampo(Lalbaran.Item("Fecha"), "")), "dd/MM/yy")
@@ -80,7 +81,6 @@ Partial Public Class frmDetalleFacturaProveedor
             Next
 
             ConsultaSQL("Select * from NumerosSerie Where NAlbaranEntrada='" & Lalbaran.Item("NAlbaran") & "'", RsDAlbarPro)
-            numerosSerie.Rows.Clear()
             For Each lineaSerie As DataRow In RsDAlbarPro.Tables(0).Rows
                 numerosSerie.AddNumSerieRow(ExtraeCampo(lineaSerie.Item("NArticulo"), ""), ExtraeCampo(lineaSerie.Item("NumSerie"), ""), ExtraeCampo(lineaSerie.Item("NAlbaranEntrada"), ""),
                 ExtraeCampo(lineaSerie.Item("NAlbaranSalida"), ""), ExtraeCampo(lineaSerie.Item("NTicket"), ""), ExtraeCampo(lineaSerie.Item("NFacturaEntrada"), ""), ExtraeCampo(lineaSerie.Item("NFacturaSalida"), ""),

@@ -186,6 +186,26 @@ Public Class ComprasTests
         Assert.Equal(Factura.Rows(0)("NFactura"), Consulta("SELECT NFactura FROM AlbaranesEntrada").Rows(0)(0))
     End Sub
 
+    ''' <summary>Two goods-received notes with a serial number each, invoiced together (Facturar): both serial numbers
+    ''' are linked to the invoice.</summary>
+    <Fact>
+    Public Sub DosAlbaranesFacturadosConSusNumerosDeSerie()
+        Ejecuta("DELETE FROM NumerosSerie; INSERT INTO AlbaranesEntrada (NAlbaran, AlbaranProveedor, Fecha, NProveedor) VALUES ('260001', 'AP-1', '02/03/2026', '000001'); " &
+                "INSERT INTO AlbaranesEntrada (NAlbaran, AlbaranProveedor, Fecha, NProveedor) VALUES ('260002', 'AP-2', '03/03/2026', '000001'); " &
+                "INSERT INTO NumerosSerie (NArticulo, NumSerie, NAlbaranEntrada) VALUES ('1', 'S-1', '260001'); INSERT INTO NumerosSerie (NArticulo, NumSerie, NAlbaranEntrada) VALUES ('1', 'S-2', '260002')")
+        Using Albaranes As New frmAlbaranesEntrada
+            Albaranes.Show()
+            Seleccionar(Albaranes)
+            Ctl(Of ListView)(Albaranes, "Tabla").Items(1).Selected = True
+            Herramienta(Albaranes, "btnFacturar")
+        End Using
+        Dim Factura = Abierta(Of frmDetalleFacturaProveedor)()
+        Ctl(Of TextBox)(Factura, "txtNFactura").Text = "F-79"
+        Herramienta(Factura, "btnGuardar")
+        Assert.Empty(Mensajes)
+        Assert.Equal(2.0, Valor("SELECT COUNT(*) FROM NumerosSerie WHERE NFacturaEntrada IS NOT NULL"))
+    End Sub
+
     ''' <summary>The invoice's due date paid from the invoice list (Vencimientos, Cobrado): the whole amount
     ''' on today's date; then the list of due dates printed.</summary>
     <Fact>
