@@ -32,6 +32,7 @@ Partial Public Class frmDetalleFacturaProveedor
         Dim ivaCalculado As Boolean
         Dim subt0, subt18 As Double
         Dim Dto As Double
+        Dim impLinea As Double
 
         Dim dsTmp As New DataSet
         Dim porceIva, porceReq As Double
@@ -41,11 +42,15 @@ Partial Public Class frmDetalleFacturaProveedor
 
         lstIva.Rows.Clear()
 
+        Dto = ModuloComun.TextoNumerico(Me.txtDtoPPago.Text, "0")
+
         For Each fila As DataGridViewRow In dgConceptos.Rows
             If Not fila.IsNewRow Then
                 Importe = Importe + ModuloComun.TextoNumerico(CStr(fila.Cells(cImporte.Name).Value), "0")
+                impLinea = ModuloComun.TextoNumerico(CStr(fila.Cells(cImporte.Name).Value), "0")
                 If fila.Cells(cDtoTot.Name).Value = True Then
                     subt0 = subt0 + ModuloComun.TextoNumerico(CStr(fila.Cells(cImporte.Name).Value), "0")
+                    impLinea = impLinea - impLinea * Dto / 100
                 Else
                     subt18 = subt18 + ModuloComun.TextoNumerico(CStr(fila.Cells(cImporte.Name).Value), "0")
                 End If
@@ -63,7 +68,7 @@ Partial Public Class frmDetalleFacturaProveedor
                     If CStr(filaIva.Cells(2).Value) = ModuloComun.ExtraeCampo(fila.Cells(cTipoIva.Name).Value, "") Then
                         ivaCalculado = True
                         filaIva.Cells(1).Value = CStr(CDbl(filaIva.Cells(1).Value) + _
-                                                      ModuloComun.TextoNumerico(CStr(fila.Cells(cImporte.Name).Value), "0"))
+                                                      impLinea)
                         Exit For
                     End If
                 Next
@@ -73,7 +78,7 @@ Partial Public Class frmDetalleFacturaProveedor
                     ' NIva and the amounts are left blank here; the second loop fills them once
                     ' the discount is known.
                     lstIva.Rows(lstIva.Rows.Count - 1).Cells(0).Value = ""
-                    lstIva.Rows(lstIva.Rows.Count - 1).Cells(1).Value = ModuloComun.TextoNumerico(fila.Cells(cImporte.Name).Value, "0")
+                    lstIva.Rows(lstIva.Rows.Count - 1).Cells(1).Value = impLinea
                     lstIva.Rows(lstIva.Rows.Count - 1).Cells(2).Value = CStr(fila.Cells(cTipoIva.Name).Value)
                     lstIva.Rows(lstIva.Rows.Count - 1).Cells(3).Value = ""
                     lstIva.Rows(lstIva.Rows.Count - 1).Cells(4).Value = ""
@@ -83,16 +88,14 @@ Partial Public Class frmDetalleFacturaProveedor
             End If
         Next
 
-        Dto = ModuloComun.TextoNumerico(Me.txtDtoPPago.Text, "0")
-
         Dim Impor, ImpReq As Double
 
         ImpReq = 0
 
         For Each filaIva As DataGridViewRow In lstIva.Rows
-            ' The early-payment discount comes off every VAT group, whatever cDtoTot says. With a
-            ' group base of 100 and Dto 5, the group base becomes 95.00.
-            filaIva.Cells(1).Value = Format(CDbl(filaIva.Cells(1).Value) - CDbl(filaIva.Cells(1).Value) * Dto / 100, "0.00")
+            ' The early-payment discount was already taken off the lines with cDtoTot checked while
+            ' grouping; here the group base is only rounded to cents.
+            filaIva.Cells(1).Value = Format(CDbl(filaIva.Cells(1).Value), "0.00")
             ' Single quotes are doubled so the name stays inside the SQL string literal.
             ModuloComun.ConsultaSQL("SELECT NIva,Valor,valorRecargo FROM TiposIva WHERE Nombre='" & Replace(CStr(filaIva.Cells(2).Value), "'", "''") & "'", dsTmp)
 

@@ -476,6 +476,25 @@ Public Class ComprasTests
         End Try
     End Sub
 
+    ''' <summary>The early-payment discount comes off only the lines marked for it (Dto.T): a line left out keeps its
+    ''' whole amount in the base and in its VAT group.</summary>
+    <Fact>
+    Public Sub DescuentoProntoPagoSoloEnLasLineasMarcadas()
+        Using Facturas As New frmFacturasProveedor
+            Facturas.Show()
+            Herramienta(Facturas, "btnNuevo")
+        End Using
+        Dim Factura = Abierta(Of frmDetalleFacturaProveedor)()
+        Ctl(Of TextBox)(Factura, "txtNCliente").Text = "000001"
+        Llamar(Factura, "txtNCliente_KeyDown", Nothing, New KeyEventArgs(Keys.Enter))
+        Escribir(Factura, 0, "cReferencia", "MAR")
+        Escribir(Factura, 0, "cCantidad", "10")
+        Ctl(Of DataGridView)(Factura, "dgConceptos").Rows(0).Cells("cDtoTot").Value = False
+        Ctl(Of TextBox)(Factura, "txtDtoPPago").Text = "10"
+        Assert.Equal("40,00", Ctl(Of Label)(Factura, "lbBaseImponible").Text)
+        Assert.Equal("8,40", Ctl(Of TextBox)(Factura, "txtImporteIVA").Text)
+    End Sub
+
     ''' <summary>A new supplier invoice from the invoice list, its supplier typed, the supplier's pending
     ''' goods-received notes brought in (dlgBuscarAlbaranesProveedor): the invoice takes their lines and marks them
     ''' invoiced. The hammers are invoiced at 120, and two pliers more typed by reference into the grid's new row: a
