@@ -45,8 +45,8 @@ Partial Public Class frmDetalleFacturaProveedor
             ConsultaSQL("SELECT Tipo, Dias,CASE Clase WHEN 0 THEN 'Talón' WHEN 1 THEN 'Pagaré' WHEN 2 THEN 'Remesa' WHEN 3 THEN 'Contado' WHEN 4 THEN 'Transferencia'  WHEN 5 THEN 'Tarjeta'   END as Clase FROM FormasPago WHERE CPago = '" & Replace(lbNFPago.Text, "'", "''") & "' ", ds)
 
             ' Index 0 of the payment combo lets the cash entry be created even when FormasPago has
-            ' no row for the code. If neither holds, the grid stays empty and the total label is
-            ' not refreshed.
+            ' no row for the code. If neither holds, the grid stays empty and the total label
+            ' shows zero.
             If ds.Tables(0).Rows.Count > 0 Or cbFormaPago.SelectedIndex = 0 Then
                 ' If several rows match CPago, the values of the last one are kept.
                 For Each dr In ds.Tables(0).Rows
@@ -276,9 +276,9 @@ Partial Public Class frmDetalleFacturaProveedor
 
                     End Select
                 End If
-                ' Shows the total of the due dates so it can be compared with the invoice total.
-                TotalVencimientos()
             End If
+            ' Shows the total of the due dates so it can be compared with the invoice total.
+            TotalVencimientos()
         End If
 
     End Sub
@@ -368,6 +368,7 @@ Partial Public Class frmDetalleFacturaProveedor
         If Form.Ok Then
             cbCuentas.Text = Form.Nombre
         End If
+        Form.Dispose()
     End Sub
     Private Sub cbSerie_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbSerie.SelectedIndexChanged
         lbNFactura.Text = ComprobarHuecos()
