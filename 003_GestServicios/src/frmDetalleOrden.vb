@@ -316,20 +316,18 @@ Partial Public Class frmDetalleOrden
         ' Saving replaces the row: delete by code, then insert. New and edited records therefore
         ' go through the same statements.
         If Suborden Then
-            EjecutaSQL("DELETE FROM SubOrdenes WHERE NSubOrden='" & Replace(NSuborden, "'", "''") & "'")
             ' Suborders store no client columns. CargarSubOrden reads the client from the parent
             ' order through the join.
-            EjecutaSQL("INSERT INTO SubOrdenes (NSuborden,NOrden,FechaEmision,FechaInicio,FechaFin,Asunto,Descripcion,Fin) VALUES ('" & _
+            EjecutaSQL("SET XACT_ABORT ON; BEGIN TRAN; DELETE FROM SubOrdenes WHERE NSubOrden='" & Replace(NSuborden, "'", "''") & "'; INSERT INTO SubOrdenes (NSuborden,NOrden,FechaEmision,FechaInicio,FechaFin,Asunto,Descripcion,Fin) VALUES ('" & _
             Replace(NSuborden, "'", "''") & "'," & "'" & Replace(NOrden, "'", "''") & "'," & "'" & dtFechaEmision.Value & "','" & dtFechaInicio.Value & "','" & dtFechaFin.Value & "','" & Replace(txtAsunto.Text, "'", "''") & "'," & _
-            "'" & Replace(txtDescripcion.Text, "'", "''") & "'," & "'" & IIf(dtFechaFin.Checked = True, 1, 0) & "')")
+            "'" & Replace(txtDescripcion.Text, "'", "''") & "'," & "'" & IIf(dtFechaFin.Checked = True, 1, 0) & "'); COMMIT TRAN")
 
         Else
-            EjecutaSQL("DELETE FROM Ordenes WHERE NOrden='" & Replace(NOrden, "'", "''") & "'")
             ' The client name is copied from lbCliente into the order row. It is not read from
             ' Clientes here.
-            EjecutaSQL("INSERT INTO Ordenes (NOrden,FechaEmision,FechaInicio,NCliente,Cliente,FechaFin,Asunto,Descripcion,Fin) VALUES ('" & _
+            EjecutaSQL("SET XACT_ABORT ON; BEGIN TRAN; DELETE FROM Ordenes WHERE NOrden='" & Replace(NOrden, "'", "''") & "'; INSERT INTO Ordenes (NOrden,FechaEmision,FechaInicio,NCliente,Cliente,FechaFin,Asunto,Descripcion,Fin) VALUES ('" & _
             Replace(NOrden, "'", "''") & "'," & "'" & dtFechaEmision.Value & "','" & dtFechaInicio.Value & "','" & Replace(txtNCliente.Text, "'", "''") & "'," & "'" & Replace(lbCliente.Text, "'", "''") & "','" & dtFechaFin.Value & "','" & Replace(txtAsunto.Text, "'", "''") & "'," & _
-            "'" & Replace(txtDescripcion.Text, "'", "''") & "'," & "'" & IIf(dtFechaFin.Checked = True, 1, 0) & "')")
+            "'" & Replace(txtDescripcion.Text, "'", "''") & "'," & "'" & IIf(dtFechaFin.Checked = True, 1, 0) & "'); COMMIT TRAN")
         End If
 
         Habilitar(False)
