@@ -113,9 +113,8 @@ Partial Public Class frmDetallePedido
             End If
         End If
 
-        ' And binds before Or. For series 2 the check always runs; for series 3 it runs only when
-        ' a customer order number is entered.
-        If cbSerie.Text = "2" Or cbSerie.Text = "3" And txtNManual.Text <> "" Then
+        ' For series 2 and 3 the check runs only when a customer order number is entered.
+        If (cbSerie.Text = "2" Or cbSerie.Text = "3") And txtNManual.Text <> "" Then
             ' The order's own previous key is excluded, so saving it again with the same customer
             ' number does not trigger the warning.
             ConsultaSQL("SELECT * FROM Pedidos WHERE Npedidocliente='" & Replace(txtNManual.Text, "'", "''") & "' AND NPedido <> '" & Replace(NPedido, "'", "''") & "'", dsExiste)
@@ -246,12 +245,12 @@ Partial Public Class frmDetallePedido
     End Sub
 
     Private Sub CargarDatosCliente()
-        Dim dsCliente As DataSet
+        Dim dsCliente As New DataSet
         If txtNCliente.Text <> "" Then
-            ' This is a partial match on the code, and the lowest code wins among customers not
-            ' marked as dropped. Typing "12" picks "0012" over "120". With no match, both fields
-            ' are cleared.
-            ConsultaSQL("SELECT NCliente as Codigo, Clientes.Nombre,DtoProntoPago, TiposIVA.Nombre AS NombreIVA,AlbaranValorado,PVP FROM Clientes LEFT OUTER JOIN TiposIVA ON Clientes.NIVA = TiposIVA.NIVA WHERE  (Baja=0 OR Baja IS NULL) AND  NCliente  like '%" & Replace(Trim(txtNCliente.Text), "'", "''") & "%' order by NCliente", dsCliente)
+            ' This is a partial match on the code among customers not marked as dropped. An exact
+            ' match wins; otherwise the lowest code wins. With no code "12", typing "12" picks
+            ' "0012" over "120". With no match, both fields are cleared.
+            dsCliente.Tables.Add(ConsultaSQLParametros("SELECT NCliente as Codigo, Clientes.Nombre,DtoProntoPago, TiposIVA.Nombre AS NombreIVA,AlbaranValorado,PVP FROM Clientes LEFT OUTER JOIN TiposIVA ON Clientes.NIVA = TiposIVA.NIVA WHERE  (Baja=0 OR Baja IS NULL) AND  NCliente  like '%" & Replace(Trim(txtNCliente.Text), "'", "''") & "%' order by CASE WHEN NCliente = @p0 THEN 0 ELSE 1 END, NCliente", Trim(txtNCliente.Text)))
             If dsCliente.Tables(0).Rows.Count > 0 Then
                 txtNCliente.Text = ExtraeCampo(dsCliente.Tables(0).Rows(0)("Codigo"), "")
                 txtCliente.Text = ExtraeCampo(dsCliente.Tables(0).Rows(0)("Nombre"), "")
@@ -450,7 +449,6 @@ Partial Public Class frmDetallePedido
         lbTotalMateriales.Text = "0,00"
         lbBaseImponible.Text = "0,00"
 
-        chValorado.Checked = True
         Validado = False
         Validar()
 
@@ -458,9 +456,10 @@ Partial Public Class frmDetallePedido
 
         NPedido = ""
 
-        ' Runs after the defaults above, so chValorado ends up unchecked and lbNPedido empty until
-        ' the next line assigns a number.
+        ' Runs after the defaults above, so lbNPedido stays empty until the next line assigns a
+        ' number.
         Limpiar(sender, e)
+        chValorado.Checked = True
 
         lbNPedido.Text = AsignarCodigoPedido()
 
