@@ -186,10 +186,10 @@ Partial Public Class frmDetallePedido
                     ' Lines whose reference no longer matches an article keep their old prices.
                     If DatosArt.Tables(0).Rows.Count > 0 Then
                         Row.Cells(cPrecioMaterial.Name).Value = Format(ExtraerPrecio(ExtraeCampo(DatosArt.Tables(0).Rows(0)("NArticulo"), "")), "0.0000")
-                        ' The retail amount is cleared as text rather than recomputed, and the net
-                        ' amount is left as it was; amounts stay stale until recalculated.
-                        Row.Cells(cImporteMaterial.Name).Value = "0,00"
+                        ' The retail and net amounts are recomputed from the new prices.
                         Row.Cells(cPrecioNetoMaterial.Name).Value = Format(ExtraeCampo(DatosArt.Tables(0).Rows(0).Item("CosteSinIVA"), 0), "0.0000")
+                        CalcularImporte(Row.Index)
+                        CalcularImporteNeto(Row.Index)
                         If ExtraeCampo(DatosArt.Tables(0).Rows(0)("AExtinguir"), False) Then
                             Row.Cells(cReferenciaMaterial.Name).Style.ForeColor = Color.Red
                             Row.Cells(cConceptoMaterial.Name).Style.ForeColor = Color.Red
@@ -201,6 +201,8 @@ Partial Public Class frmDetallePedido
                 End If
             End If
         Next
+        CalcularTotalMaterialesNeto()
+        CalcularTotalMateriales()
         Editar = True
     End Sub
     Private Sub CalcularImporte(ByVal Fila As Integer)

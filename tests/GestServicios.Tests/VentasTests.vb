@@ -396,6 +396,20 @@ Public Class VentasTests
         Assert.Contains("Cable de red | 10 | 1,5 | 4,05", Informes(1))
     End Sub
 
+    ''' <summary>Another customer typed into a saved order re-prices its lines, whose sale and net amounts are
+    ''' worked out again.</summary>
+    <Fact>
+    Public Sub PedidoConOtroCliente()
+        PedidoGuardado()
+        Using p As New frmDetallePedido With {.NPedido = "10001"}
+            Abrir(p)
+            Boton(p, "btnModificar")
+            Cliente(p, "000002")
+            Dim Linea = Ctl(Of DataGridView)(p, "dgMateriales").Rows(0)
+            Assert.Equal({"20,00", "12,00"}, {Linea.Cells("cImporteMaterial").Value, Linea.Cells("cImporteNetoMaterial").Value})
+        End Using
+    End Sub
+
     ''' <summary>Albaranar makes a delivery note of the order's lines and totals; saving it serves the order,
     ''' deleting it undoes that.</summary>
     <Fact>
