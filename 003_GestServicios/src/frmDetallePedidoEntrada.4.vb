@@ -24,7 +24,7 @@ Partial Public Class frmDetallePedidoEntrada
             lblNombre.Text = ExtraeCampo(Datos.Tables(0).Rows(0).Item("Proveedor"), "")
             txtNProveedor.Text = ExtraeCampo(Datos.Tables(0).Rows(0).Item("NProveedor"), "")
             dpFecha.Value = ExtraeCampo(Datos.Tables(0).Rows(0).Item("Fecha"), "")
-            dpFechaServicio.Value = ExtraeCampo(Datos.Tables(0).Rows(0).Item("FechaServicio"), "")
+            dpFechaServicio.Value = ExtraeCampo(Datos.Tables(0).Rows(0).Item("FechaServicio"), Now)
             txtAtencion.Text = ExtraeCampo(Datos.Tables(0).Rows(0).Item("Atencion"), "")
             txtFax.Text = ExtraeCampo(Datos.Tables(0).Rows(0).Item("Fax"), "")
             txtEMail.Text = ExtraeCampo(Datos.Tables(0).Rows(0).Item("EMail"), "")
