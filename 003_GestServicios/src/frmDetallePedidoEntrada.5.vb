@@ -107,8 +107,11 @@ Partial Public Class frmDetallePedidoEntrada
                         ' Two decimals, e.g. 12.5 becomes "12.50" using the current culture's
                         ' separator.
                         dgConceptos.Rows(e.RowIndex).Cells(cPrecio.Name).Value = Format(frm.Precio, "0.00")
+                        CalcularImporteFila(e.RowIndex)
+                        CalcularTotalMateriales()
                     End If
                 End If
+                frm.Dispose()
 
             End If
 
