@@ -169,9 +169,12 @@ Partial Public Class frmDetallePresupuesto
         ' example, 1.250,00 sold and 1.000,00 net gives 250,00.
         lbMargenMaterial1P.Text = Format((lbTotalMaterialesP.Text) - (lbTotalNetoMaterialesP.Text), "#,##0.00")
         ' The margin percentage divides by the materials total. 250 / 1250 * 100 gives 20,00. A
-        ' zero total makes this a Double division, giving NaN or Infinity text rather than an
-        ' error.
-        lbMargenMaterialP.Text = Format((lbMargenMaterial1P.Text) / (lbTotalMaterialesP.Text) * 100, "#,##0.00")
+        ' zero total shows 0,00.
+        If CDbl(lbTotalMaterialesP.Text) <> 0 Then
+            lbMargenMaterialP.Text = Format((lbMargenMaterial1P.Text) / (lbTotalMaterialesP.Text) * 100, "#,##0.00")
+        Else
+            lbMargenMaterialP.Text = Format(0, "#,##0.00")
+        End If
     End Sub
     Private Sub dgMateriales2_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgMateriales2.EditingControlShowing
         If dgMateriales2.SelectedCells.Count > 0 Then
@@ -236,17 +239,24 @@ Partial Public Class frmDetallePresupuesto
                 Dim Datos As New DataSet
                 If dgTrabajos2(e.ColumnIndex, e.RowIndex).Value <> "" Then
                     ' The pattern has a leading % only, so it matches operator codes that end with
-                    ' the typed text. Typing "12" matches both "0012" and "112", and the first row
-                    ' returned fills the line.
+                    ' the typed text. Typing "12" matches both "0012" and "112"; a row whose code
+                    ' equals the typed text fills the line, otherwise the first row returned.
                     ConsultaSQL("SELECT * FROM Operarios WHERE NOperario LIKE '%" & Replace(Trim(dgTrabajos2(e.ColumnIndex, e.RowIndex).Value), "'", "''") & "'", Datos)
 
                     If Datos.Tables.Item(0).Rows.Count > 0 Then
-                        dgTrabajos2.Item(CRefTrabajo2.Name, e.RowIndex).Value = ExtraeCampo(Datos.Tables(0).Rows(0)("NOperario"), "")
-                        dgTrabajos2.Item(cConceptoTrabajo2.Name, e.RowIndex).Value = ExtraeCampo(Datos.Tables(0).Rows(0)("NombreVenta"), "")
+                        Dim FilaOp As Integer = 0
+                        For i As Integer = 0 To Datos.Tables(0).Rows.Count - 1
+                            If Trim(CStr(ExtraeCampo(Datos.Tables(0).Rows(i)("NOperario"), ""))) = Trim(CStr(dgTrabajos2(e.ColumnIndex, e.RowIndex).Value)) Then
+                                FilaOp = i
+                                Exit For
+                            End If
+                        Next
+                        dgTrabajos2.Item(CRefTrabajo2.Name, e.RowIndex).Value = ExtraeCampo(Datos.Tables(0).Rows(FilaOp)("NOperario"), "")
+                        dgTrabajos2.Item(cConceptoTrabajo2.Name, e.RowIndex).Value = ExtraeCampo(Datos.Tables(0).Rows(FilaOp)("NombreVenta"), "")
                         ' The sale price comes from ExtraerPrecio2 by operator code, and the net
                         ' price from the PrecioNeto column.
-                        dgTrabajos2.Item(cPrecioTrabajo2.Name, e.RowIndex).Value = Format(ExtraerPrecio2(Datos.Tables(0).Rows(0)("NOperario")), "0.0000")
-                        dgTrabajos2.Item(cPrecioNetoTrabajo2.Name, e.RowIndex).Value = Format(CDbl(ExtraeCampo(Datos.Tables(0).Rows(0)("PrecioNeto"), 0)), "0.0000")
+                        dgTrabajos2.Item(cPrecioTrabajo2.Name, e.RowIndex).Value = Format(ExtraerPrecio2(Datos.Tables(0).Rows(FilaOp)("NOperario")), "0.0000")
+                        dgTrabajos2.Item(cPrecioNetoTrabajo2.Name, e.RowIndex).Value = Format(CDbl(ExtraeCampo(Datos.Tables(0).Rows(FilaOp)("PrecioNeto"), 0)), "0.0000")
                     Else
                         ' An unknown code clears only the reference. The concept and prices keep
                         ' their earlier values.
@@ -341,6 +351,7 @@ Partial Public Class frmDetallePresupuesto
                     AddHandler TextodgTrabajos.TextChanged, AddressOf TextodgTextoTrabajos_TextChanged
                 Case Else
                     TextodgTrabajos = e.Control
+                    TextodgTrabajos.AutoCompleteMode = AutoCompleteMode.None
                     ' Agregar un manejador de eventos al control de edición 
                     ' para validar la entrada de caracteres, el cual permite 
                     ' solo caracteres numericos y decimales. 
