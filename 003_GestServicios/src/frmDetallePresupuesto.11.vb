@@ -31,7 +31,11 @@ Partial Public Class frmDetallePresupuesto
       lbMargenOperarios1P.Text = Format(lbTotalOperariosP.Text - lbTotalNetoOperariosP.Text, "#,##0.00")
       ' The margin percentage is taken over the gross total. For example, a gross total of
       ' 1.000,00 and a net total of 800,00 give a margin of 200,00, which is 20,00 %.
-      lbMargenOperariosP.Text = Format(lbMargenOperarios1P.Text / lbTotalOperariosP.Text * 100, "#,##0.00")
+      If CDbl(lbTotalOperariosP.Text) <> 0 Then
+        lbMargenOperariosP.Text = Format(lbMargenOperarios1P.Text / lbTotalOperariosP.Text * 100, "#,##0.00")
+      Else
+        lbMargenOperariosP.Text = Format(0, "#,##0.00")
+      End If
     End Sub
 
     ''' <summary>
@@ -108,7 +112,7 @@ Partial Public Class frmDetallePresupuesto
       If MsgBox("¿Desea eliminar la partida " & cbPartidas.Text & " con sus materiales y mano de obra?", MsgBoxStyle.YesNo + MsgBoxStyle.Question) = MsgBoxResult.No Then Exit Sub
       Dim NPar As String = Microsoft.VisualBasic.Right(cbPartidas.Text, 2)
       For Each Tabla As DataTable In New DataTable() {dsPartidas.Partidas, dsPartidas.MaterialesPartida, dsPartidas.TrabajadoresPartida}
-        For Each Fila As DataRow In Tabla.Select("NPartida='" & NPar & "'")
+        For Each Fila As DataRow In Tabla.Select("NPartida='" & Replace(NPar, "'", "''") & "'")
           Tabla.Rows.Remove(Fila)
         Next
       Next
@@ -131,10 +135,10 @@ Partial Public Class frmDetallePresupuesto
       Dim NPar As String = Microsoft.VisualBasic.Right(cbPartidas.Text, 2)
       dgMateriales2.EndEdit()
       dgTrabajos2.EndEdit()
-      For Each Fila As DataRow In dsPartidas.MaterialesPartida.Select("NPartida='" & NPar & "'")
+      For Each Fila As DataRow In dsPartidas.MaterialesPartida.Select("NPartida='" & Replace(NPar, "'", "''") & "'")
         dsPartidas.MaterialesPartida.Rows.Remove(Fila)
       Next
-      For Each Fila As DataRow In dsPartidas.TrabajadoresPartida.Select("NPartida='" & NPar & "'")
+      For Each Fila As DataRow In dsPartidas.TrabajadoresPartida.Select("NPartida='" & Replace(NPar, "'", "''") & "'")
         dsPartidas.TrabajadoresPartida.Rows.Remove(Fila)
       Next
       For Each Fila As DataGridViewRow In dgMateriales2.Rows
@@ -185,7 +189,7 @@ Partial Public Class frmDetallePresupuesto
       Else
         ' The first combo entry is never edited here.
         If cbPartidas.SelectedIndex > 0 Then
-          dv = New DataView(dsPartidas.Partidas, "NPartida='" & Microsoft.VisualBasic.Right(cbPartidas.Text, 2) & "'", "", DataViewRowState.CurrentRows)
+          dv = New DataView(dsPartidas.Partidas, "NPartida='" & Replace(Microsoft.VisualBasic.Right(cbPartidas.Text, 2), "'", "''") & "'", "", DataViewRowState.CurrentRows)
           If dv.ToTable.Rows.Count > 0 Then
             mDescripcion = ExtraeCampo(dv.ToTable.Rows(0).Item("Descripcion"), "")
             mObservaciones = ExtraeCampo(dv.ToTable.Rows(0).Item("Observaciones"), "")
@@ -206,14 +210,14 @@ Partial Public Class frmDetallePresupuesto
           If dAdd.ok Then
             ' The current code is excluded from the check, so keeping the same code does not count
             ' as a duplicate.
-            dt = New DataView(dsPartidas.Partidas, "NPartida='" & dAdd.NPartida & "'" & " and NPartida<>'" & NPar & "'", "", DataViewRowState.CurrentRows).ToTable
+            dt = New DataView(dsPartidas.Partidas, "NPartida='" & Replace(dAdd.NPartida, "'", "''") & "'" & " and NPartida<>'" & Replace(NPar, "'", "''") & "'", "", DataViewRowState.CurrentRows).ToTable
             If dt.Rows.Count > 0 Then
               MsgBox("El codigo de partida indicado ya existe elija otro.", MsgBoxStyle.Information)
             Else
               ' The check runs before the old row is removed, so a clashing code leaves the table
               ' unchanged. The edit is made by removing the old row and adding a new one, not by
               ' updating in place.
-              dv1 = New DataView(dsPartidas.Partidas, "NPartida='" & NPar & "'", "", DataViewRowState.CurrentRows)
+              dv1 = New DataView(dsPartidas.Partidas, "NPartida='" & Replace(NPar, "'", "''") & "'", "", DataViewRowState.CurrentRows)
               If dv1.ToTable.Rows.Count > 0 Then
                 oRow = dv1(0).Row
                 dsPartidas.Partidas.RemovePartidasRow(oRow)
@@ -270,8 +274,8 @@ Partial Public Class frmDetallePresupuesto
             If dgMateriales2.SelectedRows.Count = 0 Then
               fila = dgMateriales2.Rows.Add(campos)
             Else
-              dgMateriales2.Rows.Insert(dgMateriales2.SelectedRows(0).Index, campos)
               fila = dgMateriales2.SelectedRows(0).Index
+              dgMateriales2.Rows.Insert(fila, campos)
             End If
 
           Else
@@ -306,7 +310,7 @@ Partial Public Class frmDetallePresupuesto
     End Sub
 
     Private Sub btnEliminarLinea3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEliminarLinea3.Click
-      If dgMateriales2.SelectedRows.Count < 0 Then
+      If dgMateriales2.SelectedRows.Count = 0 Then
         MsgBox("Seleccione una o mas filas para eliminarlas", MsgBoxStyle.Information)
       Else
         ' The new-row placeholder cannot be removed. It is deselected instead, so the loop still
@@ -350,7 +354,11 @@ Partial Public Class frmDetallePresupuesto
           dgTrabajos2.Rows(F).Cells(cPrecioNetoTrabajo2.Name).Value = Format(CDbl(ExtraeCampo(ds.Tables(0).Rows(0)("PrecioNeto"), 0)), "0.0000")
           dgTrabajos2.Rows(F).Cells(cImpNetoTrabajo2.Name).Value = "0,00"
           If dgTrabajos2.SelectedRows.Count = 1 Then
-            dgTrabajos2.Rows.InsertCopy(F, dgTrabajos2.SelectedRows(0).Index)
+            Dim S As Integer = dgTrabajos2.SelectedRows(0).Index
+            dgTrabajos2.Rows.InsertCopy(F, S)
+            For Each C As DataGridViewCell In dgTrabajos2.Rows(F + 1).Cells
+              dgTrabajos2.Rows(S).Cells(C.ColumnIndex).Value = C.Value
+            Next
             dgTrabajos2.Rows.RemoveAt(F + 1)
           End If
         Next
@@ -368,7 +376,7 @@ Partial Public Class frmDetallePresupuesto
     End Sub
 
     Private Sub btnEliminarLinea4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEliminarLinea4.Click
-      If dgTrabajos2.SelectedRows.Count < 0 Then
+      If dgTrabajos2.SelectedRows.Count = 0 Then
         MsgBox("Seleccione una o mas filas para eliminarlas", MsgBoxStyle.Information)
       Else
         While dgTrabajos2.SelectedRows.Count > 0
