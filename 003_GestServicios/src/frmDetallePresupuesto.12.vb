@@ -61,9 +61,8 @@ Partial Public Class frmDetallePresupuesto
                         ExtraeCampo(dat.Tables(0).Rows(0).Item("Poblacion"), "")
         End If
 
-        Dim miword As Word.Application = New Word.ApplicationClass
-        objeto = CreateObject("Word.Application")
-        campoMerge = CreateObject("Word.Document")
+        Dim miword As Word.Application = CType(CreateObject("Word.Application"), Word.Application)
+        objeto = miword
 
         'Abrimos el programa Word
         campoMerge = objeto.Documents.Add(Word, FormCat, lista, texto)
