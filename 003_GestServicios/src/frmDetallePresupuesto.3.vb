@@ -18,6 +18,7 @@ Partial Public Class frmDetallePresupuesto
             lbNOrden.Text = dialogo.NOrden
             lbAsuntoOrden.Text = dialogo.Asunto
         End If
+        dialogo.Dispose()
     End Sub
 #End Region
 
