@@ -77,7 +77,7 @@ Partial Public Class frmDetallePresupuesto
 
         For Each Fila In dgClausulas.Rows
             If Not Fila.IsNewRow Then
-                EjecutaSQL("INSERT INTO ClausulasPresupuesto (NPresupuesto,Indice,Clausula) VALUES ('" & SqlStr(lbCodigo.Text) & "','" & Fila.Index & "','" & Replace(Replace(Fila.Cells(cClausulas.Name).Value, ",", "."), "'", "´") & "')")
+                EjecutaSQL("INSERT INTO ClausulasPresupuesto (NPresupuesto,Indice,Clausula) VALUES ('" & SqlStr(lbCodigo.Text) & "','" & Fila.Index & "','" & Replace(Fila.Cells(cClausulas.Name).Value, "'", "´") & "')")
             End If
         Next
 
@@ -97,12 +97,12 @@ Partial Public Class frmDetallePresupuesto
             Dim dv, dv2 As DataView
             Dim Importe, Importe2, ImportePartida As Double
             Dim Re As DataRow
-            dv = New DataView(dsPartidas.MaterialesPartida, "NPartida='" & ExtraeCampo(R("NPartida"), "") & "'", "", DataViewRowState.CurrentRows)
+            dv = New DataView(dsPartidas.MaterialesPartida, "NPartida='" & Replace(ExtraeCampo(R("NPartida"), ""), "'", "''") & "'", "", DataViewRowState.CurrentRows)
             Importe = 0
             For Each Re In dv.ToTable().Rows
                 Importe += ExtraeCampo(Re("Importe"), 0)
             Next
-            dv2 = New DataView(dsPartidas.TrabajadoresPartida, "NPartida='" & ExtraeCampo(R("NPartida"), "") & "'", "", DataViewRowState.CurrentRows)
+            dv2 = New DataView(dsPartidas.TrabajadoresPartida, "NPartida='" & Replace(ExtraeCampo(R("NPartida"), ""), "'", "''") & "'", "", DataViewRowState.CurrentRows)
             Importe2 = 0
             For Each Re In dv2.ToTable().Rows
                 Importe2 += ExtraeCampo(Re("Importe"), 0)

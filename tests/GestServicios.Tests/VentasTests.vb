@@ -227,7 +227,7 @@ Public Class VentasTests
     <Fact>
     Public Sub PresupuestoConPartidaYClausula()
         Ejecuta("DELETE FROM ClausulasPredefinidas; DELETE FROM DetallePartidaPresupuesto; DELETE FROM DetallePartidaPresupuesto2")
-        Ejecuta("INSERT INTO ClausulasPredefinidas (Clausula) VALUES ('Validez de la oferta: 30 dias')")
+        Ejecuta("INSERT INTO ClausulasPredefinidas (Clausula) VALUES ('Validez de la oferta: 30 dias, IVA aparte')")
         Using p As New frmDetallePresupuesto
             Abrir(p)
             Cliente(p, "000001")
@@ -269,7 +269,7 @@ Public Class VentasTests
         Assert.Equal({"30", "30"}, Consulta("SELECT BaseImponible, Total FROM Presupuestos").Rows(0).ItemArray.Select(Function(c) CStr(c)).ToArray)
         Assert.Equal({"01", "3", "MAR", "MARTILLO", "30"}, Consulta("SELECT NPartida, Cantidad, Referencia, Concepto, Importe FROM DetallePartidaPresupuesto").Rows(0).ItemArray.Select(Function(c) CStr(c)).ToArray)
         Assert.Equal({"01", "0001", "OFICIAL"}, Consulta("SELECT NPartida, Referencia, Operario FROM DetallePartidaPresupuesto2").Rows(0).ItemArray.Select(Function(c) CStr(c)).ToArray)
-        Assert.Equal("Validez de la oferta: 30 dias", Consulta("SELECT Clausula FROM ClausulasPresupuesto").Rows(0)(0))
+        Assert.Equal("Validez de la oferta: 30 dias, IVA aparte", Consulta("SELECT Clausula FROM ClausulasPresupuesto").Rows(0)(0))
     End Sub
 
     ''' <summary>In the list the quote is accepted (Estado), archived, and deleted with its lines.</summary>
