@@ -4,11 +4,12 @@ Partial Public Class frmDetallePresupuesto
     Private Sub CargarDatosCliente()
         If txtNCliente.Text <> "" Then
 
-            Dim Datos As DataSet
-            ' The code is matched with LIKE '%…%', so a partial code is enough. The lowest
-            ' matching NCliente wins, and the box is then overwritten with that customer's full
-            ' code. Single quotes are doubled to keep the text inside the SQL literal.
-            ConsultaSQL("SELECT NCliente as Codigo, Clientes.Nombre,DtoProntoPago, TiposIVA.Nombre AS NombreIVA,AlbaranValorado,PVP FROM Clientes LEFT OUTER JOIN TiposIVA ON Clientes.NIVA = TiposIVA.NIVA WHERE  (Baja=0 OR Baja IS NULL) AND  NCliente  like '%" & Replace(Trim(txtNCliente.Text), "'", "''") & "%' order by NCliente", Datos)
+            Dim Datos As New DataSet
+            ' The code is matched with LIKE '%…%', so a partial code is enough. An exact code
+            ' wins, otherwise the lowest matching NCliente, and the box is then overwritten with
+            ' that customer's full code. Single quotes are doubled to keep the text inside the SQL
+            ' literal.
+            Datos.Tables.Add(ConsultaSQLParametros("SELECT NCliente as Codigo, Clientes.Nombre,DtoProntoPago, TiposIVA.Nombre AS NombreIVA,AlbaranValorado,PVP FROM Clientes LEFT OUTER JOIN TiposIVA ON Clientes.NIVA = TiposIVA.NIVA WHERE  (Baja=0 OR Baja IS NULL) AND  NCliente  like '%" & Replace(Trim(txtNCliente.Text), "'", "''") & "%' order by CASE WHEN NCliente = @p0 THEN 0 ELSE 1 END, NCliente", Trim(txtNCliente.Text)))
 
             If Datos.Tables(0).Rows.Count > 0 Then
                 txtNCliente.Text = ExtraeCampo(Datos.Tables(0).Rows(0)("Codigo"), "")
