@@ -36,7 +36,7 @@ Partial Class frmDetallePresupuesto
     ''' </summary>
     Private Sub MuestraDatosPartida(ByVal NPartida As String)
         Dim ds As DataSet
-        Dim dv As New DataView(dsPartidas.MaterialesPartida, "NPartida='" & NPartida & "'", "", DataViewRowState.CurrentRows)
+        Dim dv As New DataView(dsPartidas.MaterialesPartida, "NPartida='" & Replace(NPartida, "'", "''") & "'", "", DataViewRowState.CurrentRows)
         Dim dv2 As DataView
         Dim dt, dt2 As DataTable
         Dim dr As DataRow
@@ -73,7 +73,7 @@ Partial Class frmDetallePresupuesto
         Next
 
         dgTrabajos2.Rows.Clear()
-        dv = New DataView(dsPartidas.TrabajadoresPartida, "NPartida='" & NPartida & "'", "", DataViewRowState.CurrentRows)
+        dv = New DataView(dsPartidas.TrabajadoresPartida, "NPartida='" & Replace(NPartida, "'", "''") & "'", "", DataViewRowState.CurrentRows)
         dt = dv.ToTable
         For Each dr In dt.Rows
             i = dgTrabajos2.Rows.Add()
@@ -87,7 +87,7 @@ Partial Class frmDetallePresupuesto
         Next
 
 
-        dv = New DataView(dsPartidas.Partidas, "NPartida='" & NPartida & "'", "", DataViewRowState.CurrentRows)
+        dv = New DataView(dsPartidas.Partidas, "NPartida='" & Replace(NPartida, "'", "''") & "'", "", DataViewRowState.CurrentRows)
         dt2 = dv.ToTable
 
         ' Only the first matching section row supplies the order number. With no section row or no
@@ -170,10 +170,10 @@ Partial Class frmDetallePresupuesto
         dpFecha.Value = Now.Date
         lbTotalMateriales.Text = "0,00"
         lbBaseImponible.Text = "0,00"
-        chValorado.Checked = True
         NPresupuesto = ""
         ' Limpiar blanks lbCodigo, so the new code is assigned after it.
         Limpiar(sender, e)
+        chValorado.Checked = True
         lbCodigo.Text = AsignarCodigoPresupuesto()
 
         txtNCliente.Focus()
