@@ -527,8 +527,8 @@ Partial Public Class frmDetallePresupuesto
                     If dgMateriales.SelectedRows.Count = 0 Then
                         indexAux = dgMateriales.Rows.Add(NuevaFila)
                     Else
-                        dgMateriales2.Rows.Insert(dgMateriales.SelectedRows(0).Index, NuevaFila)
                         indexAux = dgMateriales.SelectedRows(0).Index
+                        dgMateriales.Rows.Insert(indexAux, NuevaFila)
                     End If
                 Else
                     indexAux = dgMateriales.Rows.Add(NuevaFila)
