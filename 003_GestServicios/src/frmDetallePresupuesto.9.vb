@@ -144,7 +144,11 @@ Partial Public Class frmDetallePresupuesto
         lbMargenMaterial1.Text = Format(CDbl(lbTotalMateriales.Text) - CDbl(lbTotalNetoMateriales.Text), "#,##0.00")
         ' The margin percentage uses the rounded label values. For example, a total of 200.00 and
         ' a net of 150.00 give a margin of 50.00, which is 25.00%.
-        lbMargenMaterial2.Text = Format(CDbl(lbMargenMaterial1.Text) / CDbl(lbTotalMateriales.Text) * 100, "#,##0.00")
+        If CDbl(lbTotalMateriales.Text) <> 0 Then
+            lbMargenMaterial2.Text = Format(CDbl(lbMargenMaterial1.Text) / CDbl(lbTotalMateriales.Text) * 100, "#,##0.00")
+        Else
+            lbMargenMaterial2.Text = Format(0, "#,##0.00")
+        End If
 
     End Sub
     ''' <summary>
@@ -177,12 +181,12 @@ Partial Public Class frmDetallePresupuesto
         TablaResumen.Items(TablaResumen.Items.Count - 1).SubItems.Add(Format(total2, "#,##0.00"))
         For Each Partida In dsPartidas.Partidas
             ' CurrentRows leaves deleted rows out of the section sums.
-            vDatos = New DataView(dsPartidas.MaterialesPartida, "NPartida='" & ExtraeCampo(Partida.Item("NPartida"), "") & "'", "", Global.System.Data.DataViewRowState.CurrentRows)
+            vDatos = New DataView(dsPartidas.MaterialesPartida, "NPartida='" & Replace(ExtraeCampo(Partida.Item("NPartida"), ""), "'", "''") & "'", "", Global.System.Data.DataViewRowState.CurrentRows)
             Manipulacion = 0
             For Each dFila In vDatos.ToTable.Rows
                 Manipulacion += ExtraeCampo(dFila("Importe"), 0)
             Next
-            vDatos2 = New DataView(dsPartidas.TrabajadoresPartida, "NPartida='" & ExtraeCampo(Partida.Item("NPartida"), "") & "'", "", Global.System.Data.DataViewRowState.CurrentRows)
+            vDatos2 = New DataView(dsPartidas.TrabajadoresPartida, "NPartida='" & Replace(ExtraeCampo(Partida.Item("NPartida"), ""), "'", "''") & "'", "", Global.System.Data.DataViewRowState.CurrentRows)
             Transporte = 0
             For Each dFila In vDatos2.ToTable.Rows
                 Transporte += ExtraeCampo(dFila("Importe"), 0)
@@ -225,7 +229,11 @@ Partial Public Class frmDetallePresupuesto
         ' lbTotalMateriales must already hold a number here, because it is parsed with CDbl.
         lbBaseImponible.Text = Format(CDbl(lbTotalOperarios.Text) + CDbl(lbTotalMateriales.Text) + Manipulacion + Transporte, "#,##0.00")
         lbMargenOperarios1.Text = Format(CDbl(lbTotalOperarios.Text) - CDbl(lbTotalNetoOperarios.Text), "#,##0.00")
-        lbMargenOperarios2.Text = Format(CDbl(lbMargenOperarios1.Text) / CDbl(lbTotalOperarios.Text) * 100, "#,##0.00")
+        If CDbl(lbTotalOperarios.Text) <> 0 Then
+            lbMargenOperarios2.Text = Format(CDbl(lbMargenOperarios1.Text) / CDbl(lbTotalOperarios.Text) * 100, "#,##0.00")
+        Else
+            lbMargenOperarios2.Text = Format(0, "#,##0.00")
+        End If
     End Sub
 
     Private Sub dgTrabajos_CellContentClick_1(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgTrabajos.CellContentClick
@@ -251,16 +259,23 @@ Partial Public Class frmDetallePresupuesto
                 Dim ds As New DataSet
                 If dgTrabajos(e.ColumnIndex, e.RowIndex).Value <> "" Then
 
-                    ' The leading % matches any NOperario that ends with the typed text, and the
-                    ' first match fills the row. Single quotes are doubled so the typed text stays
-                    ' inside the SQL literal.
+                    ' The leading % matches any NOperario that ends with the typed text; a row whose
+                    ' code equals the typed text fills the row, otherwise the first match. Single
+                    ' quotes are doubled so the typed text stays inside the SQL literal.
                     Call ConsultaSQL("SELECT * FROM Operarios WHERE NOperario LIKE '%" & Replace(Trim(dgTrabajos(e.ColumnIndex, e.RowIndex).Value), "'", "''") & "'", ds)
                     If ds.Tables(0).Rows.Count > 0 Then
-                        dgTrabajos(cRefTrabajo.Name, e.RowIndex).Value = ExtraeCampo(ds.Tables(0).Rows(0)("NOperario"), "")
-                        dgTrabajos(cConceptoTrabajo.Name, e.RowIndex).Value = ExtraeCampo(ds.Tables(0).Rows(0)("NombreVenta"), "")
+                        Dim FilaOp As Integer = 0
+                        For i As Integer = 0 To ds.Tables(0).Rows.Count - 1
+                            If Trim(CStr(ExtraeCampo(ds.Tables(0).Rows(i)("NOperario"), ""))) = Trim(CStr(dgTrabajos(e.ColumnIndex, e.RowIndex).Value)) Then
+                                FilaOp = i
+                                Exit For
+                            End If
+                        Next
+                        dgTrabajos(cRefTrabajo.Name, e.RowIndex).Value = ExtraeCampo(ds.Tables(0).Rows(FilaOp)("NOperario"), "")
+                        dgTrabajos(cConceptoTrabajo.Name, e.RowIndex).Value = ExtraeCampo(ds.Tables(0).Rows(FilaOp)("NombreVenta"), "")
                         ' Prices are shown with four decimals, while amounts use two.
-                        dgTrabajos(cPrecioTrabajo.Name, e.RowIndex).Value = Format(ExtraerPrecio2(ds.Tables(0).Rows(0)("NOperario")), "0.0000")
-                        dgTrabajos(cPrecioNetoTrabajo.Name, e.RowIndex).Value = Format(CDbl(ExtraeCampo(ds.Tables(0).Rows(0)("PrecioNeto"), 0)), "0.0000")
+                        dgTrabajos(cPrecioTrabajo.Name, e.RowIndex).Value = Format(ExtraerPrecio2(ds.Tables(0).Rows(FilaOp)("NOperario")), "0.0000")
+                        dgTrabajos(cPrecioNetoTrabajo.Name, e.RowIndex).Value = Format(CDbl(ExtraeCampo(ds.Tables(0).Rows(FilaOp)("PrecioNeto"), 0)), "0.0000")
                     Else
                         ' An unknown reference is cleared, so the row never keeps a reference that
                         ' has no prices loaded. A concept with no match is left as typed.
@@ -333,6 +348,7 @@ Partial Public Class frmDetallePresupuesto
                 ' Referencia a la celda   
                 TextodgTrabajos = CType(e.Control, DataGridViewTextBoxEditingControl)
                 ' Agregar el manejador de eventos para el evento TextChanged.   
+                TextodgTrabajos.AutoCompleteMode = AutoCompleteMode.None
                 AddHandler TextodgTrabajos.TextChanged, AddressOf TextodgNumeroTrabajos_TextChanged
             End If
         End If
