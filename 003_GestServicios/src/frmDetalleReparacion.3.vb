@@ -120,7 +120,6 @@ Partial Public Class frmDetalleReparacion
 
         ' Deletes use the code loaded before editing, so a renumbered order leaves no old rows
         ' behind; the header and both line tables are then rewritten from the screen.
-        EjecutaSQL("DELETE FROM Reparaciones WHERE NReparacion='" & EscaparSQL(NReparacion) & "'")
         EjecutaSQL("DELETE FROM DetalleReparacion WHERE NReparacion='" & EscaparSQL(NReparacion) & "'")
         EjecutaSQL("DELETE FROM DetalleReparacion2 WHERE NReparacion='" & EscaparSQL(NReparacion) & "'")
 
@@ -131,7 +130,7 @@ Partial Public Class frmDetalleReparacion
 
         ' Amounts on labels lose thousand dots and turn the decimal comma into a point, e.g.
         ' 1.234,56 becomes 1234.56.
-        EjecutaSQL("INSERT INTO Reparaciones (NReparacion,FechaInicio,FechaFin,Estado,NCliente,Cliente,Valorado,Descripcion,Observaciones,ImprimirObservaciones,PedirConfirmacion,Confirmado,NPresupuesto,NProveedorST,ContactoST,TelefonoST,RMA,FechaEnvioST,FechaRecepcionST,descripcionST,BaseImponible,TipoIVA,ImporteIVA,Total,Validado) VALUES ('" & EscaparSQL(cbSerie.Text & lbNAlbaran.Text) & "'," & _
+        EjecutaSQL("SET XACT_ABORT ON; BEGIN TRAN; DELETE FROM Reparaciones WHERE NReparacion='" & EscaparSQL(NReparacion) & "'; INSERT INTO Reparaciones (NReparacion,FechaInicio,FechaFin,Estado,NCliente,Cliente,Valorado,Descripcion,Observaciones,ImprimirObservaciones,PedirConfirmacion,Confirmado,NPresupuesto,NProveedorST,ContactoST,TelefonoST,RMA,FechaEnvioST,FechaRecepcionST,descripcionST,BaseImponible,TipoIVA,ImporteIVA,Total,Validado) VALUES ('" & EscaparSQL(cbSerie.Text & lbNAlbaran.Text) & "'," & _
                    "'" & dpFecha.Value & "'," & _
                    Fecha1 & ",'" & _
                    Estado & "','" & _
@@ -155,7 +154,7 @@ Partial Public Class frmDetalleReparacion
                    "'" & TipoIVA & "'," & _
                    "'" & Replace(Replace(lbImporteIVA.Text, ".", ""), ",", ".") & "'," & _
                    "'" & Replace(Replace(lbTotal.Text, ".", ""), ",", ".") & "','" & _
-                   Validado & "')")
+                   Validado & "'); COMMIT TRAN")
 
         ' The grid's empty new-entry row is skipped. NConcepto is the row index, so lines keep
         ' their on-screen order.
@@ -221,11 +220,11 @@ Partial Public Class frmDetalleReparacion
             Exit Sub
         End If
 
-        Dim ds As DataSet
-        ' Partial match on the client code; only clients not marked as Baja qualify, and the first
-        ' one by code wins.
-        ConsultaSQL("SELECT MostrarObservacionesAlb,ObservacionesAlb,NCliente as Codigo, Clientes.Nombre,DtoProntoPago, Clientes.OcultarImporteAlb, TiposIVA.Nombre AS NombreIVA,AlbaranValorado,PVP FROM Clientes LEFT OUTER JOIN TiposIVA ON Clientes.NIVA = TiposIVA.NIVA " &
-        "WHERE  (Baja=0 OR Baja IS NULL) AND  NCliente  like '%" & Replace(Trim(txtNCliente.Text), "'", "''") & "%' order by NCliente", ds)
+        Dim ds As New DataSet
+        ' Partial match on the client code; only clients not marked as Baja qualify. The client
+        ' with exactly that code wins, else the first one by code.
+        ds.Tables.Add(ConsultaSQLParametros("SELECT MostrarObservacionesAlb,ObservacionesAlb,NCliente as Codigo, Clientes.Nombre,DtoProntoPago, Clientes.OcultarImporteAlb, TiposIVA.Nombre AS NombreIVA,AlbaranValorado,PVP FROM Clientes LEFT OUTER JOIN TiposIVA ON Clientes.NIVA = TiposIVA.NIVA " &
+        "WHERE  (Baja=0 OR Baja IS NULL) AND  NCliente  like '%" & Replace(Trim(txtNCliente.Text), "'", "''") & "%' order by CASE WHEN NCliente = @p0 THEN 0 ELSE 1 END, NCliente", Trim(txtNCliente.Text)))
 
         If ds.Tables(0).Rows.Count > 0 Then
             ' The typed fragment is replaced by the full code of the matched client.
