@@ -142,13 +142,13 @@ Partial Public Class frmDetalleReparacion
         lbTotalMateriales.Text = "0,00"
         lbTotalOperarios.Text = "0,00"
         lbTotal.Text = "0,00"
-        chValorado.Checked = True
         Validado = False
         cbSerie.Enabled = True
         NReparacion = ""
         ' Limpiar blanks lbNAlbaran, so the number is assigned after it. NuevoAlbaran is set above
         ' so that AsignarCodigoAlbaran does not reuse the old number.
         Limpiar(sender, e)
+        chValorado.Checked = True
         lbNAlbaran.Text = AsignarCodigoAlbaran()
         txtNCliente.Focus()
         dgMateriales.Rows.Clear()
