@@ -181,9 +181,10 @@ Partial Public Class frmDetalleReparacion
         If Not dlgBuscador.Operarios Is Nothing Then
 
             ' Each operator goes through the same add/insert/remove step used by the add-line
-            ' button. Going from the last to the first means that, when a row is selected, every
-            ' new row lands above the selection and the final order matches the dialog's order.
-            For i As Integer = dlgBuscador.Operarios.Length - 1 To 0 Step -1
+            ' button. Going from the first to the last means that, when a row is selected, every
+            ' new row lands just above the selection, after the rows added before it, and the
+            ' final order matches the dialog's order.
+            For i As Integer = 0 To dlgBuscador.Operarios.Length - 1
                 Dim FilaNueva As Integer = dgTrabajos.Rows.Add()
                 If dgTrabajos.SelectedRows.Count = 1 Then
                     dgTrabajos.Rows.InsertCopy(FilaNueva, dgTrabajos.SelectedRows(0).Index)
