@@ -255,7 +255,7 @@ Public Class frmDevolucion
                             Cobrado = 0
                             Pago = 1
                             Tarjeta = ""
-                            Imprimir = IIf(ExtraeCampo(CDTickets.Tables(0).Rows(0).Item("Estado"), "") = "C", True, False)
+                            Imprimir = IIf(CDTickets.Tables(0).Rows.Count > 0 AndAlso ExtraeCampo(CDTickets.Tables(0).Rows(0).Item("Estado"), "") = "C", True, False)
                         End If
                     End If
                     ' The number is generated again at save time, so the stored document follows
@@ -269,8 +269,8 @@ Public Class frmDevolucion
                     ' fit in five characters, e.g. "10,00".
                     Dim DescuentoTotal As Double = Microsoft.VisualBasic.Right(lbDescuento.Text, 5)
                     ' Amounts in the header are stored with a negative sign. TotalSinDescuento
-                    ' here is -T - T·D/100, e.g. T = 90 and D = 10 give -99.
-                    EjecutaSQL("INSERT INTO CabTicket(NTicket,Puntos,TotalSinDescuento,Cambio,Entrega,Pago,Tarjeta,Fecha_Hora,Vendedor,CodCajon,Descuento,Total,Cliente,Pendiente,Cobrado,Estado,NTicketOriginal) VALUES ('" & LiteralSQL(lbNDevolucion.Text) & "','" & -PuntosDevolucion & "'," & Str(-ComunTPV.Val2(Mid(Me.lbVenta1.Text, 15)) + (-ComunTPV.Val2(Mid(Me.lbVenta1.Text, 15)) * DescuentoTotal / 100)) & ",0,0,'1','0','" & Format(Now, "dd/MM/yy HH:mm") & "','" & LiteralSQL(CodVendedor) & "','" & LiteralSQL(CodigoCajon) & "','" & Str(ComunTPV.Val2(CStr(DescuentoTotal))) & "','" & Str(-ComunTPV.Val2(Mid(Me.lbVenta1.Text, 15))) & "','" & LiteralSQL(Cliente) & "','" & Str(-ComunTPV.Val2(CStr(Pendiente))) & "','" & Str(-ComunTPV.Val2(CStr(Cobrado))) & "','" & Estado & "','" & LiteralSQL(cmbSerie.Text & cmbAño.Text & cmbTerminal.Text & txtNTicket.Text) & "')")
+                    ' here is -T / (1 - D/100), e.g. T = 90 and D = 10 give -100.
+                    EjecutaSQL("INSERT INTO CabTicket(NTicket,Puntos,TotalSinDescuento,Cambio,Entrega,Pago,Tarjeta,Fecha_Hora,Vendedor,CodCajon,Descuento,Total,Cliente,Pendiente,Cobrado,Estado,NTicketOriginal) VALUES ('" & LiteralSQL(lbNDevolucion.Text) & "','" & -PuntosDevolucion & "'," & Str(-ComunTPV.Val2(Mid(Me.lbVenta1.Text, 15)) / (1 - DescuentoTotal / 100)) & ",0,0,'" & Pago & "','" & LiteralSQL(CStr(IIf(Tarjeta = "", "0", Tarjeta))) & "','" & Format(Now, "dd/MM/yy HH:mm") & "','" & LiteralSQL(CodVendedor) & "','" & LiteralSQL(CodigoCajon) & "','" & Str(ComunTPV.Val2(CStr(DescuentoTotal))) & "','" & Str(-ComunTPV.Val2(Mid(Me.lbVenta1.Text, 15))) & "','" & LiteralSQL(Cliente) & "','" & Str(-ComunTPV.Val2(CStr(Pendiente))) & "','" & Str(-ComunTPV.Val2(CStr(Cobrado))) & "','" & Estado & "','" & LiteralSQL(cmbSerie.Text & cmbAño.Text & cmbTerminal.Text & txtNTicket.Text) & "')")
                     Dim TDTiposIva, TDBase, TDTickets As New DataSet
                     '--Sacamos el IVA predefinido
                     Dim IVAPred As Double
@@ -802,6 +802,7 @@ Public Class frmDevolucion
 
                     ' Articles added by code have no warehouse or CodPrecio.
                     Me.AñadirLinTicket1(Cantidad, Articulo, Precio, lblCdArticulo.Text, "", CodPrecio, Impuestos, RecargoVenta)
+                    PuntosDevolucion = 0
                     SetFocus2(txtBuscarCodigo)
                     ' Resetting the toggles after each article makes the quantity and price
                     ' prompts apply to one article only.

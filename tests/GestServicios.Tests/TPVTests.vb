@@ -147,13 +147,42 @@ Public Class TPVTests
             Pulsar(tpv, "btnDevolucion")
         End Using
         Assert.Equal(10.89, Valor("SELECT Total FROM CabTicket WHERE NTicket LIKE 'T%'"), 2)
-        Dim dev = Consulta("SELECT Total, Estado, NTicketOriginal FROM CabTicket WHERE NTicket LIKE 'D%'")
+        Dim dev = Consulta("SELECT Total, TotalSinDescuento, Estado, NTicketOriginal FROM CabTicket WHERE NTicket LIKE 'D%'")
         Assert.Equal(1, dev.Rows.Count)
         Assert.Equal(-10.89, CDbl(dev.Rows(0)("Total")), 2)
+        Assert.Equal(-12.1, CDbl(dev.Rows(0)("TotalSinDescuento")), 2)
         Assert.Equal("C", dev.Rows(0)("Estado"))
         Assert.Equal(10.89, Valor("SELECT Saldo FROM Movimientos WHERE Operacion=5"), 2)
         Assert.Equal(10.0, Valor("SELECT Stock FROM Articulos WHERE NArticulo=1"))
         Assert.Contains("MARTILLO", Impreso())
+    End Sub
+
+    ''' <summary>A customer's ticket with points is found in frmDevolucion, but only an article added by its code is
+    ''' refunded in cash: the ticket's points stay with the customer.</summary>
+    <Fact>
+    Public Sub DevolucionDeUnArticuloPorCodigoSinQuitarPuntos()
+        Using tpv As New frmTPV
+            tpv.Show()
+            Vender(tpv, "MAR")
+            Ejecuta("UPDATE CabTicket SET Cliente='000001', Puntos=5; UPDATE Clientes SET Puntos=5")
+            Responder(Of frmDevolucion)(Sub(d)
+                                            Responder(Of dlgBuscarConceptosTickets)(Sub(b)
+                                                                                        Ctl(Of TextBox)(b, "txtConcepto").Text = "MART"
+                                                                                        Pulsar(b, "btnBuscar")
+                                                                                        Pulsar(b, "btnAceptar")
+                                                                                    End Sub)
+                                            Pulsar(d, "btnBuscarTicket")
+                                            Ctl(Of TextBox)(d, "txtBuscarCodigo").Text = "TEN"
+                                            Pulsar(d, "btnAñadir")
+                                            Ctl(Of RadioButton)(d, "opDevolucion").Checked = True
+                                            Contestar(DialogResult.Yes)
+                                            Responder(Of dlgGenerarDevolucion)(Sub(g) Pulsar(g, "btnAceptar"))
+                                            Pulsar(d, "btnAceptar")
+                                        End Sub)
+            Pulsar(tpv, "btnDevolucion")
+        End Using
+        Assert.Equal(1, Consulta("SELECT * FROM CabTicket WHERE NTicket LIKE 'D%'").Rows.Count)
+        Assert.Equal(5.0, Valor("SELECT Puntos FROM Clientes WHERE NCliente='000001'"))
     End Sub
 
     ''' <summary>A sale to a customer left pending (nothing paid), then collected from dlgCredito with
