@@ -25,7 +25,8 @@ Public Class frmDiseñadorInfomes
             ' back to the same path on close.
             CRreport = CRApp.OpenReport(Application.StartupPath & "\Informes\Factura.rpt", CRAXDDRT.CROpenReportMethod.crOpenReportByTempCopy)
             Diseñador.ReportObject = CRreport
-        Catch
+        Catch ex As Exception
+            MsgBox("No se ha podido cargar el informe: " & ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
     Private Sub btnCerrar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCerrar.Click
