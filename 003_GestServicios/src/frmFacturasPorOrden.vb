@@ -126,7 +126,7 @@ Public Class frmFacturasPorOrden
 
 
 
-        tabla2.Visible = False
+        tabla2.Visible = Not rbResumen.Checked
 
         ' Ocultamos la ordenación para que no vaya tan lento al añadir muchos items
         tabla2.ListViewItemSorter = Nothing
