@@ -64,6 +64,7 @@ Partial Public Class frmOperarios
             btnSiguiente.Enabled = True
             CargarOperario(dlgB.Codigo)
         End If
+        dlgB.Dispose()
     End Sub
 
     Private Sub dlgContactosPro_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
@@ -219,6 +220,16 @@ Partial Public Class frmOperarios
             Exit Sub
         End If
         ñ = ds.Tables(0).Rows(0)("Codigo")
+        ' Only new workers are checked for a duplicate code, because the code cannot be edited
+        ' in Modificar.
+        If Modificado = False Then
+            ConsultaSQL("SELECT * FROM Operarios WHERE NOperario='" & TextoSQL(txtCodigo.Text) & "'", ds)
+            If ds.Tables(0).Rows.Count > 0 Then
+                MsgBox("Ya existe este código de operario", MsgBoxStyle.Exclamation)
+                txtCodigo.Focus()
+                Exit Sub
+            End If
+        End If
         ' Holidays and absences are removed only for the year shown in udAño and udAño2. A period
         ' counts if either end falls in that year. The lists are then reinserted below, so rows
         ' from other years stay untouched.
@@ -265,14 +276,6 @@ Partial Public Class frmOperarios
                        "', PlusMensual='" & TextoSQL(Replace(txtPlus.Text, ",", ".")) & _
                        "' WHERE NOperario='" & TextoSQL(txtCodigo.Text) & "'")
         Else
-            ' Only new workers are checked for a duplicate code, because the code cannot be edited
-            ' in Modificar.
-            ConsultaSQL("SELECT * FROM Operarios WHERE NOperario='" & TextoSQL(txtCodigo.Text) & "'", ds)
-            If ds.Tables(0).Rows.Count > 0 Then
-                MsgBox("Ya existe este código de operario", MsgBoxStyle.Exclamation)
-                txtCodigo.Focus()
-                Exit Sub
-            End If
             EjecutaSQL("INSERT INTO Operarios (NOperario,Nombre,FechaAlta,FechaBaja,Baja,NIF,Direccion,CPostal,Poblacion,Provincia,Pais,ImprimirCuadrante," & _
                        "Comercial,PorcentajeComercial,Telefono,Telefono2,Observaciones,SerieAlbaran,EMail,NombreVenta,NUsuario,NGrupo,PVPVenta,PrecioNeto,Beneficio,Beneficio1,PlusMensual) " & _
                        "VALUES ('" & TextoSQL(txtCodigo.Text) & "'," & _

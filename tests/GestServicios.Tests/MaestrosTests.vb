@@ -526,6 +526,24 @@ Public Class MaestrosTests
         Assert.Contains("LUIS GIL", Vista)
     End Sub
 
+    ''' <summary>A new operator given the code of an existing one is refused, and the other's holidays and monthly
+    ''' hours stay.</summary>
+    <Fact>
+    Public Sub OperarioNuevoConElCodigoDeOtro()
+        Ejecuta("DELETE FROM Operarios; DELETE FROM DetalleFestivosOperario; DELETE FROM HorasXMes; DELETE FROM GruposOperarios")
+        Ejecuta("INSERT INTO GruposOperarios (Codigo, Nombre) VALUES ('01', 'OFICIALES'); INSERT INTO Operarios (NOperario, Nombre, NombreVenta, NGrupo) VALUES ('0007', 'LUIS GIL', 'OFICIAL LUIS', '01')")
+        Ejecuta("INSERT INTO DetalleFestivosOperario (NOperario, Desde, Hasta) VALUES ('0007', '" & Today.ToString("yyyyMMdd") & "', '" & Today.ToString("yyyyMMdd") & "'); INSERT INTO HorasXMes (NOperario, Mes, Horas) VALUES ('0007', 1, 160)")
+        Using f As New frmOperarios
+            f.Show()
+            Herramienta(f, "btnNuevo")
+            Escribir(f, "txtCodigo", "0007", "txtNombre", "ANA RUIZ", "txtNombreVenta", "OFICIAL ANA", "txtNIF", "12345678Z")
+            Herramienta(f, "btnGuardar")
+        End Using
+        Assert.Contains("Ya existe este código de operario", Mensajes)
+        Assert.Equal(1.0, Valor("SELECT COUNT(*) FROM DetalleFestivosOperario WHERE NOperario='0007'"))
+        Assert.Equal(1.0, Valor("SELECT COUNT(*) FROM HorasXMes WHERE NOperario='0007'"))
+    End Sub
+
     ''' <summary>Two operator groups with their hour bands (one without name refused first); the second is taken
     ''' for the operator, and the choice of hours by delivery note is kept on closing.</summary>
     <Fact>
