@@ -257,7 +257,7 @@ Partial Public Class frmOperarios
                 ' The password goes into the Tag of the Usuario sub-item, so it is kept with the
                 ' row but never shown in the list.
                 ListaCorreos.Items(ListaCorreos.Items.Count - 1).SubItems(2).Tag = ExtraeCampo(r.Item("Password"), "")
-                ListaCorreos.Items(ListaCorreos.Items.Count - 1).SubItems.Add(IIf(ExtraeCampo(r.Item("Predefinido"), ""), "Sí", "No"))
+                ListaCorreos.Items(ListaCorreos.Items.Count - 1).SubItems.Add(IIf(ExtraeCampo(r.Item("Predefinido"), False), "Sí", "No"))
 
             Next
 
