@@ -386,6 +386,7 @@ Partial Public Class frmOperarios
          If Precio = 0 Then
             If Beneficio1 <> 0 Then
                txtPrecio.Text = Format(PCoste / (1 - Beneficio1 / 100), "0.0000")
+               txtBeneficio.Text = Format(CDbl(txtPrecio.Text) - PCoste, "0.0000")
             End If
          Else
             txtBeneficio1.Text = Format(((Precio - PCoste) / Precio) * 100, "0.00")
