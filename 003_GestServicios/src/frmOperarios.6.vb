@@ -145,13 +145,6 @@ Partial Public Class frmOperarios
             DlgCorreo.Owner = Me
             DlgCorreo.ShowDialog()
             If DlgCorreo.Ok Then
-                ' All accounts are set to "No" first, so only the edited account ends up marked
-                ' "Sí".
-                If DlgCorreo.Predefinido = True Then
-                    For i As Integer = 0 To ListaCorreos.Items.Count - 1
-                        ListaCorreos.Items(i).SubItems(3).Text = "No"
-                    Next
-                End If
                 Dim Existe As Boolean
                 For i As Integer = 0 To ListaCorreos.Items.Count - 1
                     ' The selected item's own name is excluded, so an account can be saved with
@@ -164,6 +157,13 @@ Partial Public Class frmOperarios
                 If Existe = True Then
                     MsgBox("Ya existe esta cuenta de correo", MsgBoxStyle.Exclamation)
                     Exit Sub
+                End If
+                ' All accounts are set to "No" first, so only the edited account ends up marked
+                ' "Sí".
+                If DlgCorreo.Predefinido = True Then
+                    For i As Integer = 0 To ListaCorreos.Items.Count - 1
+                        ListaCorreos.Items(i).SubItems(3).Text = "No"
+                    Next
                 End If
                 ListaCorreos.SelectedItems(0).Text = DlgCorreo.Nombre
                 ListaCorreos.SelectedItems(0).SubItems(1).Text = DlgCorreo.Servidor
@@ -184,12 +184,6 @@ Partial Public Class frmOperarios
         DlgCorreo.ShowDialog()
         If DlgCorreo.Ok Then
             Dim Existe As Boolean = False
-            ' All accounts are set to "No" first, so only the new account ends up marked "Sí".
-            If DlgCorreo.Predefinido = True Then
-                For i As Integer = 0 To ListaCorreos.Items.Count - 1
-                    ListaCorreos.Items(i).SubItems(3).Text = "No"
-                Next
-            End If
             For i As Integer = 0 To ListaCorreos.Items.Count - 1
                 ' A new account's name must not match any name already in the list.
                 If ListaCorreos.Items(i).Text = DlgCorreo.Nombre Then
@@ -200,6 +194,12 @@ Partial Public Class frmOperarios
             If Existe = True Then
                 MsgBox("Ya existe este nombre de cuenta de correo", MsgBoxStyle.Exclamation)
                 Exit Sub
+            End If
+            ' All accounts are set to "No" first, so only the new account ends up marked "Sí".
+            If DlgCorreo.Predefinido = True Then
+                For i As Integer = 0 To ListaCorreos.Items.Count - 1
+                    ListaCorreos.Items(i).SubItems(3).Text = "No"
+                Next
             End If
             ListaCorreos.Items.Add(DlgCorreo.Nombre)
             ListaCorreos.Items(ListaCorreos.Items.Count - 1).SubItems.Add(DlgCorreo.Servidor)
