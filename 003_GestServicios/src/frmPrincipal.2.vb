@@ -37,9 +37,12 @@ Partial Public Class frmPrincipal
 
             ' Detaching first keeps this form's closing from running this removal again.
             RemoveHandler f.Closing, AddressOf ChildFormClosing
+            Dim indiceQuitado As Integer = TabControl1.TabPages.IndexOf(CType(f.Tag, TabPage))
             tabs.Remove(f.Tag)
             TabControl1.TabPages.Remove(CType(f.Tag, TabPage))
             TabControl1_Resize(Me, System.EventArgs.Empty)
+            If indiceQuitado <> -1 AndAlso indiceQuitado < UltimoMDIChildActivo Then UltimoMDIChildActivo -= 1
+            If UltimoMDIChildActivo >= TabControl1.TabCount Then UltimoMDIChildActivo = TabControl1.TabCount - 1
             ' Returns to the tab that was active before the current one.
             TabControl1.SelectedIndex = UltimoMDIChildActivo
             EliminandoMDIChild = False
@@ -152,6 +155,7 @@ Partial Public Class frmPrincipal
 
         FillBrush.Dispose()
         TextBrush.Dispose()
+        SF.Dispose()
 
     End Sub
 
