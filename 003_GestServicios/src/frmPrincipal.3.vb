@@ -8,6 +8,7 @@ Partial Public Class frmPrincipal
     Private Sub CargaDatosMantenimientos()
         Dim ds As DataSet
         dsMant.AvisosMantenimientos.Rows.Clear()
+        dsMant.MantenimientosClientes.Rows.Clear()
         'comprobar si en alguno de los mantene
         ConsultaSQL("Select MantenimientosClientes.*,Clientes.Nombre As Cliente from MantenimientosClientes LEFT OUTER JOIN Clientes ON Clientes.NCliente=MantenimientosClientes.NCliente Where Avisar='True' and Activo='True' order by Facturacion ", ds, ConSQL2, True)
         For Each vrow As DataRow In ds.Tables(0).Rows
