@@ -220,9 +220,10 @@ Partial Public Class frmPrincipal
                     ' window.
                     arbol.Nodes.Item(arbol.Nodes.Count - 1).Tag = DatosNodo
                 Else
-                    ' Keys are menu IDs, and the search covers the whole tree. The parent must
-                    ' already be in the tree when its child row is reached.
+                    ' Keys are menu IDs, and the search covers the whole tree. A child row reached
+                    ' before its parent is skipped here and added when the recursion reaches the parent.
                     Dim NodoPadre() As TreeNode = arbol.Nodes.Find(ExtraeCampo(RegistroMenu("IDPadre"), ""), True)
+                    If NodoPadre.Length = 0 Then Continue For
                     ' A node that gets children is shown with image 0 in black, unlike the leaf
                     ' images 1 and 3.
                     NodoPadre(0).ForeColor = Color.Black
