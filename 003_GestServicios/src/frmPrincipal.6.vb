@@ -51,6 +51,7 @@ Partial Public Class frmPrincipal
         End If
 
 
+        Try
         'En esta dirección están los ficheros.
         Dim Direccion As String = "ftp://ftp.proveedor.example/"
 
@@ -460,7 +461,7 @@ Partial Public Class frmPrincipal
 
                                     'Nos traemos el NSubFamilia
                                     Dim dataview8 As DataView
-                                    dataview8 = New DataView(dsDatosTraspaso.Subfamilias, "NSubfamilia='" & fila2("NSubfamilia") & "'", "", DataViewRowState.CurrentRows)
+                                    dataview8 = New DataView(dsDatosTraspaso.Subfamilias, "NSubfamilia='" & fila2("NSubfamilia") & "' and NFamilia='" & fila2("NFamilia") & "'", "", DataViewRowState.CurrentRows)
                                     'Si existe lo recorremos y actualizamos
                                     Dim CodExternoSubFamilia As Integer = 0
                                     If dataview8.ToTable.Rows.Count > 0 Then
@@ -507,7 +508,7 @@ Partial Public Class frmPrincipal
                             ArticulosProcesados = 0
                             For Each fila3 As DataRow In dsDatosTraspaso.Articulos
                                 'Consultamos si existe en el dataset
-                                dataview = New DataView(dsArticulos.Tables(0), "CodExterno='" & fila3.Item("CodExterno") & "'", "", DataViewRowState.CurrentRows)
+                                dataview = New DataView(dsArticulos.Tables(0), "CodExterno='" & TextoSQL(fila3.Item("CodExterno")) & "'", "", DataViewRowState.CurrentRows)
                                 'Si existe lo recorremos y actualizamos
                                 If dataview.ToTable.Rows.Count > 0 Then
                                     'Actualizamos si su fecha es mayor a la guerdada.
@@ -559,12 +560,12 @@ Partial Public Class frmPrincipal
                                                        & "NFamilia='" & NFamilia2 & "',NSubfamilia='" & NSubfamila2 & "'," _
                                                        & "NGrupo='" & NGrupo2 & "',Nmarca='" & NMarca2 & "'," _
                                                        & "IDFamiliaExt='" & TextoSQL(fila3.Item("IDFamiliaExt")) & "',IDSubfamiliaExt='" & TextoSQL(fila3.Item("IDSubfamiliaExt")) & "',IDGrupoExt='" & TextoSQL(fila3.Item("IDGrupoExt")) & "',IDMarcaExt='" & TextoSQL(fila3.Item("IDMarcaExt")) & "'," _
-                                                       & "Url_Imagen='" & Replace(fila3.Item("Url_Imagen"), "'", "''") & "'," _
-                                                       & "Url_Imagen2='" & Replace(fila3.Item("Url_Imagen2"), "'", "''") & "'," _
+                                                       & "Url_Imagen='" & TextoSQL(fila3.Item("Url_Imagen")) & "'," _
+                                                       & "Url_Imagen2='" & TextoSQL(fila3.Item("Url_Imagen2")) & "'," _
                                                        & "Descripcion='" & Replace(fila3.Item("Descripcion").ToString, "'", "''") & "'," _
                                                        & "Modificado='" & TextoSQL(fila3.Item("Modificado")) & "'," _
                                                        & "EnMercado='" & TextoSQL(fila3.Item("EnMercado")) & "'," _
-                                                       & "PvpRecomendado='" & TextoSQL(Replace(fila3.Item("Pvp"), ",", ".")) _
+                                                       & "PvpRecomendado='" & TextoSQL(Replace("" & fila3.Item("Pvp"), ",", ".")) _
                                                        & "' Where CodExterno='" & TextoSQL(fila3.Item("CodExterno")) & "'", ConSQL, True, True)
 
                                             'Insertamos el dellaleLog
@@ -596,7 +597,7 @@ Partial Public Class frmPrincipal
                                 Else
                                     'Si existe el articulo con la misma referencia, le asignamos los códigos externos.
 
-                                    Dim dataview2 As New DataView(dsArticulos.Tables(0), "Referencia='" & fila3.Item("Referencia") & "'", "", DataViewRowState.CurrentRows)
+                                    Dim dataview2 As New DataView(dsArticulos.Tables(0), "Referencia='" & TextoSQL(fila3.Item("Referencia")) & "'", "", DataViewRowState.CurrentRows)
 
                                     'Lo vamos a hacer solo si que se trate de un articulo nuevo que viene con Código externo, puede ser que exista en más de un miniTs
                                     If dataview2.ToTable.Rows.Count > 0 Then
@@ -648,11 +649,11 @@ Partial Public Class frmPrincipal
                                                        & "IDSubfamiliaExt='" & TextoSQL(fila3.Item("IDSubfamiliaExt")) & "'," _
                                                        & "IDGrupoExt='" & TextoSQL(fila3.Item("IDGrupoExt")) & "'," _
                                                        & "IDMarcaExt='" & TextoSQL(fila3.Item("IDMarcaExt")) & "'," _
-                                                       & "Url_Imagen='" & Replace(fila3.Item("Url_Imagen"), "'", "''") & "'," _
-                                                       & "Url_Imagen2='" & Replace(fila3.Item("Url_Imagen2"), "'", "''") & "'," _
+                                                       & "Url_Imagen='" & TextoSQL(fila3.Item("Url_Imagen")) & "'," _
+                                                       & "Url_Imagen2='" & TextoSQL(fila3.Item("Url_Imagen2")) & "'," _
                                                        & "Modificado='" & TextoSQL(fila3.Item("Modificado")) & "'," _
                                                        & "EnMercado='" & TextoSQL(fila3.Item("EnMercado")) & "'," _
-                                                       & "PvpRecomendado='" & TextoSQL(Replace(fila3.Item("Pvp"), ",", ".")) _
+                                                       & "PvpRecomendado='" & TextoSQL(Replace("" & fila3.Item("Pvp"), ",", ".")) _
                                                        & "' Where Referencia='" & Replace(fila3.Item("Referencia").ToString, "'", "''") & "'", ConSQL, True, True)
 
                                             'Insertamos el dellaleLog
@@ -732,7 +733,7 @@ Partial Public Class frmPrincipal
                                             EjecutaSQL("Insert into Articulos (NArticulo,Referencia,Nombre,NFamilia,NSubfamilia,NGrupo,Nmarca,CodExterno,IDFamiliaExt,IDSubfamiliaExt,IdGrupoExt,IdMarcaExt,Url_Imagen,Url_Imagen2,Descripcion,Modificado,NIva,EnMercado,NCuenta,PvpRecomendado) values ('" _
                                                        & ProximoNumArticulo & "','" & Replace(fila3.Item("Referencia").ToString, "'", "''") & "','" & Replace(fila3.Item("Nombre").ToString, "'", "''") & "','" _
                                                        & CodExternoFamiliaNuevo & "','" & CodExternoSubfamiliaNuevo & "','" & CodExternoGrupoNuevo & "','" & CodExternoMarcasNuevo & "','" & TextoSQL(fila3.Item("CodExterno")) & "','" _
-                                                       & TextoSQL(fila3.Item("IDFamiliaExt")) & "','" & TextoSQL(fila3.Item("IDSubfamiliaExt")) & "','" & TextoSQL(fila3.Item("IdGrupoExt")) & "','" & TextoSQL(fila3.Item("IdMarcaExt")) & "','" & Replace(fila3.Item("Url_Imagen"), "'", "''") & "','" & Replace(fila3.Item("Url_Imagen2"), "'", "''") & "','" & Replace(fila3.Item("Descripcion").ToString, "'", "''") & "','" & TextoSQL(fila3.Item("Modificado")) & "'," & NIva & ",'" & TextoSQL(fila3.Item("EnMercado")) & "','" & NCuentaArticulo & "','" & TextoSQL(Replace(fila3.Item("Pvp"), ",", ".")) _
+                                                       & TextoSQL(fila3.Item("IDFamiliaExt")) & "','" & TextoSQL(fila3.Item("IDSubfamiliaExt")) & "','" & TextoSQL(fila3.Item("IdGrupoExt")) & "','" & TextoSQL(fila3.Item("IdMarcaExt")) & "','" & TextoSQL(fila3.Item("Url_Imagen")) & "','" & TextoSQL(fila3.Item("Url_Imagen2")) & "','" & Replace(fila3.Item("Descripcion").ToString, "'", "''") & "','" & TextoSQL(fila3.Item("Modificado")) & "'," & NIva & ",'" & TextoSQL(fila3.Item("EnMercado")) & "','" & NCuentaArticulo & "','" & TextoSQL(Replace("" & fila3.Item("Pvp"), ",", ".")) _
                                                        & "')", ConSQL, True, True)
 
                                             'Insertamos el dellaleLog
@@ -791,10 +792,12 @@ Partial Public Class frmPrincipal
 
         End If
 
-        'Desbloqueamos
-        EjecutaSQL("Update  BloqueoActu set Bloqueo='False'", ConSQL, True, True)
-        'Estado
-        estadoVisible = False
+        Finally
+            'Desbloqueamos
+            EjecutaSQL("Update  BloqueoActu set Bloqueo='False'", ConSQL, True, True)
+            'Estado
+            estadoVisible = False
+        End Try
 
     End Sub
 
