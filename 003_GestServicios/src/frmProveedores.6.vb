@@ -76,7 +76,7 @@ Partial Public Class frmProveedores
         If OpenFileDialog1.FileName <> "" Then
             Try
                 Dim fs As IO.FileStream
-                fs = IO.File.Open(OpenFileDialog1.FileName, IO.FileMode.Open)
+                fs = IO.File.Open(OpenFileDialog1.FileName, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite)
                 ' Mid is 1-based and LastIndexOf is 0-based, so +2 starts just after the last
                 ' backslash. For "C:\a\b.txt", LastIndexOf is 4 and Mid starts at 6, giving
                 ' "b.txt". The length argument is 6, which is more than the 5 characters left, and
@@ -94,6 +94,7 @@ Partial Public Class frmProveedores
                 fs.Read(binaryData, 0, CInt(fs.Length))
                 fs.Close()
             Catch
+                MsgBox("No se puede tener acceso al archivo seleccionado", MsgBoxStyle.Information)
             End Try
         End If
     End Sub
@@ -256,7 +257,6 @@ Partial Public Class frmProveedores
             Indice = AsignarCodigoHistorico(lbNProveedor.Text)
         Else
             Indice = dtFecha.Tag
-            EjecutaSQL("DELETE SeguimientoProveedores WHERE NProveedor='" & Replace(lbNProveedor.Text, "'", "''") & "' AND Indice='" & Indice & "'")
         End If
 
         'Cargar Rich Textbox en un Array de bytes para almacenar en la base de datos
@@ -292,12 +292,24 @@ Partial Public Class frmProveedores
         ' The connection is opened and closed around each insert. SqlConnection.Open throws if the
         ' connection is already open, so Conexion must be closed when this runs.
         Conexion.Open()
-        ComandoSeguimiento.CommandText = Consulta
-        ComandoSeguimiento.ExecuteNonQuery()
-        ' ComandoSeguimiento is reused for every attachment insert. Its parameters are cleared
-        ' after each run so the same names are not added twice.
-        ComandoSeguimiento.Parameters.Clear()
-        Conexion.Close()
+        Try
+            ' In edit mode the old row is deleted in the same transaction as the insert, so it
+            ' is kept unless the insert succeeds.
+            ComandoSeguimiento.Transaction = Conexion.BeginTransaction()
+            If ModificarSeguimiento Then
+                ComandoSeguimiento.CommandText = "DELETE SeguimientoProveedores WHERE NProveedor='" & Replace(lbNProveedor.Text, "'", "''") & "' AND Indice='" & Indice & "'"
+                ComandoSeguimiento.ExecuteNonQuery()
+            End If
+            ComandoSeguimiento.CommandText = Consulta
+            ComandoSeguimiento.ExecuteNonQuery()
+            ComandoSeguimiento.Transaction.Commit()
+        Finally
+            ComandoSeguimiento.Transaction = Nothing
+            ' ComandoSeguimiento is reused for every attachment insert. Its parameters are cleared
+            ' after each run so the same names are not added twice.
+            ComandoSeguimiento.Parameters.Clear()
+            Conexion.Close()
+        End Try
 
         EjecutaSQL("DELETE AdjuntosSeguimientoProveedores WHERE NProveedor='" & Replace(lbNProveedor.Text, "'", "''") & "' AND IndiceSeguimiento='" & Indice & "'")
         For Each Elemento In TablaAdjuntos.Items
@@ -325,10 +337,13 @@ Partial Public Class frmProveedores
             ComandoSeguimiento.Parameters.Add(Asunto_)
             ComandoSeguimiento.Parameters.Add(RTB_)
             Conexion.Open()
-            ComandoSeguimiento.CommandText = Consulta
-            ComandoSeguimiento.ExecuteNonQuery()
-            ComandoSeguimiento.Parameters.Clear()
-            Conexion.Close()
+            Try
+                ComandoSeguimiento.CommandText = Consulta
+                ComandoSeguimiento.ExecuteNonQuery()
+            Finally
+                ComandoSeguimiento.Parameters.Clear()
+                Conexion.Close()
+            End Try
             IndiceAdjunto += 1
         Next
 
@@ -432,12 +447,13 @@ Partial Public Class frmProveedores
 
         Try
             Dim strPath As String = OpenFileDialog1.FileName
-            Dim imgFromFile As Image = Image.FromFile(strPath)
-            ' The image is inserted through the clipboard, so it replaces whatever the clipboard
-            ' held before.
-            Clipboard.SetDataObject(imgFromFile)
-            Dim dataFormat As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
-            If rtbDoc.CanPaste(dataFormat) Then rtbDoc.Paste(dataFormat)
+            Using imgFromFile As Image = Image.FromFile(strPath)
+                ' The image is inserted through the clipboard, so it replaces whatever the clipboard
+                ' held before.
+                Clipboard.SetDataObject(imgFromFile, True)
+                Dim dataFormat As DataFormats.Format = DataFormats.GetFormat(DataFormats.Bitmap)
+                If rtbDoc.CanPaste(dataFormat) Then rtbDoc.Paste(dataFormat)
+            End Using
         Catch ex As Exception
             MsgBox("No se ha podido insertar la imagen", MsgBoxStyle.Information)
         End Try
