@@ -464,7 +464,7 @@ Public NotInheritable Class frmSplash
             noexiste = True
             cadenaerror = ex.Message
         Finally
-            ConexionTPV.Close()
+            If ConexionTPV IsNot Nothing Then ConexionTPV.Close()
         End Try
         If noexiste Then
             MsgBox("No se ha podido acceder a la base de datos sucedió el siguiente error:" + vbCrLf + cadenaerror + vbCrLf + "Pulse aceptar para abrir la ventana de configuración del servidor SQL", MsgBoxStyle.Critical)
@@ -527,7 +527,7 @@ Public NotInheritable Class frmSplash
             conectado = True
             ErrorConexion = ex.Message
         Finally
-            conexionPrincipal.Close()
+            If conexionPrincipal IsNot Nothing Then conexionPrincipal.Close()
         End Try
 
         If conectado Then
@@ -599,19 +599,25 @@ Public NotInheritable Class frmSplash
             Dim sqlStatements As String() = GetTableGenerationSQL()
 
             Try
+                Conexion.Open()
                 For Each query As String In sqlStatements
-                    If query <> "" Then EjecutaSQL(query)
+                    If query <> "" Then Call New SqlClient.SqlCommand(query, Conexion).ExecuteNonQuery()
                     Application.DoEvents()
                 Next
+                correcto = True
 
             Catch sqlEx As SqlClient.SqlException
 
                 ErrSql = sqlEx.Message
                 MsgBox("Hubo un error actualizando la base de datos, sucedió el siguiente error:" + vbCrLf + ErrSql + vbCrLf + "Revise que el fichero de actualización y la base de datos sean correctos", MsgBoxStyle.Critical)
+            Finally
+                Conexion.Close()
             End Try
 
-            EjecutaSQLPrincipal("Delete VersionNornelor")
-            EjecutaSQLPrincipal("Insert into VersionNornelor (Version) values ('" & Application.ProductVersion & "')")
+            If correcto Then
+                EjecutaSQLPrincipal("Delete VersionNornelor")
+                EjecutaSQLPrincipal("Insert into VersionNornelor (Version) values ('" & Application.ProductVersion & "')")
+            End If
 
         End If
 
@@ -698,7 +704,7 @@ Public NotInheritable Class frmSplash
             noexiste = True
             cadenaerror = ex.Message
         Finally
-            Conexion.Close()
+            If Conexion IsNot Nothing Then Conexion.Close()
         End Try
 
         If noexiste And Empresa <> "00" Then
@@ -915,10 +921,10 @@ Public NotInheritable Class frmSplash
             Dim errorDescarga As String = ex.Message
             Dim iconoError As MessageBoxIcon = MessageBoxIcon.Information
             If ex.Message.Contains("could not be resolved") Then
-                errorDescarga = String.Format("No se encuentra {0}.\nCompruebe la conexión a internet y vuelvalo a intentar.", uriServer)
+                errorDescarga = String.Format("No se encuentra {0}." & vbCrLf & "Compruebe la conexión a internet y vuelvalo a intentar.", uriServer)
                 iconoError = MessageBoxIcon.Error
             ElseIf ex.Message.Contains("404") Then
-                errorDescarga = "Las actualizaciones de NORNELOR no están actualmente disponibles.\nIntentelo mas tarde."
+                errorDescarga = "Las actualizaciones de NORNELOR no están actualmente disponibles." & vbCrLf & "Intentelo mas tarde."
                 iconoError = MessageBoxIcon.Information
             End If
 
@@ -958,13 +964,11 @@ Public NotInheritable Class frmSplash
 
             'Asigna variables segun version local y version servidor 
             Dim versionServerString As String = VersionServer
-            Dim versionServerEntero As String = VersionServer.Replace(".", String.Empty)
             Dim versionActual As Version = System.Reflection.Assembly.GetExecutingAssembly().GetName().Version
-            versionLocalString = String.Format("{0}.{1}.{2}.{3}", versionActual.Major, versionActual.Minor, versionActual.MajorRevision, versionActual.MinorRevision)
-            Dim versionLocalEntero As String = String.Format("{0}{1}{2}{3}", versionActual.Major, versionActual.Minor, versionActual.MajorRevision, versionActual.MinorRevision)
+            versionLocalString = String.Format("{0}.{1}.{2}.{3}", versionActual.Major, versionActual.Minor, versionActual.Build, versionActual.Revision)
 
             'Comprueba el valor de las variables version 
-            If Convert.ToInt32(versionLocalEntero) < Convert.ToInt32(versionServerEntero) Then
+            If versionActual.CompareTo(New Version(versionServerString.Trim())) < 0 Then
 
                 'Pregunta si se desea actualizar
                 Dim resultadoDialogo As DialogResult = MessageBox.Show(String.Format("Hay una actualización de NORNELOR de la versión {0} a la {1} disponible!   ¿Actualizar ahora?", versionLocalString, versionServerString), "Actualización disponible", MessageBoxButtons.YesNo, MessageBoxIcon.Question)

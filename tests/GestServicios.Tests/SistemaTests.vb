@@ -385,17 +385,21 @@ Public Class SistemaTests
         Using proxy As New ServidorDePrueba(ficheros), splash As New frmSplash
             ficheros("www.actualizaciones.example/NORNELORUPD/version.txt") = "99.0.0.0|Exe"
             Invocar(splash, "ComprobarActualizaciones")
+            ' A newer one whose build and revision run long (their digits together pass an Int32).
+            ficheros("www.actualizaciones.example/NORNELORUPD/version.txt") = "1.0.7654.32100|Exe"
+            Invocar(splash, "ComprobarActualizaciones")
             ' The version of this program: nothing to announce.
             Dim esta = GetType(frmSplash).Assembly.GetName().Version
-            ficheros("www.actualizaciones.example/NORNELORUPD/version.txt") = String.Format("{0}.{1}.{2}.{3}|Installer", esta.Major, esta.Minor, esta.MajorRevision, esta.MinorRevision)
+            ficheros("www.actualizaciones.example/NORNELORUPD/version.txt") = String.Format("{0}.{1}.{2}.{3}|Installer", esta.Major, esta.Minor, esta.Build, esta.Revision)
             Invocar(splash, "ComprobarActualizaciones")
             ficheros.Clear()
             Invocar(splash, "ComprobarActualizaciones")
-            Assert.Equal(3, proxy.Pedidos.Where(Function(r) r = "http://www.actualizaciones.example/NORNELORUPD/version.txt").Count)
+            Assert.Equal(4, proxy.Pedidos.Where(Function(r) r = "http://www.actualizaciones.example/NORNELORUPD/version.txt").Count)
         End Using
         Dim avisos = Mensajes.Where(Function(m) m.StartsWith("Hay una actualización")).ToList()
-        Assert.Single(avisos)
+        Assert.Equal(2, avisos.Count)
         Assert.EndsWith(" a la 99.0.0.0 disponible!   ¿Actualizar ahora?", avisos(0))
+        Assert.EndsWith(" a la 1.0.7654.32100 disponible!   ¿Actualizar ahora?", avisos(1))
         Assert.Contains(Mensajes, Function(m) m.StartsWith("Las actualizaciones de NORNELOR no están actualmente disponibles."))
 
         ' Yes ends the program once it has started the updater from the program's folder: answered in a process of its
