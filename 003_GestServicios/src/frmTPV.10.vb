@@ -40,15 +40,17 @@ Partial Public Class frmTPV
         ent = ComPDA.CommEvent
         If ent = MSCommLib.CommEventConstants.comEvReceive Then
             input = ComPDA.Input
-            Ent2 = Ent2 & input
+            If Ent2 = "" Then Ent2 = input Else Ent2 = Ent2 & PermitirCaracteres(input.ToUpper, "0123456789ABCDEFGHIJKLMNOPQRSTUVWXYZ ", 1, -1)
         Else
             Exit Sub
         End If
 
-        ' Reading continues until the terminal's "OK" end marker arrives. Later chunks keep only
-        ' uppercase letters, digits and spaces.
+        ' Reading continues, across OnComm events when the port has nothing more yet, until the
+        ' terminal's "OK" end marker arrives. Later chunks keep only uppercase letters, digits and
+        ' spaces.
         While InStr(Ent2, "OK") <= 0
             input = ComPDA.Input
+            If input = "" Then Exit Sub
             Ent2 = Ent2 & PermitirCaracteres(input.ToUpper, "0123456789ABCDEFGHIJKLMNOPQRSTUVWXYZ ", 1, -1)
         End While
         ' The marker is removed before the length check so that only record text is counted.
@@ -59,10 +61,12 @@ Partial Public Class frmTPV
         If Len(Ent2) >= 30 Then
             If Len(Ent2) Mod 30 <> 0 Then
                 MsgBox("Error leyendo datos del terminal." & vbNewLine & "Vuelva a transmitir los datos si es la primera vez que aparece el fallo. Si ya ha vuelto a transmitir y ha vuelto a ver este mensaje deberá rehacer el pedido", MsgBoxStyle.Critical)
+                Timer2.Start()
                 Exit Sub
             End If
         Else
             MsgBox("Error leyendo datos del terminal." & vbNewLine & "Vuelva a transmitir los datos si es la primera vez que aparece el fallo. Si ya ha vuelto a transmitir y ha vuelto a ver este mensaje deberá rehacer el pedido", MsgBoxStyle.Critical)
+            Timer2.Start()
             Exit Sub
         End If
         ' Ent2 builds up across OnComm events. Timer2 clears it when it ticks, so the next
