@@ -42,6 +42,7 @@ Partial Public Class frmTPV
                     tEsperaVisor.Start()
                 End If
                 SetFocus2(txtBuscarCodigo)
+                frmAux.Dispose()
                 Exit Sub
             End If
         End If
@@ -56,6 +57,7 @@ Partial Public Class frmTPV
                 tEsperaVisor.Enabled = True
                 tEsperaVisor.Start()
             End If
+            frmAux.Dispose()
             Exit Sub
         End If
         frmAux.Owner = Me
@@ -207,6 +209,8 @@ Partial Public Class frmTPV
             btnCliente.Text = "CLIENTE:"
             btnCliente.Tag = ""  'Para dejar el documento de identidad vacio
         End If
+
+        frmAux.Dispose()
 
         If Err.Number <> 0 Then MsgBox(Err.Description, MsgBoxStyle.Critical)
 
