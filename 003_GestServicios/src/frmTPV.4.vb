@@ -130,13 +130,13 @@ Partial Public Class frmTPV
         If Me.lstTicket1.Rows.Count = 1 Then Exit Sub
 
         If Me.lstTicket1.SelectedCells.Count <= 0 Then
-            Dim filas As DataView = New DataView(Me.numerosSerie, "NArticulo='" & Me.lstTicket1.Rows(Me.lstTicket1.SelectedCells(0).RowIndex).Cells(Me.cCodArticulo1.Name).Value & "'", "", DataViewRowState.CurrentRows)
+            Dim filas As DataView = New DataView(Me.numerosSerie, "NArticulo='" & Me.lstTicket1.Rows(Me.lstTicket1.Rows.Count - 2).Cells(Me.cCodArticulo1.Name).Value & "'", "", DataViewRowState.CurrentRows)
             ' Removes every serial number with this article code, including those captured for
             ' other lines of the same article.
             While filas.ToTable.Rows.Count > 0
                 Me.numerosSerie.RemoveNumSerieRow(filas.Item(0).Row)
             End While
-            lstTicket1.Rows.Remove(Me.lstTicket1.Rows(Me.lstTicket1.SelectedCells(0).RowIndex))
+            lstTicket1.Rows.Remove(Me.lstTicket1.Rows(Me.lstTicket1.Rows.Count - 2))
         Else
             For I = 0 To Me.lstTicket1.Rows.Count - 2
                 Posicion = Me.lstTicket1.SelectedCells(0).RowIndex
@@ -209,6 +209,7 @@ Partial Public Class frmTPV
                 ComPDA.RThreshold = 1
                 ComPDA.PortOpen = True
             Catch ex As Exception
+                MsgBox("NO SE PUDO ABRIR EL PUERTO DE LA PDA" & vbCrLf & ex.Message, MsgBoxStyle.Exclamation)
             End Try
         End If
 
