@@ -189,20 +189,20 @@ Partial Public Class frmTPV
                 dSetNS.Tables(0).Rows.Add(drNS)
             Next
 
-            numerosSerie.Rows.Clear()
             ' The grid is cleared only after the commit, so after a failure the lines stay on
             ' screen.
             trans.Commit()
 
+            numerosSerie.Rows.Clear()
             lstTicket1.Rows.Clear()
 
         Catch ex As Exception
             Try
 
-                ' Only a SqlException from the rollback is caught. Its message is shown only while
+                ' Any exception from the rollback is caught. Its message is shown only while
                 ' the transaction still has a connection.
                 trans.Rollback("Transaccion")
-            Catch ex2 As SqlClient.SqlException
+            Catch ex2 As Exception
                 If Not trans.Connection Is Nothing Then
                     ErrStr = "Hubo el siguiente error deshaciendo los cambios: " & ex2.Message
                     MsgBox(ErrStr, MsgBoxStyle.Critical)
@@ -253,7 +253,7 @@ Partial Public Class frmTPV
                 ' One row means only the grid's empty last row, so no confirmation is needed.
                 If lstTicket1.Rows.Count > 1 Then
                     Msg1 = MsgBox("¿DESEA SOBREESCRIBIR EL TICKET ACTUAL CON EL DESAPARCADO?", MsgBoxStyle.YesNo)
-                    If Msg1 <> MsgBoxResult.Yes Then Exit Sub
+                    If Msg1 <> MsgBoxResult.Yes Then Dv.Dispose() : Exit Sub
                 End If
 
                 lbNTicket.Text = "VENTA Nº: " & Dv.Tabla.SelectedItems(0).SubItems(1).Text
@@ -305,5 +305,6 @@ Partial Public Class frmTPV
             End If
         End If
 
+        Dv.Dispose()
     End Sub
 End Class
