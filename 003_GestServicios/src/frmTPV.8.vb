@@ -136,7 +136,6 @@ Partial Public Class frmTPV
         Dim ConDto As Decimal, ImpTot As Decimal
         Dim dRegistro As DataRow
         Dim nPrecioConIva As Decimal, nPUnCoIva As Decimal
-        If lstTicket1.Rows(e.RowIndex).IsNewRow Then Exit Sub
 
         ' EditingControlShowing adds one of these handlers every time editing starts. Removing
         ' both here stops them piling up on the reused editing control. It also stops the
@@ -146,6 +145,7 @@ Partial Public Class frmTPV
             RemoveHandler TextodgConceptos.TextChanged, AddressOf TextodgTextoConceptos_TextChanged
             RemoveHandler TextodgConceptos.TextChanged, AddressOf TextodgNumeroConceptos_TextChanged
         End If
+        If lstTicket1.Rows(e.RowIndex).IsNewRow Then Exit Sub
         ' A single row is only the new-row placeholder, so nothing is recalculated until there is
         ' a real line.
         If lstTicket1.Rows.Count > 1 Then
@@ -245,11 +245,10 @@ Partial Public Class frmTPV
                         'Pasar el producto actual
                         Pasar()
                         Try
-                            ' Pasar() has already run, so the index is counted on the grown grid:
-                            ' this removes the third row from the end. If there are fewer than
-                            ' three rows, the empty Catch ignores the exception and nothing is
-                            ' removed.
-                            lstTicket1.Rows.Remove(lstTicket1.Rows(lstTicket1.Rows.Count - 3))
+                            ' Pasar() has already run and added the new line, so the edited row
+                            ' it replaces is removed. If removal fails, the empty Catch ignores
+                            ' the exception and nothing is removed.
+                            lstTicket1.Rows.Remove(lstTicket1.Rows(e.RowIndex))
                         Catch
                         End Try
                     Else

@@ -117,6 +117,20 @@ Public Class TPVTests
         End Using
     End Sub
 
+    ''' <summary>The concept of the first of two lines rewritten in the grid as another article's name: that line
+    ''' becomes the article and the other line stays.</summary>
+    <Fact>
+    Public Sub ConceptoDeUnaLineaAnteriorCambiadoPorOtroArticulo()
+        Using tpv As New frmTPV
+            tpv.Show()
+            Escanear(tpv, "MAR")
+            Escanear(tpv, "MAR")
+            Dim Lista = Ctl(Of DataGridView)(tpv, "lstTicket1")
+            Escribir(Lista, 0, "cConcepto1", "TENAZAS")
+            Assert.Equal({"MARTILLO", "TENAZAS"}, Enumerable.Range(0, Lineas(tpv)).Select(Function(i) CStr(Lista.Rows(i).Cells("cConcepto1").Value)))
+        End Using
+    End Sub
+
     ''' <summary>The sold ticket found by its concept (dlgBuscarConceptosTickets), given a 10 % discount
     ''' (dlgModificarDto), returned whole and refunded in cash (dlgGenerarDevolucion): a negative "D" ticket at the
     ''' discounted price, the refund movement, the stock back and the voucher printed.</summary>
