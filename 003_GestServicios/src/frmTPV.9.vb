@@ -48,6 +48,7 @@ Partial Public Class frmTPV
         If lstTicket1.Rows.Count > 1 Then
             If MsgBox("¿Desea salir de la ventana de TPV y perder el ticket actual?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
                 e.Cancel = True
+                Exit Sub
             End If
 
         End If
