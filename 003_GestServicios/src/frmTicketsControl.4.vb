@@ -492,9 +492,9 @@ Partial Public Class frmTicketsControl
             Case "<Todos>"
                 FiltroVendedor3 = ""
             Case Else
-                ' This takes only the last two characters of the "Nombre - NOperario" entry as the
+                ' This takes the last four characters of the "Nombre - NOperario" entry as the
                 ' movement's seller code.
-                FiltroVendedor3 = " AND Movimientos.CodVendedor='" & Microsoft.VisualBasic.Right(cmbVendEntSal.Text, 2) & "' "
+                FiltroVendedor3 = " AND Movimientos.CodVendedor='" & Microsoft.VisualBasic.Right(cmbVendEntSal.Text, 4) & "' "
         End Select
         ' The movements list reloads on a seller change only while EventoCombo is True. Otherwise
         ' the filter is just stored for the next filter press.
