@@ -399,7 +399,7 @@ Public Class frmVenta
         NuevoDto = TextoNumerico(txtTotalVenta.Text, "0")
         ' This inverts the formula in txtDescuento_TextChanged. With 100 and 20, typing a total of
         ' 110 gives (100 + 20 - 110) * 100 / 100 = 10%.
-        Dto = (CantidadAplicarDescuento + CantidadSinDescuento - NuevoDto) * 100 / CantidadAplicarDescuento
+        If CantidadAplicarDescuento <> 0 Then Dto = (CantidadAplicarDescuento + CantidadSinDescuento - NuevoDto) * 100 / CantidadAplicarDescuento
         txtDescuento.Text = Format(Dto, "0.00")
         PuntosPend = TextoNumerico(lblPendiente.Text, "0")
         lbTotal.Text = Format(IIf(chCancelar.Checked, PuntosPend, 0) + NuevoDto, "0.00")
@@ -725,6 +725,8 @@ Public Class frmVenta
                     'lo que queda a pagar
 
                     If descontar > txtTotalVenta.Text Then
+                        'solo se gastan los puntos necesarios para cubrir la venta
+                        puntosDescontados = Math.Max(0, Math.Min(puntosConsumir, Math.Ceiling(CDbl(txtTotalVenta.Text) * ExtraeCampo(Ds.Tables(0).Rows(0).Item("puntosCantidad"), 0) / ExtraeCampo(Ds.Tables(0).Rows(0).Item("descontarCantidad"), 0))))
                         'dejamos lo que no se ha podido descontar en el total
                         lbTotal.Text -= descontar
                         txtTotalVenta.Text = 0

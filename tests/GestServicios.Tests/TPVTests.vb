@@ -237,6 +237,30 @@ Public Class TPVTests
         Assert.Contains(CStr(Consulta("SELECT NTicket FROM CabTicket").Rows(0)(0)), Papel)
     End Sub
 
+    ''' <summary>Points spent by amount (one point a euro, at most 50 euros) on a 12,10 sale: the sale is paid with
+    ''' them, and only the 13 points it needs are spent.</summary>
+    <Fact>
+    Public Sub PuntosGastadosEnUnaVentaMenor()
+        Ejecuta("UPDATE ConfPuntosPorCantidad SET UsarPorPorcentaje=0, puntosCantidad=1, DescontarCantidad=1, MaximoCantidad=50; UPDATE Clientes SET Puntos=200")
+        ComunTPV.Ticket.PuntosPorCantidad = True
+        Try
+            Using tpv As New frmTPV
+                tpv.Show()
+                Escanear(tpv, "MAR")
+                Responder(Of frmVenta)(Sub(v)
+                                           Ctl(Of TextBox)(v, "txtNCliente").Text = "000001"
+                                           Ctl(Of CheckBox)(v, "ckGastar").Checked = True
+                                           Pulsar(v, "btnAceptar")
+                                       End Sub)
+                Pulsar(tpv, "btnVenta")
+            End Using
+        Finally
+            ComunTPV.Ticket.PuntosPorCantidad = False
+            Ejecuta("UPDATE ConfPuntosPorCantidad SET UsarPorPorcentaje=NULL, puntosCantidad=NULL, DescontarCantidad=NULL, MaximoCantidad=NULL")
+        End Try
+        Assert.Equal(187.0, Valor("SELECT Puntos FROM Clientes WHERE NCliente='000001'"))
+    End Sub
+
     ''' <summary>A cash entry (frmMovimientos) and the day's closing (frmCierre, dlgCambioEnCaja) printed on the
     ''' ticket printer (dlgImpCierre): the closing counts the sale and the entry, and the drawer is emptied.</summary>
     <Fact>
