@@ -54,6 +54,7 @@ Partial Public Class frmDetalleAlbaranEntrada
                         ' two decimals. The line amount is then recalculated from it.
                         dgConceptos.Rows(e.RowIndex).Cells(cPrecio.Name).Value = Format(wnd.Precio, "0.00")
                         CalcularImporteFila(e.RowIndex)
+                        CalcularTotalMateriales()
                     End If
 
                 End If
