@@ -188,7 +188,7 @@ Partial Public Class frmTicketsControl
                 ' If the transaction has already lost its connection, the rollback error is not
                 ' shown and only the main error is reported.
                 transaccion.Rollback("Transaccion")
-            Catch oEx As SqlException
+            Catch oEx As Exception
                 If Not transaccion.Connection Is Nothing Then
                     MsgBox("Hubo el siguiente error deshaciendo los cambios: " & oEx.Message, MsgBoxStyle.Critical)
                 End If
@@ -225,7 +225,7 @@ Partial Public Class frmTicketsControl
         Catch ex As Exception
             Try
                 transaccion.Rollback("Transaccion")
-            Catch oEx As SqlException
+            Catch oEx As Exception
                 If Not transaccion.Connection Is Nothing Then
                     MsgBox("Hubo el siguiente error deshaciendo los cambios: " & oEx.Message, MsgBoxStyle.Critical)
                 End If
