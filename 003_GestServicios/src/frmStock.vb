@@ -155,6 +155,8 @@ Public Class frmStock
                 ' the same whatever the decimal separator is: a cost of 12,5 is sent as '12.5'.
                 EjecutaSQL("Update Articulos set CosteSinIva=" & IIf(CStr(fila.Cells(cNPrecioC.Name).Value) = "", "CosteSinIva", "'" & Replace(CStr(PrecioC), ",", ".") & "'") & ", Precio=" & IIf(CStr(fila.Cells(cNPrecioV.Name).Value) = "", "Precio", "'" & Replace(CStr(PrecioV), ",", ".") & "'") & ", Stock=" & IIf(CStr(fila.Cells(cNStockAct.Name).Value) = "", "Stock", "'" & Replace(CStr(Stock), ",", ".") & "'") & ", StockMinimo=" & IIf(CStr(fila.Cells(cNStockMin.Name).Value) = "", "StockMinimo", "'" & Replace(CStr(StockMinimo), ",", ".") & "'") & " where NArticulo='" & fila.Cells(cNArticulo.Name).Value & "'")
             Next
+        Else
+            Exit Sub
         End If
 
         ' The date is stored as text in the current culture's short date format. CargaFechas
@@ -678,6 +680,7 @@ Public Class frmStock
         Dim i As Integer = 0
         TablaArticulos.Rows.Clear()
         If ArticulosInventario Is Nothing Then Exit Sub
+        cargado = False
         Dim cod As String
         Dim Stock As Double
         Dim fila As DataRow
@@ -736,6 +739,7 @@ Public Class frmStock
         Next
 
 
+        cargado = True
     End Sub
 
     Private Sub chInventario_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chInventario.CheckedChanged

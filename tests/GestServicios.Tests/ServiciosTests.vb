@@ -154,8 +154,8 @@ Public Class ServiciosTests
         Assert.Equal({5.0, 2.0, 5.0, 3.0}, Articulos.Rows(1).ItemArray.Select(Function(v) CDbl(v)))
     End Sub
 
-    ''' <summary>A new stock typed in and Cerrar asks before losing it (No keeps the window); Eliminar entradas de
-    ''' stock removes the stock locations of the chosen article only.</summary>
+    ''' <summary>A new stock typed in is kept when Regularizar is answered No, and Cerrar asks before losing it (No keeps
+    ''' the window); Eliminar entradas de stock removes the stock locations of the chosen article only.</summary>
     <Fact>
     Public Sub StockSinGuardarPreguntadoYUbicacionEliminada()
         Ejecuta("DELETE FROM StockUbicacion; INSERT INTO StockUbicacion (NAlmacen, NArticulo, nPasillo, hilera, altura, Cantidad) VALUES ('01', '1', 1, 1, 1, 5); INSERT INTO StockUbicacion (NAlmacen, NArticulo, nPasillo, hilera, altura, Cantidad) VALUES ('01', '2', 1, 1, 2, 5)")
@@ -168,6 +168,9 @@ Public Class ServiciosTests
             Tabla.Rows(1).Cells("cNStockAct").Value = "9"
             Esperar(Function() Elemento(f, "btnRegularizar").Enabled)
             Contestar(DialogResult.No)
+            Herramienta(f, "btnRegularizar")
+            Assert.Equal("9", Tabla.Rows(1).Cells("cNStockAct").Value)
+            Contestar(DialogResult.No)
             Herramienta(f, "btnCerrar")
             Assert.True(f.Visible)
 
@@ -176,9 +179,10 @@ Public Class ServiciosTests
             Contestar(DialogResult.Yes)
             Herramienta(f, "btnEliminarTarifa")
         End Using
-        Assert.Equal({"Los datos de las tablas han cambiado, ¿Desea salir sin guardar?", "Se van a eliminar los registros seleccionados de la tabla de stock de artículos,¿Desea Continuar?"}, Mensajes)
+        Assert.Equal({"¿Desea regularizar el stock de los articulos de la tabla actual? " & vbNewLine & " (No se guardaran aquellos que no esten cumplimentados correctamente)", "Los datos de las tablas han cambiado, ¿Desea salir sin guardar?", "Se van a eliminar los registros seleccionados de la tabla de stock de artículos,¿Desea Continuar?"}, Mensajes)
         Assert.Equal("2", Consulta("SELECT NArticulo FROM StockUbicacion").Rows.Cast(Of DataRow).Single()(0))
         Assert.Equal(5.0, Valor("SELECT Stock FROM Articulos WHERE NArticulo=2"))
+        Assert.Equal(0, Consulta("SELECT * FROM UltimaRegularizacionStock").Rows.Count)
     End Sub
 
     ''' <summary>A serial number found by part of it, its list printed, and deleted.</summary>
