@@ -266,9 +266,9 @@ Partial Public Class frmDetalleAlbaran
     Editar = False
 
     If dlgConsulta.Operarios Is Nothing = False Then
-      ' The loop runs backwards. With no selected row, the last worker picked in the dialog is
-      ' appended first.
-      For a As Integer = dlgConsulta.Operarios.Length - 1 To 0 Step -1
+      ' The loop runs from the first worker to the last, so the new rows keep the dialog's order,
+      ' appended or each placed just above the selected row.
+      For a As Integer = 0 To dlgConsulta.Operarios.Length - 1
         Dim fila As Integer
 
         fila = dgTrabajos.Rows.Add
