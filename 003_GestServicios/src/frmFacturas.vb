@@ -18,6 +18,7 @@ Partial Public Class frmFacturas
     End Function
 
     Private Sub CambioNFactura()
+        If Tabla.SelectedItems.Count = 0 Then Exit Sub
         Dim dlgCambio As New dlgCambioNFactura
 
         dlgCambio.Owner = Me
@@ -35,6 +36,8 @@ Partial Public Class frmFacturas
     Private Sub Contabilidad()
         Dim Rs As DataSet
         Dim TActualizar As Boolean
+
+        If Tabla.SelectedItems.Count = 0 Then Exit Sub
 
         ' The first selected row alone decides the direction for the whole selection. If its
         ' Contab. column reads "No", every selected invoice is marked as accounted; otherwise
@@ -219,7 +222,7 @@ Partial Public Class frmFacturas
                             If Not IsDBNull(Rs.Tables(0).Rows(0).Item("NMantenimiento")) Then
                                 Cliente = ExtraeCampo(Rs.Tables(0).Rows(0).Item("NCLiente"), "")
                                 Mantenimiento = ExtraeCampo(Rs.Tables(0).Rows(0).Item("NMantenimiento"), "")
-                                Horas = ExtraeCampo(Rs.Tables(0).Rows(0).Item("HorasIncluidas"), "")
+                                Horas = ExtraeCampo(Rs.Tables(0).Rows(0).Item("HorasIncluidas"), 0)
                             End If
                         End If
                         ' The invoice header is deleted before the max(fecha) query so that the

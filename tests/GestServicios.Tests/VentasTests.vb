@@ -900,6 +900,9 @@ Public Class VentasTests
             Boton(f, "btnImprimir")
             f.Close()
 
+            ' With the invoice deselected (the buttons stay enabled) Contabilizar does nothing.
+            Seleccionar(Tabla, "", 1)
+            Boton(l, "btnContabilidad")
             Seleccionar(Tabla, "A260001", 1)
             Contestar(DialogResult.Yes)
             Boton(l, "btnContabilidad")
