@@ -54,6 +54,7 @@ Public Class frmFacturasProveedor
         Dim TablaFacturas As New DataSet
         Dim Contabilizar As Boolean
 
+        If Tabla.SelectedItems.Count <= 0 Then Exit Sub
         If Tabla.SelectedItems(0).Text = "No" Then
             Contabilizar = True
             If MsgBox("¿Confirma marcar las facturas como contabilizadas?", MsgBoxStyle.YesNo Or MsgBoxStyle.Information) = MsgBoxResult.No Then Exit Sub
