@@ -49,7 +49,7 @@ Public Class dlgCambioNFactura
                         'Validamos el rango de fechas
                         If Fecha2 <> "" And Fecha1 <> "" Then
                             'Comprobamos que la fecha del nuevo nº esta comprendido entre la fecha2 y la fecha1
-                            If (dtFecha.Value < Fecha2) Or (dtFecha.Value > Fecha1) Then
+                            If (dtFecha.Value < Fecha2) Or (dtFecha.Value.Date > Fecha1) Then
                                 ' Answering No leaves everything unchanged, while Yes goes on with
                                 ' the date outside the range.
                                 If MsgBox("La fecha debe estar comprendida entre el " & Format(CDate(Fecha2), "dd/MM/yy") & " y el " & Format(CDate(Fecha1), "dd/MM/yy") & vbCrLf & _
@@ -60,7 +60,7 @@ Public Class dlgCambioNFactura
                                 If MsgBox("La fecha debe ser mayor o igual que el " & Format(CDate(Fecha2), "dd/MM/yy") & vbCrLf & "¿Está seguro de continuar?", vbYesNo) = vbNo Then Exit Sub
                             End If
                         ElseIf Fecha2 = "" And Fecha1 <> "" Then
-                            If dtFecha.Value > Fecha1 Then
+                            If dtFecha.Value.Date > Fecha1 Then
                                 If MsgBox("La fecha debe ser menor o igual que el " & Format(CDate(Fecha1), "dd/MM/yy") & vbCrLf & "¿Está seguro de continuar?", vbYesNo) = vbNo Then Exit Sub
                             End If
                         End If
