@@ -229,7 +229,7 @@ Partial Public Class frmDetalleFactura
             'Vamos a por los conceptos de albaranes de mano de obra
             ConsultaSQL("SELECT * FROM DetalleAlbaran2 WHERE NAlbaran='" + LiteralSQL(Datos.Tables(0).Rows(i).Item("NAlbaran")) + "'", DatosConfig)
             For Each filaconcepto As DataRow In DatosConfig.Tables(0).Rows
-                Cantidad = ExtraeCampo(filaconcepto.Item("Cantidad"), "")
+                Cantidad = ExtraeCampo(filaconcepto.Item("Cantidad"), 0)
                 Facturar = ExtraeCampo(filaconcepto.Item("Facturar"), True)
 
                 ' Labour lines are type 2, and the concept shows the Operario field.
