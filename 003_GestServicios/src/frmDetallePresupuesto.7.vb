@@ -245,13 +245,14 @@ Partial Public Class frmDetallePresupuesto
                     ' colour.
                     If f.Tables(0).Rows.Count > 0 Then
 
-                        ' The price, the net cost and the colour are refreshed from the article.
-                        ' The amount is reset to the literal "0,00" and is not recomputed here.
-                        ' Quantity and discount are left untouched.
+                        ' The price, the net cost and the colour are refreshed from the article,
+                        ' and both amounts are recomputed from them. Quantity and discount are
+                        ' left untouched.
                         Linea.Cells(cPrecioMaterial.Name).Value = Format(ExtraerPrecio(ExtraeCampo(f.Tables(0).Rows(0)("NArticulo"), "")), "0.0000")
-                        Linea.Cells(cImporteMaterial.Name).Value = "0,00"
 
                         Linea.Cells(cPrecioNetoMaterial.Name).Value = Format(ExtraeCampo(f.Tables(0).Rows(0)("CosteSinIVA"), 0), "0.0000")
+                        CalcularImporte(Linea.Index)
+                        CalcularImporteNeto(Linea.Index)
 
                         'COLOREAMOS DE ROJO LOS ARTICULOS A EXTINGUIR
                         Dim AExtinguir As Boolean
@@ -269,6 +270,7 @@ Partial Public Class frmDetallePresupuesto
             End If
 
         Next
+        CalcularTotalMateriales()
 
         Editar = True
 
