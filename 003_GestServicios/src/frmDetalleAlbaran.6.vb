@@ -241,8 +241,6 @@ Partial Public Class frmDetalleAlbaran
         Me.lbTotalOperarios.Text = "0,00"
         Me.lbTotal.Text = "0,00"
 
-        chValorado.Checked = True
-
         Validado = False
         Validar()
 
@@ -254,6 +252,7 @@ Partial Public Class frmDetalleAlbaran
         ' Limpiar empties lbNAlbaran and resets the date to today, so the number has to be
         ' assigned after this call.
         Limpiar(sender, e)
+        chValorado.Checked = True
 
         'Asignar Nº ALBARAN
         lbNAlbaran.Text = AsignarCodigoAlbaran()
