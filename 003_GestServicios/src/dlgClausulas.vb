@@ -23,7 +23,7 @@ Public Class dlgClausulas
         EjecutaSQL("DELETE ClausulasPredefinidas")
         For Each dgr As DataGridViewRow In dgClausulas.Rows
             If Not dgr.IsNewRow Then
-                EjecutaSQL("INSERT INTO ClausulasPredefinidas (Clausula) VALUES ('" & Replace(Replace(dgr.Cells(cClausulas.Name).Value, ",", "."), "'", "´") & "')")
+                EjecutaSQL("INSERT INTO ClausulasPredefinidas (Clausula) VALUES ('" & Replace(dgr.Cells(cClausulas.Name).Value, "'", "´") & "')")
             End If
         Next
         Me.Close()
