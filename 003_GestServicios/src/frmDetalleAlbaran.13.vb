@@ -91,7 +91,7 @@ Partial Public Class frmDetalleAlbaran
           ' The leading % matches any code ending in the typed text; an exact code is returned
           ' first, otherwise the first row returned wins. Typing "5" can pick "15" or "105" when no
           ' code "5" exists, and the cell is then rewritten with the full code found.
-          ConsultaSQL("SELECT * FROM Operarios WHERE NOperario LIKE '%" & Replace(Trim(dgTrabajos.Item(e.ColumnIndex, e.RowIndex).Value), "'", "''") & "' ORDER BY CASE WHEN NOperario='" & Replace(Trim(dgTrabajos.Item(e.ColumnIndex, e.RowIndex).Value), "'", "''") & "' THEN 0 ELSE 1 END", Rs)
+          Rs.Tables.Add(ConsultaSQLParametros("SELECT * FROM Operarios WHERE NOperario LIKE '%" & Replace(Trim(dgTrabajos.Item(e.ColumnIndex, e.RowIndex).Value), "'", "''") & "' ORDER BY CASE WHEN NOperario = @p0 THEN 0 ELSE 1 END", Trim(dgTrabajos.Item(e.ColumnIndex, e.RowIndex).Value)))
           If Rs.Tables(0).Rows.Count > 0 Then
             dgTrabajos.Item(cRefTrabajo.Name, e.RowIndex).Value = ExtraeCampo(Rs.Tables(0).Rows(0).Item("NOperario"), "")
             dgTrabajos.Item(cConceptoTrabajo.Name, e.RowIndex).Value = ExtraeCampo(Rs.Tables(0).Rows(0).Item("NombreVenta"), "")

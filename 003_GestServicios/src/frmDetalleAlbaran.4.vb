@@ -6,13 +6,13 @@ Partial Public Class frmDetalleAlbaran
     Inherits System.Windows.Forms.Form
 
     Private Sub CargarDatosCliente()
-        Dim dataSet As DataSet
+        Dim dataSet As New DataSet
         If txtNCliente.Text <> "" Then
             ' LIKE with wildcards on both sides means a partial code picks the first active client
             ' (Baja 0 or NULL) in NCliente order, and the box is then overwritten with that
             ' client's full code. Single quotes are doubled before the value goes into the SQL
             ' text.
-            ConsultaSQL("SELECT MostrarObservacionesAlb,ObservacionesAlb,NCliente as Codigo, Clientes.Nombre,DtoProntoPago, Clientes.OcultarImporteAlb, TiposIVA.Nombre AS NombreIVA,AlbaranValorado,PVP FROM Clientes LEFT OUTER JOIN TiposIVA ON Clientes.NIVA = TiposIVA.NIVA WHERE  (Baja=0 OR Baja IS NULL) AND  NCliente  like '%" & Replace(Trim(txtNCliente.Text), "'", "''") & "%' order by CASE WHEN NCliente = '" & Replace(Trim(txtNCliente.Text), "'", "''") & "' THEN 0 ELSE 1 END, NCliente", dataSet)
+            dataSet.Tables.Add(ConsultaSQLParametros("SELECT MostrarObservacionesAlb,ObservacionesAlb,NCliente as Codigo, Clientes.Nombre,DtoProntoPago, Clientes.OcultarImporteAlb, TiposIVA.Nombre AS NombreIVA,AlbaranValorado,PVP FROM Clientes LEFT OUTER JOIN TiposIVA ON Clientes.NIVA = TiposIVA.NIVA WHERE  (Baja=0 OR Baja IS NULL) AND  NCliente  like '%" & Replace(Trim(txtNCliente.Text), "'", "''") & "%' order by CASE WHEN NCliente = @p0 THEN 0 ELSE 1 END, NCliente", Trim(txtNCliente.Text)))
             If dataSet.Tables(0).Rows.Count > 0 Then
                 txtNCliente.Text = ExtraeCampo(dataSet.Tables(0).Rows(0).Item("Codigo"), "")
                 txtCliente.Text = ExtraeCampo(dataSet.Tables(0).Rows(0).Item("Nombre"), "")

@@ -7,12 +7,12 @@ Partial Public Class frmDetalleAlbaranEntrada
 
     Private Sub CargarDatosCliente()
         If Not txtNProveedor.Text = "" Then
-            Dim Cliente As DataSet
+            Dim Cliente As New DataSet
             ' The LIKE pattern has only a leading %, so it matches any active supplier whose code
             ' ends with the typed text; an exact code comes first, otherwise the first row returned
             ' wins. For example, "12" matches both "0012" and "112". Suppliers with Baja set are
             ' excluded, and single quotes are doubled.
-            ConsultaSQL("SELECT NProveedor as Codigo, Proveedores.Nombre, Proveedores.MostrarObservacionesAlb, Proveedores.ObservacionesAlb FROM Proveedores WHERE (Baja=0 OR Baja IS NULL) AND NProveedor LIKE '%" & Replace(Trim(txtNProveedor.Text), "'", "''") & "' ORDER BY CASE WHEN NProveedor='" & Replace(Trim(txtNProveedor.Text), "'", "''") & "' THEN 0 ELSE 1 END", Cliente)
+            Cliente.Tables.Add(ConsultaSQLParametros("SELECT NProveedor as Codigo, Proveedores.Nombre, Proveedores.MostrarObservacionesAlb, Proveedores.ObservacionesAlb FROM Proveedores WHERE (Baja=0 OR Baja IS NULL) AND NProveedor LIKE '%" & Replace(Trim(txtNProveedor.Text), "'", "''") & "' ORDER BY CASE WHEN NProveedor = @p0 THEN 0 ELSE 1 END", Trim(txtNProveedor.Text)))
             If Cliente.Tables(0).Rows.Count > 0 Then
                 txtNProveedor.Text = ExtraeCampo(Cliente.Tables(0).Rows(0).Item("Codigo"), "")
                 lbProveedor.Text = ExtraeCampo(Cliente.Tables(0).Rows(0).Item("Nombre"), "")
