@@ -260,10 +260,6 @@ Partial Public Class frmProveedores
             CodigoCuenta = ""
         End If
 
-        ' All contacts are removed here and inserted again from the list further down, so the list
-        ' on screen becomes the complete stored set.
-        EjecutaSQL("DELETE FROM ContactosProveedor WHERE NProveedor='" & TextoSQL(txtCodigo.Text) & "'")
-
         If Modificado Then
 
             ' Index 0 means no expense type. Other items must contain a hyphen; the text after the
@@ -332,6 +328,10 @@ Partial Public Class frmProveedores
                        "'" & cbMesNoPago.SelectedIndex & "'," & _
                        "'" & CodigoCuenta & "')")
         End If
+
+        ' All contacts are removed here and inserted again from the list further down, so the list
+        ' on screen becomes the complete stored set.
+        EjecutaSQL("DELETE FROM ContactosProveedor WHERE NProveedor='" & TextoSQL(txtCodigo.Text) & "'")
 
         For i = 0 To ListaContactos.Items.Count - 1
             Sql = "INSERT INTO ContactosProveedor(NProveedor,NContacto,Nombre,Cargo,Telefono,Fax,EMail,PorDefecto) " & _
