@@ -462,7 +462,7 @@ Partial Public Class frmClientes
             Try
                 'Leemos el archivo y lo guardamos en el tag del Item de la tabla
                 Dim Lector As System.IO.FileStream
-                Lector = System.IO.File.Open(OpenFileDialog1.FileName, IO.FileMode.Open)
+                Lector = System.IO.File.Open(OpenFileDialog1.FileName, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite)
 
                 ' Mid is 1-based and LastIndexOf is 0-based, hence the +2. For "C:\a\b.pdf",
                 ' LastIndexOf gives 4, so the name starts at character 6 and Mid returns "b.pdf".
