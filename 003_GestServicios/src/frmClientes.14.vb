@@ -37,7 +37,6 @@ Partial Public Class frmClientes
             ' dtFecha.Tag holds the Indice of the note being edited; the note list is disabled
             ' while editing, so this value cannot change under us.
             CodHistorico = dtFecha.Tag
-            EjecutaSQL("DELETE SeguimientoClientes WHERE NCliente='" & lbNCliente.Text.Replace("'", "''") & "' AND Indice='" & CodHistorico & "'")
         End If
 
         'Cargamos el rtb en un fichero temporal para su copia en la BD.
@@ -82,9 +81,18 @@ Partial Public Class frmClientes
         ' entry or Open throws InvalidOperationException.
         Conexion.Open()
         Try
+            ' In edit mode the old row is deleted in the same transaction as the insert, so it
+            ' is kept unless the insert succeeds.
+            comando.Transaction = Conexion.BeginTransaction()
+            If ModificarSeguimiento Then
+                comando.CommandText = "DELETE SeguimientoClientes WHERE NCliente='" & lbNCliente.Text.Replace("'", "''") & "' AND Indice='" & CodHistorico & "'"
+                comando.ExecuteNonQuery()
+            End If
             comando.CommandText = sentenciaSQL
             comando.ExecuteNonQuery()
+            comando.Transaction.Commit()
         Finally
+            comando.Transaction = Nothing
             comando.Parameters.Clear()
             Conexion.Close()
         End Try
