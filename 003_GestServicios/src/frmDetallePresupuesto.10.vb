@@ -241,22 +241,15 @@ Partial Public Class frmDetallePresupuesto
                     ' The pattern has a leading % only, so it matches operator codes that end with
                     ' the typed text. Typing "12" matches both "0012" and "112"; a row whose code
                     ' equals the typed text fills the line, otherwise the first row returned.
-                    ConsultaSQL("SELECT * FROM Operarios WHERE NOperario LIKE '%" & Replace(Trim(dgTrabajos2(e.ColumnIndex, e.RowIndex).Value), "'", "''") & "'", Datos)
+                    Datos.Tables.Add(ConsultaSQLParametros("SELECT * FROM Operarios WHERE NOperario LIKE '%" & Replace(Trim(dgTrabajos2(e.ColumnIndex, e.RowIndex).Value), "'", "''") & "' ORDER BY CASE WHEN NOperario = @p0 THEN 0 ELSE 1 END", Trim(dgTrabajos2(e.ColumnIndex, e.RowIndex).Value)))
 
                     If Datos.Tables.Item(0).Rows.Count > 0 Then
-                        Dim FilaOp As Integer = 0
-                        For i As Integer = 0 To Datos.Tables(0).Rows.Count - 1
-                            If Trim(CStr(ExtraeCampo(Datos.Tables(0).Rows(i)("NOperario"), ""))) = Trim(CStr(dgTrabajos2(e.ColumnIndex, e.RowIndex).Value)) Then
-                                FilaOp = i
-                                Exit For
-                            End If
-                        Next
-                        dgTrabajos2.Item(CRefTrabajo2.Name, e.RowIndex).Value = ExtraeCampo(Datos.Tables(0).Rows(FilaOp)("NOperario"), "")
-                        dgTrabajos2.Item(cConceptoTrabajo2.Name, e.RowIndex).Value = ExtraeCampo(Datos.Tables(0).Rows(FilaOp)("NombreVenta"), "")
+                        dgTrabajos2.Item(CRefTrabajo2.Name, e.RowIndex).Value = ExtraeCampo(Datos.Tables(0).Rows(0)("NOperario"), "")
+                        dgTrabajos2.Item(cConceptoTrabajo2.Name, e.RowIndex).Value = ExtraeCampo(Datos.Tables(0).Rows(0)("NombreVenta"), "")
                         ' The sale price comes from ExtraerPrecio2 by operator code, and the net
                         ' price from the PrecioNeto column.
-                        dgTrabajos2.Item(cPrecioTrabajo2.Name, e.RowIndex).Value = Format(ExtraerPrecio2(Datos.Tables(0).Rows(FilaOp)("NOperario")), "0.0000")
-                        dgTrabajos2.Item(cPrecioNetoTrabajo2.Name, e.RowIndex).Value = Format(CDbl(ExtraeCampo(Datos.Tables(0).Rows(FilaOp)("PrecioNeto"), 0)), "0.0000")
+                        dgTrabajos2.Item(cPrecioTrabajo2.Name, e.RowIndex).Value = Format(ExtraerPrecio2(Datos.Tables(0).Rows(0)("NOperario")), "0.0000")
+                        dgTrabajos2.Item(cPrecioNetoTrabajo2.Name, e.RowIndex).Value = Format(CDbl(ExtraeCampo(Datos.Tables(0).Rows(0)("PrecioNeto"), 0)), "0.0000")
                     Else
                         ' An unknown code clears only the reference. The concept and prices keep
                         ' their earlier values.

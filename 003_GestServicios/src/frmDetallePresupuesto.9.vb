@@ -262,20 +262,13 @@ Partial Public Class frmDetallePresupuesto
                     ' The leading % matches any NOperario that ends with the typed text; a row whose
                     ' code equals the typed text fills the row, otherwise the first match. Single
                     ' quotes are doubled so the typed text stays inside the SQL literal.
-                    Call ConsultaSQL("SELECT * FROM Operarios WHERE NOperario LIKE '%" & Replace(Trim(dgTrabajos(e.ColumnIndex, e.RowIndex).Value), "'", "''") & "'", ds)
+                    ds.Tables.Add(ConsultaSQLParametros("SELECT * FROM Operarios WHERE NOperario LIKE '%" & Replace(Trim(dgTrabajos(e.ColumnIndex, e.RowIndex).Value), "'", "''") & "' ORDER BY CASE WHEN NOperario = @p0 THEN 0 ELSE 1 END", Trim(dgTrabajos(e.ColumnIndex, e.RowIndex).Value)))
                     If ds.Tables(0).Rows.Count > 0 Then
-                        Dim FilaOp As Integer = 0
-                        For i As Integer = 0 To ds.Tables(0).Rows.Count - 1
-                            If Trim(CStr(ExtraeCampo(ds.Tables(0).Rows(i)("NOperario"), ""))) = Trim(CStr(dgTrabajos(e.ColumnIndex, e.RowIndex).Value)) Then
-                                FilaOp = i
-                                Exit For
-                            End If
-                        Next
-                        dgTrabajos(cRefTrabajo.Name, e.RowIndex).Value = ExtraeCampo(ds.Tables(0).Rows(FilaOp)("NOperario"), "")
-                        dgTrabajos(cConceptoTrabajo.Name, e.RowIndex).Value = ExtraeCampo(ds.Tables(0).Rows(FilaOp)("NombreVenta"), "")
+                        dgTrabajos(cRefTrabajo.Name, e.RowIndex).Value = ExtraeCampo(ds.Tables(0).Rows(0)("NOperario"), "")
+                        dgTrabajos(cConceptoTrabajo.Name, e.RowIndex).Value = ExtraeCampo(ds.Tables(0).Rows(0)("NombreVenta"), "")
                         ' Prices are shown with four decimals, while amounts use two.
-                        dgTrabajos(cPrecioTrabajo.Name, e.RowIndex).Value = Format(ExtraerPrecio2(ds.Tables(0).Rows(FilaOp)("NOperario")), "0.0000")
-                        dgTrabajos(cPrecioNetoTrabajo.Name, e.RowIndex).Value = Format(CDbl(ExtraeCampo(ds.Tables(0).Rows(FilaOp)("PrecioNeto"), 0)), "0.0000")
+                        dgTrabajos(cPrecioTrabajo.Name, e.RowIndex).Value = Format(ExtraerPrecio2(ds.Tables(0).Rows(0)("NOperario")), "0.0000")
+                        dgTrabajos(cPrecioNetoTrabajo.Name, e.RowIndex).Value = Format(CDbl(ExtraeCampo(ds.Tables(0).Rows(0)("PrecioNeto"), 0)), "0.0000")
                     Else
                         ' An unknown reference is cleared, so the row never keeps a reference that
                         ' has no prices loaded. A concept with no match is left as typed.
