@@ -1,7 +1,7 @@
 Partial Public Class frmDetallePedidoEntrada
     Inherits System.Windows.Forms.Form
 
-#If False Then ' repite TextoSQL de frmDetallePedidoEntrada.3.vb
+#If False Then ' repite TextoSQL de frmDetallePedidoEntrada.Guardado.vb
     Private Function TextoSQL(ByVal Valor As Object) As String
         ' Doubles single quotes so the value stays inside a SQL string literal, e.g. a'b becomes
         ' a''b. A Nothing value becomes an empty string.
