@@ -1,4 +1,0 @@
-Partial Class frmConfiguracion
-    Inherits System.Windows.Forms.Form
-
-End Class

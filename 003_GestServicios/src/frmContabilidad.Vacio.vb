@@ -1,4 +1,0 @@
-Partial Public Class frmContabilidad
-    Inherits System.Windows.Forms.Form
-
-End Class
