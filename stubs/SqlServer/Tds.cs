@@ -41,7 +41,7 @@ public sealed class SesionTds
                 if (datos == null) break;
                 if (Traza) Console.Error.WriteLine($"<- {tipo:X2} {estado:X2} {datos.Length}: {BitConverter.ToString(datos, 0, Math.Min(datos.Length, 400))}");
                 if ((estado & 0x18) != 0) Reiniciar();
-                var r = new Respuesta(this);
+                var r = new Respuesta();
                 switch (tipo)
                 {
                     case 0x12: PreLogin(r); break;
@@ -402,13 +402,12 @@ public sealed class Respuesta
 {
     readonly MemoryStream m = new();
     readonly BinaryWriter w;
-    readonly SesionTds sesion;
     public bool EnProcedimiento;
     public bool HuboError;
     int ultimoHecho = -1;
     static readonly byte[] Colacion = { 0x0A, 0x0C, 0xD0, 0x00, 0x34 };
 
-    public Respuesta(SesionTds s) { sesion = s; w = new BinaryWriter(m); }
+    public Respuesta() { w = new BinaryWriter(m); }
     public byte[] Bytes() => m.ToArray();
     public void Crudo(byte[] b) => w.Write(b);
 
