@@ -200,8 +200,7 @@ public static class Motor
 
     public static void EjecutarLote(SesionTds s, string sql, Dictionary<string, Parametro> pars, Respuesta r)
     {
-        var analizador = new TSql160Parser(true);
-        var arbol = analizador.Parse(new StringReader(sql), out var errores);
+        var arbol = new TSql160Parser(true).Parse(new StringReader(sql), out var errores);
         if (errores.Count > 0)
         {
             var e = errores[0];
@@ -348,8 +347,7 @@ public static class Motor
         {
             if (bases.ContainsKey(nombre)) throw new ErrorSql(1801, $"Database '{nombre}' already exists. Choose a different database name.");
             if (nombre.IndexOfAny(Path.GetInvalidFileNameChars()) >= 0) throw new ErrorSql(1801, $"Invalid database name '{nombre}'.");
-            var b = Registrar(nombre);
-            Abrir(b);
+            Abrir(Registrar(nombre));
         }
     }
 

@@ -196,8 +196,7 @@ public sealed class SesionTds
     void Lote(byte[] d, Respuesta r)
     {
         int o = SaltarCabeceras(d);
-        string sql = Encoding.Unicode.GetString(d, o, d.Length - o);
-        Motor.EjecutarLote(this, sql, null, r);
+        Motor.EjecutarLote(this, Encoding.Unicode.GetString(d, o, d.Length - o), null, r);
         r.FinLote();
     }
 
@@ -475,8 +474,7 @@ public sealed class Respuesta
     {
         if (ultimoHecho < 0 || m.Position != ultimoHecho + 13) Hecho(HuboError ? 2 : 0, 0, false);
         w.Flush();
-        var b = m.GetBuffer();
-        b[ultimoHecho + 1] &= 0xFE; // the last DONE has no DONE_MORE
+        m.GetBuffer()[ultimoHecho + 1] &= 0xFE; // the last DONE has no DONE_MORE
     }
 
     public void FinProcedimiento()

@@ -149,8 +149,7 @@ public sealed class Traductor
         if (ins.WithCtesAndXmlNamespaces != null) throw NoSoportado(ins, "WITH (common table expressions)");
         var t = Destino(spec.Target);
         var cols = spec.Columns.Count > 0 ? spec.Columns.Select(c => ColumnaDe(t, c)).ToList() : t.Columnas.Where(c => !c.Identidad).ToList();
-        var identidad = cols.Find(c => c.Identidad);
-        if (identidad != null)
+        if (cols.Find(c => c.Identidad) != null)
             throw new ErrorSql(544, $"Cannot insert explicit value for identity column in table '{t.Nombre}' when IDENTITY_INSERT is set to OFF.");
         string cab = "INSERT INTO " + Q(t.Nombre) + " (" + string.Join(", ", cols.Select(c => Q(c.Nombre))) + ") ";
         switch (spec.InsertSource)
@@ -371,8 +370,7 @@ public sealed class Traductor
     IEnumerable<string> PonerDefecto(Tabla t, DefaultConstraintDefinition d)
     {
         var col = t.Buscar(d.Column.Value) ?? throw new ErrorSql(1752, $"Column '{d.Column.Value}' in table '{t.Nombre}' is invalid for creating a default constraint.");
-        string defecto = " DEFAULT " + Defecto(d.Expression, col.Tipo);
-        return Reconstruir(t, col, null, defecto);
+        return Reconstruir(t, col, null, " DEFAULT " + Defecto(d.Expression, col.Tipo));
     }
 
     IEnumerable<string> Reconstruir(Tabla t, Columna col, Func<string, string, string, string> definicion, string nuevoDefecto = null)
