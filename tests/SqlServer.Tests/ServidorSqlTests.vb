@@ -36,8 +36,7 @@ Public Class ServidorSqlTests
         Using con As New SqlConnection(Cadena(NuevaBase()))
             con.Open()
             Ejecutar(con, "CREATE TABLE Albaranes (NAlbaran nvarchar(10) NOT NULL PRIMARY KEY, Fecha datetime, Facturado bit, Total decimal(18,2), Lineas int, Firma image)")
-            Dim cmd As New SqlCommand("INSERT INTO Albaranes (NAlbaran, Fecha, Facturado, Total, Lineas) VALUES ('A1','31/12/2010 23:59:59','True','12.50','3')", con)
-            Assert.Equal(1, cmd.ExecuteNonQuery())
+            Assert.Equal(1, New SqlCommand("INSERT INTO Albaranes (NAlbaran, Fecha, Facturado, Total, Lineas) VALUES ('A1','31/12/2010 23:59:59','True','12.50','3')", con).ExecuteNonQuery())
             Ejecutar(con, "INSERT INTO Albaranes (NAlbaran, Fecha, Facturado, Total, Lineas) VALUES ('A2','01/02/10','False',' 7.25',-1)")
 
             Dim t = Consultar(con, "SELECT * FROM albaranes WHERE Fecha BETWEEN '01/01/2010' AND '31/12/2010 23:59:59' ORDER BY NAlbaran")
@@ -57,8 +56,7 @@ Public Class ServidorSqlTests
             Assert.Equal(New Byte() {1, 2, 3, 250}, New SqlCommand("SELECT Firma FROM Albaranes WHERE NAlbaran='a2'", con).ExecuteScalar())
 
             Dim tr = con.BeginTransaction(IsolationLevel.ReadCommitted, "Transaccion")
-            Dim borra As New SqlCommand("DELETE Albaranes", con, tr)
-            Assert.Equal(2, borra.ExecuteNonQuery())
+            Assert.Equal(2, New SqlCommand("DELETE Albaranes", con, tr).ExecuteNonQuery())
             tr.Rollback("Transaccion")
             Assert.Equal(2, New SqlCommand("SELECT COUNT(*) FROM Albaranes", con).ExecuteScalar())
 
