@@ -55,8 +55,7 @@ Public Class SustitutosTests
         Dim Fichero As String = Path.Combine(Path.GetTempPath(), "informe-" & Guid.NewGuid().ToString("N") & ".pdf")
         Informe.ExportToDisk(CrystalDecisions.Shared.ExportFormatType.PortableDocFormat, Fichero)
         Try
-            Dim Pdf As New iTextSharp.text.pdf.PdfReader(Fichero)
-            Dim Pagina As String = Encoding.GetEncoding(28591).GetString(Pdf.GetPageContent(1))
+            Dim Pagina As String = Encoding.GetEncoding(28591).GetString(New iTextSharp.text.pdf.PdfReader(Fichero).GetPageContent(1))
             Assert.Contains("(Articulo | Cantidad)", Pagina)
             Assert.Contains("(Tornillo M4 | 12)", Pagina)
             Assert.Contains("(Arandela | 30)", Pagina)
