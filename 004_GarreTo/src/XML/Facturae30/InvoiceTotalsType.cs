@@ -557,28 +557,28 @@ namespace GarreTo.XML.Facturae30
 				if(GeneralDiscounts != null)
 				{
 					for(Int32 i=0;i<GeneralDiscounts.Length;i++)
-						factura.AddDescuento(((DiscountType)GeneralDiscounts[i]).ParseToDescuento());
+						factura.AddDescuento(GeneralDiscounts[i].ParseToDescuento());
 				}
 
 				// Cargos Generales
 				if(GeneralSurcharges != null)
 				{
 					for(Int32 i=0;i<GeneralSurcharges.Length;i++)
-						factura.AddCargo(((ChargeType)GeneralSurcharges[i]).ParseToCargo());					
+						factura.AddCargo(GeneralSurcharges[i].ParseToCargo());					
 				}
 					
 				// Subvenciones
 				if(Subsidies != null)
 				{
 					for(Int32 i=0;i<Subsidies.Length;i++)
-						factura.AddSubvencion(((SubsidyType)Subsidies[i]).ParseToSubvencion());
+						factura.AddSubvencion(Subsidies[i].ParseToSubvencion());
 				}
 
 				// Anticipos
 				if(PaymentsOnAccount != null)
 				{
 					for(Int32 i=0;i<PaymentsOnAccount.Length;i++)
-						factura.AddAnticipo(((PaymentOnAccountType)PaymentsOnAccount[i]).ParseToAnticipo());
+						factura.AddAnticipo(PaymentsOnAccount[i].ParseToAnticipo());
 				}
 
 				// Reencion
