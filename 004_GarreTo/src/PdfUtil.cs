@@ -575,7 +575,7 @@ namespace GarreTo
             XmlDocument mdoc = new XmlDocument();
             mdoc.XmlResolver = null;
             mdoc.LoadXml(this.ToString());                        
-            XmlElement mrootelement = (XmlElement)mdoc.DocumentElement;
+            XmlElement mrootelement = mdoc.DocumentElement;
             // The check expects FileHeader as the root's first child and SchemaVersion as
             // FileHeader's first child. Insignificant whitespace is dropped when loading, so
             // indentation does not shift FirstChild.
