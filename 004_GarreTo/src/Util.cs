@@ -152,8 +152,7 @@ namespace GarreTo
         {
             // Dots become commas before parsing, so this expects a culture whose decimal separator
             // is a comma.
-            double d = Double.Parse(str.Replace(".", ","));
-            return d;
+            return Double.Parse(str.Replace(".", ","));
         }
 
         /// <summary>
@@ -249,8 +248,7 @@ namespace GarreTo
 
         public static System.Drawing.Bitmap CreateBarCodeFromStream(MemoryStream stream)
         {
-            string text = Encoding.UTF8.GetString(stream.ToArray());
-            return CreateBarCode(Encode(text));
+            return CreateBarCode(Encode(Encoding.UTF8.GetString(stream.ToArray())));
         }
 
         private static System.Drawing.Bitmap CreateBarCode(string texto)
@@ -275,9 +273,8 @@ namespace GarreTo
                 // The final segment takes whatever is left when under 1000 characters.
                 if (s.Length - 1000 * k < 1000)
                     length = s.Length - 1000 * k;
-                string t = s.Substring(
-                    1000 * k, length);
-                pdf417.SetText(t);
+                pdf417.SetText(s.Substring(
+                    1000 * k, length));
             }
             return new System.Drawing.Bitmap(pdf417.CreateDrawingImage(System.Drawing.Color.Black, System.Drawing.Color.White).Encode(SkiaSharp.SKEncodedImageFormat.Png, 100).AsStream());
 
@@ -315,14 +312,12 @@ namespace GarreTo
         {
             // UTF-8 keeps non-ASCII characters such as accents intact through the Base64 round
             // trip with Decode.
-            byte[] DataBuffer = Encoding.UTF8.GetBytes(str);
-            return System.Convert.ToBase64String(DataBuffer);
+            return System.Convert.ToBase64String(Encoding.UTF8.GetBytes(str));
         }
 
         internal static string Decode(string str)
         {
-            byte[] DataBuffer = System.Convert.FromBase64String(str);
-            return Encoding.UTF8.GetString(DataBuffer);
+            return Encoding.UTF8.GetString(System.Convert.FromBase64String(str));
         }
 
         public static string GetStringFromMemoryStream(MemoryStream m)
@@ -334,8 +329,7 @@ namespace GarreTo
             // Rewinds so reading starts at the beginning whatever the caller left.
             m.Position = 0;
             StreamReader sr = new StreamReader(m);
-            string result = sr.ReadToEnd();
-            return result;
+            return sr.ReadToEnd();
         }
 
         public static MemoryStream GetMemoryStreamFromString(string s)
@@ -355,15 +349,13 @@ namespace GarreTo
 
         public IPicture CreateBarCodeFromFileCOM(string ruta)
         {
-            System.Drawing.Bitmap b = CreateBarCodeFromFile(ruta);
             // Converts the Bitmap to an OLE picture so VB6/COM clients can display it.
-            return (IPicture)Microsoft.VisualBasic.Compatibility.VB6.Support.ImageToIPicture(b);
+            return (IPicture)Microsoft.VisualBasic.Compatibility.VB6.Support.ImageToIPicture(CreateBarCodeFromFile(ruta));
         }
 
         public IPicture CreateBarCodeFromStreamCOM(MemoryStream stream)
         {
-            System.Drawing.Bitmap b = CreateBarCodeFromStream(stream);
-            return (IPicture)Microsoft.VisualBasic.Compatibility.VB6.Support.ImageToIPicture(b);
+            return (IPicture)Microsoft.VisualBasic.Compatibility.VB6.Support.ImageToIPicture(CreateBarCodeFromStream(stream));
         }
 
         /// <summary>
