@@ -166,8 +166,7 @@ namespace GarreTo
         public CodigoError validarOCSP(X509Certificate2 certificado)
         {
             X509CertificateParser certificateParser = new X509CertificateParser();
-            X509Certificate certificadoX509 = certificateParser.ReadCertificate(certificado.RawData);
-            return validarOCSP(certificadoX509);
+            return validarOCSP(certificateParser.ReadCertificate(certificado.RawData));
         }
 
         internal CodigoError validarOCSP(X509Certificate certificadoX509)
@@ -298,8 +297,7 @@ namespace GarreTo
                     OcspResp httpResponseOCSP = new OcspResp(httpStream);
                     if (debugger)
                     {
-                        String respuestaOCSP = System.Text.Encoding.UTF8.GetString(httpResponseOCSP.GetEncoded());
-                        log.info("RESPUESTA SERVIDOR --> " + respuestaOCSP);
+                        log.info("RESPUESTA SERVIDOR --> " + System.Text.Encoding.UTF8.GetString(httpResponseOCSP.GetEncoded()));
                     }
 
                     //check if the OCSP-response is a succesful one
@@ -318,8 +316,7 @@ namespace GarreTo
                         }
 
                         bool certificadoEncontrado = false;
-                        SingleResp[] responses = basicOcspResponse.Responses;
-                        foreach (SingleResp response in responses)
+                        foreach (SingleResp response in basicOcspResponse.Responses)
                         {
                             CertificateID responseCertId = response.GetCertID();
                             if (responseCertId.Equals(certID))
