@@ -587,8 +587,7 @@ namespace GarreTo
             xad.AddReference(reference3);
 
             // Creamos la transformación
-            XmlDsigEnvelopedSignatureTransform env = new XmlDsigEnvelopedSignatureTransform();
-            reference1.AddTransform(env);
+            reference1.AddTransform(new XmlDsigEnvelopedSignatureTransform());
 
             KeyInfo keyInfo = new KeyInfo();
             keyInfo.Id = "Certificate1";
@@ -601,8 +600,7 @@ namespace GarreTo
             xad.ComputeSignature();
           
 
-            XmlElement xadesSignature = xad.GetXml();
-            doc.DocumentElement.AppendChild(doc.ImportNode(xadesSignature, true));
+            doc.DocumentElement.AppendChild(doc.ImportNode(xad.GetXml(), true));
             stream.Seek(0, SeekOrigin.Begin);
             doc.Save(stream);
             doc = null;
@@ -675,8 +673,7 @@ namespace GarreTo
             }
             XmlNodeList nodofirmatime = ((XmlElement)(nodeList[0])).GetElementsByTagName("SigningTime", "http://uri.etsi.org/01903/v1.3.2#");
 
-            string firma = ((XmlElement)(nodofirmatime[0])).InnerText;
-            DateTime firmatime = DateTime.Parse(firma);
+            DateTime firmatime = DateTime.Parse(((XmlElement)(nodofirmatime[0])).InnerText);
             if(firmatime > DateTime.Now){
                 Util.LanzaExcepcion("La fecha de firma es posterior a hoy");
             }
