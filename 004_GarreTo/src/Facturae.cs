@@ -568,26 +568,26 @@ namespace GarreTo
             xad.SigningKey = cert.PrivateKey;
 
             // Referencias a los nodos para generar la firma
-            Reference reference1 = new Reference();
+            Reference referenciaFactura = new Reference();
 
-            reference1.Uri = "";
+            referenciaFactura.Uri = "";
 
-            xad.AddReference(reference1);
+            xad.AddReference(referenciaFactura);
 
-            Reference reference2 = new Reference();
-            reference2.Uri = "#Certificate1";
+            Reference referenciaCertificado = new Reference();
+            referenciaCertificado.Uri = "#Certificate1";
 
-            xad.AddReference(reference2);
+            xad.AddReference(referenciaCertificado);
 
-            Reference reference3 = new Reference();
-            reference3.Type = "http://uri.etsi.org/01903/v1.3.2#SignedProperties";
+            Reference referenciaPropiedades = new Reference();
+            referenciaPropiedades.Type = "http://uri.etsi.org/01903/v1.3.2#SignedProperties";
 
-            reference3.Uri = "#Signature-SignedPropertiesXades";
+            referenciaPropiedades.Uri = "#Signature-SignedPropertiesXades";
 
-            xad.AddReference(reference3);
+            xad.AddReference(referenciaPropiedades);
 
             // Creamos la transformación
-            reference1.AddTransform(new XmlDsigEnvelopedSignatureTransform());
+            referenciaFactura.AddTransform(new XmlDsigEnvelopedSignatureTransform());
 
             KeyInfo keyInfo = new KeyInfo();
             keyInfo.Id = "Certificate1";
