@@ -308,8 +308,7 @@ namespace GarreTo
                 // the signature. Trust in the signer's certificate chain is not evaluated in this
                 // method.
                 PdfPKCS7 pk = af.VerifySignature(name);
-                DateTime signDate = pk.SignDate;
-                Console.WriteLine("Fecha firma : " + signDate.ToString("dd/MM/yyyy mm:hh"));
+                Console.WriteLine("Fecha firma : " + pk.SignDate.ToString("dd/MM/yyyy mm:hh"));
                 Console.WriteLine("Verificar : " + pk.Verify().ToString());
                 Console.WriteLine("Subject: "
                 + PdfPKCS7.GetSubjectFields(pk.SigningCertificate));
