@@ -349,17 +349,16 @@ namespace GarreTo.XML.Facturae30 {
             return AccountType;
         }
         internal CuentaBancaria ParseToCuentaBancaria() {
-            AccountType accountType = this;
             CuentaBancaria CuentaBancaria = new CuentaBancaria();
             try {
-                CuentaBancaria.IBAN = accountType.IBAN;
-                CuentaBancaria.CodigoEntidad = accountType.BankCode;
-                CuentaBancaria.CodigoOficina = accountType.BranchCode;
-                if (accountType.Item != null) {
-                    if (accountType.Item is AddressType) {
-                        CuentaBancaria.Direccion = ((AddressType)accountType.Item).ParserToDireccion();
-                    } else if (accountType.Item is OverseasAddressType) {
-                        CuentaBancaria.Direccion = ((OverseasAddressType)accountType.Item).ParserToDireccion();
+                CuentaBancaria.IBAN = this.IBAN;
+                CuentaBancaria.CodigoEntidad = this.BankCode;
+                CuentaBancaria.CodigoOficina = this.BranchCode;
+                if (this.Item != null) {
+                    if (this.Item is AddressType) {
+                        CuentaBancaria.Direccion = ((AddressType)this.Item).ParserToDireccion();
+                    } else if (this.Item is OverseasAddressType) {
+                        CuentaBancaria.Direccion = ((OverseasAddressType)this.Item).ParserToDireccion();
                     }
 
                 }
