@@ -331,41 +331,41 @@ namespace GarreTo.XML.Facturae30 {
 
         // conversiones desde Facturae generico a especifico Facturae 3.0
         internal static AccountType ParseToAccountType(CuentaBancaria cuenta) {
-            AccountType AccountType = new AccountType();
+            AccountType account = new AccountType();
             try {
-                AccountType.IBAN = cuenta.IBAN;
-                AccountType.BankCode = cuenta.CodigoEntidad;
-                AccountType.BranchCode = cuenta.CodigoOficina;
+                account.IBAN = cuenta.IBAN;
+                account.BankCode = cuenta.CodigoEntidad;
+                account.BranchCode = cuenta.CodigoOficina;
                 if (cuenta.Direccion != null) {
                     if (cuenta.Direccion.IsAddressType) {
-                        AccountType.Item = AddressType.ParserToAddressType(cuenta.Direccion);
+                        account.Item = AddressType.ParserToAddressType(cuenta.Direccion);
                     } else {
-                        AccountType.Item = OverseasAddressType.ParseToOverseasAddressType(cuenta.Direccion);
+                        account.Item = OverseasAddressType.ParseToOverseasAddressType(cuenta.Direccion);
                     }
                 }
             } catch (System.Exception ex) {
                 Util.LanzaExcepcion(ex.Message);
             }
-            return AccountType;
+            return account;
         }
         internal CuentaBancaria ParseToCuentaBancaria() {
-            CuentaBancaria CuentaBancaria = new CuentaBancaria();
+            CuentaBancaria cuenta = new CuentaBancaria();
             try {
-                CuentaBancaria.IBAN = this.IBAN;
-                CuentaBancaria.CodigoEntidad = this.BankCode;
-                CuentaBancaria.CodigoOficina = this.BranchCode;
+                cuenta.IBAN = this.IBAN;
+                cuenta.CodigoEntidad = this.BankCode;
+                cuenta.CodigoOficina = this.BranchCode;
                 if (this.Item != null) {
                     if (this.Item is AddressType) {
-                        CuentaBancaria.Direccion = ((AddressType)this.Item).ParserToDireccion();
+                        cuenta.Direccion = ((AddressType)this.Item).ParserToDireccion();
                     } else if (this.Item is OverseasAddressType) {
-                        CuentaBancaria.Direccion = ((OverseasAddressType)this.Item).ParserToDireccion();
+                        cuenta.Direccion = ((OverseasAddressType)this.Item).ParserToDireccion();
                     }
 
                 }
             } catch (System.Exception ex) {
                 Util.LanzaExcepcion(ex.Message);
             }
-            return CuentaBancaria;
+            return cuenta;
         }
     }
 
