@@ -54,8 +54,8 @@ namespace GarreTo.XML.Facturae30 {
             }
         }
         public void Validate() {
-            double totalAEjecutar = 0;
             double totalAPagar = 0;
+            double totalAEjecutar = 0;
             double totalFacturas = 0;
 
             Util.Logger(ExceptionType.Info, "Validacion de Schema facturaev3.1");
@@ -153,8 +153,8 @@ namespace GarreTo.XML.Facturae30 {
                     for (int i = 0; i < this.invoicesField.Length; i++) {
                         invoicesField[i].Batch = this.FileHeader.Batch;
                         this.invoicesField[i].Validate();
-                        totalAEjecutar += ((BaseDoubleDecimalType)this.invoicesField[i].InvoiceTotals.TotalOutstandingAmount);
-                        totalAPagar += ((BaseDoubleDecimalType)this.invoicesField[i].InvoiceTotals.TotalExecutableAmount);
+                        totalAPagar += ((BaseDoubleDecimalType)this.invoicesField[i].InvoiceTotals.TotalOutstandingAmount);
+                        totalAEjecutar += ((BaseDoubleDecimalType)this.invoicesField[i].InvoiceTotals.TotalExecutableAmount);
                         totalFacturas += ((BaseDoubleDecimalType)this.invoicesField[i].InvoiceTotals.InvoiceTotal);
                     }
                 }
@@ -168,12 +168,12 @@ namespace GarreTo.XML.Facturae30 {
                 Util.LanzaExcepcion("El importe total de TotalFacturas del lote no coincide con la suma de los importes de cada factura, deberia ser : " + Util.ParseTwoDecimals(totalFacturas));
             }
 
-            if (!this.FileHeader.Batch.TotalExecutableAmount.TotalAmount.EsIgual(totalAPagar)) {
-                Util.LanzaExcepcion("El importe total de TotalAPagar del lote no coincide con la suma de los importes de cada factura, deberia ser : " + Util.ParseTwoDecimals(totalAPagar));
+            if (!this.FileHeader.Batch.TotalExecutableAmount.TotalAmount.EsIgual(totalAEjecutar)) {
+                Util.LanzaExcepcion("El importe total de TotalAPagar del lote no coincide con la suma de los importes de cada factura, deberia ser : " + Util.ParseTwoDecimals(totalAEjecutar));
             }
 
-            if (!this.FileHeader.Batch.TotalOutstandingAmount.TotalAmount.EsIgual(totalAEjecutar)) {
-                Util.LanzaExcepcion("El importe total de TotalAEjecutar del lote no coincide con la suma de los importes de cada factura, deberia ser : " + Util.ParseTwoDecimals(totalAEjecutar));
+            if (!this.FileHeader.Batch.TotalOutstandingAmount.TotalAmount.EsIgual(totalAPagar)) {
+                Util.LanzaExcepcion("El importe total de TotalAEjecutar del lote no coincide con la suma de los importes de cada factura, deberia ser : " + Util.ParseTwoDecimals(totalAPagar));
             }
 
             Util.Logger(ExceptionType.Info, "Datos validados correctamente");
