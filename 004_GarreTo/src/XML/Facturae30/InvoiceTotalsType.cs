@@ -92,7 +92,7 @@ namespace GarreTo.XML.Facturae30
 			// ImpuestosRetenidos
 			if(Invoice.TaxesWithheld != null)
 			{
-				Hashtable ImpRep = Invoice.ImpuestosRetenidosDetalle;
+				Hashtable ImpRet = Invoice.ImpuestosRetenidosDetalle;
 				
 				for(int i=0;i<Invoice.TaxesWithheld.Length;i++)
 				{
@@ -102,14 +102,14 @@ namespace GarreTo.XML.Facturae30
 					
 					// 3.1.3.  No se corresponde un elemento del nivel de detalle con un elemento del mismo o inferior nivel
 					// no existe el tipo en el detalle
-					if(ImpRep.ContainsKey(Key))					
+					if(ImpRet.ContainsKey(Key))					
 					{						
 						//. comprueba base imponible
-						if(!Util.EsIgual((Double)ImpRep[Key],item.BaseImponible))
-							Util.LanzaExcepcion("La base imponible de ImpuestosRepercutidos del tipo de impuesto " + item.TaxTypeCode.ToString() + ", porcentaje " + item.TaxRate.ToString() + "% de la factura número " + Invoice.InvoiceHeader.InvoiceNumber + " no corresponde con la suma de los impuestos de ese tipo a nivel de detalle, debería ser : " + Util.ParseTwoDecimals((Double)ImpRep[Key]) + ",ref- 3.1.3.");
+						if(!Util.EsIgual((Double)ImpRet[Key],item.BaseImponible))
+							Util.LanzaExcepcion("La base imponible de ImpuestosRepercutidos del tipo de impuesto " + item.TaxTypeCode.ToString() + ", porcentaje " + item.TaxRate.ToString() + "% de la factura número " + Invoice.InvoiceHeader.InvoiceNumber + " no corresponde con la suma de los impuestos de ese tipo a nivel de detalle, debería ser : " + Util.ParseTwoDecimals((Double)ImpRet[Key]) + ",ref- 3.1.3.");
 						else
 							// si existe lo quitamos
-							ImpRep.Remove(Key);
+							ImpRet.Remove(Key);
 					}
 					else
 						Util.LanzaExcepcion("El tipo de impuesto repercutido " + item.TaxTypeCode.ToString() + " y porcentaje " + item.TaxRate.ToString() + "% de la factura número " + Invoice.InvoiceHeader.InvoiceNumber + " para los Impuestos Repercutidos no existe a nivel de detalle o está repetido a nivel de factura ref- 3.1.3.");
@@ -135,11 +135,11 @@ namespace GarreTo.XML.Facturae30
 
 				// 3.1.3.  No se corresponde un elemento del nivel de detalle con un elemento del mismo o inferior nivel
 				// no existe el tipo en el detalle
-				if(ImpRep.Count!=0)
+				if(ImpRet.Count!=0)
 					Util.LanzaExcepcion("Existen tipos de impuesto y porcentajes de la factura número " + Invoice.InvoiceHeader.InvoiceNumber + " para los Impuestos Retenidos que se encuentran a nivel de detalle pero no han sido indicados a nivel de factura");
 
 				//. liberamos hash 
-				ImpRep = null;					
+				ImpRet = null;					
 			}
 						
 			// Descuentos
@@ -477,72 +477,72 @@ namespace GarreTo.XML.Facturae30
 		/// <returns>InvoiceTotalsType</returns>
 		internal static InvoiceTotalsType ParseToInvoiceTotalsType(Factura factura)
 		{
-			InvoiceTotalsType INvt = new InvoiceTotalsType();
+			InvoiceTotalsType invoiceTotalsType = new InvoiceTotalsType();
 			
 			try
 			{
 				// Decuentos Generales
 				if(factura.Descuentos.Count >0)
 				{
-					INvt.GeneralDiscounts = new DiscountType[factura.Descuentos.Count];
-					for(Int32 i=0;i<INvt.GeneralDiscounts.Length;i++)
-						INvt.GeneralDiscounts[i] = DiscountType.ParseToDiscountType((Descuento)factura.Descuentos[i]);
+					invoiceTotalsType.GeneralDiscounts = new DiscountType[factura.Descuentos.Count];
+					for(Int32 i=0;i<invoiceTotalsType.GeneralDiscounts.Length;i++)
+						invoiceTotalsType.GeneralDiscounts[i] = DiscountType.ParseToDiscountType((Descuento)factura.Descuentos[i]);
 				}
 
 				// Cargos Generales
 				if(factura.Cargos.Count>0)
 				{
-					INvt.GeneralSurcharges = new ChargeType[factura.Cargos.Count];
-					for(Int32 i=0;i<INvt.GeneralSurcharges.Length;i++)
-						INvt.GeneralSurcharges[i] = ChargeType.ParseToChargeType((Cargo)factura.Cargos[i]);
+					invoiceTotalsType.GeneralSurcharges = new ChargeType[factura.Cargos.Count];
+					for(Int32 i=0;i<invoiceTotalsType.GeneralSurcharges.Length;i++)
+						invoiceTotalsType.GeneralSurcharges[i] = ChargeType.ParseToChargeType((Cargo)factura.Cargos[i]);
 				}
 					
 				// Subvenciones
 				if(factura.Subvenciones.Count>0)
 				{
-					INvt.Subsidies = new SubsidyType[factura.Subvenciones.Count];
-					for(Int32 i=0;i<INvt.Subsidies.Length;i++)
-						INvt.Subsidies[i] = SubsidyType.ParseToSubsidyType((Subvencion)factura.Subvenciones[i]);
+					invoiceTotalsType.Subsidies = new SubsidyType[factura.Subvenciones.Count];
+					for(Int32 i=0;i<invoiceTotalsType.Subsidies.Length;i++)
+						invoiceTotalsType.Subsidies[i] = SubsidyType.ParseToSubsidyType((Subvencion)factura.Subvenciones[i]);
 				}
 
 				// Anticipos
 				if(factura.Anticipos.Count >0)
 				{
-					INvt.PaymentsOnAccount = new PaymentOnAccountType[factura.Anticipos.Count];
-					for(Int32 i=0;i<INvt.PaymentsOnAccount.Length;i++)
-						INvt.PaymentsOnAccount[i] =  PaymentOnAccountType.ParseToPaymentOnAccountType((Anticipo)factura.Anticipos[i]);
+					invoiceTotalsType.PaymentsOnAccount = new PaymentOnAccountType[factura.Anticipos.Count];
+					for(Int32 i=0;i<invoiceTotalsType.PaymentsOnAccount.Length;i++)
+						invoiceTotalsType.PaymentsOnAccount[i] =  PaymentOnAccountType.ParseToPaymentOnAccountType((Anticipo)factura.Anticipos[i]);
 				}
 
 				// Reencion
 				if(factura.Retencion != null)
-					INvt.AmountsWithheld = AmountsWithheldType.ParseToAmountsWithheldType(factura.Retencion);
+					invoiceTotalsType.AmountsWithheld = AmountsWithheldType.ParseToAmountsWithheldType(factura.Retencion);
 
-				INvt.InvoiceTotal = new DoubleTwoDecimalType(factura.TotalFactura);
-				INvt.TotalExecutableAmount = new DoubleTwoDecimalType(factura.TotalAEjecutar);
+				invoiceTotalsType.InvoiceTotal = new DoubleTwoDecimalType(factura.TotalFactura);
+				invoiceTotalsType.TotalExecutableAmount = new DoubleTwoDecimalType(factura.TotalAEjecutar);
 				
 				if(factura.TotalDescuentos !=null)
-					INvt.TotalGeneralDiscounts = new DoubleTwoDecimalType(factura.TotalDescuentos.Value);
+					invoiceTotalsType.TotalGeneralDiscounts = new DoubleTwoDecimalType(factura.TotalDescuentos.Value);
 
 				if(factura.TotalCargos!=null)
-					INvt.TotalGeneralSurcharges = new DoubleTwoDecimalType(factura.TotalCargos.Value);
+					invoiceTotalsType.TotalGeneralSurcharges = new DoubleTwoDecimalType(factura.TotalCargos.Value);
 
-				INvt.TotalGrossAmount = new DoubleTwoDecimalType(factura.TotalBruto);
-				INvt.TotalGrossAmountBeforeTaxes = new DoubleTwoDecimalType(factura.TotalBrutoAntesdeTasas);
-				INvt.TotalOutstandingAmount = new DoubleTwoDecimalType(factura.TotalAPagar); 
-				INvt.TotalTaxesWithheld = new DoubleTwoDecimalType(factura.TotalImpuestoRetenidos);
+				invoiceTotalsType.TotalGrossAmount = new DoubleTwoDecimalType(factura.TotalBruto);
+				invoiceTotalsType.TotalGrossAmountBeforeTaxes = new DoubleTwoDecimalType(factura.TotalBrutoAntesdeTasas);
+				invoiceTotalsType.TotalOutstandingAmount = new DoubleTwoDecimalType(factura.TotalAPagar); 
+				invoiceTotalsType.TotalTaxesWithheld = new DoubleTwoDecimalType(factura.TotalImpuestoRetenidos);
 
 				if(factura.TotalAnticipos !=null)
-					INvt.TotalPaymentsOnAccount = new DoubleTwoDecimalType(factura.TotalAnticipos.Value);
+					invoiceTotalsType.TotalPaymentsOnAccount = new DoubleTwoDecimalType(factura.TotalAnticipos.Value);
 			
 				if(factura.TotalImpuestoRepercutidos !=null)
-					INvt.TotalTaxOutputs = new DoubleTwoDecimalType(factura.TotalImpuestoRepercutidos.Value);
+					invoiceTotalsType.TotalTaxOutputs = new DoubleTwoDecimalType(factura.TotalImpuestoRepercutidos.Value);
 			}
 			catch(Exception ex)
 			{
 				Util.LanzaExcepcion(ex.Message);
 			}
 
-			return INvt;
+			return invoiceTotalsType;
 		}
 		
 		/// <summary>
