@@ -69,7 +69,7 @@ namespace GarreTo.XML.Facturae31
             double dImporteRetencion = 0;
             Hashtable htGeneral;
             int i; string sKey; Hashtable htDetalle;
-            TaxType oIva;
+            TaxType oRetenido;
             DiscountType oDescuento;
             ChargeType oCargo;
             double dImporte;
@@ -124,32 +124,32 @@ namespace GarreTo.XML.Facturae31
                 htDetalle = Invoice.ImpuestosRetenidosDetalle;
                 for (i = 0; i < Invoice.TaxesWithheld.Length; i++)
                 {
-                    oIva = Invoice.TaxesWithheld[i]; 
-                    oIva.Invoice = Invoice;
-                    sKey = oIva.Key;
+                    oRetenido = Invoice.TaxesWithheld[i]; 
+                    oRetenido.Invoice = Invoice;
+                    sKey = oRetenido.Key;
                     if (htDetalle.ContainsKey(sKey))
                     {
-                        if (!Util.EsIgual((double)htDetalle[sKey], oIva.BaseImponible))
+                        if (!Util.EsIgual((double)htDetalle[sKey], oRetenido.BaseImponible))
                         {
-                            Util.LanzaExcepcion("La base imponible de ImpuestosRepercutidos del tipo de impuesto " + oIva.TaxTypeCode + ", porcentaje " + oIva.TaxRate.ToString() + "% de la factura número " + Invoice.InvoiceHeader.InvoiceNumber + " no corresponde con la suma de los impuestos de ese tipo a nivel de detalle, debería ser : " + Util.ParseTwoDecimals((double)htDetalle[sKey]) + ",ref- 3.1.3.");
+                            Util.LanzaExcepcion("La base imponible de ImpuestosRepercutidos del tipo de impuesto " + oRetenido.TaxTypeCode + ", porcentaje " + oRetenido.TaxRate.ToString() + "% de la factura número " + Invoice.InvoiceHeader.InvoiceNumber + " no corresponde con la suma de los impuestos de ese tipo a nivel de detalle, debería ser : " + Util.ParseTwoDecimals((double)htDetalle[sKey]) + ",ref- 3.1.3.");
                         }
                         else
                             htDetalle.Remove(sKey);
                     }
                     else
-                        Util.LanzaExcepcion("El tipo de impuesto repercutido " + oIva.TaxTypeCode + " y porcentaje " + oIva.TaxRate.ToString() + "% de la factura número " + Invoice.InvoiceHeader.InvoiceNumber + " para los Impuestos Repercutidos no existe a nivel de detalle o está repetido a nivel de factura ref- 3.1.3.");
+                        Util.LanzaExcepcion("El tipo de impuesto repercutido " + oRetenido.TaxTypeCode + " y porcentaje " + oRetenido.TaxRate.ToString() + "% de la factura número " + Invoice.InvoiceHeader.InvoiceNumber + " para los Impuestos Repercutidos no existe a nivel de detalle o está repetido a nivel de factura ref- 3.1.3.");
 
 
-                    if ( (oIva.TaxAmount != null && oIva.BaseImponible != 0 && (BaseDoubleDecimalType)oIva.TaxRate != 0))
+                    if ( (oRetenido.TaxAmount != null && oRetenido.BaseImponible != 0 && (BaseDoubleDecimalType)oRetenido.TaxRate != 0))
                     {
-                        dImporte = oIva.BaseImponible * (double)oIva.TaxRate / 100.0;
-                        if (!Util.EsIgual(dImporte, oIva.Cuota))
+                        dImporte = oRetenido.BaseImponible * (double)oRetenido.TaxRate / 100.0;
+                        if (!Util.EsIgual(dImporte, oRetenido.Cuota))
                         {
-                            Util.LanzaExcepcion("La cuota de ImpuestosRetenidos del tipo de impuesto " + oIva.TaxTypeCode + " y porcentaje " + oIva.TaxRate.ToString() + "% de la factura número " + Invoice.InvoiceHeader.InvoiceNumber + " no corresponde con la aplicación del porcentaje a la base imponible, debería ser : " + Util.ParseTwoDecimals(dImporte));
+                            Util.LanzaExcepcion("La cuota de ImpuestosRetenidos del tipo de impuesto " + oRetenido.TaxTypeCode + " y porcentaje " + oRetenido.TaxRate.ToString() + "% de la factura número " + Invoice.InvoiceHeader.InvoiceNumber + " no corresponde con la aplicación del porcentaje a la base imponible, debería ser : " + Util.ParseTwoDecimals(dImporte));
                         }
-                        dTotalImpuestoRetenidos += oIva.Cuota;
+                        dTotalImpuestoRetenidos += oRetenido.Cuota;
                     }
-                    oIva = null;
+                    oRetenido = null;
                 }
                 if (htDetalle.Count != 0)
                     Util.LanzaExcepcion("Existen tipos de impuesto y porcentajes de la factura número " + Invoice.InvoiceHeader.InvoiceNumber + " para los Impuestos Retenidos que se encuentran a nivel de detalle pero no han sido indicados a nivel de factura");
