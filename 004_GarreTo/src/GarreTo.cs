@@ -1065,12 +1065,12 @@ namespace GarreTo
 
 		private void SaveMemoryStream(MemoryStream ms, string FileName)
 		{
-			FileStream outStream = File.OpenRead(FileName);
-			ms.SetLength(outStream.Length);
-			outStream.Read(ms.GetBuffer(), 0, (int)outStream.Length);
+			FileStream inStream = File.OpenRead(FileName);
+			ms.SetLength(inStream.Length);
+			inStream.Read(ms.GetBuffer(), 0, (int)inStream.Length);
 			ms.Flush();
 
-			outStream.Close();
+			inStream.Close();
 		}
 
         /// <summary>
