@@ -63,7 +63,7 @@ namespace GarreTo
         {
             MemoryStream memStream = new MemoryStream();
             System.Runtime.Serialization.Formatters.Binary.BinaryFormatter binaryFormatter = new System.Runtime.Serialization.Formatters.Binary.BinaryFormatter();
-            binaryFormatter.Binder = new ExamBinder();
+            binaryFormatter.Binder = new LocalAssemblyBinder();
             binaryFormatter.TypeFormat = System.Runtime.Serialization.Formatters.FormatterTypeStyle.XsdString;
             binaryFormatter.Serialize(memStream, this);
   

@@ -8,7 +8,7 @@ namespace GarreTo
     /// Resuelve los tipos de la copia binaria de Impuesto.Clone en este ensamblado, aunque se cargue
     /// desde COM fuera de la ruta de búsqueda del programa.
     /// </summary>
-    internal sealed class ExamBinder : SerializationBinder
+    internal sealed class LocalAssemblyBinder : SerializationBinder
     {
         public override Type BindToType(string assemblyName, string typeName)
         {
