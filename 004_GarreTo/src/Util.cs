@@ -31,7 +31,7 @@ namespace GarreTo
         {
             // An unset XML date deserializes as DateTime's default, 1 January of year 1 at
             // midnight, so that value counts as null.
-            return dt.Equals(new DateTime(1, 1, 1));
+            return dt.Equals(DateTime.MinValue);
         }
 
         /// <summary>
