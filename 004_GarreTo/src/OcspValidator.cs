@@ -7,6 +7,7 @@ using System.Security.Cryptography.X509Certificates;
 using System.Text;
 using Org.BouncyCastle.Asn1;
 using Org.BouncyCastle.Asn1.Ocsp;
+using Org.BouncyCastle.Asn1.Oiw;
 using Org.BouncyCastle.Asn1.X509;
 using Org.BouncyCastle.Crypto;
 using Org.BouncyCastle.Math;
@@ -195,7 +196,7 @@ namespace GarreTo
 
         private OcspReq generateRequest(X509Certificate certificadoX509, X509Certificate certificadoX509Emisor)
         {
-            CertificateID id = new CertificateID("1.3.14.3.2.26", certificadoX509Emisor, certificadoX509.SerialNumber);
+            CertificateID id = new CertificateID(OiwObjectIdentifiers.IdSha1.Id, certificadoX509Emisor, certificadoX509.SerialNumber);
 
             OcspReqGenerator gen = new OcspReqGenerator();
             gen.AddRequest(id);
@@ -268,7 +269,7 @@ namespace GarreTo
             int index = 0;
             foreach (DerObjectIdentifier id in certificadoResponseOCSP.SubjectDN.GetOidList())
             {
-                if (id.ToString().Equals("2.5.4.3"))
+                if (id.ToString().Equals(X509Name.CN.Id))
                 {
                     commonName = certificadoResponseOCSP.SubjectDN.GetValueList()[index].ToString();
                 }
@@ -304,7 +305,7 @@ namespace GarreTo
                     if (httpResponseOCSP.Status == OCSPRespGenerator.Successful)
                     {
                         log.info("Obtenida respuesta correcta OCSP.  Estado:" + httpResponseOCSP.Status);
-                        CertificateID certID = new CertificateID("1.3.14.3.2.26", certificadoX509Emisor, certificadoX509.SerialNumber);
+                        CertificateID certID = new CertificateID(OiwObjectIdentifiers.IdSha1.Id, certificadoX509Emisor, certificadoX509.SerialNumber);
 
                         BasicOcspResp basicOcspResponse = (BasicOcspResp)httpResponseOCSP.GetResponseObject();
                         checkOCSP(basicOcspResponse);
