@@ -8,8 +8,6 @@ using System.Collections.ObjectModel;
 using System.Security.Cryptography.X509Certificates;
 using System.IO;
 using System.Xml;
-using PRStream = iTextSharp.text.pdf.PrStream;
-using PdfPKCS7 = iTextSharp.text.pdf.PdfPkcs7;
 
 
 namespace GarreTo
@@ -69,7 +67,7 @@ namespace GarreTo
                     PdfStream stream = (PdfStream)(dataObj);
                     // GetStreamBytes returns the stream after its filters are decoded, so the
                     // attachment holds the file content rather than the compressed data.
-                    byte[] b = PdfReader.GetStreamBytes((PRStream)(stream));
+                    byte[] b = PdfReader.GetStreamBytes((PrStream)(stream));
                     MemoryStream mem = new MemoryStream();
                     mem.Write(b, 0, b.Length);
                     mem.Seek(0, SeekOrigin.Begin);
@@ -307,11 +305,11 @@ namespace GarreTo
                 // The stored validity comes from pk.Verify, which checks the signed bytes against
                 // the signature. Trust in the signer's certificate chain is not evaluated in this
                 // method.
-                PdfPKCS7 pk = af.VerifySignature(name);
+                PdfPkcs7 pk = af.VerifySignature(name);
                 Console.WriteLine("Fecha firma : " + pk.SignDate.ToString("dd/MM/yyyy mm:hh"));
                 Console.WriteLine("Verificar : " + pk.Verify().ToString());
                 Console.WriteLine("Subject: "
-                + PdfPKCS7.GetSubjectFields(pk.SigningCertificate));
+                + PdfPkcs7.GetSubjectFields(pk.SigningCertificate));
                 
                 PdfSignature mpdfsignature = new PdfSignature();
                 mpdfsignature.Nombre = name;
@@ -324,7 +322,7 @@ namespace GarreTo
                 mpdfsignature.EsValida = pk.Verify();
                 
                 // Properties holds the signer's subject fields as returned by GetFields.
-                mpdfsignature.setProperties(new Hashtable((IDictionary)PdfPKCS7.GetSubjectFields(pk.SigningCertificate).GetFields()));
+                mpdfsignature.setProperties(new Hashtable((IDictionary)PdfPkcs7.GetSubjectFields(pk.SigningCertificate).GetFields()));
                 // Converts the BouncyCastle certificate to a .NET X509Certificate2 through its DER
                 // encoding.
                 mpdfsignature.Certificado = new X509Certificate2(pk.SigningCertificate.GetEncoded());
