@@ -31,7 +31,7 @@ Public Class dlgSeriesAlbaranes
             SetFocus2(cmbSerie)
             Exit Sub
         End If
-        GuardaDatos("SeriesAlbaranes", "Serie", "'" & Replace(CStr(cmbSerie.Text), "'", "''") & "'")
+        GuardaDatos("SeriesAlbaranes", "Serie", "'" & Replace(cmbSerie.Text, "'", "''") & "'")
         GeneraTabla()
     End Sub
 

@@ -359,10 +359,10 @@ Public Class dlgVencimientosFacturasProveedor
             dlg.Tipo = 5
         End If
 
-        dlg.FechaVto = CStr(Tabla.SelectedItems(0).SubItems(6).Text)
+        dlg.FechaVto = Tabla.SelectedItems(0).SubItems(6).Text
         dlg.ImporteVto = CDbl(Tabla.SelectedItems(0).SubItems(7).Text)
         dlg.CantidadCobrada = CDbl(Tabla.SelectedItems(0).SubItems(8).Text)
-        dlg.FechaCobro = CStr(Tabla.SelectedItems(0).SubItems(9).Text)
+        dlg.FechaCobro = Tabla.SelectedItems(0).SubItems(9).Text
 
         ' Only Contado (3) skips loading the stored document and paying entity.
         If dlg.Tipo = 0 Or dlg.Tipo = 1 Or dlg.Tipo = 2 Or dlg.Tipo = 4 Or dlg.Tipo = 5 Then

@@ -458,7 +458,7 @@ Partial Public Class frmCuadranteHoras
         Dim Salario As Double
 
         ' Delete then insert keeps one salary row per worker, month and year.
-        If CStr(txtSalario.Text) = "" Then
+        If txtSalario.Text = "" Then
             Salario = 0
         Else
             ' CDbl reads the text with the current culture's decimal separator.

@@ -166,7 +166,7 @@ Partial Public Class frmDetalleFactura
                     dgConceptos.Rows(c).Cells(cPrecio.Name).Value = Format(Precio, "0.0000")
                     dgConceptos.Rows(c).Cells(cDto.Name).Value = IIf(Dto = 0, "", Format(CDbl(Dto), "0.00"))
                     ' 1.5 hours at 20 with 10% discount give 1.5 * 18 = 27.0000.
-                    dgConceptos.Rows(c).Cells(cImporte.Name).Value = CStr(Format(Importe * (Precio - Precio * Dto / 100), "0.0000"))
+                    dgConceptos.Rows(c).Cells(cImporte.Name).Value = Format(Importe * (Precio - Precio * Dto / 100), "0.0000")
                     dgConceptos.Rows(c).Cells(cPrecioNeto.Name).Value = Format(ExtraeCampo(rw("PrecioNeto"), 0), "0.0000")
                     dgConceptos.Rows(c).Cells(cDtoNeto.Name).Value = 0
                     ' Net amount is quantity times the operator's PrecioNeto, or 0 when the

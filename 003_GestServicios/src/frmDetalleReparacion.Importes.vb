@@ -115,7 +115,7 @@ Partial Public Class frmDetalleReparacion
         ' Both labels are parsed back with CDbl under the current culture. Example with comma
         ' decimals: "1.234,50" + "100,00" gives "1.334,50". CDbl on an empty string throws, hence
         ' the seeding on the line above.
-        lbBaseImponible.Text = Format(CDbl(CDbl(lbTotalOperarios.Text) + CDbl(lbTotalMateriales.Text)), "#,##0.00")
+        lbBaseImponible.Text = Format(CDbl(lbTotalOperarios.Text) + CDbl(lbTotalMateriales.Text), "#,##0.00")
 
     End Sub
     Private Sub CalcularTotalOperarios()
@@ -128,7 +128,7 @@ Partial Public Class frmDetalleReparacion
         Next
         lbTotalOperarios.Text = Format(Total, "#,##0.00")
 
-        lbBaseImponible.Text = Format(CDbl(CDbl(lbTotalOperarios.Text) + CDbl(lbTotalMateriales.Text)), "#,##0.00")
+        lbBaseImponible.Text = Format(CDbl(lbTotalOperarios.Text) + CDbl(lbTotalMateriales.Text), "#,##0.00")
 
     End Sub
     Private Sub chValorado_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chValorado.CheckedChanged

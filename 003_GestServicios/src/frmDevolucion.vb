@@ -294,7 +294,7 @@ Public Class frmDevolucion
                     For I = 0 To lstDevolucion.Items.Count - 1
                         prvRec = TextoNumerico(lstDevolucion.Items(I).SubItems(7).Text, IVAPred)
                         prvIva = TextoNumerico(lstDevolucion.Items(I).SubItems(8).Text, "0")
-                        Precio = Math.Round(TextoNumerico(CStr(lstDevolucion.Items(I).SubItems(2).Text), "0"), 6)
+                        Precio = Math.Round(TextoNumerico(lstDevolucion.Items(I).SubItems(2).Text, "0"), 6)
                         ' The base is the price divided by one plus both rates, and the tax share
                         ' is the remainder, e.g. 12,10 at 21 % + 0 gives base 10,00 and cuota
                         ' 2,10. Both are rounded to six decimals before insertion.

@@ -274,11 +274,11 @@ Partial Public Class frmProveedores
             ' written, and Baja alone records whether it applies. Commas in the payment days
             ' become dots, e.g. 5,5 becomes 5.5.
             EjecutaSQL("UPDATE Proveedores SET " & _
-                       "CIF='" & TextoSQL(txtNIF.Text) & "',FechaBaja='" & CDate(dtFechaBaja.Value) & "',Baja='" & IIf(dtFechaBaja.Checked, 1, 0) & "'," & _
+                       "CIF='" & TextoSQL(txtNIF.Text) & "',FechaBaja='" & dtFechaBaja.Value & "',Baja='" & IIf(dtFechaBaja.Checked, 1, 0) & "'," & _
                        "Nombre='" & TextoSQL(txtNombre.Text) & "',CodContable='" & TextoSQL(txtCodContable.Text) & "',Direccion='" & TextoSQL(txtDireccion.Text) & "',CPostal='" & TextoSQL(txtCPostal.Text) & "'," & _
                        "Poblacion='" & TextoSQL(txtPoblacion.Text) & "',Provincia='" & TextoSQL(txtProvincia.Text) & "',Pais='" & TextoSQL(txtPais.Text) & "',Telefono='" & TextoSQL(txtTelefono.Text) & "',Telefono2='" & TextoSQL(txtTelefono2.Text) & "'," & _
                        "Fax='" & TextoSQL(txtFax.Text) & "',EMail='" & TextoSQL(txtEMail.Text) & "',Observaciones='" & TextoSQL(txtObservaciones.Text) & "',Web='" & TextoSQL(txtWeb.Text) & "'," & _
-                       "NIVA='" & ExtraeCodigoIVA(cbTipoIVA.Text) & "',NGasto='" & CodigoGasto & "',Tipo='" & cbTipo.SelectedIndex & "',FechaAlta='" & CDate(dtFechaAlta.Value) & "',FPago='" & cbFormaPago.SelectedIndex & "'," & _
+                       "NIVA='" & ExtraeCodigoIVA(cbTipoIVA.Text) & "',NGasto='" & CodigoGasto & "',Tipo='" & cbTipo.SelectedIndex & "',FechaAlta='" & dtFechaAlta.Value & "',FPago='" & cbFormaPago.SelectedIndex & "'," & _
                        "ObservacionesAlb='" & TextoSQL(txtObservacionesAlbaranes.Text) & "',ObservacionesFact='" & TextoSQL(txtObservacionesFacturas.Text) & "'," & _
                        "MostrarObservacionesAlb='" & IIf(chMostrarObservacionesAlbaranes.Checked, 1, 0) & "',MostrarObservacionesFact='" & IIf(chMostrarObservacionesFacturas.Checked, 1, 0) & "'," & _
                        "CPago='" & TextoSQL(lbNFPago.Text) & "',DiaPago1='" & TextoSQL(Replace(txtDiaPago1.Text, ",", ".")) & "'," & _
@@ -307,7 +307,7 @@ Partial Public Class frmProveedores
                        "'" & TextoSQL(txtNombre.Text) & "'," & _
                        "'" & TextoSQL(txtNIF.Text) & "'," & _
                        "'" & TextoSQL(txtCodContable.Text) & "'," & _
-                       "'" & CDate(dtFechaAlta.Value) & "','" & CDate(dtFechaBaja.Value) & "','" & IIf(dtFechaBaja.Checked, 1, 0) & "','" & _
+                       "'" & dtFechaAlta.Value & "','" & dtFechaBaja.Value & "','" & IIf(dtFechaBaja.Checked, 1, 0) & "','" & _
                        TextoSQL(txtDireccion.Text) & "','" & _
                        TextoSQL(txtCPostal.Text) & "','" & _
                        TextoSQL(txtPoblacion.Text) & "','" & _

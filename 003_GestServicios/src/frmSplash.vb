@@ -978,7 +978,7 @@ Public NotInheritable Class frmSplash
                     Case DialogResult.Yes
 
                         'Ejecuta la aplicacion de actualizacion.
-                        Dim AppDirectory As String = Windows.Forms.Application.StartupPath.ToString()
+                        Dim AppDirectory As String = Windows.Forms.Application.StartupPath
                         Dim appUpdate As String = "UPDATENORNELOR.exe"
 
                         Dim path As String = IO.Path.Combine(AppDirectory, appUpdate)
