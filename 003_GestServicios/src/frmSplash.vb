@@ -632,9 +632,7 @@ Public NotInheritable Class frmSplash
 
         sqlGenCode = sqlGenCode.Replace("GO" + vbCrLf, ";")
 
-        Dim sqlStatements As String() = sqlGenCode.Split(";")
-
-        Return sqlStatements
+        Return sqlGenCode.Split(";")
 
     End Function
 
