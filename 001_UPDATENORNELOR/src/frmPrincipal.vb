@@ -61,7 +61,7 @@ Public Class frmPrincipal
         Dim carpetaPrograma As String
         Dim carpetaServidor As String
 
-        carpetaPrograma = Application.StartupPath.ToString
+        carpetaPrograma = Application.StartupPath
         servidor = "http://www.updates.example"
         carpetaServidor = "NORNELORUPD"
         sLocalPath = "GestServicios.exe"
@@ -91,7 +91,7 @@ Public Class frmPrincipal
             Dim bsLocalPath As String
             Dim beliminar As String
             Try
-                bdestino = Application.StartupPath.ToString
+                bdestino = Application.StartupPath
                 Dim bservidor, bcarpetaServidor, barchivoScript As String
                 bservidor = "http://www.updates.example"
                 bcarpetaServidor = "NORNELORUPD"
@@ -119,7 +119,7 @@ Public Class frmPrincipal
             System.Environment.Exit(0)
             estado = "Hecho!"
         Catch ex As Exception
-            MessageBox.Show(String.Format("Error during upgrade.{0}{1}", vbCrLf, ex.Message.ToString))
+            MessageBox.Show(String.Format("Error during upgrade.{0}{1}", vbCrLf, ex.Message))
 
             End
         End Try
