@@ -29,7 +29,7 @@ Partial Public Class dlgVencimientos2
 
         If sError = True Then
 
-            If MsgBox("Atención: Existen vencimientos no marcados como remesa. ¿Desea marcarlos como remesa?", 48 + MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
+            If MsgBox("Atención: Existen vencimientos no marcados como remesa. ¿Desea marcarlos como remesa?", MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
         End If
 
         Dim NuevaRemesa As New dlgGenerarRemesa

@@ -47,7 +47,7 @@ Partial Public Class frmTPV
         ' The seller code is read from characters 18 to 21 of the button text. Mid returns an
         ' empty string when the text is shorter, which is treated as no seller.
         If Mid(btnVendedor.Text, 18, 4) = "" Then
-            MsgBox("SELECCIONE UN VENDEDOR PARA REALIZAR LA OPERACIÓN", 48)
+            MsgBox("SELECCIONE UN VENDEDOR PARA REALIZAR LA OPERACIÓN", MsgBoxStyle.Exclamation)
         Else
             Dim t As New dlgTickets
             t.Owner = Me
@@ -300,7 +300,7 @@ Partial Public Class frmTPV
 
     Private Sub frmTPV_BackgroundImageChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.BackgroundImageChanged
         If Mid(btnVendedor.Text, 18, 4) = "" Then
-            MsgBox("SELECCIONE UN VENDEDOR PARA REALIZAR LA OPERACIÓN", 48)
+            MsgBox("SELECCIONE UN VENDEDOR PARA REALIZAR LA OPERACIÓN", MsgBoxStyle.Exclamation)
         Else
             Dim t As New dlgTickets
             t.Owner = Me
@@ -315,7 +315,7 @@ Partial Public Class frmTPV
         If lstTicket1.SelectedCells.Count = 1 Then
 
             If Mid(btnVendedor.Text, 18, 4) = "" Then
-                MsgBox("SELECCIONE UN VENDEDOR PARA REALIZAR LA OPERACIÓN", 48)
+                MsgBox("SELECCIONE UN VENDEDOR PARA REALIZAR LA OPERACIÓN", MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
             Dim h As System.Drawing.Color
@@ -400,7 +400,7 @@ Partial Public Class frmTPV
 
     Private Sub btnAparcar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAparcar.Click
         If Mid(btnVendedor.Text, 18, 4) = "" Then
-            MsgBox("SELECCIONE UN VENDEDOR PARA REALIZAR LA OPERACIÓN", 48)
+            MsgBox("SELECCIONE UN VENDEDOR PARA REALIZAR LA OPERACIÓN", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
 
@@ -415,10 +415,10 @@ Partial Public Class frmTPV
                 ' The ticket just parked is replaced by a new number.
                 lbNTicket.Text = "VENTA Nº: " & SacarTicket()
             Else
-                MsgBox("EL Nº DE VENDEDOR O DE TICKET NO SON CORRECTOS", 48)
+                MsgBox("EL Nº DE VENDEDOR O DE TICKET NO SON CORRECTOS", MsgBoxStyle.Exclamation)
             End If
         Else
-            MsgBox("NO SE PUEDE APARCAR UN TICKET SIN CONCEPTOS", 48)
+            MsgBox("NO SE PUEDE APARCAR UN TICKET SIN CONCEPTOS", MsgBoxStyle.Exclamation)
         End If
         SetFocus2(txtBuscarCodigo)
     End Sub
