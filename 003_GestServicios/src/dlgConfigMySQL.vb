@@ -11,19 +11,19 @@ Public Class dlgConfigMySQL
     Public ok As Boolean
 
     Private Sub txtServidor_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtServidor.TextChanged
-        FormatoTextBox(sender, 55)
+        FormatoTextBox(sender, TextBoxFormat.Texto)
     End Sub
 
     Private Sub txtBaseDatos_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtBaseDatos.TextChanged
-        FormatoTextBox(sender, 55)
+        FormatoTextBox(sender, TextBoxFormat.Texto)
     End Sub
 
     Private Sub txtUsuario_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtUsuario.TextChanged
-        FormatoTextBox(sender, 55)
+        FormatoTextBox(sender, TextBoxFormat.Texto)
     End Sub
 
     Private Sub txtContraseña_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtContraseña.TextChanged
-        FormatoTextBox(sender, 55)
+        FormatoTextBox(sender, TextBoxFormat.Texto)
     End Sub
 
     Private Sub dlgConfigMySQL_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
