@@ -49,7 +49,7 @@ Public Class dlgCobrarVencimientoFacturaRecibida
     End Sub
 
     Private Sub txtCantidad_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCantidad.TextChanged
-        FormatoTextBox(sender, 6)
+        FormatoTextBox(sender, TextBoxFormat.Numero)
     End Sub
 
     Private Sub btnCancelar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelar.Click

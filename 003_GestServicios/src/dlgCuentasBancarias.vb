@@ -63,7 +63,7 @@ Public Class dlgCuentasBancarias
     End Sub
 
     Private Sub txtEntidad_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtEntidad.TextChanged, txtOficina.TextChanged, txtDC.TextChanged, txtCuenta.TextChanged
-        FormatoTextBox(sender, 1)
+        FormatoTextBox(sender, TextBoxFormat.Codigo)
     End Sub
 
 End Class

@@ -212,7 +212,7 @@ Public Class dlgEntidadesBancarias
     End Sub
 
     Private Sub txtCodigo_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCodigo.TextChanged, txtEntidad.TextChanged, txtOficina.TextChanged, txtDC.TextChanged, txtCuenta.TextChanged
-        FormatoTextBox(sender, 1)
+        FormatoTextBox(sender, TextBoxFormat.Codigo)
     End Sub
 
 End Class

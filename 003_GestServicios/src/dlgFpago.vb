@@ -204,7 +204,7 @@ Public Class dlgFpago
     End Sub
 
     Private Sub txtCodigo_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCodigo.TextChanged
-        FormatoTextBox(sender, 1)
+        FormatoTextBox(sender, TextBoxFormat.Codigo)
     End Sub
 
     Private Sub txtDias_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDias.TextChanged

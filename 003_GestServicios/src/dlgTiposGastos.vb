@@ -196,7 +196,7 @@ Public Class dlgTiposGastos
     End Sub
 
     Private Sub txtCodigo_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCodigo.TextChanged, txtSubcuenta.TextChanged
-        FormatoTextBox(sender, 1)
+        FormatoTextBox(sender, TextBoxFormat.Codigo)
     End Sub
 
 End Class
