@@ -124,9 +124,9 @@ Partial Module ModuloComun
     Public Sub FormatoTextBox(ByVal Caja As Object, ByVal Formato As Integer)
         Dim Permitidos As String
         Select Case Formato
-            Case 1 : Permitidos = "0123456789"
+            Case TextBoxFormat.Codigo : Permitidos = "0123456789"
             Case 5 : Permitidos = "0123456789,."
-            Case 6, 7 : Permitidos = "0123456789,.-"
+            Case TextBoxFormat.Numero, 7 : Permitidos = "0123456789,.-"
             Case 21 : Permitidos = "0123456789/"
             Case Else : Exit Sub
         End Select
