@@ -48,7 +48,7 @@ Public Class dlgTraspaso
         buscador.Owner = Me
         buscador.NFamilia = lbFamilia.Tag
         buscador.NSubfamilia = lbSubfamilia.Tag
-        buscador.TipoBuscador = 5
+        buscador.TipoBuscador = TipoBuscador.Grupos
         buscador.ShowDialog()
         If buscador.Codigo <> "" Then
             lbGrupo.Tag = buscador.Codigo
