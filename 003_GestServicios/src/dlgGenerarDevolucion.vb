@@ -19,13 +19,13 @@ Public Class dlgGenerarDevolucion
     End Sub
 
     Private Sub Calcular()
-        Dim Total As Double = CDbl(TextoNumerico(Me.lblTotal.Text, "0"))
-        Dim Entrega As Double = CDbl(TextoNumerico(Me.txtEntrega.Text, "0"))
+        Dim Total As Double = TextoNumerico(Me.lblTotal.Text, "0")
+        Dim Entrega As Double = TextoNumerico(Me.txtEntrega.Text, "0")
         Me.lblPendiente.Text = Format(Total - Entrega, "##,###,##0.00")
     End Sub
 
     Private Sub btnAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAceptar.Click
-        If CDbl(TextoNumerico(Me.txtEntrega.Text, "0")) > CDbl(TextoNumerico(Me.lblTotal.Text, "0")) Then
+        If TextoNumerico(Me.txtEntrega.Text, "0") > TextoNumerico(Me.lblTotal.Text, "0") Then
             MsgBox("La cantidad devuelta supera el total de la devolución", MsgBoxStyle.Information)
             SetFocus2(txtEntrega)
             Exit Sub
