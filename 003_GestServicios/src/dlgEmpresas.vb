@@ -737,7 +737,7 @@ Public Class dlgEmpresas
                 End If
                 Principal.Text = NombreEmpresa
 
-                CType(Principal, frmPrincipal).lbStatus.Text = NombreEmpresa
+                Principal.lbStatus.Text = NombreEmpresa
 
                 Me.Close()
 
