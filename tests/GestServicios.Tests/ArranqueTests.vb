@@ -124,7 +124,7 @@ Public Class ArranqueTests
         Assert.True(splash.OK)
         Assert.DoesNotContain(Mensajes, Function(m) m.StartsWith("Error"))
         Assert.True(VersionDemostrativa)
-        Dim principal = CType(ModuloComun.Principal, frmPrincipal)
+        Dim principal = ModuloComun.Principal
         Assert.NotNull(principal)
         Assert.EndsWith("VERSION DEMOSTRATIVA", principal.Text)
 

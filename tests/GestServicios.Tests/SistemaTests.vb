@@ -191,7 +191,7 @@ Public Class SistemaTests
         splash.Show()
         Esperar(Function() splash.IsDisposed, 120)
         login.Dispose()
-        Principal = CType(ModuloComun.Principal, frmPrincipal)
+        Principal = ModuloComun.Principal
         Assert.NotNull(Principal)
         Return Principal
     End Function
