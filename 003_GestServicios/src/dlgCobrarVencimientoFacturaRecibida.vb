@@ -16,15 +16,15 @@ Public Class dlgCobrarVencimientoFacturaRecibida
     Public ok As Boolean
 
     Private Sub dlgCobrarVencimientoFacturaRecibida_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim r As DataSet
+        Dim Entidades As DataSet
         ' La cuenta de pago se elige entre las entidades bancarias, como "Codigo - Nombre".
         cbEntidad.Items.Clear()
         cbEntidad.Items.Add("<NINGUNO>")
         cbEntidad.SelectedIndex = 0
-        ConsultaSQL("SELECT * FROM Entidades ORDER BY Codigo", r)
-        For Each rw As DataRow In r.Tables(0).Rows
-            cbEntidad.Items.Add(ExtraeCampo(rw("Codigo"), "") & " - " & ExtraeCampo(rw("Nombre"), ""))
-            If ExtraeCampo(rw("Codigo"), "") = NEntidad And NEntidad <> "" Then cbEntidad.SelectedIndex = cbEntidad.Items.Count - 1
+        ConsultaSQL("SELECT * FROM Entidades ORDER BY Codigo", Entidades)
+        For Each Entidad As DataRow In Entidades.Tables(0).Rows
+            cbEntidad.Items.Add(ExtraeCampo(Entidad("Codigo"), "") & " - " & ExtraeCampo(Entidad("Nombre"), ""))
+            If ExtraeCampo(Entidad("Codigo"), "") = NEntidad And NEntidad <> "" Then cbEntidad.SelectedIndex = cbEntidad.Items.Count - 1
         Next
 
         dtFechaVto.Value = FechaVto
