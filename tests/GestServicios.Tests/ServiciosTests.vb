@@ -440,6 +440,8 @@ Public Class ServiciosTests
         ModuloComun.Principal.AbrirForm(f, "Avisos")
         Dim Tabla = Ctl(Of ListView)(f, "Tabla")
         Esperar(Function() Tabla.Items.Count = 1)
+        ' The list is built again 500 ms after the window is activated (Timer1), which drops a selection made before.
+        Esperar(Function() False, 1)
         Herramienta(f, "VerAlbaranesToolStripMenuItem")
         Assert.Equal({"Debe seleccionar una aviso."}, Mensajes)
         Tabla.Items(0).Selected = True
