@@ -110,7 +110,13 @@ Public Class ArranqueTests
         AddHandler Application.ThreadException, alFallar
         Respuestas.Start()
         login.Start()
-        Application.Run(splash)
+        ' Not Application.Run: the login window may close inside one of its own DoEvents, and Mono's loop then waits
+        ' for ever for a quit message that nothing posts.
+        splash.Show()
+        Do Until splash.IsDisposed
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
         login.Dispose()
         RemoveHandler Application.ThreadException, alFallar
         Return splash
