@@ -66,7 +66,7 @@ Public Class frmIntroducirHorasCuadrante
             cbOperario.Items.Add(ExtraeCampo(dr("NOperario") & " - " & dr("Nombre"), ""))
         Next
         ' Selecting index 0 raises SelectedIndexChanged, which reloads the week without a worker
-        ' filter.
+        ' filter (only the user's own worker without the all-workers permission).
         If cbOperario.Items.Count > 0 Then cbOperario.SelectedIndex = 0
     End Sub
 
@@ -143,6 +143,8 @@ Public Class frmIntroducirHorasCuadrante
             ' Combo items read "NOperario - Nombre", so the first 4 characters are taken as the
             ' worker number. This is the opposite order from the grid column.
             cadwhereOperario = " and Operarios.NOperario='" & Replace(Strings.Left(cbOperario.Text, 4), "'", "''") & "' "
+        ElseIf Not VerTodosOperariosCuadranteHoras Then
+            cadwhereOperario = " and Operarios.NOperario='" & Replace(NOperarioActual, "'", "''") & "' "
         Else
             cadwhereOperario = ""
         End If
@@ -264,12 +266,15 @@ Public Class frmIntroducirHorasCuadrante
 
         If cbOperario.SelectedIndex > 0 Then
             cadwhereOperario = " and NOperario='" & Replace(Strings.Left(cbOperario.Text, 4), "'", "''") & "' "
+        ElseIf Not VerTodosOperariosCuadranteHoras Then
+            cadwhereOperario = " and NOperario='" & Replace(NOperarioActual, "'", "''") & "' "
         Else
             cadwhereOperario = ""
         End If
 
 
-        ' The whole week is deleted (for the chosen worker, or for everyone) and then rebuilt from
+        ' The whole week is deleted (for the chosen worker, the user's own worker without the
+        ' all-workers permission, or for everyone) and then rebuilt from
         ' the grid. Any row not shown in the grid is lost.
         EjecutaSQL("DELETE HorasOperarios WHERE Fecha BETWEEN '" & lbDesde.Text & "' AND '" & lbHasta.Text & "' " & cadwhereOperario)
 

@@ -649,6 +649,27 @@ Public Class ServiciosTests
         End Using
     End Sub
 
+    ''' <summary>A user without the all-workers permission sees and saves only the hours of the user's own worker of the week:
+    ''' another worker's hours are neither listed nor deleted.</summary>
+    <Fact>
+    Public Sub HorasDeOtroOperarioFueraDelCuadranteSinPermiso()
+        DatosPermisos.Select("Nombre='CUADRANTE TODOS OPERARIOS'")(0)("Valor") = False
+        GetType(frmTPV).Assembly.GetType("GestServicios.Module1").GetField("NOperarioActual").SetValue(Nothing, "0001")
+        Ejecuta("INSERT INTO Operarios (NOperario, Nombre, Baja) VALUES ('0002', 'LUIS', 0)")
+        Try
+            Ejecuta("INSERT INTO HorasOperarios (NOperario, NOrden, Fecha, Cantidad, TipoHora) VALUES ('0002', '26000001', '" & Today.AddDays(-((Today.DayOfWeek + 6) Mod 7)).ToShortDateString & "', 5, 0)")
+            Using d As New frmIntroducirHorasCuadrante
+                d.Show()
+                Assert.Equal(0, Ctl(Of DataGridView)(d, "Tabla").Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+                Herramienta(d, "btnModificar")
+                Herramienta(d, "btnGuardar")
+            End Using
+            Assert.Equal(5.0, Valor("SELECT SUM(Cantidad) FROM HorasOperarios WHERE NOperario='0002'"))
+        Finally
+            Ejecuta("DELETE FROM Operarios WHERE NOperario='0002'")
+        End Try
+    End Sub
+
     ''' <summary>In this month's grid, day 3 of an absence (stored with no hours) is marked, and its buttons
     ''' show the absence as 8 hours (dlgMostrarAusencia) and the day's hours per order (dlgOrdenesOperarios); the
     ''' month's salary is saved and printed in the operators' totals and in the breakdown with each day's orders.</summary>
