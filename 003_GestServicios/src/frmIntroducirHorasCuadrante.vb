@@ -236,7 +236,7 @@ Public Class frmIntroducirHorasCuadrante
         'comprueba errores
         For Each r In Tabla.Rows
             If Not r.IsNewRow Then
-                If r.Cells(0).Value = "" Then
+                If r.Cells(0).Value = "" Or r.Cells(0).Value = "SELECCIONAR" Then
                     MsgBox("Debe especificar un operario", MsgBoxStyle.Information)
                     r.Cells(0).Selected = True
                     Exit Sub

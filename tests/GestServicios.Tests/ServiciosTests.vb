@@ -627,18 +627,22 @@ Public Class ServiciosTests
                                                           Tabla.Rows.Add()
                                                           Tabla.CurrentCell = Nothing
                                                           Assert.False(Tabla.Rows(0).Cells(3).ReadOnly)
-                                                          Tabla.Rows(0).Cells(0).Value = "ANA - 0001"
+                                                          Tabla.Rows(0).Cells(0).Value = "SELECCIONAR"
                                                           Tabla.Rows(0).Cells(3).Value = "8"
                                                           Responder(Of dlgBuscadorOrdenes)(Sub(b)
                                                                                                Ctl(Of ListView)(b, "Tabla").Items(0).Selected = True
                                                                                                Pulsar(b, "btnAceptar")
                                                                                            End Sub)
                                                           Llamar(d, "Tabla_CellClick", Tabla, New DataGridViewCellEventArgs(2, 0))
+                                                          ' The worker left at the new row's placeholder is refused.
+                                                          Herramienta(d, "btnGuardar")
+                                                          Assert.Equal(0.0, Valor("SELECT COUNT(*) FROM HorasOperarios"))
+                                                          Tabla.Rows(0).Cells(0).Value = "ANA - 0001"
                                                           Herramienta(d, "btnGuardar")
                                                           d.Close()
                                                       End Sub)
             Herramienta(f, "btnIntroducirHoras")
-            Assert.Empty(Mensajes)
+            Assert.Equal({"Debe especificar un operario"}, Mensajes)
             Assert.Equal(8.0, Valor("SELECT SUM(Cantidad) FROM HorasOperarios WHERE NOperario='0001' AND NOrden='26000001'"))
             Assert.Equal(8.0, Valor("SELECT Cantidad FROM HorasOperarios WHERE Fecha='" & Lunes.ToShortDateString & "'"))
 
