@@ -61,8 +61,6 @@ Partial Public Class dlgSubCuentas
 	End Sub
 	
 	Private Sub btnAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAceptar.Click
-        Me.Aceptar = True
-
         ' A code passes when it is empty or exactly DigitosSubCuenta characters long; with 7
         ' digits, "4300000" and "" pass but "43000" fails. Fields are checked in the order they
         ' appear on the form. Only the first failing one is reported and focused, and the dialog
@@ -101,6 +99,7 @@ Partial Public Class dlgSubCuentas
                                     Else
                                         ' The dialog saves and closes only after all eight
                                         ' codes have passed.
+                                        Me.Aceptar = True
                                         GuardarDatos()
                                         Me.Close()
                                     End If
