@@ -216,9 +216,6 @@ Partial Public Class frmDetalleReparacion
     End Sub
 
     Private Sub dgMateriales_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgMateriales.CellEndEdit
-        ' Mono ends an edit in the grid's new row while it is still the new row (its cells all read
-        ' Nothing) and only then makes it a real row, raising UserAddedRow: the edit is handled there.
-        If dgMateriales.Rows(e.RowIndex).IsNewRow Then EdicionFilaNuevaMateriales = e : Exit Sub
         If Not TextodgMateriales Is Nothing Then
 
 
@@ -227,6 +224,9 @@ Partial Public Class frmDetalleReparacion
             RemoveHandler TextodgMateriales.TextChanged, AddressOf TextodgTextoMateriales_TextChanged
             RemoveHandler TextodgMateriales.TextChanged, AddressOf TextodgNumeroMateriales_TextChanged
         End If
+        ' Mono ends an edit in the grid's new row while it is still the new row (its cells all read
+        ' Nothing) and only then makes it a real row, raising UserAddedRow: the edit is handled there.
+        If dgMateriales.Rows(e.RowIndex).IsNewRow Then EdicionFilaNuevaMateriales = e : Exit Sub
         Select Case e.ColumnIndex
 
             Case dgMateriales.Columns(cReferenciaMaterial.Name).Index
