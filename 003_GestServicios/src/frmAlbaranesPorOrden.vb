@@ -42,10 +42,9 @@ Public Class frmAlbaranesPorOrden
             StrFiltro = ""
         End If
         If ckSubOrdenes2.Checked = True Then
-            ' With sub-orders, any NOrden containing nOrden matches. For example, "12" matches
-            ' "12-1" but also "112". Quotes are doubled so an apostrophe in nOrden cannot end the
-            ' literal.
-            StrFiltroO = " AND Albaranes.NOrden LIKE '%" & Replace(nOrden, "'", "''") & "%'"
+            ' With sub-orders, the order and its sub-orders ("S" + nOrden + "/" + two digits)
+            ' match. Quotes are doubled so an apostrophe in nOrden cannot end the literal.
+            StrFiltroO = " AND (Albaranes.NOrden = '" & Replace(nOrden, "'", "''") & "' OR Albaranes.NOrden LIKE 'S" & Replace(nOrden, "'", "''") & "/%')"
         Else
             StrFiltroO = " AND Albaranes.NOrden = '" & Replace(nOrden, "'", "''") & "'"
         End If

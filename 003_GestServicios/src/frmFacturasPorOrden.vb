@@ -47,9 +47,8 @@ Public Class frmFacturasPorOrden
         End If
 
         If ckSubOrdenes1.Checked = True Then
-            ' Matches any NOrden that contains nOrden anywhere. With nOrden 12, both 12-1 and 512
-            ' match. An empty nOrden matches every non-null NOrden.
-            SUBORDENES = " AND FacturasProveedor.NOrden LIKE '%" & Replace(nOrden, "'", "''") & "%'"
+            ' Matches the order and its sub-orders, coded "S" + nOrden + "/" + two digits.
+            SUBORDENES = " AND (FacturasProveedor.NOrden = '" & Replace(nOrden, "'", "''") & "' OR FacturasProveedor.NOrden LIKE 'S" & Replace(nOrden, "'", "''") & "/%')"
         Else
             ' Exact match on the order alone. An empty nOrden finds only rows whose NOrden is
             ' empty.
@@ -353,8 +352,8 @@ Public Class frmFacturasPorOrden
         End If
 
         If ckSubOrdenes2.Checked = True Then
-            ' Uses the same containment rule as Filtrar, so with nOrden 12, 512 also matches.
-            SUBORDENES = " AND Facturas.NOrden LIKE '%" & Replace(nOrden, "'", "''") & "%'"
+            ' Uses the same rule as Filtrar: the order and its sub-orders.
+            SUBORDENES = " AND (Facturas.NOrden = '" & Replace(nOrden, "'", "''") & "' OR Facturas.NOrden LIKE 'S" & Replace(nOrden, "'", "''") & "/%')"
         Else
             SUBORDENES = " AND Facturas.NOrden = '" & Replace(nOrden, "'", "''") & "'"
         End If

@@ -19,10 +19,9 @@ Public Class frmManoObraPorOrden
     Private Sub filtrar3()
         '/Se filtra por orden y sus subordenes\\
         If ckSubOrdenes3.Checked Then
-            ' LIKE with % on both sides matches every NOrden that contains nOrden anywhere, which
-            ' is how sub-orders are included; single quotes are doubled so the number stays inside
-            ' the SQL literal.
-            Filtro2 = " AND HorasOperarios.NOrden LIKE '%" & Replace(nOrden, "'", "''") & "%'"
+            ' The order itself and its sub-orders, coded "S" + nOrden + "/" + two digits; single
+            ' quotes are doubled so the number stays inside the SQL literal.
+            Filtro2 = " AND (HorasOperarios.NOrden = '" & Replace(nOrden, "'", "''") & "' OR HorasOperarios.NOrden LIKE 'S" & Replace(nOrden, "'", "''") & "/%')"
         Else
             Filtro2 = " AND HorasOperarios.NOrden = '" & Replace(nOrden, "'", "''") & "'"
         End If

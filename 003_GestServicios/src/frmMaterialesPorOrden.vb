@@ -31,9 +31,9 @@ Partial Public Class frmMaterialesPorOrden
         End If
         If ckSubOrdenes2.Checked Then
 
-            ' With sub-orders, any order number containing nOrden matches. Single quotes are
-            ' doubled so the value stays inside the SQL literal.
-            OrdenFilas = " AND Albaranes.NOrden LIKE '%" & Replace(nOrden, "'", "''") & "%'"
+            ' With sub-orders, the order and its sub-orders ("S" + nOrden + "/" + two digits)
+            ' match. Single quotes are doubled so the value stays inside the SQL literal.
+            OrdenFilas = " AND (Albaranes.NOrden = '" & Replace(nOrden, "'", "''") & "' OR Albaranes.NOrden LIKE 'S" & Replace(nOrden, "'", "''") & "/%')"
         Else
             OrdenFilas = " AND Albaranes.NOrden = '" & Replace(nOrden, "'", "''") & "'"
         End If

@@ -295,6 +295,14 @@ Public Class ServiciosTests
         Herramienta(Orden, "ManoObraToolStripMenuItem")
         Dim Horas = Ctl(Of ListView)(Abierta(Of frmManoObraPorOrden)(), "tabla5").Items(0)
         Assert.Equal({"ANA", "3 horas"}, {Horas.Text, Horas.SubItems(1).Text})
+        ' With sub-orders, an old seven-digit order 2600000 lists the hours of its sub-order S2600000/01, not those
+        ' of order 26000001, whose number contains 2600000.
+        Ejecuta("INSERT INTO HorasOperarios (NOperario, NOrden, Fecha, Cantidad, TipoHora) VALUES ('0001', 'S2600000/01', '02/12/2026', 2, 0)")
+        Using m As New frmManoObraPorOrden With {.nOrden = "2600000"}
+            m.Show()
+            Ctl(Of CheckBox)(m, "ckSubOrdenes3").Checked = True
+            Assert.Equal("2 horas", Ctl(Of ListView)(m, "tabla5").Items.Cast(Of ListViewItem).Single.SubItems(1).Text)
+        End Using
 
         Responder(Of dlgResumenOrden)(Sub(d)
                                           Ctl(Of CheckBox)(d, "chValorado").Checked = True
