@@ -104,9 +104,8 @@ Public Class dlgAlbaranesRelacionados
         Tabla.ListViewItemSorter = Nothing
         If Tipo = 0 Then  'Buscar en orden o accesorios
             If chIncluir.Checked Then
-                ' LIKE '%…%' matches any NOrden that contains this text, which is how sub-orders
-                ' get included.
-                ConsultaSQL("SELECT DISTINCT Albaranes.NAlbaran,Albaranes.Fecha, Cliente, Albaranes.NFactura FROM Albaranes WHERE NOrden LIKE '%" & SqlTexto(NOrden) & "%' ORDER BY NAlbaran", rds)
+                ' The order and its sub-orders ("S" + order + "/" + two digits) are included.
+                ConsultaSQL("SELECT DISTINCT Albaranes.NAlbaran,Albaranes.Fecha, Cliente, Albaranes.NFactura FROM Albaranes WHERE (NOrden = '" & SqlTexto(NOrden) & "' OR NOrden LIKE 'S" & SqlTexto(NOrden) & "/%') ORDER BY NAlbaran", rds)
                 Tabla.Columns.Clear()
                 Tabla.Columns.Add("Nº Albarán", 85, HorizontalAlignment.Left)
                 Tabla.Columns.Add("Fecha", 85, HorizontalAlignment.Left)
@@ -131,7 +130,7 @@ Public Class dlgAlbaranesRelacionados
                 ' and Operario. DISTINCT removes the repeats caused by several matching lines.
                 ConsultaSQL("SELECT DISTINCT Albaranes.NAlbaran, Albaranes.Fecha, Albaranes.Cliente, Albaranes.NFactura " & _
                             "FROM Albaranes LEFT OUTER JOIN DetalleAlbaran2 ON Albaranes.NAlbaran = DetalleAlbaran2.NAlbaran LEFT OUTER JOIN " & _
-                            "DetalleAlbaran ON Albaranes.NAlbaran = DetalleAlbaran.NAlbaran WHERE NOrden LIKE '%" & SqlTexto(NOrden) & "%' AND ((DetalleAlbaran.Referencia='" & SqlTexto(Referencia) & "' AND " & _
+                            "DetalleAlbaran ON Albaranes.NAlbaran = DetalleAlbaran.NAlbaran WHERE (NOrden = '" & SqlTexto(NOrden) & "' OR NOrden LIKE 'S" & SqlTexto(NOrden) & "/%') AND ((DetalleAlbaran.Referencia='" & SqlTexto(Referencia) & "' AND " & _
                             "DetalleAlbaran.Concepto='" & SqlTexto(Descripcion) & "') OR (DetalleAlbaran2.Referencia='" & SqlTexto(Referencia) & "' AND DetalleAlbaran2.Operario='" & SqlTexto(Descripcion) & "')) ORDER BY Albaranes.NAlbaran", rds)
                 Tabla.Columns.Clear()
                 Tabla.Columns.Add("Nº Albarán", 85, HorizontalAlignment.Left)
@@ -157,7 +156,7 @@ Public Class dlgAlbaranesRelacionados
             If chIncluir.Checked Then
                 ConsultaSQL("SELECT DISTINCT Albaranes.NAlbaran, Albaranes.Fecha, Albaranes.Cliente, Albaranes.NFactura " & _
                             "FROM Albaranes LEFT OUTER JOIN DetalleAlbaran2 ON Albaranes.NAlbaran = DetalleAlbaran2.NAlbaran LEFT OUTER JOIN " & _
-                            "DetalleAlbaran ON Albaranes.NAlbaran = DetalleAlbaran.NAlbaran WHERE NOrden LIKE '%" & SqlTexto(NOrden) & "%' AND ((DetalleAlbaran.Referencia='" & SqlTexto(Referencia) & "' AND " & _
+                            "DetalleAlbaran ON Albaranes.NAlbaran = DetalleAlbaran.NAlbaran WHERE (NOrden = '" & SqlTexto(NOrden) & "' OR NOrden LIKE 'S" & SqlTexto(NOrden) & "/%') AND ((DetalleAlbaran.Referencia='" & SqlTexto(Referencia) & "' AND " & _
                             "DetalleAlbaran.Concepto='" & SqlTexto(Descripcion) & "') OR (DetalleAlbaran2.Referencia='" & SqlTexto(Referencia) & "' AND DetalleAlbaran2.Operario='" & SqlTexto(Descripcion) & "')) ORDER BY Albaranes.NAlbaran", rds)
                 Tabla.Columns.Clear()
                 Tabla.Columns.Add("Nº Albarán", 85, HorizontalAlignment.Left)

@@ -70,13 +70,13 @@ Public Class dlgResumenOrden
         If opMateriales.Checked Then
             'Materiales
             If chIncluir.Checked Then
-                ' LIKE '%order%' matches every order number that contains this one, which is how
-                ' sub-orders are included. Quotes are doubled so the number stays inside the
-                ' string literal. Quantity is net of Abono. Rows are grouped by price and discount
-                ' as well, so one reference sold at two prices appears twice.
+                ' The order and its sub-orders ("S" + order + "/" + two digits) are included.
+                ' Quotes are doubled so the number stays inside the string literal. Quantity is
+                ' net of Abono. Rows are grouped by price and discount as well, so one reference
+                ' sold at two prices appears twice.
                 ConsultaSQL("SELECT SUM(Cantidad) - SUM(Abono) AS cant, Referencia, SUM(Importe) AS total, SUM(ImporteNeto) as TotalNeto ," +
                              "Concepto,Precio,Neto,Dto,DtoNeto FROM  DetalleAlbaran INNER JOIN Albaranes ON DetalleAlbaran.NAlbaran = Albaranes.NAlbaran" +
-                             " WHERE Albaranes.NOrden LIKE '%" + Replace(NOrden, "'", "''") + "%'" + Filtro + " GROUP BY Referencia, Concepto,Precio,Neto,Dto,DtoNeto " +
+                             " WHERE (Albaranes.NOrden = '" + Replace(NOrden, "'", "''") + "' OR Albaranes.NOrden LIKE 'S" + Replace(NOrden, "'", "''") + "/%')" + Filtro + " GROUP BY Referencia, Concepto,Precio,Neto,Dto,DtoNeto " +
                              " ORDER BY Referencia", Rs)
             Else
                 ' Exact match on the order number only, with no sub-orders.
@@ -281,7 +281,7 @@ Public Class dlgResumenOrden
                 ' and the Operario column fills the Concepto cell.
                 ConsultaSQL("SELECT SUM(Cantidad)  AS cant, Referencia, SUM(Importe) AS total,Operario,Precio,SUM(ImporteNeto) as TotalNeto" +
                 ",Neto,Dto,DtoNeto FROM  DetalleAlbaran2 INNER JOIN Albaranes ON DetalleAlbaran2.NAlbaran = Albaranes.NAlbaran" +
-                             " WHERE Albaranes.NOrden LIKE '%" + Replace(NOrden, "'", "''") + "%'" + Filtro + " GROUP BY Referencia,Operario,Precio,Neto,Dto,DtoNeto" +
+                             " WHERE (Albaranes.NOrden = '" + Replace(NOrden, "'", "''") + "' OR Albaranes.NOrden LIKE 'S" + Replace(NOrden, "'", "''") + "/%')" + Filtro + " GROUP BY Referencia,Operario,Precio,Neto,Dto,DtoNeto" +
                               " ORDER BY Referencia", Rs)
             Else
                 ConsultaSQL("SELECT SUM(Cantidad) AS cant, Referencia, SUM(Importe) AS total,Operario,Precio,SUM(ImporteNeto) as TotalNeto" +
@@ -328,7 +328,7 @@ Public Class dlgResumenOrden
             If chIncluir.Checked Then
                 ConsultaSQL("SELECT SUM(Cantidad) - SUM(Abono) AS cant, Referencia, SUM(Importe) AS total, SUM(ImporteNeto) as TotalNeto," +
                                                      "Concepto,Precio,Neto,Dto,DtoNeto FROM  DetalleAlbaran INNER JOIN Albaranes ON DetalleAlbaran.NAlbaran = Albaranes.NAlbaran" +
-                                                     " WHERE Albaranes.NOrden LIKE '%" + Replace(NOrden, "'", "''") + "%'" + Filtro + " GROUP BY Referencia, Concepto,Precio,Neto,Dto,DtoNeto" +
+                                                     " WHERE (Albaranes.NOrden = '" + Replace(NOrden, "'", "''") + "' OR Albaranes.NOrden LIKE 'S" + Replace(NOrden, "'", "''") + "/%')" + Filtro + " GROUP BY Referencia, Concepto,Precio,Neto,Dto,DtoNeto" +
                                                      " ORDER BY Referencia", Rs)
             Else
                 ConsultaSQL("SELECT SUM(Cantidad) - SUM(Abono) AS cant, Referencia, SUM(Importe) AS total, SUM(ImporteNeto) as TotalNeto," +
@@ -448,7 +448,7 @@ Public Class dlgResumenOrden
             If chIncluir.Checked Then
                 ConsultaSQL("SELECT SUM(Cantidad)  AS cant, Referencia, SUM(Importe) AS total,Operario,Precio,SUM(ImporteNeto) as TotalNeto" +
                 ",Neto,Dto,DtoNeto FROM  DetalleAlbaran2 INNER JOIN Albaranes ON DetalleAlbaran2.NAlbaran = Albaranes.NAlbaran" +
-                             " WHERE Albaranes.NOrden LIKE '%" + Replace(NOrden, "'", "''") + "%'" + Filtro + " GROUP BY Referencia,Operario,Precio,Neto,Dto,DtoNeto" +
+                             " WHERE (Albaranes.NOrden = '" + Replace(NOrden, "'", "''") + "' OR Albaranes.NOrden LIKE 'S" + Replace(NOrden, "'", "''") + "/%')" + Filtro + " GROUP BY Referencia,Operario,Precio,Neto,Dto,DtoNeto" +
                               " ORDER BY Referencia", Rs)
             Else
                 ConsultaSQL("SELECT SUM(Cantidad) AS cant, Referencia, SUM(Importe) AS total,Operario,Precio,SUM(ImporteNeto) as TotalNeto" +
@@ -734,8 +734,8 @@ Public Class dlgResumenOrden
             Albaranes = ""
             If chImprimirAlbaranes.Checked Then
                 Dim DatosAlbaranes As DataTable = ConsultaSQLParametros("SELECT DISTINCT Albaranes.NAlbaran FROM Albaranes LEFT OUTER JOIN DetalleAlbaran2 ON Albaranes.NAlbaran = DetalleAlbaran2.NAlbaran LEFT OUTER JOIN DetalleAlbaran ON Albaranes.NAlbaran = DetalleAlbaran.NAlbaran " & _
-                    "WHERE Albaranes.NOrden LIKE @p0 AND ((DetalleAlbaran.Referencia=@p1 AND DetalleAlbaran.Concepto=@p2) OR (DetalleAlbaran2.Referencia=@p1 AND DetalleAlbaran2.Operario=@p2)) ORDER BY Albaranes.NAlbaran", _
-                    IIf(chIncluir.Checked, "%" & NOrden & "%", NOrden), CStr(Tabla.Rows(i).Cells(cReferencia.Name).Value), CStr(Tabla.Rows(i).Cells(cConcepto.Name).Value))
+                    "WHERE (Albaranes.NOrden = @p3 OR Albaranes.NOrden LIKE @p0) AND ((DetalleAlbaran.Referencia=@p1 AND DetalleAlbaran.Concepto=@p2) OR (DetalleAlbaran2.Referencia=@p1 AND DetalleAlbaran2.Operario=@p2)) ORDER BY Albaranes.NAlbaran", _
+                    IIf(chIncluir.Checked, "S" & NOrden & "/%", NOrden), CStr(Tabla.Rows(i).Cells(cReferencia.Name).Value), CStr(Tabla.Rows(i).Cells(cConcepto.Name).Value), NOrden)
                 For Each Albaran As DataRow In DatosAlbaranes.Rows
                     Albaranes = Albaranes & IIf(Albaranes = "", "", ", ") & ExtraeCampo(Albaran("NAlbaran"), "")
                 Next

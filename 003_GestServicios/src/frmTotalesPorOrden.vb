@@ -35,31 +35,30 @@ Public Class frmTotalesPorOrden
         ' quoted SQL literals below.
         Dim nOrdenSql As String = Replace(nOrden, "'", "''")
 
-        ' With sub-orders, every table is matched with LIKE '%n%', so any NOrden that contains the
-        ' text counts. For example, 12 also takes in 112 and 120-1. Without sub-orders, the match
-        ' is exact.
+        ' With sub-orders, every table takes the order and its sub-orders, coded "S" + n + "/" +
+        ' two digits. Without sub-orders, the match is exact.
         If chIncluirSubordenes.Checked = True Then
-            FiltroFacturasRecibidas = " AND FacturasProveedor.NOrden LIKE '%" & nOrdenSql & "%'"
+            FiltroFacturasRecibidas = " AND (FacturasProveedor.NOrden = '" & nOrdenSql & "' OR FacturasProveedor.NOrden LIKE 'S" & nOrdenSql & "/%')"
         Else
             FiltroFacturasRecibidas = " AND FacturasProveedor.NOrden = '" & nOrdenSql & "'"
         End If
         If chIncluirSubordenes.Checked = True Then
-            FiltroFacturasEmitidas = " AND Facturas.NOrden LIKE '%" & nOrdenSql & "%'"
+            FiltroFacturasEmitidas = " AND (Facturas.NOrden = '" & nOrdenSql & "' OR Facturas.NOrden LIKE 'S" & nOrdenSql & "/%')"
         Else
             FiltroFacturasEmitidas = " AND Facturas.NOrden = '" & nOrdenSql & "'"
         End If
         If chIncluirSubordenes.Checked = True Then
-            FiltroMateriales = " AND Albaranes.NOrden LIKE '%" & nOrdenSql & "%'"
+            FiltroMateriales = " AND (Albaranes.NOrden = '" & nOrdenSql & "' OR Albaranes.NOrden LIKE 'S" & nOrdenSql & "/%')"
         Else
             FiltroMateriales = " AND Albaranes.NOrden = '" & nOrdenSql & "'"
         End If
         If chIncluirSubordenes.Checked = True Then
-            FiltroManoObra = " AND HorasOperarios.NOrden LIKE '%" & nOrdenSql & "%'"
+            FiltroManoObra = " AND (HorasOperarios.NOrden = '" & nOrdenSql & "' OR HorasOperarios.NOrden LIKE 'S" & nOrdenSql & "/%')"
         Else
             FiltroManoObra = " AND HorasOperarios.NOrden = '" & nOrdenSql & "'"
         End If
         If chIncluirSubordenes.Checked = True Then
-            filtroPresupuesto = " AND NOrden LIKE '%" & nOrdenSql & "%'"
+            filtroPresupuesto = " AND (NOrden = '" & nOrdenSql & "' OR NOrden LIKE 'S" & nOrdenSql & "/%')"
         Else
             filtroPresupuesto = " AND NOrden = '" & nOrdenSql & "'"
         End If
