@@ -68,9 +68,6 @@ Partial Public Class frmDetalleAlbaran
 
   End Sub
   Private Sub dgTrabajos_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgTrabajos.CellEndEdit
-    ' Mono ends an edit in the grid's new row while it is still the new row (its cells all read
-    ' Nothing) and only then makes it a real row, raising UserAddedRow: the edit is handled there.
-    If dgTrabajos.Rows(e.RowIndex).IsNewRow Then EdicionFilaNuevaTrabajos = e : Exit Sub
 
     ' The grid reuses one editing control for every cell, so both TextChanged handlers are
     ' detached here. Otherwise they pile up on each edit, and the numeric formatter would also run
@@ -80,6 +77,9 @@ Partial Public Class frmDetalleAlbaran
       RemoveHandler TextodgTrabajos.TextChanged, AddressOf TextodgTextoTrabajos_TextChanged
       RemoveHandler TextodgTrabajos.TextChanged, AddressOf TextodgNumeroTrabajos_TextChanged
     End If
+    ' Mono ends an edit in the grid's new row while it is still the new row (its cells all read
+    ' Nothing) and only then makes it a real row, raising UserAddedRow: the edit is handled there.
+    If dgTrabajos.Rows(e.RowIndex).IsNewRow Then EdicionFilaNuevaTrabajos = e : Exit Sub
 
     ' VB allows non-constant Case values, so the column indexes are looked up at run time on each
     ' edit.

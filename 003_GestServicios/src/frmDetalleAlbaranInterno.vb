@@ -537,9 +537,6 @@ Public Class frmDetalleAlbaranInterno
     End Sub
 
     Private Sub dgConceptos_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgConceptos.CellEndEdit
-        ' Mono ends an edit in the grid's new row while it is still the new row (its cells all read
-        ' Nothing) and only then makes it a real row, raising UserAddedRow: the edit is handled there.
-        If dgConceptos.Rows(e.RowIndex).IsNewRow Then EdicionFilaNueva = e : Exit Sub
         Dim dtDatos As DataSet
         Dim Precio As Double
 
@@ -549,6 +546,9 @@ Public Class frmDetalleAlbaranInterno
             RemoveHandler TextodgConceptos.TextChanged, AddressOf Me.TextodgTextoConceptos_TextChanged
             RemoveHandler TextodgConceptos.TextChanged, AddressOf Me.TextodgNumeroConceptos_TextChanged
         End If
+        ' Mono ends an edit in the grid's new row while it is still the new row (its cells all read
+        ' Nothing) and only then makes it a real row, raising UserAddedRow: the edit is handled there.
+        If dgConceptos.Rows(e.RowIndex).IsNewRow Then EdicionFilaNueva = e : Exit Sub
         Select Case e.ColumnIndex
             Case dgConceptos.Columns(cReferencia.Name).Index
                 dtDatos = New DataSet

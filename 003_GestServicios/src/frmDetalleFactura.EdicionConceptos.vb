@@ -5,9 +5,6 @@ Partial Public Class frmDetalleFactura
         ' While cbTipoIVA_SelectedIndexChanged_1 rewrites the VAT cell of every row, this flag
         ' makes the handler return at once. That loop recalculates rows and totals itself.
         If modificandoIva Then Exit Sub
-        ' Mono ends an edit in the grid's new row while it is still the new row (its cells all read
-        ' Nothing) and only then makes it a real row, raising UserAddedRow: the edit is handled there.
-        If dgConceptos.Rows(e.RowIndex).IsNewRow Then EdicionFilaNueva = e : Exit Sub
         ' The grid reuses one editing control across cells, so the handler added in
         ' EditingControlShowing must come off here. Otherwise handlers pile up and one column's
         ' text rule leaks into the next. Both are removed because either may be attached, and
@@ -16,6 +13,9 @@ Partial Public Class frmDetalleFactura
             RemoveHandler TextodgConceptos.TextChanged, AddressOf TextodgTextoConceptos_TextChanged
             RemoveHandler TextodgConceptos.TextChanged, AddressOf TextodgNumeroConceptos_TextChanged
         End If
+        ' Mono ends an edit in the grid's new row while it is still the new row (its cells all read
+        ' Nothing) and only then makes it a real row, raising UserAddedRow: the edit is handled there.
+        If dgConceptos.Rows(e.RowIndex).IsNewRow Then EdicionFilaNueva = e : Exit Sub
         Select Case e.ColumnIndex
             Case dgConceptos.Columns(cReferencia.Name).Index
                 Dim DS As New DataSet, Referencia As String, PVP As Decimal, Nombre As String

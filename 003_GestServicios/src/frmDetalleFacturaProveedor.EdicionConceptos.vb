@@ -192,15 +192,15 @@ Partial Public Class frmDetalleFacturaProveedor
     Private Sub dgConceptos_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgConceptos.CellEndEdit
         ' While modificandoIva is True, lookups and all recalculation are skipped.
         If modificandoIva Then Exit Sub
-        ' Mono ends an edit in the grid's new row while it is still the new row (its cells all read
-        ' Nothing) and only then makes it a real row, raising UserAddedRow: the edit is handled there.
-        If dgConceptos.Rows(e.RowIndex).IsNewRow Then EdicionFilaNueva = e : Exit Sub
         ' The grid reuses one editing control for every cell. Detaching both TextChanged handlers
         ' here stops them firing while another column is edited.
         If TextodgConceptos IsNot Nothing Then
             RemoveHandler TextodgConceptos.TextChanged, AddressOf TextodgTextoConceptos_TextChanged
             RemoveHandler TextodgConceptos.TextChanged, AddressOf TextodgNumeroConceptos_TextChanged
         End If
+        ' Mono ends an edit in the grid's new row while it is still the new row (its cells all read
+        ' Nothing) and only then makes it a real row, raising UserAddedRow: the edit is handled there.
+        If dgConceptos.Rows(e.RowIndex).IsNewRow Then EdicionFilaNueva = e : Exit Sub
         Select Case e.ColumnIndex
             Case Me.dgConceptos.Columns(Me.cReferencia.Name).Index
                 Dim ds As New DataSet, cadena As String, precio As Double, concepto As String, stockmin, stock As Double, Referencia As String

@@ -10,9 +10,6 @@ Partial Public Class frmDetallePedido
     ''' net cost, quantity, color and tooltip, then recalculates the line and the totals.
     ''' </summary>
     Private Sub dgMateriales_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgMateriales.CellEndEdit
-        ' Mono ends an edit in the grid's new row while it is still the new row (its cells all read
-        ' Nothing) and only then makes it a real row, raising UserAddedRow: the edit is handled there.
-        If dgMateriales.Rows(e.RowIndex).IsNewRow Then EdicionFilaNueva = e : Exit Sub
         If Not TextodgMateriales Is Nothing Then
             ' The grid reuses one editing TextBox, so both possible handlers are detached here;
             ' otherwise each edit would add another TextChanged handler. Removing a handler that
@@ -20,6 +17,9 @@ Partial Public Class frmDetallePedido
             RemoveHandler TextodgMateriales.TextChanged, AddressOf TextodgTextoMateriales_TextChanged
             RemoveHandler TextodgMateriales.TextChanged, AddressOf TextodgNumeroMateriales_TextChanged
         End If
+        ' Mono ends an edit in the grid's new row while it is still the new row (its cells all read
+        ' Nothing) and only then makes it a real row, raising UserAddedRow: the edit is handled there.
+        If dgMateriales.Rows(e.RowIndex).IsNewRow Then EdicionFilaNueva = e : Exit Sub
 
         ' Only the reference and concept columns trigger an article lookup; edits to other columns
         ' go straight to the recalculation below.

@@ -9,9 +9,6 @@ Partial Public Class frmDetallePresupuesto
 
 
     Private Sub dgMateriales2_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgMateriales2.CellEndEdit
-        ' Mono ends an edit in the grid's new row while it is still the new row (its cells all read
-        ' Nothing) and only then makes it a real row, raising UserAddedRow: the edit is handled there.
-        If dgMateriales2.Rows(e.RowIndex).IsNewRow Then EdicionFilaNuevaMateriales2 = e : Exit Sub
         ' The grid reuses one editing control across cells, and each edit start adds a TextChanged
         ' handler to it. Both are removed here, since either may be attached, so they do not pile
         ' up on later edits.
@@ -19,6 +16,9 @@ Partial Public Class frmDetallePresupuesto
             RemoveHandler TextodgMateriales.TextChanged, AddressOf TextodgTextoMateriales_TextChanged
             RemoveHandler TextodgMateriales.TextChanged, AddressOf TextodgNumeroMateriales_TextChanged
         End If
+        ' Mono ends an edit in the grid's new row while it is still the new row (its cells all read
+        ' Nothing) and only then makes it a real row, raising UserAddedRow: the edit is handled there.
+        If dgMateriales2.Rows(e.RowIndex).IsNewRow Then EdicionFilaNuevaMateriales2 = e : Exit Sub
         Select Case e.ColumnIndex
             Case dgMateriales2.Columns(cReferenciaMaterial2.Name).Index
                 Dim Datos As New DataSet
@@ -227,13 +227,13 @@ Partial Public Class frmDetallePresupuesto
 
     End Sub
     Private Sub dgTrabajos2_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgTrabajos2.CellEndEdit
-        ' Mono ends an edit in the grid's new row while it is still the new row (its cells all read
-        ' Nothing) and only then makes it a real row, raising UserAddedRow: the edit is handled there.
-        If dgTrabajos2.Rows(e.RowIndex).IsNewRow Then EdicionFilaNuevaTrabajos2 = e : Exit Sub
         If Not TextodgTrabajos Is Nothing Then
             RemoveHandler TextodgTrabajos.TextChanged, AddressOf TextodgTextoTrabajos_TextChanged
             RemoveHandler TextodgTrabajos.TextChanged, AddressOf TextodgNumeroTrabajos_TextChanged
         End If
+        ' Mono ends an edit in the grid's new row while it is still the new row (its cells all read
+        ' Nothing) and only then makes it a real row, raising UserAddedRow: the edit is handled there.
+        If dgTrabajos2.Rows(e.RowIndex).IsNewRow Then EdicionFilaNuevaTrabajos2 = e : Exit Sub
         Select Case e.ColumnIndex
             Case dgTrabajos2.Columns(CRefTrabajo2.Name).Index
                 Dim Datos As New DataSet

@@ -251,9 +251,6 @@ Partial Public Class frmDetallePresupuesto
     ''' recomputes the amounts.
     ''' </summary>
     Private Sub dgMateriales_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgMateriales.CellEndEdit
-        ' Mono ends an edit in the grid's new row while it is still the new row (its cells all read
-        ' Nothing) and only then makes it a real row, raising UserAddedRow: the edit is handled there.
-        If dgMateriales.Rows(e.RowIndex).IsNewRow Then EdicionFilaNuevaMateriales = e : Exit Sub
         Dim rstArticulo As DataSet
         Dim strNomArt As String = ""
         Dim strRefArt As String = ""
@@ -271,6 +268,9 @@ Partial Public Class frmDetallePresupuesto
             RemoveHandler TextodgMateriales.TextChanged, AddressOf TextodgTextoMateriales_TextChanged
             RemoveHandler TextodgMateriales.TextChanged, AddressOf TextodgNumeroMateriales_TextChanged
         End If
+        ' Mono ends an edit in the grid's new row while it is still the new row (its cells all read
+        ' Nothing) and only then makes it a real row, raising UserAddedRow: the edit is handled there.
+        If dgMateriales.Rows(e.RowIndex).IsNewRow Then EdicionFilaNuevaMateriales = e : Exit Sub
         '----------------------------------------------------------------
 
         Select Case e.ColumnIndex

@@ -11,9 +11,6 @@ Partial Public Class frmDetalleReparacion
     ''' labour total.
     ''' </summary>
     Private Sub dgTrabajos_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgTrabajos.CellEndEdit
-        ' Mono ends an edit in the grid's new row while it is still the new row (its cells all read
-        ' Nothing) and only then makes it a real row, raising UserAddedRow: the edit is handled there.
-        If dgTrabajos.Rows(e.RowIndex).IsNewRow Then EdicionFilaNuevaTrabajos = e : Exit Sub
         Dim DS As DataSet
         Dim col As Integer
         ' The grid may hand back the same editing control on the next edit. Both handlers are
@@ -23,6 +20,9 @@ Partial Public Class frmDetalleReparacion
             RemoveHandler TextodgTrabajos.TextChanged, AddressOf TextodgTextoTrabajos_TextChanged
             RemoveHandler TextodgTrabajos.TextChanged, AddressOf TextodgNumeroTrabajos_TextChanged
         End If
+        ' Mono ends an edit in the grid's new row while it is still the new row (its cells all read
+        ' Nothing) and only then makes it a real row, raising UserAddedRow: the edit is handled there.
+        If dgTrabajos.Rows(e.RowIndex).IsNewRow Then EdicionFilaNuevaTrabajos = e : Exit Sub
         col = e.ColumnIndex
         If col = dgTrabajos.Columns(cRefTrabajo.Name).Index Then
             DS = New DataSet
