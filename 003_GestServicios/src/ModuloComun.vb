@@ -115,11 +115,14 @@ Partial Public Module ModuloComun
         EjecutaSQL(Sql, Conexion, True, True)
     End Sub
 
-    Public Sub EjecutaSQL(ByVal Sql As String, ByVal Con As SqlConnection, ByVal Abrir As Boolean, ByVal Cerrar As Boolean)
+    Public Sub EjecutaSQL(ByVal Sql As String, ByVal Con As SqlConnection, ByVal Abrir As Boolean, ByVal Cerrar As Boolean, ByVal ParamArray Valores() As Object)
         SyncLock Con
             Try
                 If Abrir And Con.State <> ConnectionState.Open Then Con.Open()
                 Dim Comando As New SqlCommand(Sql, Con)
+                For i As Integer = 0 To Valores.Length - 1
+                    Comando.Parameters.AddWithValue("@p" & i, If(Valores(i), DBNull.Value))
+                Next
                 Comando.ExecuteNonQuery()
             Catch ex As Exception
                 MsgBox("Error al actualizar la base de datos:" & vbCrLf & ex.Message & vbCrLf & Sql, MsgBoxStyle.Critical)
@@ -141,8 +144,8 @@ Partial Public Module ModuloComun
         ConsultaSQL(Sql, Datos, ConexionTPV, True)
     End Sub
 
-    Public Sub EjecutaSQLTPV(ByVal Sql As String)
-        EjecutaSQL(Sql, ConexionTPV, True, True)
+    Public Sub EjecutaSQLTPV(ByVal Sql As String, ByVal ParamArray Valores() As Object)
+        EjecutaSQL(Sql, ConexionTPV, True, True, Valores)
     End Sub
 
     Public Sub IniciaTransaccion(ByRef Con As SqlConnection, ByRef Transaccion As SqlTransaction)

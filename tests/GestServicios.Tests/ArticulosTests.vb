@@ -867,8 +867,9 @@ Public Class ArticulosTests
 
 
     ''' <summary>Articles sent from frmArticulos (Enviar a TPV, shown when TPV sync is on in the registry)
-    ''' through dlgTipoEnvioTPV: first a range with no first article (refused), then all of them to the TPV's database
-    ''' (dlgBarraProg), then two by number to an XML file, then the range from the first one, with the TPV's families gone:
+    ''' through dlgTipoEnvioTPV: first a range with no first article (refused), then the open article alone with its cost
+    ''' and margin boxes emptied (sent with 0), then all of them to the TPV's database (dlgBarraProg), then two by number
+    ''' to an XML file, then the range from the first one, with the TPV's families gone:
     ''' the first article, already there, is sent again under a new code, and the send stops at the second.</summary>
     <Fact>
     Public Sub ArticulosEnviadosAlTPV()
@@ -882,11 +883,18 @@ Public Class ArticulosTests
         SincronizarTPV("TPVArticulos")
         Dim Fichero = Path.Combine(Path.GetTempPath(), "articulos-tpv.xml")
         File.Delete(Fichero)
+        Dim EnTPV = Function(Sql As String)
+                        Dim t As New DataTable
+                        Using da As New SqlClient.SqlDataAdapter(Sql, Servidor & "initial catalog=TPVArticulos;")
+                            da.Fill(t)
+                        End Using
+                        Return t.Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray))
+                    End Function
         Try
             Using f = AbrirArticulos()
                 Llamar(f, "CargarArticulo", "1")
                 Assert.True(CType(Campo(f, "btnEnviarTPV"), ToolStripItem).Available)
-                For Each Envio In {"rbIntervalo", "rbTodos", "rbArticulosSueltos", "Desde1"}
+                For Each Envio In {"rbIntervalo", "rbUnico", "rbTodos", "rbArticulosSueltos", "Desde1"}
                     Dim Tipo = Envio
                     If Tipo = "Desde1" Then Ejecuta("DELETE FROM Familias", "TPVArticulos")
                     Responder(Of dlgTipoEnvioTPV)(Sub(d)
@@ -908,7 +916,12 @@ Public Class ArticulosTests
                         CType(Campo(f, "save"), SaveFileDialog).FileName = Fichero
                         Responder(Of Form)(Sub(g) PulsarEnFichero(g, "Save"))
                     End If
+                    If Tipo = "rbUnico" Then
+                        Ctl(Of TextBox)(f, "txtPrecioCoste").Text = ""
+                        Ctl(Of TextBox)(f, "txtBeneficio1").Text = ""
+                    End If
                     Barra(f, "btnEnviarTPV")
+                    If Tipo = "rbUnico" Then Assert.Equal({"MARTILLO 0 0 0"}, EnTPV("SELECT Nombre, Coste, Beneficio, CosteR FROM Articulos"))
                 Next
             End Using
         Finally
