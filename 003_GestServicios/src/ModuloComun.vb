@@ -153,12 +153,15 @@ Partial Public Module ModuloComun
     End Sub
 
     ''' <summary>
-    ''' Ejecuta una sentencia dentro de la transacción abierta sobre ConexionTPV. Devuelve "" si ha ido
-    ''' bien o el texto del error.
+    ''' Ejecuta una sentencia dentro de la transacción abierta sobre ConexionTPV, con parámetros @p0,
+    ''' @p1... que toman los valores dados. Devuelve "" si ha ido bien o el texto del error.
     ''' </summary>
-    Public Function EjecutaSQLTPVTransaccion(ByVal Sql As String, ByVal Transaccion As SqlTransaction) As String
+    Public Function EjecutaSQLTPVTransaccion(ByVal Sql As String, ByVal Transaccion As SqlTransaction, ByVal ParamArray Valores() As Object) As String
         Try
             Dim Comando As New SqlCommand(Sql, ConexionTPV, Transaccion)
+            For i As Integer = 0 To Valores.Length - 1
+                Comando.Parameters.AddWithValue("@p" & i, If(Valores(i), DBNull.Value))
+            Next
             Comando.ExecuteNonQuery()
             Return ""
         Catch ex As Exception

@@ -88,8 +88,8 @@ Public Class dlgBarraProg
             If Resultado = "" Then Resultado = EjecutaSQLTPVTransaccion("Delete CodigosBarras", Trans)
             If Resultado = "" Then Resultado = EjecutaSQLTPVTransaccion("Delete Familias", Trans)
             For Each DR As DataRow In ds2.Tables(0).Rows
-                If Resultado = "" Then Resultado = EjecutaSQLTPVTransaccion("Insert into familias (Codigo,Familia,MostrarTPV) values ('" _
-                & ExtraeCampo(DR("NFamilia"), "") & "','" & ExtraeCampo(DR("Nombre"), "") & "','1')", Trans)
+                If Resultado = "" Then Resultado = EjecutaSQLTPVTransaccion("Insert into familias (Codigo,Familia,MostrarTPV) values (@p0,@p1,'1')", Trans, _
+                ExtraeCampo(DR("NFamilia"), ""), ExtraeCampo(DR("Nombre"), ""))
             Next
             ConsultaSQL("Select * from Articulos Order By NArticulo", ds)
             Barra.Minimum = 0
@@ -145,13 +145,13 @@ Public Class dlgBarraProg
         + "','" + "" + "'," + Replace(ExtraeCampo(DR("CosteSinIVa"), 0), ",", ".") + "," + Replace(TotalIva, ",", ".") _
         + "," + Replace(ExtraeCampo(DR("Beneficio1"), 0), ",", ".") + "," + Replace(Iva, ",", ".") _
         + "," + Replace(Temp, ",", ".") _
-        + ",0,'||','" & Codigo & "','" + "" + "','" + ExtraeCampo(DR("Referencia"), "") _
-        + "',0,0,0,0,0," + Replace(Iva, ",", ".") + "," + Replace(ExtraeCampo(DR("CosteSinIVa"), 0), ",", ".") + ",0,0,0" _
+        + ",0,'||','" & Codigo & "','" + "" + "',@p0" _
+        + ",0,0,0,0,0," + Replace(Iva, ",", ".") + "," + Replace(ExtraeCampo(DR("CosteSinIVa"), 0), ",", ".") + ",0,0,0" _
         + ",'" + "" + "','" + "" + "','" + "0" + "','" + "0" + "','" + "0" + "','" + "" + "','" + "" + "','" + "" + "','" + "0" + "','" _
-        + Format(Now, "dd/MM/yy") + "')", Trans)
+        + Format(Now, "dd/MM/yy") + "')", Trans, ExtraeCampo(DR("Referencia"), ""))
         'pasarAWeb
         'FechaAlta
-        If Resultado = "" Then Resultado = EjecutaSQLTPVTransaccion("INSERT INTO CodigosBarras (CodArticulo,CodigoBarras) VALUES('" & Codigo & "','" & ExtraeCampo(DR("Referencia"), "") & "')", Trans)
+        If Resultado = "" Then Resultado = EjecutaSQLTPVTransaccion("INSERT INTO CodigosBarras (CodArticulo,CodigoBarras) VALUES('" & Codigo & "',@p0)", Trans, ExtraeCampo(DR("Referencia"), ""))
         Return Resultado
     End Function
 End Class

@@ -868,8 +868,8 @@ Public Class ArticulosTests
 
     ''' <summary>Articles sent from frmArticulos (Enviar a TPV, shown when TPV sync is on in the registry)
     ''' through dlgTipoEnvioTPV: first a range with no first article (refused), then the open article alone with its cost
-    ''' and margin boxes emptied (sent with 0), then all of them to the TPV's database (dlgBarraProg), then two by number
-    ''' to an XML file, then the range from the first one, with the TPV's families gone:
+    ''' and margin boxes emptied (sent with 0), then all of them to the TPV's database (dlgBarraProg) with a family named
+    ''' L'HORTA, then two by number to an XML file, then the range from the first one, with the TPV's families gone:
     ''' the first article, already there, is sent again under a new code, and the send stops at the second.</summary>
     <Fact>
     Public Sub ArticulosEnviadosAlTPV()
@@ -880,6 +880,7 @@ Public Class ArticulosTests
         Ejecuta("CREATE TABLE CodigosBarras (CodArticulo nvarchar(50), CodigoBarras nvarchar(50))", "TPVArticulos")
         Ejecuta("CREATE TABLE Articulos (CodArticulo nvarchar(50), Nombre nvarchar(25), Descripcion nvarchar(255), CodigoFam nvarchar(50), Observaciones nvarchar(255), Coste float, PVP float, Beneficio float, Impuestos float, Precio float, Compuesto bit, LstCompuesto nvarchar(255), CodigoBarras nvarchar(50), CodigoMarca nvarchar(50), RefFab nvarchar(50), PVP1 float, PVP2 float, PVP3 float, PrecioActual float, Recargo float, ImpuestosR float, CosteR float, PedirCantidad bit, PedirPrecio bit, PedirDescripcion bit, Detalle nvarchar(255), GrupoTallas nvarchar(50), UsarTallas bit, ACocina bit, UsarEnvases bit, IAE nvarchar(50), RutaEtiq nvarchar(255), TipoEtiq nvarchar(50), PasarAWeb bit, FechaAlta datetime)", "TPVArticulos")
         DosArticulos()
+        Ejecuta("INSERT INTO Familias (NFamilia, Nombre) VALUES ('99', 'L''HORTA')")
         SincronizarTPV("TPVArticulos")
         Dim Fichero = Path.Combine(Path.GetTempPath(), "articulos-tpv.xml")
         File.Delete(Fichero)
@@ -922,11 +923,13 @@ Public Class ArticulosTests
                     End If
                     Barra(f, "btnEnviarTPV")
                     If Tipo = "rbUnico" Then Assert.Equal({"MARTILLO 0 0 0"}, EnTPV("SELECT Nombre, Coste, Beneficio, CosteR FROM Articulos"))
+                    If Tipo = "rbTodos" Then Assert.Equal({"L'HORTA"}, EnTPV("SELECT Familia FROM Familias WHERE Codigo='99'"))
                 Next
             End Using
         Finally
             ' Left on, every later start of the program would check the TPV's connection.
             SincronizarTPV(Nothing)
+            Ejecuta("DELETE FROM Familias WHERE NFamilia='99'")
         End Try
         Assert.Equal("Debe indicar un articulo inicial para poder exportarlos.", Mensajes(0))
         Assert.Equal("Importación finalizada correctamente", Mensajes.Last)
