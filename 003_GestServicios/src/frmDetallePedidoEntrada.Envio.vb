@@ -252,6 +252,7 @@ Partial Public Class frmDetallePedidoEntrada
                 Dim ImgArray(CInt(tam.Length) - 1) As Byte
                 tam.Position = 0
                 tam.Read(ImgArray, 0, CInt(tam.Length))
+                tam.Position = 0
                 img = Image.FromStream(tam)
                 Imp.Cabecera.AddCabeceraRow(AdaptarImagenImpresion(img, 2500, 420, 300, 300), ExtraeCampo(DatosDatosEmpresa.Tables(0).Rows(0)("texto"), ""), ExtraeCampo(DatosDatosEmpresa.Tables(0).Rows(0)("PieFactura"), ""))
             Else
