@@ -201,6 +201,7 @@ Public Class frmImportacionICCAT
         ' Each full import adds a new row with the short date in the current culture and
         ' FechaDiario null.
         EjecutaSQL("Insert into FechasImportaciones (FechaTotal,FechaDiario) values ('" & Now.ToShortDateString & "',null)")
+        Estado = "Esperando..."
     End Sub
 
     Private Sub btnCerrar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCerrar.Click

@@ -1262,7 +1262,7 @@ Public Class CatalogoTests
         Return Fichero
     End Function
 
-    ''' <summary>frmImportacionICCAT: the whole catalogue from a file (Importar Fichero de Todo), then a file of
+    ''' <summary>frmImportacionICCAT: the whole catalogue from a file (Importar Fichero de Todo) twice, then a file of
     ''' changes (Importar Fichero Manual) first while another computer holds the update lock (nothing is done), again
     ''' once unlocked (Desbloquear Actualizaciones); its log seen in dlgLogActualizaciones.</summary>
     <Fact>
@@ -1272,14 +1272,19 @@ Public Class CatalogoTests
         Dim Cambios = Exportacion(Path.Combine(Path.GetTempPath(), "catalogo-cambios.xml"), {101, "L1940", "MONITOR L1940 HP", "9001", #12/10/2025#}, {7, "W2207", "MONITOR W2207", "9003", #12/10/2025#})
         Using f As New frmImportacionICCAT
             f.Show()
-            ' The window reads itself idle from its status label, which its timer fills.
-            Assert.True(Esperar(Function() Ctl(Of Label)(f, "lbEstado").Text = "Esperando...", 30))
             Dim Abrir = CType(ArticulosTests.Campo(f, "Abrir"), OpenFileDialog)
-            Abrir.FileName = Todo
-            Responder(Of Form)(Sub(g) PulsarEnFichero(g, "Open"))
-            Contestar(DialogResult.Yes)
-            Pulsar(f, "Button1")
-            Assert.True(Esperar(Function() Valor("SELECT COUNT(*) FROM FechasImportaciones") = 1, 30))
+            ' Twice: once a whole import has ended, the window is idle again for the next one.
+            For Each Vez In {1, 2}
+                ' The window reads itself idle from its status label, which its timer fills.
+                Assert.True(Esperar(Function() Ctl(Of Label)(f, "lbEstado").Text = "Esperando...", 30))
+                Abrir.FileName = Todo
+                Responder(Of Form)(Sub(g) PulsarEnFichero(g, "Open"))
+                Contestar(DialogResult.Yes)
+                Pulsar(f, "Button1")
+                Assert.True(Esperar(Function() Valor("SELECT COUNT(*) FROM FechasImportaciones") = Vez, 30))
+                ' The timer's tick (every 3 s), which the user's pause before the next import lets run.
+                Llamar(f, "tmrEstado_Tick", Nothing, EventArgs.Empty)
+            Next
             Ejecuta("INSERT INTO BloqueoActu (Bloqueo, NomEquipo) VALUES (1, 'OTRO-PC')")
             For Each Desbloquear In {False, True}
                 If Desbloquear Then
