@@ -171,7 +171,7 @@ Partial Public Class frmContabilidad
 
                 ' The log row is written only after the copy succeeds. If the copy throws, the
                 ' records stay marked and nothing is logged.
-                GeneraLog(1, ahora.ToString, Strings.Left(lblRuta.Text, lblRuta.Text.Length - 4) & " " & Nombre_Fichero & ".txt", Strings.Left(lblRuta3.Text, lblRuta3.Text.Length - 4) & " " & Nombre_Fichero & ".txt")
+                GeneraLog(1, ahora.ToString, Strings.Left(lblRuta.Text, lblRuta.Text.Length - 4) & " " & Nombre_Fichero & ".txt", Strings.Left(lblRuta3.Text, lblRuta3.Text.Length - 4) & " " & Nombre_Fichero & ".txt", TablaTickets, 1)
 
                 MsgBox("El archivo ha sido generado con éxito", MsgBoxStyle.Information)
             Else
@@ -212,7 +212,7 @@ Partial Public Class frmContabilidad
 
                 File.Copy(lblRuta.Text, Strings.Left(lblRuta.Text, lblRuta.Text.Length - 4) & " " & Nombre_Fichero & ".txt")
 
-                GeneraLog(1, ahora.ToString, Strings.Left(lblRuta.Text, lblRuta.Text.Length - 4) & " " & Nombre_Fichero & ".txt", Strings.Left(lblRuta3.Text, lblRuta3.Text.Length - 4) & " " & Nombre_Fichero & ".txt")
+                GeneraLog(1, ahora.ToString, Strings.Left(lblRuta.Text, lblRuta.Text.Length - 4) & " " & Nombre_Fichero & ".txt", Strings.Left(lblRuta3.Text, lblRuta3.Text.Length - 4) & " " & Nombre_Fichero & ".txt", lstCierres, 1)
 
                 MsgBox("El archivo ha sido generado con éxito", MsgBoxStyle.Information)
             Else
@@ -249,7 +249,7 @@ Partial Public Class frmContabilidad
 
                 ' Only one file is copied here, so both file fields of the log row get the same
                 ' copied name.
-                GeneraLog(1, ahora.ToString, Strings.Left(lblRuta.Text, lblRuta.Text.Length - 4) & " " & Nombre_Fichero & ".txt", Strings.Left(lblRuta.Text, lblRuta.Text.Length - 4) & " " & Nombre_Fichero & ".txt")
+                GeneraLog(1, ahora.ToString, Strings.Left(lblRuta.Text, lblRuta.Text.Length - 4) & " " & Nombre_Fichero & ".txt", Strings.Left(lblRuta.Text, lblRuta.Text.Length - 4) & " " & Nombre_Fichero & ".txt", TablaTickets, 1)
 
                 MsgBox("El archivo ha sido generado con éxito", MsgBoxStyle.Information)
             Else
@@ -338,7 +338,7 @@ Partial Public Class frmContabilidad
 
         End If
     End Sub
-    Private Sub GeneraLog(ByVal Tipo As Integer, ByVal fechaHora As String, ByVal ficheroContab As String, ByVal ficheroCuentas As String)
+    Private Sub GeneraLog(ByVal Tipo As Integer, ByVal fechaHora As String, ByVal ficheroContab As String, ByVal ficheroCuentas As String, Optional ByVal Lista As ListView = Nothing, Optional ByVal Columna As Integer = 0)
         Dim Elemento As ListViewItem
         Dim Cadena As String
 
@@ -351,9 +351,12 @@ Partial Public Class frmContabilidad
         Select Case Tipo
             Case 1  '   ENTRADAS
                 Cadena = ""
-                ' Case 1 lists the checked items of Tabla, whichever list the caller exported.
-                For Each Elemento In Tabla.CheckedItems
-                    Cadena = Cadena & Elemento.Text & ","
+                ' Case 1 lists column Columna of the checked items of the exported list: Tabla's
+                ' invoice numbers unless the caller passes its own list (tickets and closings give
+                ' their ticket number, column 1).
+                If Lista Is Nothing Then Lista = Tabla
+                For Each Elemento In Lista.CheckedItems
+                    Cadena = Cadena & Elemento.SubItems(Columna).Text & ","
                 Next
                 ' This drops the trailing comma. With no checked items the Facturas column gets an
                 ' empty string.

@@ -128,6 +128,8 @@ Public Class ContabilidadTests
             Contestar(DialogResult.Yes)
             Pulsar(f, "btnAceptar")
         End Using
+        ' The tickets' log row lists the exported tickets, not the invoices still ticked on the first tab.
+        Assert.Equal("D260100000001,T260100000001", Consulta("SELECT Facturas FROM LogContabilizaciones WHERE Tipo='1'").Rows(0)(0))
         ' Subaccount, debit and credit of each entry: the return's first, then the sale's.
         Assert.Equal({"5700000 0.00 6.05", "7000000 5.00 0.00", "4770021 1.05 0.00", "5700000 12.10 0.00", "7000000 0.00 10.00", "4770021 0.00 2.10"},
                      File.ReadAllLines(diario).Select(Function(l) l.Substring(14, 12).Trim & " " & l.Substring(38, 16).Trim & " " & l.Substring(79, 16).Trim))
