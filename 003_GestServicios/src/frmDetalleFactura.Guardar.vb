@@ -110,12 +110,11 @@ Partial Public Class frmDetalleFactura
         ' reused in every statement below.
         Dim sNFacturaConsulta As String = EscaparTexto(cbSerie.Text & lbNFactura.Text)
 
-        ' Saving rewrites the invoice instead of updating it. The header, lines, due dates, VAT
-        ' breakdown and fees for this number are deleted and then inserted again from the form, so
-        ' anything not shown on the form is lost.
+        ' Saving rewrites the invoice instead of updating it. The header, lines, VAT breakdown and
+        ' fees for this number are deleted and then inserted again from the form, so anything not
+        ' shown on the form is lost. Due dates are kept by number, below.
         EjecutaSQL("DELETE FROM Facturas WHERE NFactura='" & sNFacturaConsulta & "'")
         EjecutaSQL("DELETE FROM DetalleFactura WHERE NFactura='" & sNFacturaConsulta & "'")
-        EjecutaSQL("DELETE FROM VencimientosFacturas WHERE NFactura='" & sNFacturaConsulta & "'")
         EjecutaSQL("DELETE FROM IvaFactura WHERE NFactura='" & sNFacturaConsulta & "'")
         EjecutaSQL("DELETE FROM TasasFactura WHERE NFactura='" & sNFacturaConsulta & "'")
 
@@ -151,6 +150,7 @@ Partial Public Class frmDetalleFactura
                             "'" & IIf(cbCuentas.Text = "<NINGUNO>", "", EscaparTexto(Mid(cbCuentas.Text, 1, 2))) & "')")
 
         Dim nTipoPago As Integer
+        Dim Numeros As String = ""
         ' The payment class text is mapped to a code from 0 to 5. If the text matches none of the
         ' cases, the row keeps the code of the previous row, or 0 for the first row.
         For Each Row As DataGridViewRow In dgVencimientos2.Rows
@@ -170,16 +170,19 @@ Partial Public Class frmDetalleFactura
                         nTipoPago = 5
                 End Select
 
-                ' Due dates are always inserted as uncollected, with zero collected.
-                EjecutaSQL("INSERT INTO VencimientosFacturas (NFactura,Numero,Fecha,Clase,Total,Cobrado,CantidadCobrada) " & _
-                           "VALUES ('" & sNFacturaConsulta & "'," & _
-                               "'" & EscaparTexto(Replace(Row.Cells(cNumero.Name).Value, ",", ".")) & "'," & _
-                               "'" & EscaparTexto(Row.Cells(cFecha.Name).Value) & "'," & _
-                               "'" & nTipoPago & "'," & _
-                               "'" & EscaparTexto(Replace(Row.Cells(cTotal.Name).Value, ",", ".")) & "'," & _
-                               "'0','0')")
+                ' A due date already stored under this number keeps its row, and with it its
+                ' collection and bookkeeping columns: only its date, class and amount are updated.
+                ' A new number is inserted as uncollected, with zero collected.
+                EjecutaSQLParametros("UPDATE VencimientosFacturas SET Fecha=@p2,Clase=@p3,Total=@p4 WHERE NFactura=@p0 AND Numero=@p1; " & _
+                           "INSERT INTO VencimientosFacturas (NFactura,Numero,Fecha,Clase,Total,Cobrado,CantidadCobrada) SELECT @p0,@p1,@p2,@p3,@p4,'0','0' " & _
+                           "WHERE NOT EXISTS (SELECT * FROM VencimientosFacturas WHERE NFactura=@p0 AND Numero=@p1)", _
+                           cbSerie.Text & lbNFactura.Text, Replace(Row.Cells(cNumero.Name).Value, ",", "."), CStr(Row.Cells(cFecha.Name).Value), nTipoPago, _
+                           Replace(Row.Cells(cTotal.Name).Value, ",", "."))
+                Numeros = Numeros & IIf(Numeros = "", "", ",") & CInt(Row.Cells(cNumero.Name).Value)
             End If
         Next
+        ' Only the due dates no longer in the grid are deleted.
+        EjecutaSQL("DELETE FROM VencimientosFacturas WHERE NFactura='" & sNFacturaConsulta & "' AND Numero NOT IN (" & Numeros & ")")
 
         'Guardar las lineas
         Dim dsTiposIva As DataSet

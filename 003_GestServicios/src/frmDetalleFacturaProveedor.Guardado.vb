@@ -3,7 +3,8 @@ Partial Public Class frmDetalleFacturaProveedor
 #Region "funciones Generales"
     ''' <summary>
     ''' Validates the form, then deletes every stored row under NFacturaAnt and re-inserts the whole
-    ''' invoice under cbSerie.Text &amp; lbNFactura.Text. Guardando stays True while the save runs.
+    ''' invoice under cbSerie.Text &amp; lbNFactura.Text; due dates still in the grid keep their stored
+    ''' row instead (moved to the new key). Guardando stays True while the save runs.
     ''' </summary>
     Private Sub Guardar(ByVal sender As Object, ByVal e As System.EventArgs)
         Guardando = True
@@ -115,7 +116,6 @@ Partial Public Class frmDetalleFacturaProveedor
         EjecutaSQL("DELETE FROM FacturasProveedor WHERE NFactura='" & TextoSQL(NFacturaAnt) & "'")
         EjecutaSQL("DELETE FROM DetalleFacturaProveedor WHERE NFactura='" & TextoSQL(NFacturaAnt) & "'")
         EjecutaSQL("DELETE FROM IvaFacturaProveedor WHERE NFactura='" & TextoSQL(NFacturaAnt) & "'")
-        EjecutaSQL("DELETE FROM VencimientosFacturasProveedor WHERE NFactura='" & TextoSQL(NFacturaAnt) & "'")
         EjecutaSQL("DELETE FROM TasasFacturaEntrada WHERE NFactura='" & TextoSQL(NFacturaAnt) & "'")
         ' For text amounts, thousands dots are removed and the decimal comma becomes a dot, so
         ' "1.234,56" is stored as "1234,56" → "1234.56". txtDtoPPago and txtGastos only have the
@@ -246,6 +246,7 @@ Partial Public Class frmDetalleFacturaProveedor
                        TextoSQL(Replace(rwIva.Cells(5).Value, ",", ".")) & "')")
         Next
         Dim Tipo As Integer
+        Dim Numeros As String = ""
         For Each rw As DataGridViewRow In dgVencimientos2.Rows
             If Not rw.IsNewRow Then
                 ' A class outside this list keeps the code of the previous row, or 0 for the first
@@ -264,12 +265,19 @@ Partial Public Class frmDetalleFacturaProveedor
                     Case "Tarjeta"
                         Tipo = 5
                 End Select
-                EjecutaSQL("INSERT INTO VencimientosFacturasProveedor (NFactura,Numero,Fecha,Clase,Total) VALUES ('" & TextoSQL(cbSerie.Text & _
-                            lbNFactura.Text) & "'," & _
-                            "'" & TextoSQL(Replace(rw.Cells(cNumero.Name).Value, ",", ".")) & "','" & TextoSQL(rw.Cells(cFecha.Name).Value) & "','" & _
-                           Tipo & "','" & TextoSQL(Replace(rw.Cells(cTotal.Name).Value, ",", ".")) & "')")
+                ' A due date already stored under this number keeps its row, and with it its
+                ' payment and bookkeeping columns: only its key, date, class and amount are
+                ' updated. A new number is inserted.
+                EjecutaSQLParametros("UPDATE VencimientosFacturasProveedor SET NFactura=@p0,Fecha=@p2,Clase=@p3,Total=@p4 WHERE NFactura=@p5 AND Numero=@p1; " & _
+                            "INSERT INTO VencimientosFacturasProveedor (NFactura,Numero,Fecha,Clase,Total) SELECT @p0,@p1,@p2,@p3,@p4 " & _
+                            "WHERE NOT EXISTS (SELECT * FROM VencimientosFacturasProveedor WHERE NFactura=@p0 AND Numero=@p1)", _
+                            cbSerie.Text & lbNFactura.Text, Replace(rw.Cells(cNumero.Name).Value, ",", "."), CStr(rw.Cells(cFecha.Name).Value), Tipo, _
+                            Replace(rw.Cells(cTotal.Name).Value, ",", "."), NFacturaAnt)
+                Numeros = Numeros & IIf(Numeros = "", "", ",") & CInt(rw.Cells(cNumero.Name).Value)
             End If
         Next
+        ' Only the due dates no longer in the grid are deleted.
+        EjecutaSQL("DELETE FROM VencimientosFacturasProveedor WHERE NFactura='" & TextoSQL(NFacturaAnt) & "' AND Numero NOT IN (" & Numeros & ")")
         ' Serial numbers linked to this invoice are unlinked first. Only those in numerosSerie are
         ' then linked again.
         EjecutaSQL("UPdate NumerosSerie Set NFacturaEntrada=null Where NFacturaEntrada='" & TextoSQL(cbSerie.Text & lbNFactura.Text) & "'")

@@ -210,7 +210,7 @@ Public Class ComprasTests
     ''' on today's date; then the list of due dates printed.</summary>
     <Fact>
     Public Sub VencimientoDeLaFacturaPagado()
-        Facturar()
+        Dim Factura = Facturar()
         Using Facturas As New frmFacturasProveedor
             Facturas.Show()
             Seleccionar(Facturas)
@@ -237,6 +237,16 @@ Public Class ComprasTests
                                   End Sub)
         Llamar(Vencimientos, "Barra_ButtonClick", Barra, New ToolBarButtonClickEventArgs(Barra.Buttons(5)))
         Assert.Empty(Mensajes)
+
+        ' The invoice modified and saved again keeps its due date paid.
+        Herramienta(Factura, "btnModificar")
+        Ctl(Of TextBox)(Factura, "txtObservaciones").Text = "Revisada"
+        Herramienta(Factura, "btnGuardar")
+        Assert.Empty(Mensajes)
+        Pago = Consulta("SELECT Cobrado, CantidadCobrada FROM VencimientosFacturasProveedor")
+        Assert.Equal(1, Pago.Rows.Count)
+        Assert.Equal(True, Pago.Rows(0)("Cobrado"))
+        Assert.Equal(60.5, CDbl(Pago.Rows(0)("CantidadCobrada")))
     End Sub
 
     ''' <summary>A due date with no paid amount yet (as the invoice's own form saves it) is listed as 0,00 paid

@@ -980,6 +980,23 @@ Public Class VentasTests
         Assert.Equal(10.0, CDbl(vto.Rows(1)("Total")), 2)
         Assert.NotEqual(True, vto.Rows(2)("Cobrado"))
         Assert.Equal(4.55, CDbl(vto.Rows(2)("Total")), 2)
+
+        ' The invoice modified (its notes and the pending due date's date) and saved keeps what was collected.
+        v.Close()
+        Using f As New frmDetalleFactura With {.NFactura = "A260001"}
+            Abrir(f)
+            Boton(f, "btnModificar")
+            Ctl(Of TextBox)(f, "txtObservaciones").Text = "Revisada"
+            Escribir(Ctl(Of DataGridView)(f, "dgVencimientos2"), 2, "cFecha", "10/06/2026")
+            Boton(f, "btnGuardar")
+        End Using
+        vto = Consulta("SELECT Cobrado, CantidadCobrada, Fecha FROM VencimientosFacturas ORDER BY Numero")
+        Assert.Equal(3, vto.Rows.Count)
+        Assert.True(CBool(vto.Rows(0)("Cobrado")))
+        Assert.Equal(14.55, CDbl(vto.Rows(0)("CantidadCobrada")), 2)
+        Assert.True(CBool(vto.Rows(1)("Cobrado")))
+        Assert.Equal(10.0, CDbl(vto.Rows(1)("CantidadCobrada")), 2)
+        Assert.Equal(#6/10/2026#, CDate(vto.Rows(2)("Fecha")))
     End Sub
 
     ''' <summary>Devolución refuses a due date not collected and booked; the collected one, booked (Contabilizar),
