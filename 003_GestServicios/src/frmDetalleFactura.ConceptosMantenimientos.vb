@@ -308,7 +308,7 @@ Partial Public Class frmDetalleFactura
             For Each rowConce As DataRow In rsAux.Tables(0).Rows
                 ' Every labour line adds to horasUsadas before the Facturar test. Hours marked not
                 ' to be billed still count as consumed in the summary below.
-                Cantidad = ExtraeCampo(rowConce!Cantidad, "")
+                Cantidad = ExtraeCampo(rowConce!Cantidad, 0)
                 horasUsadas += Cantidad
                 Facturar = ExtraeCampo(rowConce!Facturar, True)
                 'Precio y dto pasan a ser el valor y la cantidad que tiene de abono
@@ -536,7 +536,7 @@ Partial Public Class frmDetalleFactura
                     ConsultaSQL("SELECT * FROM DetalleAlbaran2 WHERE NAlbaran='" & Replace(rsAux4.Tables(0).Rows(fila)("NAlbaran").ToString, "'", "''") & "'", rsAux)
 
                     For Each rowConce As DataRow In rsAux.Tables(0).Rows
-                        Cantidad = ExtraeCampo(rowConce!Cantidad, "")
+                        Cantidad = ExtraeCampo(rowConce!Cantidad, 0)
                         horasUsadas += Cantidad
                         Facturar = ExtraeCampo(rowConce!Facturar, True)
                         'Precio y dto pasan a ser el valor y la cantidad que tiene de abono

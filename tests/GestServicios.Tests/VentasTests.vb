@@ -692,6 +692,20 @@ Public Class VentasTests
         Assert.Equal("1", CStr(Consulta("SELECT NCuenta FROM DetalleFactura WHERE Referencia='MAR'").Rows(0)(0)))
     End Sub
 
+    ''' <summary>A maintenance contract's invoice (procedeMantenimiento) takes the period's delivery note of the contract's
+    ''' order: its labour line with no quantity is listed, blank.</summary>
+    <Fact>
+    Public Sub FacturaDeMantenimientoConManoDeObraSinCantidad()
+        AlbaranGuardado()
+        Ejecuta("UPDATE Albaranes SET NOrden='O1'; UPDATE DetalleAlbaran2 SET Cantidad=NULL; DELETE FROM OrdenesMantenimiento")
+        Ejecuta("INSERT INTO OrdenesMantenimiento (NCliente, IncluirAlbaranes, NMantenimiento, NOrden) VALUES ('000001', 1, '1', 'O1')")
+        Using f As New frmDetalleFactura With {.procedeMantenimiento = True, .NCliente = "000001", .NMantenimiento = "1", .fechaInicioMant = #3/1/2026#, .fechaFinMant = #3/31/2026#}
+            Abrir(f)
+            Dim Montaje = Ctl(Of DataGridView)(f, "dgConceptos").Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("cConcepto").Value) = "Montaje")
+            Assert.Equal("", CStr(Montaje.Cells("cCantidad").Value))
+        End Using
+    End Sub
+
     ''' <summary>A delivery note not validated is refused by Facturar in the list: no invoice is opened.</summary>
     <Fact>
     Public Sub AlbaranNoValidadoNoSeFactura()
