@@ -68,6 +68,15 @@ Partial Public Class frmClientes
 
         If txtDto.Text = "" Then nDtoPP = "0" Else nDtoPP = txtDto.Text
 
+        If Not Modificado Then
+            ConsultaSQL("SELECT * FROM Clientes WHERE NCliente='" & txtCodigo.Text & "'", rsClientes)
+            If rsClientes.Tables(0).Rows.Count > 0 Then
+                MsgBox("Ya existe este código de cliente", MsgBoxStyle.Exclamation)
+                txtCodigo.Focus()
+                Exit Sub
+            End If
+        End If
+
         EjecutaSQL("DELETE FROM CuentasBancarias WHERE NCliente='" & txtCodigo.Text & "'")
         EjecutaSQL("DELETE FROM ContactosCliente WHERE NCliente='" & txtCodigo.Text & "'")
         EjecutaSQL("DELETE FROM DireccionesEntregaCliente WHERE NCliente='" & txtCodigo.Text & "'")
@@ -120,13 +129,6 @@ Partial Public Class frmClientes
                 & "',PVP='" & IIf(opPVP.Checked, 1, 0) _
                 & "' WHERE NCliente='" & txtCodigo.Text & "'")
         Else
-            ConsultaSQL("SELECT * FROM Clientes WHERE NCliente='" & txtCodigo.Text & "'", rsClientes)
-            If rsClientes.Tables(0).Rows.Count > 0 Then
-                MsgBox("Ya existe este código de cliente", MsgBoxStyle.Exclamation)
-                txtCodigo.Focus()
-                Exit Sub
-            End If
-
             EjecutaSQL("INSERT INTO Clientes (" _
                 & "NCliente,Nombre,NomComercial,NIF,CodContable,CodContableDev,CuentaNormaBancaria,FechaAlta,Direccion" _
                 & ",CPostal,Poblacion,Provincia,Pais,Telefono,Telefono2,Fax,DtoProntoPago,Observaciones,ObservacionesAlb,ObservacionesFact,MostrarObservacionesAlb,MostrarObservacionesFact" _
