@@ -24,24 +24,20 @@ Partial Public Class frmClientes
         Dim j As Integer
         Dim sSQL As String
         Dim nClientes As Integer
-        Dim rsClientes As DataSet
         Dim sEntidad As String
         Dim sOficina As String
         Dim sIBAN As String
         Dim nPVP As Integer
         Dim nDtoPP As String
 
-        ConsultaSQL("SELECT * FROM Clientes WHERE Nombre='" & txtNombre.Text & "' AND NCliente<>'" & txtCodigo.Text & "'", rsClientes)
-
-        If rsClientes.Tables(0).Rows.Count > 0 Then
+        If ConsultaSQLParametros("SELECT * FROM Clientes WHERE Nombre=@p0 AND NCliente<>@p1", txtNombre.Text, txtCodigo.Text).Rows.Count > 0 Then
             MsgBox("Ya existe este nombre para otro cliente", MsgBoxStyle.Exclamation)
             txtNombre.Focus()
             Exit Sub
         End If
 
         If txtCodContable.Text <> "" Then
-            ConsultaSQL("SELECT * FROM Clientes WHERE CodContable='" & txtCodContable.Text & "' AND NCliente<>'" & txtCodigo.Text & "'", rsClientes)
-            If rsClientes.Tables(0).Rows.Count > 0 Then
+            If ConsultaSQLParametros("SELECT * FROM Clientes WHERE CodContable=@p0 AND NCliente<>@p1", txtCodContable.Text, txtCodigo.Text).Rows.Count > 0 Then
                 MsgBox("Ya existe la subcuenta contable para otro cliente", MsgBoxStyle.Exclamation)
                 TabControl1.SelectedIndex = 0
                 txtCodContable.Focus()
@@ -50,8 +46,7 @@ Partial Public Class frmClientes
         End If
 
         If txtCuentaDev.Text <> "" Then
-            ConsultaSQL("SELECT * FROM Clientes WHERE CodContableDev='" & txtCuentaDev.Text & "' AND NCliente<>'" & txtCodigo.Text & "'", rsClientes)
-            If rsClientes.Tables(0).Rows.Count > 0 Then
+            If ConsultaSQLParametros("SELECT * FROM Clientes WHERE CodContableDev=@p0 AND NCliente<>@p1", txtCuentaDev.Text, txtCodigo.Text).Rows.Count > 0 Then
                 MsgBox("Ya existe la subcuenta contable de devoluciones para otro cliente", MsgBoxStyle.Exclamation)
                 TabControl1.SelectedIndex = 0
                 txtCuentaDev.Focus()
@@ -69,48 +64,47 @@ Partial Public Class frmClientes
         If txtDto.Text = "" Then nDtoPP = "0" Else nDtoPP = txtDto.Text
 
         If Not Modificado Then
-            ConsultaSQL("SELECT * FROM Clientes WHERE NCliente='" & txtCodigo.Text & "'", rsClientes)
-            If rsClientes.Tables(0).Rows.Count > 0 Then
+            If ConsultaSQLParametros("SELECT * FROM Clientes WHERE NCliente=@p0", txtCodigo.Text).Rows.Count > 0 Then
                 MsgBox("Ya existe este código de cliente", MsgBoxStyle.Exclamation)
                 txtCodigo.Focus()
                 Exit Sub
             End If
         End If
 
-        EjecutaSQL("DELETE FROM CuentasBancarias WHERE NCliente='" & txtCodigo.Text & "'")
-        EjecutaSQL("DELETE FROM ContactosCliente WHERE NCliente='" & txtCodigo.Text & "'")
-        EjecutaSQL("DELETE FROM DireccionesEntregaCliente WHERE NCliente='" & txtCodigo.Text & "'")
-        EjecutaSQL("DELETE FROM DescuentosClientes WHERE NCliente='" & txtCodigo.Text & "'")
-        EjecutaSQL("DELETE FROM DescuentosClientesManoObra WHERE NCliente='" & txtCodigo.Text & "'")
-        EjecutaSQL("DELETE FROM ExcepcionesCliente WHERE NCliente='" & txtCodigo.Text & "'")
-        EjecutaSQL("DELETE FROM MantenimientosClientes WHERE NCliente='" & txtCodigo.Text & "'")
-        EjecutaSQL("DELETE FROM OrdenesMantenimiento WHERE NCliente='" & txtCodigo.Text & "'")
-        EjecutaSQL("DELETE FROM ConceptosMantenimientos WHERE NCliente='" & txtCodigo.Text & "'")
+        EjecutaSQLParametros("DELETE FROM CuentasBancarias WHERE NCliente=@p0", txtCodigo.Text)
+        EjecutaSQLParametros("DELETE FROM ContactosCliente WHERE NCliente=@p0", txtCodigo.Text)
+        EjecutaSQLParametros("DELETE FROM DireccionesEntregaCliente WHERE NCliente=@p0", txtCodigo.Text)
+        EjecutaSQLParametros("DELETE FROM DescuentosClientes WHERE NCliente=@p0", txtCodigo.Text)
+        EjecutaSQLParametros("DELETE FROM DescuentosClientesManoObra WHERE NCliente=@p0", txtCodigo.Text)
+        EjecutaSQLParametros("DELETE FROM ExcepcionesCliente WHERE NCliente=@p0", txtCodigo.Text)
+        EjecutaSQLParametros("DELETE FROM MantenimientosClientes WHERE NCliente=@p0", txtCodigo.Text)
+        EjecutaSQLParametros("DELETE FROM OrdenesMantenimiento WHERE NCliente=@p0", txtCodigo.Text)
+        EjecutaSQLParametros("DELETE FROM ConceptosMantenimientos WHERE NCliente=@p0", txtCodigo.Text)
 
         If Modificado Then
-            EjecutaSQL("UPDATE Clientes SET " _
-                & "NIF='" & txtNIF.Text _
-                & "',Nombre='" & txtNombre.Text _
-                & "',NomComercial='" & txtNomComercial.Text _
-                & "',CodContable='" & txtCodContable.Text _
-                & "',CodContableDev='" & txtCuentaDev.Text _
-                & "',Direccion='" & txtDireccion.Text _
-                & "',CPostal='" & txtCPostal.Text _
-                & "',Poblacion='" & txtPoblacion.Text _
-                & "',Provincia='" & txtProvincia.Text _
-                & "',Pais='" & txtPais.Text _
-                & "',Telefono='" & txtTelefono.Text _
-                & "',Telefono2='" & txtTelefono2.Text _
-                & "',Fax='" & txtFax.Text _
-                & "',EMail='" & txtEMail.Text _
-                & "',Observaciones='" & txtObservaciones.Text _
-                & "',ObservacionesAlb='" & txtObservacionesAlbaranes.Text _
-                & "',ObservacionesFact='" & txtObservacionesFacturas.Text _
-                & "',MostrarObservacionesAlb='" & IIf(chMostrarObservacionesAlbaranes.Checked, 1, 0) _
+            EjecutaSQLParametros("UPDATE Clientes SET " _
+                & "NIF=@p1" _
+                & ",Nombre=@p2" _
+                & ",NomComercial=@p3" _
+                & ",CodContable=@p4" _
+                & ",CodContableDev=@p5" _
+                & ",Direccion=@p6" _
+                & ",CPostal=@p7" _
+                & ",Poblacion=@p8" _
+                & ",Provincia=@p9" _
+                & ",Pais=@p10" _
+                & ",Telefono=@p11" _
+                & ",Telefono2=@p12" _
+                & ",Fax=@p13" _
+                & ",EMail=@p14" _
+                & ",Observaciones=@p15" _
+                & ",ObservacionesAlb=@p16" _
+                & ",ObservacionesFact=@p17" _
+                & ",MostrarObservacionesAlb='" & IIf(chMostrarObservacionesAlbaranes.Checked, 1, 0) _
                 & "',MostrarObservacionesFact='" & IIf(chMostrarObservacionesFacturas.Checked, 1, 0) _
                 & "',DtoProntoPago='" & Replace(nDtoPP, ",", ".") _
-                & "',Web='" & txtWeb.Text _
-                & "',NIVA='" & ExtraeCodigoIVA(cbTipoIVA.Text) _
+                & "',Web=@p18" _
+                & ",NIVA='" & ExtraeCodigoIVA(cbTipoIVA.Text) _
                 & "',NRetencion='" & ExtraeCodigoRetencion(cbRetencion.Text) _
                 & "',FechaAlta='" & dtFechaAlta.Value _
                 & "',FPago='" & cbFormaPago.SelectedIndex _
@@ -123,43 +117,45 @@ Partial Public Class frmClientes
                 & "',ControlarRiesgo='" & IIf(chControlarRiesgo.Checked, 1, 0) _
                 & "',FechaBaja='" & dtFechaBaja.Value _
                 & "',Baja='" & IIf(dtFechaBaja.Checked, 1, 0) _
-                & "',CuentaNormaBancaria='" & txtCodNorma.Text _
-                & "',AlbaranValorado='" & IIf(chValorados.Checked, 1, 0) _
+                & "',CuentaNormaBancaria=@p19" _
+                & ",AlbaranValorado='" & IIf(chValorados.Checked, 1, 0) _
                 & "',OcultarImporteAlb='" & IIf(chOcultarImp.Checked, 1, 0) _
                 & "',PVP='" & IIf(opPVP.Checked, 1, 0) _
-                & "' WHERE NCliente='" & txtCodigo.Text & "'")
+                & "' WHERE NCliente=@p0", txtCodigo.Text, txtNIF.Text, txtNombre.Text, txtNomComercial.Text, txtCodContable.Text, txtCuentaDev.Text, _
+                txtDireccion.Text, txtCPostal.Text, txtPoblacion.Text, txtProvincia.Text, txtPais.Text, txtTelefono.Text, txtTelefono2.Text, txtFax.Text, _
+                txtEMail.Text, txtObservaciones.Text, txtObservacionesAlbaranes.Text, txtObservacionesFacturas.Text, txtWeb.Text, txtCodNorma.Text)
         Else
-            EjecutaSQL("INSERT INTO Clientes (" _
+            EjecutaSQLParametros("INSERT INTO Clientes (" _
                 & "NCliente,Nombre,NomComercial,NIF,CodContable,CodContableDev,CuentaNormaBancaria,FechaAlta,Direccion" _
                 & ",CPostal,Poblacion,Provincia,Pais,Telefono,Telefono2,Fax,DtoProntoPago,Observaciones,ObservacionesAlb,ObservacionesFact,MostrarObservacionesAlb,MostrarObservacionesFact" _
                 & ",EMail,Web,NIVA,NRetencion,FPago,CPago,DiaPago1,DiaPago2,DiaPago3,MesNoPago,FechaBaja,Baja,RiesgoMaximo" _
                 & ",ControlarRiesgo,AlbaranValorado,OcultarImporteAlb,PVP" _
                 & ") VALUES (" _
-                & "'" & txtCodigo.Text _
-                & "','" & txtNombre.Text _
-                & "','" & txtNomComercial.Text _
-                & "','" & txtNIF.Text _
-                & "','" & txtCodContable.Text _
-                & "','" & txtCuentaDev.Text _
-                & "','" & txtCodNorma.Text _
-                & "','" & dtFechaAlta.Value _
-                & "','" & txtDireccion.Text _
-                & "','" & txtCPostal.Text _
-                & "','" & txtPoblacion.Text _
-                & "','" & txtProvincia.Text _
-                & "','" & txtPais.Text _
-                & "','" & txtTelefono.Text _
-                & "','" & txtTelefono2.Text _
-                & "','" & txtFax.Text _
-                & "','" & Replace(txtDto.Text, ",", ".") _
-                & "','" & txtObservaciones.Text _
-                & "','" & txtObservacionesAlbaranes.Text _
-                & "'," & "'" & txtObservacionesFacturas.Text & "'," & "'" _
+                & "@p0" _
+                & ",@p1" _
+                & ",@p2" _
+                & ",@p3" _
+                & ",@p4" _
+                & ",@p5" _
+                & ",@p6" _
+                & ",'" & dtFechaAlta.Value _
+                & "',@p7" _
+                & ",@p8" _
+                & ",@p9" _
+                & ",@p10" _
+                & ",@p11" _
+                & ",@p12" _
+                & ",@p13" _
+                & ",@p14" _
+                & ",'" & Replace(txtDto.Text, ",", ".") _
+                & "',@p15" _
+                & ",@p16" _
+                & ",@p17,'" _
                 & IIf(chMostrarObservacionesAlbaranes.Checked, 1, 0) _
                 & "','" & IIf(chMostrarObservacionesFacturas.Checked, 1, 0) _
-                & "','" & txtEMail.Text _
-                & "','" & txtWeb.Text _
-                & "','" & ExtraeCodigoIVA(cbTipoIVA.Text) _
+                & "',@p18" _
+                & ",@p19" _
+                & ",'" & ExtraeCodigoIVA(cbTipoIVA.Text) _
                 & "','" & ExtraeCodigoRetencion(cbRetencion.Text) _
                 & "','" & cbFormaPago.SelectedIndex _
                 & "','" & lbNFPago.Text _
@@ -174,51 +170,54 @@ Partial Public Class frmClientes
                 & "','" & IIf(chValorados.Checked, 1, 0) _
                 & "','" & IIf(chOcultarImp.Checked, 1, 0) _
                 & "','" & IIf(opPVP.Checked, 1, 0) _
-                & "')")
+                & "')", txtCodigo.Text, txtNombre.Text, txtNomComercial.Text, txtNIF.Text, txtCodContable.Text, txtCuentaDev.Text, txtCodNorma.Text, _
+                txtDireccion.Text, txtCPostal.Text, txtPoblacion.Text, txtProvincia.Text, txtPais.Text, txtTelefono.Text, txtTelefono2.Text, txtFax.Text, _
+                txtObservaciones.Text, txtObservacionesAlbaranes.Text, txtObservacionesFacturas.Text, txtEMail.Text, txtWeb.Text)
         End If
 
         ' Guardar la lista de contactos
         For i = 0 To ListaContactos.Items.Count - 1
             sSQL = "INSERT INTO ContactosCliente (NCliente,NContacto,Nombre,Cargo,Telefono,Fax,EMail,PorDefecto) VALUES (" _
-                & "'" & txtCodigo.Text & "'," _
-                & "'" & ListaContactos.Items(i).Text & "'," _
-                & "'" & ListaContactos.Items(i).SubItems(1).Text & "'," _
-                & "'" & ListaContactos.Items(i).SubItems(2).Text & "'," _
-                & "'" & ListaContactos.Items(i).SubItems(3).Text & "'," _
-                & "'" & ListaContactos.Items(i).SubItems(4).Text & "'," _
-                & "'" & ListaContactos.Items(i).SubItems(5).Text & "'," _
+                & "@p0,@p1,@p2,@p3,@p4,@p5,@p6," _
                 & "'"
-            EjecutaSQL(sSQL & IIf(ListaContactos.Items(i).BackColor.Equals(Color.LightGreen), 1, 0) & "')")
+            EjecutaSQLParametros(sSQL & IIf(ListaContactos.Items(i).BackColor.Equals(Color.LightGreen), 1, 0) & "')", txtCodigo.Text, _
+                ListaContactos.Items(i).Text, _
+                ListaContactos.Items(i).SubItems(1).Text, _
+                ListaContactos.Items(i).SubItems(2).Text, _
+                ListaContactos.Items(i).SubItems(3).Text, _
+                ListaContactos.Items(i).SubItems(4).Text, _
+                ListaContactos.Items(i).SubItems(5).Text)
         Next
         ' ***************************************************************************************
 
         ' Guardar la lista de direcciones de entrega
         For i = 0 To ListaDirecciones.Items.Count - 1
-            EjecutaSQL("INSERT INTO DireccionesEntregaCliente (NCliente,NDireccion,Nombre,Direccion,CPostal,Poblacion,Provincia,Pais,Observaciones) VALUES (" _
-                & "'" & txtCodigo.Text & "'," _
-                & "'" & ListaDirecciones.Items(i).Text & "'," _
-                & "'" & ListaDirecciones.Items(i).SubItems(1).Text & "'," _
-                & "'" & ListaDirecciones.Items(i).SubItems(2).Text & "'," _
-                & "'" & ListaDirecciones.Items(i).SubItems(3).Text & "'," _
-                & "'" & ListaDirecciones.Items(i).SubItems(4).Text & "'," _
-                & "'" & ListaDirecciones.Items(i).SubItems(5).Text & "'," _
-                & "'" & ListaDirecciones.Items(i).SubItems(6).Text & "'," _
-                & "'" & ListaDirecciones.Items(i).SubItems(7).Text & "')")
+            EjecutaSQLParametros("INSERT INTO DireccionesEntregaCliente (NCliente,NDireccion,Nombre,Direccion,CPostal,Poblacion,Provincia,Pais,Observaciones) VALUES (" _
+                & "@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7,@p8)", txtCodigo.Text, _
+                ListaDirecciones.Items(i).Text, _
+                ListaDirecciones.Items(i).SubItems(1).Text, _
+                ListaDirecciones.Items(i).SubItems(2).Text, _
+                ListaDirecciones.Items(i).SubItems(3).Text, _
+                ListaDirecciones.Items(i).SubItems(4).Text, _
+                ListaDirecciones.Items(i).SubItems(5).Text, _
+                ListaDirecciones.Items(i).SubItems(6).Text, _
+                ListaDirecciones.Items(i).SubItems(7).Text)
         Next
         ' ***************************************************************************************
 
         ' Guardar la lista de cuentas bancarias
         For i = 0 To TablaCuentas.Items.Count - 1
-            EjecutaSQL("INSERT INTO CuentasBancarias(NCliente,NCuenta,Nombre,PorDefecto,IBAN,Entidad,Oficina,DC,Cuenta) VALUES (" _
-                & "'" & txtCodigo.Text & "'," _
-                & "'" & TablaCuentas.Items(i).Text & "'," _
-                & "'" & TablaCuentas.Items(i).SubItems(1).Text & "'," _
+            EjecutaSQLParametros("INSERT INTO CuentasBancarias(NCliente,NCuenta,Nombre,PorDefecto,IBAN,Entidad,Oficina,DC,Cuenta) VALUES (" _
+                & "@p0,@p1,@p2," _
                 & "'" & IIf(TablaCuentas.Items(i).BackColor = Color.LightGreen, "True", "False") & "'," _
-                & "'" & TablaCuentas.Items(i).SubItems(2).Text & "'," _
-                & "'" & Mid(TablaCuentas.Items(i).SubItems(3).Text, 1, 4) & "'," _
-                & "'" & Mid(TablaCuentas.Items(i).SubItems(3).Text, 6, 4) & "'," _
-                & "'" & Mid(TablaCuentas.Items(i).SubItems(3).Text, 11, 2) & "'," _
-                & "'" & Mid(TablaCuentas.Items(i).SubItems(3).Text, 14, 10) & "')")
+                & "@p3,@p4,@p5,@p6,@p7)", txtCodigo.Text, _
+                TablaCuentas.Items(i).Text, _
+                TablaCuentas.Items(i).SubItems(1).Text, _
+                TablaCuentas.Items(i).SubItems(2).Text, _
+                Mid(TablaCuentas.Items(i).SubItems(3).Text, 1, 4), _
+                Mid(TablaCuentas.Items(i).SubItems(3).Text, 6, 4), _
+                Mid(TablaCuentas.Items(i).SubItems(3).Text, 11, 2), _
+                Mid(TablaCuentas.Items(i).SubItems(3).Text, 14, 10))
         Next
         ' ***************************************************************************************
 
