@@ -223,27 +223,27 @@ Partial Public Class frmClientes
 
         ' Guardamos la lista de excepciones
         For i = 0 To listaExcepcionArticulos.Items.Count - 1
-            EjecutaSQL("INSERT INTO ExcepcionesCliente(NCliente,NConcepto,NArticulo) VALUES (" _
-                & "'" & txtCodigo.Text & "','" & i & "','" & listaExcepcionArticulos.Items(i).Text & "')")
+            EjecutaSQLParametros("INSERT INTO ExcepcionesCliente(NCliente,NConcepto,NArticulo) VALUES (" _
+                & "@p0,'" & i & "','" & listaExcepcionArticulos.Items(i).Text & "')", txtCodigo.Text)
         Next
         For j = 0 To listaExcepcionConceptos.Items.Count - 1
-            EjecutaSQL("INSERT INTO ExcepcionesCliente(NCliente,NConcepto,Cantidad,Concepto,PVP,Neto) VALUES (" _
-                & "'" & txtCodigo.Text & "','" & (i + j) _
+            EjecutaSQLParametros("INSERT INTO ExcepcionesCliente(NCliente,NConcepto,Cantidad,Concepto,PVP,Neto) VALUES (" _
+                & "@p0,'" & (i + j) _
                 & "','" & Replace(listaExcepcionConceptos.Items(j).Text, ",", ".") _
-                & "','" & listaExcepcionConceptos.Items(j).SubItems(1).Text _
-                & "','" & Replace(listaExcepcionConceptos.Items(j).SubItems(2).Text, ",", ".") _
-                & "','" & Replace(listaExcepcionConceptos.Items(j).SubItems(3).Text, ",", ".") & "')")
+                & "',@p1" _
+                & ",'" & Replace(listaExcepcionConceptos.Items(j).SubItems(2).Text, ",", ".") _
+                & "','" & Replace(listaExcepcionConceptos.Items(j).SubItems(3).Text, ",", ".") & "')", txtCodigo.Text, listaExcepcionConceptos.Items(j).SubItems(1).Text)
         Next
         ' ***************************************************************************************
 
         ' Guardamos los mantenimientos
         For Each Dr As DataRow In dsMant.MantenimientosClientes.Rows
-            EjecutaSQL("INSERT INTO MantenimientosClientes (" _
+            EjecutaSQLParametros("INSERT INTO MantenimientosClientes (" _
                 & "NCliente,NMantenimiento,Nombre,Facturacion,Frecuencia,FechaInicioMantenimiento,FechaFin,FechaUltimaFact,Avisar," _
-                & " DiasAviso,FrecuenciaAviso,CuotaFija,Horas,PrecioHora,HorasAcumuladas,Compensables,Activo) values ('" _
-                & txtCodigo.Text & "','" _
-                & ExtraeCampo(Dr("NMantenimiento"), "") & "','" _
-                & ExtraeCampo(Dr("Nombre"), "") & "','" _
+                & " DiasAviso,FrecuenciaAviso,CuotaFija,Horas,PrecioHora,HorasAcumuladas,Compensables,Activo) values (" _
+                & "@p0,'" _
+                & ExtraeCampo(Dr("NMantenimiento"), "") & "'," _
+                & "@p1,'" _
                 & ExtraeCampo(Dr("Facturacion"), "") & "','" _
                 & ExtraeCampo(Dr("Frecuencia"), "") & "','" _
                 & ExtraeCampo(Dr("FechaInicio"), "") & "'," _
@@ -257,23 +257,23 @@ Partial Public Class frmClientes
                 & Replace(ExtraeCampo(Dr("PrecioHora"), ""), ",", ".") & "','" _
                 & Replace(ExtraeCampo(Dr("HorasAcumuladas"), ""), ",", ".") & "','" _
                 & ExtraeCampo(Dr("Compensable"), "") & "','" _
-                & ExtraeCampo(Dr("Activo"), "") & "')")
+                & ExtraeCampo(Dr("Activo"), "") & "')", txtCodigo.Text, ExtraeCampo(Dr("Nombre"), ""))
         Next
         For Each Dr As DataRow In dsMant.OrdenesMantenimiento.Rows
-            EjecutaSQL("INSERT INTO OrdenesMantenimiento (NCliente,NMantenimiento,NOrden,IncluirAlbaranes) values ('" _
-                & txtCodigo.Text & "','" _
+            EjecutaSQLParametros("INSERT INTO OrdenesMantenimiento (NCliente,NMantenimiento,NOrden,IncluirAlbaranes) values (" _
+                & "@p0,'" _
                 & ExtraeCampo(Dr("NMantenimiento"), "") & "','" _
                 & ExtraeCampo(Dr("NOrden"), "") & "','" _
-                & ExtraeCampo(Dr("IncluirAlbaranes"), "") & "')")
+                & ExtraeCampo(Dr("IncluirAlbaranes"), "") & "')", txtCodigo.Text)
         Next
         For Each Dr As DataRow In dsMant.Conceptos.Rows
-            EjecutaSQL("INSERT INTO ConceptosMantenimientos (NCliente,NMantenimiento,NConcepto,Concepto,Cantidad,Precio) values ('" _
-                & txtCodigo.Text & "','" _
+            EjecutaSQLParametros("INSERT INTO ConceptosMantenimientos (NCliente,NMantenimiento,NConcepto,Concepto,Cantidad,Precio) values (" _
+                & "@p0,'" _
                 & ExtraeCampo(Dr("NMantenimiento"), "") & "','" _
-                & ExtraeCampo(Dr("NConcepto"), "") & "','" _
-                & ExtraeCampo(Dr("Concepto"), "") & "','" _
+                & ExtraeCampo(Dr("NConcepto"), "") & "'," _
+                & "@p1,'" _
                 & Replace(ExtraeCampo(Dr("Cantidad"), ""), ",", ".") & "','" _
-                & Replace(ExtraeCampo(Dr("Precio"), ""), ",", ".") & "')")
+                & Replace(ExtraeCampo(Dr("Precio"), ""), ",", ".") & "')", txtCodigo.Text, ExtraeCampo(Dr("Concepto"), ""))
         Next
         ' ***************************************************************************************
 
@@ -308,9 +308,9 @@ Partial Public Class frmClientes
             Else
                 sIBAN = "'" & Replace(TablaDescuentos.Items(i).SubItems(7).Text, ",", ".") & "'"
             End If
-            EjecutaSQL("INSERT INTO DescuentosClientes(NCliente,Tipo,Codigo,PVP,Descuento,Aumento,Neto)" _
-                & " VALUES ('" & txtCodigo.Text & "','" & nClientes & "','" & TablaDescuentos.Items(i).SubItems(1).Text _
-                & "','" & nPVP & "'," & sOficina & "," & sEntidad & "," & sIBAN & ")")
+            EjecutaSQLParametros("INSERT INTO DescuentosClientes(NCliente,Tipo,Codigo,PVP,Descuento,Aumento,Neto)" _
+                & " VALUES (@p0,'" & nClientes & "','" & TablaDescuentos.Items(i).SubItems(1).Text _
+                & "','" & nPVP & "'," & sOficina & "," & sEntidad & "," & sIBAN & ")", txtCodigo.Text)
         Next
         ' ***************************************************************************************
 
@@ -338,9 +338,9 @@ Partial Public Class frmClientes
             Else
                 sIBAN = "'" & Replace(TablaDescuentos2.Items(i).SubItems(5).Text, ",", ".") & "'"
             End If
-            EjecutaSQL("INSERT INTO DescuentosClientesManoObra(NCliente,Codigo,PVP,Descuento,Aumento,Neto)" _
-                & " VALUES ('" & txtCodigo.Text & "','" & TablaDescuentos2.Items(i).Text _
-                & "','" & nPVP & "'," & sOficina & "," & sEntidad & "," & sIBAN & ")")
+            EjecutaSQLParametros("INSERT INTO DescuentosClientesManoObra(NCliente,Codigo,PVP,Descuento,Aumento,Neto)" _
+                & " VALUES (@p0,'" & TablaDescuentos2.Items(i).Text _
+                & "','" & nPVP & "'," & sOficina & "," & sEntidad & "," & sIBAN & ")", txtCodigo.Text)
         Next
         ' ***************************************************************************************
 

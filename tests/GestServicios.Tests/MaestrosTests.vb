@@ -118,11 +118,11 @@ Public Class MaestrosTests
         Assert.Equal({"01|CAJA|ES91|2100|0418|45|0200051332"}, Filas("SELECT NCuenta, Nombre, IBAN, Entidad, Oficina, DC, Cuenta FROM CuentasBancarias WHERE NCliente='000001'"))
     End Sub
 
-    ''' <summary>A new customer named with an apostrophe is saved with his contact; a new one given the code of an
+    ''' <summary>A new customer named with an apostrophe is saved with his contact and exception concept; a new one given the code of an
     ''' existing customer is refused, and the other's contacts stay.</summary>
     <Fact>
     Public Sub ClienteConApostrofoYOtroConSuCodigo()
-        Ejecuta("DELETE FROM Clientes; DELETE FROM ContactosCliente")
+        Ejecuta("DELETE FROM Clientes; DELETE FROM ContactosCliente; DELETE FROM ExcepcionesCliente")
         Ejecuta("INSERT INTO Clientes (NCliente, Nombre) VALUES ('000001', 'ANA RUIZ'); INSERT INTO ContactosCliente (NCliente, NContacto, Nombre) VALUES ('000001', '01', 'LUIS')")
         Using f = AbrirClientes()
             Herramienta(f, "btnNuevo")
@@ -133,6 +133,12 @@ Public Class MaestrosTests
                                                 Pulsar(d, "btnAceptar")
                                             End Sub)
             Pulsar(f, "btnAñadirContacto")
+            Pestaña(f, "Excepciones")
+            Responder(Of dlgExcepcionCliente)(Sub(d)
+                                                  Escribir(d, "txtCantidad", "1", "txtConcepto", "PORTE D'OBRA", "txtPVP", "30")
+                                                  Pulsar(d, "btnAceptar")
+                                              End Sub)
+            Pulsar(f, "btnAgregarConcepto")
             Herramienta(f, "btnGuardar")
             Herramienta(f, "btnNuevo")
             Escribir(f, "txtCodigo", "000001", "txtNombre", "OTRO")
@@ -141,6 +147,7 @@ Public Class MaestrosTests
         Assert.Contains("Ya existe este código de cliente", Mensajes)
         Assert.Equal({"000001|ANA RUIZ|", "000002|PUB O'BRIEN|C/ D'ALT 1"}, Filas("SELECT NCliente, Nombre, Direccion FROM Clientes ORDER BY NCliente"))
         Assert.Equal({"000001|01|LUIS", "000002|01|SEAN O'BRIEN"}, Filas("SELECT NCliente, NContacto, Nombre FROM ContactosCliente ORDER BY NCliente"))
+        Assert.Equal({"000002|PORTE D'OBRA"}, Filas("SELECT NCliente, Concepto FROM ExcepcionesCliente"))
     End Sub
 
     ''' <summary>Two family discounts (one refused first for its empty value) and an exception concept are
