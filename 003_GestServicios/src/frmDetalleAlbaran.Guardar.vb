@@ -25,8 +25,7 @@ Partial Public Class frmDetalleAlbaran
         dgTrabajos.EndEdit()
 
         'Comprobar que se ha seleccionado un cliente
-        ConsultaSQL("SELECT * FROM Clientes WHERE NCliente='" & txtNCliente.Text & "'", objRs)
-        If objRs.Tables(0).Rows.Count = 0 Then
+        If ConsultaSQLParametros("SELECT * FROM Clientes WHERE NCliente=@p0", txtNCliente.Text).Rows.Count = 0 Then
             MsgBox("Debe seleccionar un cliente para el albarán.", MsgBoxStyle.Exclamation)
             txtNCliente.Focus()
             Exit Sub
@@ -67,8 +66,7 @@ Partial Public Class frmDetalleAlbaran
 
             'Comprobar que la numeración manual no esta ya cogida
             If (cbSerie.Text = "2" Or cbSerie.Text = "3") And txtNManual.Text <> "" Then
-                ConsultaSQL("SELECT * FROM Albaranes WHERE NManual='" & txtNManual.Text & "' AND NAlbaran <> '" & NAlbaran & "'", objRs)
-                If objRs.Tables(0).Rows.Count > 0 Then
+                If ConsultaSQLParametros("SELECT * FROM Albaranes WHERE NManual=@p0 AND NAlbaran <> '" & NAlbaran & "'", txtNManual.Text).Rows.Count > 0 Then
                     MsgBox("Atención: ya existe un albarán con esta numeración manual", MsgBoxStyle.Exclamation)
                     txtNManual.Focus()
                     Exit Sub
@@ -107,32 +105,32 @@ Partial Public Class frmDetalleAlbaran
                     intTipo = 2
                 End If
 
-                EjecutaSQL("INSERT INTO Albaranes (NAlbaran,NManual,NOrden,TipoOrden,Fecha,NCliente,Cliente,Valorado,ValoradoPVP,Observaciones,ImprimirObservaciones,Validado,OcultarImporte,ImprimirDto,BaseImponible,TipoIVA,ImporteIVA,Total) VALUES ('" & cbSerie.Text & lbNAlbaran.Text & "','" & txtNManual.Text & "','" & lbNOrden.Text & "','" & intTipo & "','" & dpFecha.Value & "','" & txtNCliente.Text & "','" & txtCliente.Text & "','" & IIf(chValorado.Checked, 1, 0) & "','" & intValor & "','" & txtObservaciones.Text & "','" & IIf(chObservaciones.Checked, 1, 0) & "','" & IIf(Validado, 1, 0) & "','" & IIf(chOcultarImporte.Checked, 1, 0) & "','" & IIf(chImprimirDto.Checked, 1, 0) & "','" & Replace(Replace(lbBaseImponible.Text, ".", ""), ",", ".") & "','" & strTipoIVA & "','" & Replace(Replace(lbImporteIVA.Text, ".", ""), ",", ".") & "','" & Replace(Replace(lbTotal.Text, ".", ""), ",", ".") & "')")
+                EjecutaSQLParametros("INSERT INTO Albaranes (NAlbaran,NManual,NOrden,TipoOrden,Fecha,NCliente,Cliente,Valorado,ValoradoPVP,Observaciones,ImprimirObservaciones,Validado,OcultarImporte,ImprimirDto,BaseImponible,TipoIVA,ImporteIVA,Total) VALUES ('" & cbSerie.Text & lbNAlbaran.Text & "',@p0,'" & lbNOrden.Text & "','" & intTipo & "','" & dpFecha.Value & "',@p1,@p2,'" & IIf(chValorado.Checked, 1, 0) & "','" & intValor & "',@p3,'" & IIf(chObservaciones.Checked, 1, 0) & "','" & IIf(Validado, 1, 0) & "','" & IIf(chOcultarImporte.Checked, 1, 0) & "','" & IIf(chImprimirDto.Checked, 1, 0) & "','" & Replace(Replace(lbBaseImponible.Text, ".", ""), ",", ".") & "','" & strTipoIVA & "','" & Replace(Replace(lbImporteIVA.Text, ".", ""), ",", ".") & "','" & Replace(Replace(lbTotal.Text, ".", ""), ",", ".") & "')", txtNManual.Text, txtNCliente.Text, txtCliente.Text, txtObservaciones.Text)
 
                 'Actualizar el stock de los materiales copiandolos de la tabla auxiliar DatosAlbaran que contiene la situación original de la recuperacion del albaran
                 For Each drOriginal As DataRow In DatosAlbaran.Tables(0).Rows
                     strActual = ExtraeCampo(drOriginal("Cantidad"), 0) - ExtraeCampo(drOriginal("Abono"), 0)
                     Dim strReferencia As String = ExtraeCampo(drOriginal("Referencia"), "")
-                    ConsultaSQL("SELECT * FROM Articulos WHERE Referencia='" & strReferencia & "'", objRs)
+                    objRs = New DataSet : objRs.Tables.Add(ConsultaSQLParametros("SELECT * FROM Articulos WHERE Referencia=@p0", strReferencia))
                     If objRs.Tables(0).Rows.Count > 0 Then Stock = ExtraeCampo(objRs.Tables(0).Rows(0)("Stock"), 0)
-                    EjecutaSQL("UPDATE Articulos SET Stock='" & Replace(Stock + strActual, ",", ".") & "' WHERE Referencia='" & strReferencia & "'")
+                    EjecutaSQLParametros("UPDATE Articulos SET Stock='" & Replace(Stock + strActual, ",", ".") & "' WHERE Referencia=@p0", strReferencia)
                 Next
 
                 'Grabar los materiales y trabajos del albarán
                 For Each drGrid As DataGridViewRow In dgMateriales.Rows
                     If Not drGrid.IsNewRow Then
                         'Insertar el detalle
-                        EjecutaSQL("INSERT INTO DetalleAlbaran (NAlbaran,NConcepto,NArticulo,NPedido,Cantidad,Abono,Referencia,Concepto,Dto,Precio,Importe,DtoNeto,Neto,ImporteNeto,Facturar) VALUES ('" & cbSerie.Text & lbNAlbaran.Text & "','" & drGrid.Index & "','" & CStr(drGrid.Cells(cNArticulo.Name).Value) & "','" & CStr(drGrid.Cells(cNPedido.Name).Value) & "','" & Replace(TextoNumerico(drGrid.Cells(cCantidadMaterial.Name).Value, "0"), ",", ".") & "','" & Replace(TextoNumerico(drGrid.Cells(cAbonoMaterial.Name).Value, "0"), ",", ".") & "','" & CStr(drGrid.Cells(cReferenciaMaterial.Name).Value) & "','" & CStr(drGrid.Cells(cConceptoMaterial.Name).Value) & "','" & Replace(TextoNumerico(drGrid.Cells(cDtoMaterial.Name).Value, "0"), ",", ".") & "','" & Replace(TextoNumerico(drGrid.Cells(cPrecioMaterial.Name).Value, "0"), ",", ".") & "','" & Replace(TextoNumerico(drGrid.Cells(cImporteMaterial.Name).Value, "0"), ",", ".") & "','" & Replace(TextoNumerico(drGrid.Cells(cDtoNetoMaterial.Name).Value, "0"), ",", ".") & "','" & Replace(TextoNumerico(drGrid.Cells(cPrecioNetoMaterial.Name).Value, "0"), ",", ".") & "','" & Replace(TextoNumerico(drGrid.Cells(cImporteNetoMaterial.Name).Value, "0"), ",", ".") & "','" & IIf(CStr(drGrid.Cells(cFacturarMaterial.Name).Value) = "Sí" Or drGrid.Cells(cFacturarMaterial.Name).Value Is Nothing, 1, 0) & "')")
+                        EjecutaSQLParametros("INSERT INTO DetalleAlbaran (NAlbaran,NConcepto,NArticulo,NPedido,Cantidad,Abono,Referencia,Concepto,Dto,Precio,Importe,DtoNeto,Neto,ImporteNeto,Facturar) VALUES ('" & cbSerie.Text & lbNAlbaran.Text & "','" & drGrid.Index & "','" & CStr(drGrid.Cells(cNArticulo.Name).Value) & "','" & CStr(drGrid.Cells(cNPedido.Name).Value) & "','" & Replace(TextoNumerico(drGrid.Cells(cCantidadMaterial.Name).Value, "0"), ",", ".") & "','" & Replace(TextoNumerico(drGrid.Cells(cAbonoMaterial.Name).Value, "0"), ",", ".") & "',@p0,@p1,'" & Replace(TextoNumerico(drGrid.Cells(cDtoMaterial.Name).Value, "0"), ",", ".") & "','" & Replace(TextoNumerico(drGrid.Cells(cPrecioMaterial.Name).Value, "0"), ",", ".") & "','" & Replace(TextoNumerico(drGrid.Cells(cImporteMaterial.Name).Value, "0"), ",", ".") & "','" & Replace(TextoNumerico(drGrid.Cells(cDtoNetoMaterial.Name).Value, "0"), ",", ".") & "','" & Replace(TextoNumerico(drGrid.Cells(cPrecioNetoMaterial.Name).Value, "0"), ",", ".") & "','" & Replace(TextoNumerico(drGrid.Cells(cImporteNetoMaterial.Name).Value, "0"), ",", ".") & "','" & IIf(CStr(drGrid.Cells(cFacturarMaterial.Name).Value) = "Sí" Or drGrid.Cells(cFacturarMaterial.Name).Value Is Nothing, 1, 0) & "')", CStr(ExtraeCampo(drGrid.Cells(cReferenciaMaterial.Name).Value, "")), CStr(ExtraeCampo(drGrid.Cells(cConceptoMaterial.Name).Value, "")))
 
                         'Actualizar stock 
-                        ConsultaSQL("SELECT * FROM Articulos WHERE Referencia='" & drGrid.Cells(cReferenciaMaterial.Name).Value & "'", objRs)
+                        objRs = New DataSet : objRs.Tables.Add(ConsultaSQLParametros("SELECT * FROM Articulos WHERE Referencia=@p0", CStr(ExtraeCampo(drGrid.Cells(cReferenciaMaterial.Name).Value, ""))))
                         If objRs.Tables(0).Rows.Count > 0 Then Stock = ExtraeCampo(objRs.Tables(0).Rows(0)("Stock"), 0)
 
                         Dim cant As String = CDbl(TextoNumerico(drGrid.Cells(cCantidadMaterial.Name).Value, "0"))
                         Dim abono As String = CDbl(TextoNumerico(drGrid.Cells(cAbonoMaterial.Name).Value, "0"))
 
                         If drGrid.Cells(cReferenciaMaterial.Name).Value <> "" Then
-                            EjecutaSQL("UPDATE Articulos SET Stock='" & Replace(Stock - (cant - abono), ",", ".") & "' WHERE Referencia='" & drGrid.Cells(cReferenciaMaterial.Name).Value & "'")
+                            EjecutaSQLParametros("UPDATE Articulos SET Stock='" & Replace(Stock - (cant - abono), ",", ".") & "' WHERE Referencia=@p0", CStr(drGrid.Cells(cReferenciaMaterial.Name).Value))
                         End If
 
                         Dim dtTasas As New dsTasas.TasasDataTable
@@ -156,10 +154,10 @@ Partial Public Class frmDetalleAlbaran
                             intTipoHora = 0
                         End If
 
-                        EjecutaSQL("INSERT INTO DetalleAlbaran2 (NAlbaran,NConcepto,Cantidad,Referencia,Operario,Dto,Precio,Importe,DtoNeto,Neto,ImporteNeto,TipoHora,Facturar,Cuadrante) VALUES ('" & cbSerie.Text & lbNAlbaran.Text & "','" & drGrid.Index & "','" & Replace(TextoNumerico(drGrid.Cells(cCantidadTrabajo.Name).Value, "0"), ",", ".") & "','" & drGrid.Cells(cRefTrabajo.Name).Value & "','" & drGrid.Cells(cConceptoTrabajo.Name).Value & "','" & Replace(TextoNumerico(drGrid.Cells(cDtoTrabajo.Name).Value, "0"), ",", ".") & "','" & Replace(TextoNumerico(drGrid.Cells(cPrecioTrabajo.Name).Value, "0"), ",", ".") & "','" & Replace(TextoNumerico(drGrid.Cells(cImporteTrabajo.Name).Value, "0"), ",", ".") & "','" & Replace(TextoNumerico(drGrid.Cells(cDtoNetoTrabajo.Name).Value, "0"), ",", ".") & "','" & Replace(TextoNumerico(drGrid.Cells(cPrecioNetoTrabajo.Name).Value, "0"), ",", ".") & "','" & Replace(TextoNumerico(drGrid.Cells(cImpNetoTrabajo.Name).Value, "0"), ",", ".") & "','" & intTipoHora & "','" & IIf(drGrid.Cells(cFacturarTrabajo.Name).Value = "Sí" Or drGrid.Cells(cFacturarTrabajo.Name).Value Is Nothing, 1, 0) & "','" & IIf(drGrid.Cells(cCuadrante.Name).Value = "Sí" Or drGrid.Cells(cCuadrante.Name).Value Is Nothing, 1, 0) & "')")
+                        EjecutaSQLParametros("INSERT INTO DetalleAlbaran2 (NAlbaran,NConcepto,Cantidad,Referencia,Operario,Dto,Precio,Importe,DtoNeto,Neto,ImporteNeto,TipoHora,Facturar,Cuadrante) VALUES ('" & cbSerie.Text & lbNAlbaran.Text & "','" & drGrid.Index & "','" & Replace(TextoNumerico(drGrid.Cells(cCantidadTrabajo.Name).Value, "0"), ",", ".") & "',@p0,@p1,'" & Replace(TextoNumerico(drGrid.Cells(cDtoTrabajo.Name).Value, "0"), ",", ".") & "','" & Replace(TextoNumerico(drGrid.Cells(cPrecioTrabajo.Name).Value, "0"), ",", ".") & "','" & Replace(TextoNumerico(drGrid.Cells(cImporteTrabajo.Name).Value, "0"), ",", ".") & "','" & Replace(TextoNumerico(drGrid.Cells(cDtoNetoTrabajo.Name).Value, "0"), ",", ".") & "','" & Replace(TextoNumerico(drGrid.Cells(cPrecioNetoTrabajo.Name).Value, "0"), ",", ".") & "','" & Replace(TextoNumerico(drGrid.Cells(cImpNetoTrabajo.Name).Value, "0"), ",", ".") & "','" & intTipoHora & "','" & IIf(drGrid.Cells(cFacturarTrabajo.Name).Value = "Sí" Or drGrid.Cells(cFacturarTrabajo.Name).Value Is Nothing, 1, 0) & "','" & IIf(drGrid.Cells(cCuadrante.Name).Value = "Sí" Or drGrid.Cells(cCuadrante.Name).Value Is Nothing, 1, 0) & "')", CStr(ExtraeCampo(drGrid.Cells(cRefTrabajo.Name).Value, "")), CStr(ExtraeCampo(drGrid.Cells(cConceptoTrabajo.Name).Value, "")))
 
                         If drGrid.Cells(cRefTrabajo.Name).Value <> "" And IIf(drGrid.Cells(cCuadrante.Name).Value = "Sí" Or drGrid.Cells(cCuadrante.Name).Value Is Nothing, 1, 0) Then
-                            EjecutaSQL("INSERT INTO HorasOperarios (NAlbaran,NOrden,NOperario,Cantidad,Precio,Neto,TipoHora,Fecha) VALUES ('" & cbSerie.Text & lbNAlbaran.Text & "','" & lbNOrden.Text & "','" & drGrid.Cells(cRefTrabajo.Name).Value & "','" & Replace(drGrid.Cells(cCantidadTrabajo.Name).Value, ",", ".") & "','" & Replace(TextoNumerico(drGrid.Cells(cPrecioTrabajo.Name).Value, "0"), ",", ".") & "','" & Replace(TextoNumerico(drGrid.Cells(cPrecioNetoTrabajo.Name).Value, "0"), ",", ".") & "','" & intTipoHora & "','" & dpFecha.Value & "')")
+                            EjecutaSQLParametros("INSERT INTO HorasOperarios (NAlbaran,NOrden,NOperario,Cantidad,Precio,Neto,TipoHora,Fecha) VALUES ('" & cbSerie.Text & lbNAlbaran.Text & "','" & lbNOrden.Text & "',@p0,'" & Replace(drGrid.Cells(cCantidadTrabajo.Name).Value, ",", ".") & "','" & Replace(TextoNumerico(drGrid.Cells(cPrecioTrabajo.Name).Value, "0"), ",", ".") & "','" & Replace(TextoNumerico(drGrid.Cells(cPrecioNetoTrabajo.Name).Value, "0"), ",", ".") & "','" & intTipoHora & "','" & dpFecha.Value & "')", CStr(drGrid.Cells(cRefTrabajo.Name).Value))
                         End If
                     End If
                 Next

@@ -465,6 +465,27 @@ Public Class VentasTests
         Assert.Equal(8.0, Valor("SELECT Stock FROM Articulos WHERE NArticulo=1"))
     End Sub
 
+    ''' <summary>A delivery note whose customer name, observations, material concept and labour concept hold an
+    ''' apostrophe is saved with them.</summary>
+    <Fact>
+    Public Sub AlbaranConApostrofos()
+        Using a As New frmDetalleAlbaran
+            Abrir(a)
+            Cliente(a, "000001")
+            DosLineas(a)
+            Escribir(Ctl(Of DataGridView)(a, "dgMateriales"), 1, "cConceptoMaterial", "Cable d'antena")
+            Escribir(Ctl(Of DataGridView)(a, "dgTrabajos"), 0, "cRefTrabajo", "0001")
+            Escribir(Ctl(Of DataGridView)(a, "dgTrabajos"), 0, "cConceptoTrabajo", "Montaje d'antena")
+            Ctl(Of TextBox)(a, "txtCliente").Text = "BAR O'BRIEN"
+            Ctl(Of TextBox)(a, "txtObservaciones").Text = "Dejar en casa d'Ana"
+            Contestar(DialogResult.Yes)
+            Boton(a, "btnGuardar")
+        End Using
+        Assert.Equal({"BAR O'BRIEN", "Dejar en casa d'Ana"}, Consulta("SELECT Cliente, Observaciones FROM Albaranes").Rows(0).ItemArray.Select(Function(c) CStr(c)).ToArray)
+        Assert.Equal("Cable d'antena", Consulta("SELECT Concepto FROM DetalleAlbaran WHERE NConcepto=1").Rows(0)(0))
+        Assert.Equal("Montaje d'antena", Consulta("SELECT Operario FROM DetalleAlbaran2").Rows(0)(0))
+    End Sub
+
     ''' <summary>A delivery note valued at net prices (opNeto) with a labour line: its prices recalculated (RecalcularPrecios,
     ''' as a change of customer does) put the labour's net amount into the taxable base, as the materials' go.</summary>
     <Fact>
