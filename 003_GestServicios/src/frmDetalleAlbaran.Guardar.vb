@@ -186,11 +186,11 @@ Partial Public Class frmDetalleAlbaran
 
                 'Actualizar el numero de serie
                 For Each dr As DataRow In numerosSerie.Rows
-                    ConsultaSQL("Select * from NumerosSerie Where NArticulo='" & ExtraeCampo(dr("NArticulo"), "") & "' and NumSerie='" & ExtraeCampo(dr("NumSerie"), "") & "'", objRs)
+                    objRs = New DataSet : objRs.Tables.Add(ConsultaSQLParametros("Select * from NumerosSerie Where NArticulo='" & ExtraeCampo(dr("NArticulo"), "") & "' and NumSerie=@p0", ExtraeCampo(dr("NumSerie"), "")))
                     If objRs.Tables(0).Rows.Count > 0 Then
-                        EjecutaSQL("Delete NumerosSerie  Where NArticulo='" & ExtraeCampo(dr("NArticulo"), "") & "' and NumSerie='" & ExtraeCampo(dr("NumSerie"), "") & "'")
+                        EjecutaSQLParametros("Delete NumerosSerie  Where NArticulo='" & ExtraeCampo(dr("NArticulo"), "") & "' and NumSerie=@p0", ExtraeCampo(dr("NumSerie"), ""))
                     End If
-                    EjecutaSQL("Insert into NumerosSerie (NArticulo,NumSerie,NAlbaranEntrada,NAlbaranSalida,NTicket,NFacturaEntrada,NFacturaSalida,MesesGarantia,Comentario) values ('" & ExtraeCampo(dr("NArticulo"), "") & "','" & ExtraeCampo(dr("NumSerie"), "") & "','" & ExtraeCampo(dr("NAlbaranEntrada"), "") & "','" & cbSerie.Text & lbNAlbaran.Text & "','" & ExtraeCampo(dr("NTicket"), "") & "','" & ExtraeCampo(dr("NFacturaEntrada"), "") & "','" & ExtraeCampo(dr("NFacturaSalida"), "") & "','" & ExtraeCampo(dr("MesesGarantia"), 0) & "','" & ExtraeCampo(dr("Comentario"), "") & "')")
+                    EjecutaSQLParametros("Insert into NumerosSerie (NArticulo,NumSerie,NAlbaranEntrada,NAlbaranSalida,NTicket,NFacturaEntrada,NFacturaSalida,MesesGarantia,Comentario) values ('" & ExtraeCampo(dr("NArticulo"), "") & "',@p0,'" & ExtraeCampo(dr("NAlbaranEntrada"), "") & "','" & cbSerie.Text & lbNAlbaran.Text & "','" & ExtraeCampo(dr("NTicket"), "") & "','" & ExtraeCampo(dr("NFacturaEntrada"), "") & "','" & ExtraeCampo(dr("NFacturaSalida"), "") & "','" & ExtraeCampo(dr("MesesGarantia"), 0) & "',@p1)", ExtraeCampo(dr("NumSerie"), ""), ExtraeCampo(dr("Comentario"), ""))
                 Next
 
                 'Actualizar estado de los pedidos

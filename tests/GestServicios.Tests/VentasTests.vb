@@ -621,7 +621,7 @@ Public Class VentasTests
     <Fact>
     Public Sub AlbaranConNumeroDeSerie()
         Ejecuta("DELETE FROM NumerosSerie")
-        Ejecuta("INSERT INTO NumerosSerie (NArticulo, NumSerie, NAlbaranEntrada, MesesGarantia) VALUES ('1', 'SN-001', 'E00001', 24)")
+        Ejecuta("INSERT INTO NumerosSerie (NArticulo, NumSerie, NAlbaranEntrada, MesesGarantia, Comentario) VALUES ('1', 'SN-001', 'E00001', 24, 'DE L''EXPOSICIO')")
         Using a As New frmDetalleAlbaran
             Abrir(a)
             Cliente(a, "000001")
@@ -640,6 +640,7 @@ Public Class VentasTests
             Boton(a, "btnGuardar")
         End Using
         Assert.Equal(Consulta("SELECT NAlbaran FROM Albaranes").Rows(0)(0), Consulta("SELECT NAlbaranSalida FROM NumerosSerie WHERE NumSerie='SN-001'").Rows(0)(0))
+        Assert.Equal("DE L'EXPOSICIO", Consulta("SELECT Comentario FROM NumerosSerie WHERE NumSerie='SN-001'").Rows(0)(0))
     End Sub
 
     ''' <summary>The demo edition makes no fourth delivery note or invoice.</summary>
