@@ -154,8 +154,8 @@ Partial Public Class frmClientes
             End If
 
 
-            TablaDescuentos2.Items(TablaDescuentos2.Items.Count - 1).SubItems.Add(Acumulado)
             TablaDescuentos2.Items(TablaDescuentos2.Items.Count - 1).SubItems.Add(Descuento)
+            TablaDescuentos2.Items(TablaDescuentos2.Items.Count - 1).SubItems.Add(Acumulado)
             TablaDescuentos2.Items(TablaDescuentos2.Items.Count - 1).SubItems.Add(Neto)
 
         Next

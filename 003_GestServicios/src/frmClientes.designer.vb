@@ -2438,13 +2438,13 @@ Partial Class frmClientes
         '
         'ColumnHeader29
         '
-        Me.ColumnHeader29.Text = "Aumento %"
+        Me.ColumnHeader29.Text = "Dto. %"
         Me.ColumnHeader29.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.ColumnHeader29.Width = 80
         '
         'ColumnHeader30
         '
-        Me.ColumnHeader30.Text = "Dto. %"
+        Me.ColumnHeader30.Text = "Aumento %"
         Me.ColumnHeader30.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.ColumnHeader30.Width = 80
         '

@@ -155,7 +155,7 @@ Public Class MaestrosTests
     ''' removed, and brought back from the group with "Cargar grupo" (the buttons found by their texts).</summary>
     <Fact>
     Public Sub DescuentosExcepcionesYGrupoDelCliente()
-        Ejecuta("DELETE FROM Clientes; DELETE FROM DescuentosClientes; DELETE FROM ExcepcionesCliente; DELETE FROM GruposDescuentos; DELETE FROM DetalleGrupoDescuento; DELETE FROM Familias")
+        Ejecuta("DELETE FROM Clientes; DELETE FROM DescuentosClientes; DELETE FROM DescuentosClientesManoObra; DELETE FROM ExcepcionesCliente; DELETE FROM GruposDescuentos; DELETE FROM DetalleGrupoDescuento; DELETE FROM Familias")
         Ejecuta("INSERT INTO Familias (NFamilia, Nombre) VALUES ('01', 'TORNILLERIA'); INSERT INTO Familias (NFamilia, Nombre) VALUES ('02', 'PINTURA')")
         Using f = AbrirClientes()
             Herramienta(f, "btnNuevo")
@@ -204,6 +204,13 @@ Public Class MaestrosTests
         Assert.Equal({"3|01|10|1", "3|02|5,5|1"}, Filas("SELECT Tipo, Codigo, Descuento, PVP FROM DescuentosClientes WHERE NCliente='000001' ORDER BY Codigo"))
         Assert.Equal({"1|DESPLAZAMIENTO|30"}, Filas("SELECT Cantidad, Concepto, PVP FROM ExcepcionesCliente WHERE NCliente='000001'"))
         Assert.Equal({"01|3|01|10", "01|3|02|5,5"}, Filas("SELECT NGrupo, Tipo, Codigo, Descuento FROM DetalleGrupoDescuento ORDER BY Codigo"))
+        ' A labour discount read back with the customer is saved again as a discount, not as an increase.
+        Ejecuta("INSERT INTO DescuentosClientesManoObra (NCliente, Codigo, PVP, Descuento) VALUES ('000001', '0001', '1', '10')")
+        Using f = AbrirClientes("000001")
+            Herramienta(f, "btnModificar")
+            Herramienta(f, "btnGuardar")
+        End Using
+        Assert.Equal({"0001|10|"}, Filas("SELECT Codigo, Descuento, Aumento FROM DescuentosClientesManoObra WHERE NCliente='000001'"))
     End Sub
 
     ''' <summary>A monthly fee with a concept and a bono of ten hours are kept with the customer; one without
