@@ -152,9 +152,14 @@ Public Class frmImportacionICCAT
         If Abrir.FileName = "" Then Exit Sub
         Dim Fichero As String = Abrir.FileName
         Dim dsImport As New dsDatosTraspaso
-        ' ReadSchema needs the schema inline in the file. An unreadable file throws here, before
-        ' any table is deleted.
-        dsImport.ReadXml(Fichero, XmlReadMode.ReadSchema)
+        ' ReadSchema needs the schema inline in the file. An unreadable file is refused here, as the
+        ' daily import does, before any table is deleted.
+        Try
+            dsImport.ReadXml(Fichero, XmlReadMode.ReadSchema)
+        Catch ex As Exception
+            MsgBox("El fichero indicado no es valido.", MsgBoxStyle.Information)
+            Exit Sub
+        End Try
 
         '---------------------Borramos todas las tablas-----------------
         Estado = "Importando Marcas"

@@ -1273,6 +1273,15 @@ Public Class CatalogoTests
         Using f As New frmImportacionICCAT
             f.Show()
             Dim Abrir = CType(ArticulosTests.Campo(f, "Abrir"), OpenFileDialog)
+            ' A file that is no catalogue export is refused, and the program goes on.
+            Assert.True(Esperar(Function() Ctl(Of Label)(f, "lbEstado").Text = "Esperando...", 30))
+            Abrir.FileName = Path.Combine(Path.GetTempPath(), "catalogo-no.xml")
+            File.WriteAllText(Abrir.FileName, "no")
+            Responder(Of Form)(Sub(g) PulsarEnFichero(g, "Open"))
+            Contestar(DialogResult.Yes)
+            Pulsar(f, "Button1")
+            Assert.True(Esperar(Function() Mensajes.Contains("El fichero indicado no es valido."), 30))
+            File.Delete(Abrir.FileName)
             ' Twice: once a whole import has ended, the window is idle again for the next one.
             For Each Vez In {1, 2}
                 ' The window reads itself idle from its status label, which its timer fills.
