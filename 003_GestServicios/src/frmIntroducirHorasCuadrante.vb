@@ -274,8 +274,8 @@ Public Class frmIntroducirHorasCuadrante
 
 
         ' The whole week is deleted (for the chosen worker, the user's own worker without the
-        ' all-workers permission, or for everyone) and then rebuilt from
-        ' the grid. Any row not shown in the grid is lost.
+        ' all-workers permission, or for everyone) and then rebuilt from the grid. Any row not
+        ' shown in the grid is lost.
         EjecutaSQL("DELETE HorasOperarios WHERE Fecha BETWEEN '" & lbDesde.Text & "' AND '" & lbHasta.Text & "' " & cadwhereOperario)
 
         For Each r In Tabla.Rows
