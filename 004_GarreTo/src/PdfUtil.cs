@@ -184,7 +184,7 @@ namespace GarreTo
                 // the file was loaded.
                 foreach (PdfAttachmentStream fil in this.lst_attach)
                 {
-                    pdfw.AddFileAttachment(fil.Descripcion, fil.GetBuffer(), "", fil.Nombre);
+                    pdfw.AddFileAttachment(fil.Descripcion, fil.ToArray(), "", fil.Nombre);
                 }
             }
             pst.Close();
@@ -192,7 +192,7 @@ namespace GarreTo
             // The loaded document is replaced by the stamped one. The attachment list is left as
             // it was.
             this.ms_pdf = new MemoryStream();
-            byte[] b = baos.GetBuffer();
+            byte[] b = baos.ToArray();
             this.ms_pdf.Write(b, 0, b.Length);
 
         }

@@ -24,6 +24,12 @@ namespace GarreTo.Tests
             return ruta;
         }
 
+        // Un PDF guardado acaba en %%EOF y, si acaso, un salto de línea: sin ceros de relleno detrás.
+        private static bool TerminaEnEof(byte[] pdf)
+        {
+            return System.Text.Encoding.ASCII.GetString(pdf).TrimEnd('\r', '\n').EndsWith("%%EOF");
+        }
+
         [Fact]
         public void AdjuntaLaFacturaAlPdfYLoFirma()
         {
@@ -35,6 +41,7 @@ namespace GarreTo.Tests
             pdf.LoadPdfFile(Pdf(carpeta));
             pdf.AddAttachFile(xml, "A0001.xml", "Factura electrónica");
             pdf.ProcesarAdjuntos();
+            Assert.True(TerminaEnEof(pdf.PdfStream.ToArray()));
             PdfMetaData metadatos = new PdfMetaData();
             metadatos.Titulo = "Factura A0001";
             metadatos.FirmaRazon = "Emisión";
@@ -51,6 +58,17 @@ namespace GarreTo.Tests
             Assert.Single(firmas);
             Assert.True(firmas[0].EsValida);
             Assert.Equal("Emisión", firmas[0].Razon);
+
+            // Un adjunto corto se incrusta con sus bytes, sin el relleno del búfer que lo guarda.
+            File.WriteAllText(Path.Combine(carpeta, "nota.txt"), "Nota");
+            pdf = new PdfUtil();
+            pdf.LoadPdfFile(Pdf(carpeta));
+            pdf.AddAttachFile(Path.Combine(carpeta, "nota.txt"), "nota.txt", "Nota");
+            pdf.ProcesarAdjuntos();
+            pdf.SaveToFile(salida);
+            leido = new PdfUtil();
+            leido.LoadPdfFile(salida);
+            Assert.Equal("Nota", leido.Attachments[0].ToString());
         }
 
         [Fact]
