@@ -64,6 +64,18 @@ namespace GarreTo.Tests
             Exception error = Assert.ThrowsAny<Exception>(() => facturae.Validar());
             Assert.Contains("CorporateName", error.Message);
             Assert.Contains("ref- 2.2.", error.Message);
+
+            // Una rectificativa vale con el criterio (01 a 04) y su descripción, en cada versión; si no casan, no.
+            facturae = Datos.Factura();
+            Factura factura = (Factura)facturae.Facturas[0];
+            factura.ClaseFactura = InvoiceClassType.Rectificativa;
+            factura.Rectificacion = new Rectificacion();
+            factura.Rectificacion.MetodoCorreccion = CorrectionMethodType.Rectificacion_por_diferencias;
+            factura.Rectificacion.DescripcionMetodoCorreccion = GarreTo.XML.CorrectionMethodDescriptionType.Rectificaciónpordiferencias;
+            foreach (SchemaVersionType version in new[] { SchemaVersionType.Version30, SchemaVersionType.Version31, SchemaVersionType.Version32 })
+                facturae.ConseguirDatos(false, version);
+            factura.Rectificacion.MetodoCorreccion = CorrectionMethodType.Rectificacion_integra;
+            Assert.Contains("ref- 3.1.1.5.4.", Assert.ThrowsAny<Exception>(() => facturae.Validar()).Message);
         }
 
         [Fact]

@@ -25,13 +25,11 @@ namespace GarreTo.XML.Facturae30 {
                 if (this.Corrective == null) {
                     Util.LanzaExcepcion("Debe informar el nodo Invoices, ref- 3.1.1.5.");
                 } else {
-                    if (this.Corrective.CorrectionMethod != CorrectionMethodType.Rectificaciónporclaves
-                                || this.Corrective.CorrectionMethodDescription != CorrectionMethodDescriptionType.Rectificacióníntegra) {
-                        if (this.Corrective.CorrectionMethod != CorrectionMethodType.Rectificaciónporclaves
-                                    || this.Corrective.CorrectionMethodDescription != CorrectionMethodDescriptionType.Rectificaciónpordiferencias) {
+                    // Both enums list the four criteria (01 to 04) in the same order, so the
+                    // description corresponds to the code when their positions match.
+                    if ((int)this.Corrective.CorrectionMethod != (int)this.Corrective.CorrectionMethodDescription) {
 
-                            Util.LanzaExcepcion("En el nodo Rectificativa la descripción del criterio no se corresponde con el código numérico seleccionado ref- 3.1.1.5.4.");
-                        }
+                        Util.LanzaExcepcion("En el nodo Rectificativa la descripción del criterio no se corresponde con el código numérico seleccionado ref- 3.1.1.5.4.");
                     }
                 }
             }
