@@ -117,7 +117,7 @@ namespace GarreTo
             }
 
 
-            PdfReader pdfreader = new PdfReader(this.ms_pdf.GetBuffer());
+            PdfReader pdfreader = new PdfReader(this.ms_pdf.ToArray());
             MemoryStream baos = new MemoryStream();
             // Append mode is off, so the stamper rewrites the whole file instead of adding an
             // incremental update. Any signature already in the document will not cover the new
@@ -170,7 +170,7 @@ namespace GarreTo
         public void ProcesarAdjuntos()
         {
             MemoryStream baos = new MemoryStream();
-            PdfReader rd = new PdfReader(this.ms_pdf.GetBuffer());
+            PdfReader rd = new PdfReader(this.ms_pdf.ToArray());
             // PdfStamper works on a copy in baos. ms_pdf is only replaced once the stamper is
             // closed.
             PdfStamper pst = new PdfStamper(rd, baos);
@@ -286,7 +286,7 @@ namespace GarreTo
         public PdfSignatureCollection GetFirmas()
         {
             // Requires a loaded document. With ms_pdf null this throws NullReferenceException.
-            PdfReader reader = new PdfReader(ms_pdf.GetBuffer());
+            PdfReader reader = new PdfReader(ms_pdf.ToArray());
             AcroFields af = reader.AcroFields;
             PdfSignatureCollection mSig = new PdfSignatureCollection();
             
@@ -513,10 +513,10 @@ namespace GarreTo
         public PdfAttachmentStream(MemoryStream mem)
             : base()
         {
-            // Copies the first Length bytes of the source buffer, whatever the source's position.
+            // Copies the source's Length bytes, whatever the source's position.
             // The caller's stream is not kept, and this stream is left positioned at its end.
             this.SetLength(mem.Length);
-            this.Write(mem.GetBuffer(), 0, (int)mem.Length);
+            this.Write(mem.ToArray(), 0, (int)mem.Length);
         }
 
         /// <summary>

@@ -69,6 +69,13 @@ namespace GarreTo.Tests
             leido = new PdfUtil();
             leido.LoadPdfFile(salida);
             Assert.Equal("Nota", leido.Attachments[0].ToString());
+
+            // El documento y el adjunto también pueden darse en un MemoryStream hecho sobre un array.
+            pdf = new PdfUtil();
+            pdf.PdfStream = new MemoryStream(File.ReadAllBytes(salida));
+            pdf.AddAttachFile(new MemoryStream(File.ReadAllBytes(xml)), "A0001.xml", "Factura electrónica");
+            pdf.ProcesarAdjuntos();
+            Assert.True(TerminaEnEof(pdf.PdfStream.ToArray()));
         }
 
         [Fact]
