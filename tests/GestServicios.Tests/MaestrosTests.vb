@@ -476,7 +476,12 @@ Public Class MaestrosTests
                 Boton(f, "btnAñadirContacto")
             Next
             Herramienta(f, "btnGuardar")
+            ' Another new supplier typed with the same code is refused and leaves the first one's contacts.
+            Herramienta(f, "btnNuevo")
+            Escribir(f, "txtCodigo", "000001", "txtNombre", "HIERROS DEL SUR")
+            Herramienta(f, "btnGuardar")
         End Using
+        Assert.Contains("Ya existe este código de proveedor", Mensajes)
         Assert.Contains("Debe introducir los días de los vencimientos separados por comas", Mensajes)
         Assert.Equal({"01|30 DIAS|2|30|4"}, Filas("SELECT CPago, Descripcion, Tipo, Dias, Clase FROM FormasPago"))
         Assert.Equal({"000001|HIERROS DEL NORTE|B12345674|1|01|01|01"}, Filas("SELECT NProveedor, Nombre, CIF, FPago, CPago, CuentaBancaria, NGasto FROM Proveedores"))
