@@ -77,10 +77,10 @@ Partial Public Class frmDetallePedidoEntrada
                 Else
                     Cantidad = "'" & Replace(Fila.Cells(cCantidad.Name).Value, ",", ".") & "'"
                 End If
-                If Not IsNumeric(Fila.Cells(cServido.Name).Value) Then
+                If Not IsNumeric(Fila.Cells(cRecibido.Name).Value) Then
                     Servido = "NULL"
                 Else
-                    Servido = "'" & Replace(Fila.Cells(cServido.Name).Value, ",", ".") & "'"
+                    Servido = "'" & Replace(Fila.Cells(cRecibido.Name).Value, ",", ".") & "'"
                 End If
                 If Not IsNumeric(Fila.Cells(cPrecio.Name).Value) Then
                     Precio = "NULL"

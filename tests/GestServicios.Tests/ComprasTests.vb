@@ -90,6 +90,11 @@ Public Class ComprasTests
             Assert.Equal(40.0, CDbl(Lineas.Rows(0)("Importe")))
             Assert.Equal(10.0, CDbl(Lineas.Rows(1)("Importe")))
             Assert.Equal("NO SERVIDO", Ctl(Of Button)(Pedido, "btnEstado").Text)
+            ' The four pliers typed as received (Recib.) are stored with the line, which is then served.
+            Herramienta(Pedido, "btnModificar")
+            Escribir(Pedido, 1, "cRecibido", "4")
+            Herramienta(Pedido, "btnGuardar")
+            Assert.Equal({"4|True"}, Consulta("SELECT Recibido, Servido FROM DetallePedidoEntrada WHERE NArticulo='2'").Rows.Cast(Of DataRow).Select(Function(r) r(0) & "|" & r(1)).ToArray)
             ' Enter on the list opens the order again.
             Seleccionar(Lista)
             Llamar(Lista, "Tabla2_KeyDown", Nothing, New KeyEventArgs(Keys.Enter))
