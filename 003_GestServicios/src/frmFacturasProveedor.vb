@@ -79,18 +79,17 @@ Public Class frmFacturasProveedor
                 If TablaFacturas.Tables(0).Rows.Count > 0 Then
                     If ExtraeCampo(TablaFacturas.Tables(0).Rows(0).Item("Autoarchivado"), False) Then
                         ConsultaSQL("SELECT * FROM VencimientosFacturasProveedor WHERE NFactura='" & Factura.SubItems(1).Text.Replace("'", "''") & "'", TablaFacturas)
-                        ' This is the form-level Archivado flag. The Filtrar call at the end
-                        ' therefore filters by whatever value the last invoice left here. An
-                        ' invoice with no VencimientosFacturasProveedor rows keeps it True and
-                        ' gets archived.
-                        Archivado = True
+                        ' A local flag, so the form-level Archivado (the view shown) stays as it
+                        ' is for the Filtrar call at the end. An invoice with no
+                        ' VencimientosFacturasProveedor rows keeps it True and gets archived.
+                        Dim DebeArchivarse As Boolean = True
                         For Each vto As DataRow In TablaFacturas.Tables(0).Rows
                             ' Every due date must be both booked and paid before the invoice and
                             ' its AlbaranesEntrada are archived.
-                            If Not ExtraeCampo(vto("Contabilizado"), False) Then Archivado = False
-                            If Not ExtraeCampo(vto("Cobrado"), False) Then Archivado = False
+                            If Not ExtraeCampo(vto("Contabilizado"), False) Then DebeArchivarse = False
+                            If Not ExtraeCampo(vto("Cobrado"), False) Then DebeArchivarse = False
                         Next
-                        If Archivado Then
+                        If DebeArchivarse Then
                             EjecutaSQL("UPDATE FacturasProveedor SET Archivado='1' WHERE NFactura='" & Factura.SubItems(1).Text.Replace("'", "''") & "'")
                             EjecutaSQL("UPDATE AlbaranesEntrada SET Archivado='1' WHERE NFactura='" & Factura.SubItems(1).Text.Replace("'", "''") & "'")
                         End If

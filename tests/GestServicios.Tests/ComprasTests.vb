@@ -14,7 +14,7 @@ Public Class ComprasTests
         MyBase.New("ComprasPruebas")
         If Not Sembrada Then Sembrar() : Sembrada = True
         For Each t In {"PedidosEntrada", "DetallePedidoEntrada", "AlbaranesEntrada", "DetalleAlbaranEntrada", "FacturasProveedor",
-                       "DetalleFacturaProveedor", "IvaFacturaProveedor", "VencimientosFacturasProveedor"}
+                       "DetalleFacturaProveedor", "IvaFacturaProveedor", "VencimientosFacturasProveedor", "ConfigContabilidad"}
             Ejecuta("DELETE FROM " & t)
         Next
         Ejecuta("UPDATE Articulos SET Stock=5")
@@ -366,8 +366,15 @@ Public Class ComprasTests
                                           v.Close()
                                       End Sub)
             Herramienta(Facturas, "btnImprimir")
+            ' Booked with auto-archiving on and its due date booked and paid: archived, it leaves the list.
+            Ejecuta("INSERT INTO ConfigContabilidad (AutoArchivado) VALUES (1); UPDATE VencimientosFacturasProveedor SET Contabilizado=1, Cobrado=1")
+            Seleccionar(Facturas)
+            Contestar(DialogResult.Yes)
+            Herramienta(Facturas, "btnContabilidad")
+            Assert.Equal(1.0, Valor("SELECT COUNT(*) FROM FacturasProveedor WHERE Archivado=1"))
+            Assert.Empty(Ctl(Of ListView)(Facturas, "Tabla").Items)
         End Using
-        Assert.Equal(2, Mensajes.Count)
+        Assert.Equal(3, Mensajes.Count)
     End Sub
 
     ''' <summary>A supplier's Facturae file received (Recibir E-Factura) is read by GarreTo; a file that is not
