@@ -394,11 +394,14 @@ Partial Public Class frmDetallePedido
 
                     ConsultaSQL("SELECT * FROM Articulos WHERE NArticulo='" & Replace(Buscador.Articulos(i), "'", "''") & "'", DatosArticulos)
 
-                    Fila.Item("Operario") = ExtraeCampo(DatosArticulos.Tables(0).Rows(0).Item("Nombre"), "")
-                    Fila.Item("Referencia") = ExtraeCampo(DatosArticulos.Tables(0).Rows(0).Item("Referencia"), "")
-                    Fila.Item("Precio") = Format(ExtraerPrecio(Buscador.Articulos(i)), "0.0000")
-                    Fila.Item("Importe") = 0
-                    DatosAlbaran2.Tables(0).Rows.Add(Fila) 'Añade la fila
+                    ' A code with no article row adds no line.
+                    If DatosArticulos.Tables(0).Rows.Count > 0 Then
+                        Fila.Item("Operario") = ExtraeCampo(DatosArticulos.Tables(0).Rows(0).Item("Nombre"), "")
+                        Fila.Item("Referencia") = ExtraeCampo(DatosArticulos.Tables(0).Rows(0).Item("Referencia"), "")
+                        Fila.Item("Precio") = Format(ExtraerPrecio(Buscador.Articulos(i)), "0.0000")
+                        Fila.Item("Importe") = 0
+                        DatosAlbaran2.Tables(0).Rows.Add(Fila) 'Añade la fila
+                    End If
                 Next
                 ' AcceptChanges marks the added rows as Unchanged, so a data adapter update will
                 ' not see them as new rows.
