@@ -413,10 +413,12 @@ Public Class frmAlmacenes
             EjecutaSQL("Delete from Pasillos Where NPasillo='" & _
                        TextoSQL(TablaPasillos.Columns(Me.TablaPasillos.SelectedCells(0).ColumnIndex).Name) & _
                        "' and NAlmacen='" & TextoSQL(Me.listaAlmacenes.SelectedItems(0).Text) & "'")
-            ' Removes the pasillo and its Hileras rows.
+            ' Removes the pasillo, its Hileras rows and their Alturas.
             EjecutaSQL("Delete from Hileras Where  NPasillo='" & _
                        TextoSQL(TablaPasillos.Columns(Me.TablaPasillos.SelectedCells(0).ColumnIndex).Name) & _
                        "' and NAlmacen='" & TextoSQL(Me.listaAlmacenes.SelectedItems(0).Text) & "'")
+            EjecutaSQLParametros("Delete from Alturas Where NPasillo=@p0 and NAlmacen=@p1", _
+                       TablaPasillos.Columns(Me.TablaPasillos.SelectedCells(0).ColumnIndex).Name, Me.listaAlmacenes.SelectedItems(0).Text)
             LimpiaHileras()
             CargarTablaPasillos(Me.listaAlmacenes.SelectedItems(0).Text)
         End If

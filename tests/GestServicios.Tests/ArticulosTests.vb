@@ -622,7 +622,7 @@ Public Class ArticulosTests
 
     ''' <summary>A warehouse made in frmAlmacenes (first saved without its name, refused; a second one refused by
     ''' the demo) with its first aisle, row and level; a second row and a second level added, one level disabled, and the
-    ''' stock of a level seen in dlgContenidoAltura.</summary>
+    ''' stock of a level seen in dlgContenidoAltura; then the aisle deleted.</summary>
     <Fact>
     Public Sub AlmacenConHilerasYAlturas()
         Ejecuta("DELETE FROM Almacenes; DELETE FROM Pasillos; DELETE FROM Hileras; DELETE FROM Alturas; DELETE FROM StockUbicacion")
@@ -654,6 +654,14 @@ Public Class ArticulosTests
         Assert.Equal(2.0, Valor("SELECT COUNT(*) FROM Hileras WHERE NAlmacen='01' AND NPasillo='1'"))
         Dim Alturas = Consulta("SELECT Hilera, Altura, Activo, EAN FROM Alturas ORDER BY Hilera, Altura")
         Assert.Equal({"1 1 True 01010101", "1 2 True 01010102", "2 1 True 01010201", "2 2 False "}, Alturas.Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray)))
+        ' The aisle deleted takes its rows' levels with it.
+        Using f As New frmAlmacenes
+            f.Show()
+            Ctl(Of ListView)(f, "listaAlmacenes").Items(0).Selected = True
+            Celda(f, "TablaPasillos", 0, 0)
+            Barra(f, "btnEliminarPasillo")
+        End Using
+        Assert.Equal(0.0, Valor("SELECT COUNT(*) FROM Alturas WHERE NAlmacen='01' AND NPasillo='1'"))
     End Sub
 
 
