@@ -71,6 +71,7 @@ Partial Public Class frmArticulos
                 ' The schema table has one row per sheet, and TABLE_NAME holds the name used in
                 ' the select.
                 dt = conn.GetOleDbSchemaTable(OleDb.OleDbSchemaGuid.Tables_Info, Nothing)
+                conn.Close()
                 Conectado = True
             Catch ex As Exception
                 Conectado = False
