@@ -101,9 +101,9 @@ Partial Public Class frmArticulos
                             Dim Datos As DataTable, MiDataView As DataView
                             Dim FiladeLaTabla As DataRow
                             Datos = ds.Tables(0)
-                            ' The first pass is a contains match, so reference "AB1" also matches
-                            ' "XAB12", and only the first matching row is used.
-                            MiDataView = New DataView(Datos, "[" & ds.Tables(0).Columns(ColReferencia - 1).ColumnName & "] like '%" & txtReferencia.Text & "%'", "", DataViewRowState.CurrentRows)
+                            ' The first pass is an exact match, and only the first matching row is
+                            ' used.
+                            MiDataView = New DataView(Datos, "[" & ds.Tables(0).Columns(ColReferencia - 1).ColumnName & "]='" & txtReferencia.Text & "'", "", DataViewRowState.CurrentRows)
                             If MiDataView.ToTable.Rows.Count > 0 Then
                                 FiladeLaTabla = MiDataView.ToTable.Rows(0)
                                 dgPreciosReferencia.Rows.Add()
@@ -126,9 +126,9 @@ Partial Public Class frmArticulos
                                 dgPreciosReferencia.Rows(dgPreciosReferencia.Rows.Count - 1).Cells(2).Value = StockCoste
 
                             Else
-                                ' An exact comparison is tried only when the contains match found
-                                ' no row.
-                                MiDataView = New DataView(Datos, ds.Tables(0).Columns(ColReferencia - 1).ColumnName & "='" & txtReferencia.Text & "'", "", DataViewRowState.CurrentRows)
+                                ' A contains match, so reference "AB1" also matches "XAB12", is
+                                ' tried only when no row equals the reference.
+                                MiDataView = New DataView(Datos, "[" & ds.Tables(0).Columns(ColReferencia - 1).ColumnName & "] like '%" & txtReferencia.Text & "%'", "", DataViewRowState.CurrentRows)
 
                                 If MiDataView.ToTable.Rows.Count > 0 Then
                                     FiladeLaTabla = MiDataView.ToTable.Rows(0)
