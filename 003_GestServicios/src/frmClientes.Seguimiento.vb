@@ -77,7 +77,7 @@ Partial Public Class frmClientes
         comando.Parameters.Add(Param4)
         comando.Parameters.Add(Param5)
 
-        ' The shared connection is opened and closed around each statement; it must be closed on
+        ' The shared connection is opened and closed around each transaction; it must be closed on
         ' entry or Open throws InvalidOperationException.
         Conexion.Open()
         Try
@@ -98,41 +98,47 @@ Partial Public Class frmClientes
         End Try
 
         ' All attachments of this note are removed first, so the list on screen becomes the
-        ' complete set stored in the database.
-        EjecutaSQL("DELETE AdjuntosSeguimientoClientes WHERE NCliente='" & lbNCliente.Text.Replace("'", "''") & "' AND IndiceSeguimiento='" & CodHistorico & "'")
+        ' complete set stored in the database. The delete and the inserts run in one transaction,
+        ' so the stored attachments are kept unless the whole list is written.
+        Conexion.Open()
+        Try
+            comando.Transaction = Conexion.BeginTransaction()
+            comando.CommandText = "DELETE AdjuntosSeguimientoClientes WHERE NCliente='" & lbNCliente.Text.Replace("'", "''") & "' AND IndiceSeguimiento='" & CodHistorico & "'"
+            comando.ExecuteNonQuery()
 
-        ' Attachments are renumbered 0, 1, 2… in list order each time the note is saved.
-        For Each lstAdjunto In TablaAdjuntos.Items
-            sentenciaSQL = "INSERT INTO AdjuntosSeguimientoClientes (NCliente,IndiceSeguimiento,Indice,Nombre,Documento) VALUES (@NCliente,@IndiceSeguimiento,@Indice,@Nombre,@Documento)"
-            Param1 = New SqlParameter("@NCliente", SqlDbType.Int)
-            Param2 = New SqlParameter("@IndiceSeguimiento", SqlDbType.Int)
-            Param3 = New SqlParameter("@Indice", SqlDbType.Int)
-            Param4 = New SqlParameter("@Nombre", SqlDbType.Char)
-            Param5 = New SqlParameter("@Documento", SqlDbType.Image)
-            Param1.Value = lbNCliente.Text
-            Param2.Value = CodHistorico
-            Param3.Value = ContDoc
-            Param4.Value = lstAdjunto.Text
-            ' Each list item's Tag must hold the file's bytes; an item whose Tag is Nothing would
-            ' throw at datos.Length.
-            datos = CType(lstAdjunto.Tag, Byte())
-            longitud = datos.Length
-            Param5.Value = datos
-            comando.Parameters.Add(Param1)
-            comando.Parameters.Add(Param2)
-            comando.Parameters.Add(Param3)
-            comando.Parameters.Add(Param4)
-            comando.Parameters.Add(Param5)
-            Conexion.Open()
-            Try
+            ' Attachments are renumbered 0, 1, 2… in list order each time the note is saved.
+            For Each lstAdjunto In TablaAdjuntos.Items
+                sentenciaSQL = "INSERT INTO AdjuntosSeguimientoClientes (NCliente,IndiceSeguimiento,Indice,Nombre,Documento) VALUES (@NCliente,@IndiceSeguimiento,@Indice,@Nombre,@Documento)"
+                Param1 = New SqlParameter("@NCliente", SqlDbType.Int)
+                Param2 = New SqlParameter("@IndiceSeguimiento", SqlDbType.Int)
+                Param3 = New SqlParameter("@Indice", SqlDbType.Int)
+                Param4 = New SqlParameter("@Nombre", SqlDbType.Char)
+                Param5 = New SqlParameter("@Documento", SqlDbType.Image)
+                Param1.Value = lbNCliente.Text
+                Param2.Value = CodHistorico
+                Param3.Value = ContDoc
+                Param4.Value = lstAdjunto.Text
+                ' Each list item's Tag must hold the file's bytes; an item whose Tag is Nothing would
+                ' throw at datos.Length.
+                datos = CType(lstAdjunto.Tag, Byte())
+                longitud = datos.Length
+                Param5.Value = datos
+                comando.Parameters.Add(Param1)
+                comando.Parameters.Add(Param2)
+                comando.Parameters.Add(Param3)
+                comando.Parameters.Add(Param4)
+                comando.Parameters.Add(Param5)
                 comando.CommandText = sentenciaSQL
                 comando.ExecuteNonQuery()
-            Finally
                 comando.Parameters.Clear()
-                Conexion.Close()
-            End Try
-            ContDoc += 1
-        Next
+                ContDoc += 1
+            Next
+            comando.Transaction.Commit()
+        Finally
+            comando.Transaction = Nothing
+            comando.Parameters.Clear()
+            Conexion.Close()
+        End Try
 
         CargarSeguimiento(CInt(lbNCliente.Text))
 
