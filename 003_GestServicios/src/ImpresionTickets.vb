@@ -173,7 +173,7 @@ Module ImpresionTickets
 
             ConsultaSQL(" SELECT Tickets.Cantidad, Tickets.Concepto, Tickets.PVP, Tickets.Cobrar, Tickets.CodArticulo " & _
                         "   FROM Tickets " & _
-                        "WHERE (Tickets.NTicket = '" & TextoSQL(NTicket) & "') AND (ISNULL(CodigosBarrasT.Manual, 0) = 0)  " & _
+                        "WHERE (Tickets.NTicket = '" & TextoSQL(NTicket) & "')  " & _
                         "ORDER BY Tickets.Indice", DS)
             If DS.Tables(0).Rows.Count > 0 Then
                 For Each row As DataRow In DS.Tables(0).Rows

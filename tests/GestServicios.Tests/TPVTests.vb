@@ -169,6 +169,15 @@ Public Class TPVTests
         Assert.Equal(10.89, Valor("SELECT Saldo FROM Movimientos WHERE Operacion=5"), 2)
         Assert.Equal(10.0, Valor("SELECT Stock FROM Articulos WHERE NArticulo=1"))
         Assert.Contains("MARTILLO", Impreso())
+        ' The return printed again from its view (dlgVerTicket) lists its lines.
+        File.Delete(Path.Combine(Dispositivos, "TICKETS.prn"))
+        Mensajes.Clear()
+        Using v As New dlgVerTicket With {.CodTicket = CStr(Consulta("SELECT NTicket FROM CabTicket WHERE NTicket LIKE 'D%'").Rows(0)(0))}
+            v.Show()
+            Pulsar(v, "btnImprimir")
+        End Using
+        Assert.Empty(Mensajes)
+        Assert.Contains("MARTILLO", Impreso())
     End Sub
 
     ''' <summary>A customer's ticket with points is found in frmDevolucion, but only an article added by its code is
