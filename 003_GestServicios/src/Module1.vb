@@ -590,9 +590,11 @@ Module Module1
         If Mid(NumeroOrden, 1, 1) = "S" Then
             ConsultaSQL("SELECT Ordenes.*,Presupuestos.NPresupuesto,Presupuestos.ImprimirAlbaranesValorados FROM SubOrdenes INNER JOIN Ordenes ON Ordenes.NOrden=Subordenes.NOrden LEFT OUTER JOIN Presupuestos ON Presupuestos.NORden=Ordenes.NOrden WHERE NSubOrden='" & Replace(NumeroOrden, "'", "''") & "'", RsAuxiliar)
             AlbaranMantenimiento = ExtraeCampo(RsAuxiliar.Tables(0).Rows(0).Item("Mantenimiento"), False)
+            Descripcion = ExtraeCampo(RsAuxiliar.Tables(0).Rows(0).Item("Asunto"), "")
             AsuntoOrden = QuitarAcentos(Descripcion)
         ElseIf NumeroOrden <> "" Then
             ConsultaSQL("SELECT Ordenes.*,Presupuestos.NPresupuesto,Presupuestos.ImprimirAlbaranesValorados FROM Ordenes LEFT OUTER JOIN Presupuestos ON Presupuestos.NORden=Ordenes.NOrden WHERE Ordenes.NOrden='" & Replace(NumeroOrden, "'", "''") & "'", RsAuxiliar)
+            If RsAuxiliar.Tables(0).Rows.Count > 0 Then Descripcion = ExtraeCampo(RsAuxiliar.Tables(0).Rows(0).Item("Asunto"), "")
             AsuntoOrden = QuitarAcentos(Descripcion)
         End If
 
