@@ -635,7 +635,7 @@ Module Module1
                 Articulo(i).Importe = QuitarAcentos(Replace(Format(ExtraeCampo(DatosAlbaran.Tables(0).Rows(i).Item("Importe"), ""), "0.00"), ".", ""))
             Else
                 Dim ImporteAux As Double
-                ImporteAux = ExtraeCampo(DatosAlbaran.Tables(0).Rows(i).Item("Neto"), 0) - (ExtraeCampo(DatosAlbaran.Tables(0).Rows(i).Item("Dto"), 0) * ExtraeCampo(DatosAlbaran.Tables(0).Rows(i).Item("ImporteNeto"), 0) / 100)
+                ImporteAux = ExtraeCampo(DatosAlbaran.Tables(0).Rows(i).Item("Neto"), 0) - (ExtraeCampo(DatosAlbaran.Tables(0).Rows(i).Item("DtoNeto"), 0) * ExtraeCampo(DatosAlbaran.Tables(0).Rows(i).Item("Neto"), 0) / 100)
                 Articulo(i).Precio = QuitarAcentos(Replace(Format(ImporteAux, "0.0000"), ".", ""))
                 Articulo(i).Importe = QuitarAcentos(Replace(Format(ExtraeCampo(DatosAlbaran.Tables(0).Rows(i).Item("Importe"), ""), "0.00"), ".", ""))
             End If
@@ -662,7 +662,7 @@ Module Module1
                 Articulo(j + i).Importe = QuitarAcentos(Format(ExtraeCampo(DatosAlbaran2.Tables(0).Rows(j).Item("Importe"), "0.00"), ""))
             Else
                 Dim ImporteAux As Double
-                ImporteAux = ExtraeCampo(DatosAlbaran2.Tables(0).Rows(j).Item("Neto"), 0) - (ExtraeCampo(DatosAlbaran2.Tables(0).Rows(j).Item("Dto"), 0) * ExtraeCampo(DatosAlbaran2.Tables(0).Rows(j).Item("ImporteNeto"), 0) / 100)
+                ImporteAux = ExtraeCampo(DatosAlbaran2.Tables(0).Rows(j).Item("Neto"), 0) - (ExtraeCampo(DatosAlbaran2.Tables(0).Rows(j).Item("DtoNeto"), 0) * ExtraeCampo(DatosAlbaran2.Tables(0).Rows(j).Item("Neto"), 0) / 100)
                 Articulo(j + i).Precio = QuitarAcentos(Replace(Format(ImporteAux, "0.0000"), ".", ""))
                 Articulo(j + i).Importe = QuitarAcentos(Format(ExtraeCampo(DatosAlbaran2.Tables(0).Rows(j).Item("Importe"), "0.00"), ""))
             End If

@@ -504,9 +504,10 @@ Public Class SistemaTests
             Ejecutar("INSERT INTO Albaranes (NAlbaran,NCliente,Cliente,Fecha,BaseImponible,ImporteIVA,Total,Valorado,PendienteImprimir) VALUES ('10009" & n & "','000001','Tiendas SL.','20240115',10,2.1,12.1,1," & If(n = "3", 0, 1) & ")")
             Ejecutar("INSERT INTO DetalleAlbaran (NAlbaran,NConcepto,Cantidad,Referencia,Concepto,Precio,Dto,Importe,Neto,ImporteNeto) VALUES ('10009" & n & "',1,2,'C4843AE','Cartucho " & n & "',5,0,10,5,10)")
         Next
-        ' The first note is of an order.
+        ' The first note is of an order, and valued at net price with a discounted line of two units.
         Ejecutar("UPDATE Albaranes SET NOrden='T0009' WHERE NAlbaran='100091'")
         Ejecutar("INSERT INTO Ordenes (NOrden,Asunto) VALUES ('T0009','REFORMA LOCAL')")
+        Ejecutar("INSERT INTO DetalleAlbaran (NAlbaran,NConcepto,Cantidad,Referencia,Concepto,Precio,Dto,Importe,Neto,DtoNeto,ImporteNeto) VALUES ('100091',2,2,'C4844AE','Cartucho con dto',5,10,9,5,10,9)")
         Try
             Entrar()
             ImpresoraAlbaran = "Matricial"
@@ -518,6 +519,7 @@ Public Class SistemaTests
             Assert.Contains("Cartucho 2", impreso)
             Assert.DoesNotContain("Albaran: 100093", impreso)
             Assert.Contains("Asunto: REFORMA LOCAL", impreso)
+            Assert.Contains("Cartucho con dto".PadRight(39) & "    4,5000", impreso)
         Finally
             Ejecutar("DELETE Ordenes WHERE NOrden='T0009'")
             Ejecutar("DELETE Albaranes WHERE NAlbaran LIKE '10009%'")
