@@ -135,7 +135,7 @@ Partial Public Class frmDetalleAlbaran
                 TipoAlbaran(I).Dto = QuitarAcentos(Replace(Format(ExtraeCampo(DatosAlbaran.Tables(0).Rows(I).Item("Dto"), ""), "0.00"), ".", ""))
                 TipoAlbaran(I).Importe = QuitarAcentos(Replace(Format(ExtraeCampo(DatosAlbaran.Tables(0).Rows(I).Item("Importe"), ""), "0.00"), ".", ""))
             Else
-                Precio = ExtraeCampo(DatosAlbaran.Tables(0).Rows(I).Item("Neto"), 0) - ((ExtraeCampo(DatosAlbaran.Tables(0).Rows(I).Item("Dto"), 0) * ExtraeCampo(DatosAlbaran.Tables(0).Rows(I).Item("ImporteNeto"), 0)) / 100)
+                Precio = ExtraeCampo(DatosAlbaran.Tables(0).Rows(I).Item("Neto"), 0) - ((ExtraeCampo(DatosAlbaran.Tables(0).Rows(I).Item("DtoNeto"), 0) * ExtraeCampo(DatosAlbaran.Tables(0).Rows(I).Item("Neto"), 0)) / 100)
                 If (chOcultarImporte.Checked = False) And (chImprimirDto.Checked = True) Then
                     TipoAlbaran(I).Precio = QuitarAcentos(Replace(Format(ExtraeCampo(DatosAlbaran.Tables(0).Rows(I).Item("Neto"), ""), "0.00"), ".", ""))
                 Else
@@ -167,7 +167,7 @@ Partial Public Class frmDetalleAlbaran
                 End If
                 TipoAlbaran(J + I).Importe = QuitarAcentos(Format(ExtraeCampo(DatosAlbaran2.Tables(0).Rows(J).Item("Importe"), ""), "0.00"))
             Else
-                Precio = ExtraeCampo(DatosAlbaran2.Tables(0).Rows(J).Item("Neto"), 0) - ((ExtraeCampo(DatosAlbaran2.Tables(0).Rows(J).Item("Dto"), 0) * ExtraeCampo(DatosAlbaran2.Tables(0).Rows(J).Item("ImporteNeto"), 0)) / 100)
+                Precio = ExtraeCampo(DatosAlbaran2.Tables(0).Rows(J).Item("Neto"), 0) - ((ExtraeCampo(DatosAlbaran2.Tables(0).Rows(J).Item("DtoNeto"), 0) * ExtraeCampo(DatosAlbaran2.Tables(0).Rows(J).Item("Neto"), 0)) / 100)
                 If (chOcultarImporte.Checked = False) And (chImprimirDto.Checked = True) Then
                     TipoAlbaran(J + I).Precio = QuitarAcentos(Replace(Format(ExtraeCampo(DatosAlbaran2.Tables(0).Rows(J).Item("Neto"), ""), "0.00"), ".", ""))
                 Else

@@ -1127,6 +1127,8 @@ Public Class VentasTests
         AlbaranGuardado()
         Environment.SetEnvironmentVariable("NORNELOR_DISPOSITIVOS", Carpeta)
         ModuloComun.ImpresoraAlbaran = "EPSON LX"
+        ' Valued at net price (as saved, ValoradoPVP 0): the two hammers at a net 5 less 10 %.
+        Ejecuta("UPDATE DetalleAlbaran SET Neto=5, DtoNeto=10, ImporteNeto=9 WHERE NAlbaran='A00001'")
         Using a As New frmDetalleAlbaran With {.NAlbaran = "A00001"}
             Abrir(a)
             VerInforme()
@@ -1139,6 +1141,7 @@ Public Class VentasTests
         Assert.Contains("A00001", Papel)
         Assert.Contains("MARTILLO", Papel)
         Assert.Contains("BAR PEPE", Papel)
+        Assert.Contains("MARTILLO".PadRight(39) & "    4,5000", Papel)
     End Sub
 
     ''' <summary>Cambio Nº Fra. refuses a short number or another year's date, then moves the invoice, its lines,
