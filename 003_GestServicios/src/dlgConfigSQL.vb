@@ -84,27 +84,21 @@ Public Class dlgConfigSQL
     End Sub
 
     Private Sub btnAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAceptar.Click
-        ' The values are saved before the connection test, so dsConex keeps what was typed even
-        ' when the test fails and the dialog stays open.
-        GuardarRegistro()
         Dim CadConex As String
         ' Pooling=false makes Open create a new physical connection, so the test cannot pass on a
         ' pooled one; Connect Timeout=30 can keep the form waiting up to 30 seconds.
         CadConex = CadenaConexionSQL(txtServidor.Text, txtUsuario.Text, txtContraseña.Text, txtBaseDatos.Text, 30, False)
-        ' These globals change before the test, so they hold the new name even if the connection
-        ' fails.
-        BaseDatosApli = txtBaseDatos.Text
-        BaseConectada = txtBaseDatos.Text
 
         Dim ocurrioError As Boolean = False
         Dim msgError As String = ""
         If principal Then
             Try
-                conexionPrincipal = New SqlConnection(CadConex)
+                Dim Prueba As New SqlConnection(CadConex)
                 ' Open followed at once by Close only checks the settings; the connection object
-                ' stays in the global.
-                conexionPrincipal.Open()
-                conexionPrincipal.Close()
+                ' goes to the global only when they work.
+                Prueba.Open()
+                Prueba.Close()
+                conexionPrincipal = Prueba
             Catch ex As Exception
                 ocurrioError = True
                 msgError = ex.Message
@@ -122,9 +116,10 @@ Public Class dlgConfigSQL
 
         Else
             Try
-                Conexion = New SqlConnection(CadConex)
-                Conexion.Open()
-                Conexion.Close()
+                Dim Prueba As New SqlConnection(CadConex)
+                Prueba.Open()
+                Prueba.Close()
+                Conexion = Prueba
             Catch ex As Exception
                 ocurrioError = True
                 msgError = ex.Message
@@ -139,6 +134,12 @@ Public Class dlgConfigSQL
                 Me.Close()
             End If
         End If
+
+        ' Only settings that passed the test are kept (a failed test has left above), so Cancel
+        ' after a failed test leaves the stored settings and the globals as they were.
+        GuardarRegistro()
+        BaseDatosApli = txtBaseDatos.Text
+        BaseConectada = txtBaseDatos.Text
 
     End Sub
 

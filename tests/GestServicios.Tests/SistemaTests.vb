@@ -279,6 +279,16 @@ Public Class SistemaTests
             Assert.Empty(Consulta("SELECT NMarca FROM Marcas WHERE NMarca='9999'").Rows)
             Assert.NotEmpty(Consulta("SELECT ID FROM Menu").Rows)
             Assert.Equal("GestServicios", BaseConectada)
+
+            ' A database the test refuses, then Cancelar: the settings and the connection stay as they were.
+            Usuario(GetType(dlgConfigSQL)) = Sub(f)
+                                                 Buscar(Of TextBox)(f, "txtBaseDatos").Text = "NoExiste"
+                                                 Buscar(Of Button)(f, "btnAceptar").PerformClick()
+                                                 Buscar(Of Button)(f, "btnCancelar").PerformClick()
+                                             End Sub
+            AbrirMenu("Conexión SQL Server")
+            Assert.Contains(Mensajes, Function(m) m.StartsWith("No se ha podido acceder a la base de datos"))
+            Assert.Equal({"GestServicios", "GestServicios", "GestServicios"}, {BaseConectada, ModuloComun.Conexion.Database, CStr(dsConex.ConexionSQL.Rows(0)("base"))})
         Finally
             File.Delete(copia1)
             File.Delete(copia2)
