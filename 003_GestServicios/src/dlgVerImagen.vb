@@ -101,7 +101,13 @@ Public Class dlgVerImagen
             Dim Graph As Graphics
             Graph = Graphics.FromImage(bmp)
             Graph.DrawImage(bmpTemp, 0, 0, bmp.Width + 1, bmp.Height + 1)
+            ' The copy, the Graphics and the picture shown until now are released; only Imagen1
+            ' and the new picture are kept.
+            Graph.Dispose()
+            bmpTemp.Dispose()
+            Dim Anterior As Image = Imagen.Image
             Imagen.Image = bmp
+            If Anterior IsNot Nothing Then Anterior.Dispose()
             Imagen.Show()
         Catch ex As Exception
 
