@@ -64,18 +64,21 @@ Partial Public Module ModuloComun
     ''' </summary>
     Public Function EjecutaSQLParametros(ByVal Sql As String, ByVal ParamArray Valores() As Object) As Boolean
         Dim Comando As New SqlClient.SqlCommand(Sql, Conexion)
+        Dim Transaccion As Boolean = EnTransaccion(Comando)
         For i As Integer = 0 To Valores.Length - 1
             Comando.Parameters.AddWithValue("@p" & i, If(Valores(i), DBNull.Value))
         Next
         Try
             If Conexion.State <> ConnectionState.Open Then Conexion.Open()
+            If Transaccion And ErrorTransaccion Then Return False
             Comando.ExecuteNonQuery()
             Return True
         Catch ex As Exception
             MsgBox("Error al actualizar la base de datos:" & vbCrLf & ex.Message & vbCrLf & Sql, MsgBoxStyle.Critical)
+            If Transaccion Then ErrorTransaccion = True
             Return False
         Finally
-            Conexion.Close()
+            If Not Transaccion Then Conexion.Close()
         End Try
     End Function
 

@@ -89,14 +89,16 @@ Partial Public Module ModuloComun
         Datos = New DataSet
         ' Los hilos en segundo plano usan la misma conexión: una consulta cada vez.
         SyncLock Con
+            Dim Adaptador As New SqlDataAdapter(Sql, Con)
+            Dim Transaccion As Boolean = EnTransaccion(Adaptador.SelectCommand)
             Try
                 If Con.State <> ConnectionState.Open Then Con.Open()
-                Dim Adaptador As New SqlDataAdapter(Sql, Con)
                 Adaptador.Fill(Datos)
             Catch ex As Exception
                 MsgBox("Error en la consulta a la base de datos:" & vbCrLf & ex.Message & vbCrLf & Sql, MsgBoxStyle.Critical)
+                If Transaccion Then ErrorTransaccion = True
             Finally
-                If Cerrar Then Con.Close()
+                If Cerrar And Not Transaccion Then Con.Close()
             End Try
         End SyncLock
         If Datos.Tables.Count = 0 Then Datos.Tables.Add()
@@ -117,17 +119,19 @@ Partial Public Module ModuloComun
 
     Public Sub EjecutaSQL(ByVal Sql As String, ByVal Con As SqlConnection, ByVal Abrir As Boolean, ByVal Cerrar As Boolean, ByVal ParamArray Valores() As Object)
         SyncLock Con
+            Dim Comando As New SqlCommand(Sql, Con)
+            Dim Transaccion As Boolean = EnTransaccion(Comando)
             Try
                 If Abrir And Con.State <> ConnectionState.Open Then Con.Open()
-                Dim Comando As New SqlCommand(Sql, Con)
                 For i As Integer = 0 To Valores.Length - 1
                     Comando.Parameters.AddWithValue("@p" & i, If(Valores(i), DBNull.Value))
                 Next
-                Comando.ExecuteNonQuery()
+                If Not (Transaccion And ErrorTransaccion) Then Comando.ExecuteNonQuery()
             Catch ex As Exception
                 MsgBox("Error al actualizar la base de datos:" & vbCrLf & ex.Message & vbCrLf & Sql, MsgBoxStyle.Critical)
+                If Transaccion Then ErrorTransaccion = True
             Finally
-                If Cerrar Then Con.Close()
+                If Cerrar And Not Transaccion Then Con.Close()
             End Try
         End SyncLock
     End Sub
@@ -151,6 +155,49 @@ Partial Public Module ModuloComun
     Public Sub IniciaTransaccion(ByRef Con As SqlConnection, ByRef Transaccion As SqlTransaction)
         Transaccion = Con.BeginTransaction(IsolationLevel.ReadCommitted, "Transaccion")
     End Sub
+
+    ' Transacción sobre Conexion mientras se guarda un documento (de IniciaTransaccionConexion a
+    ' FinTransaccionConexion): las consultas y sentencias de este módulo sobre Conexion van dentro de ella y
+    ' no cierran la conexión. Tras un error (ErrorTransaccion) no se ejecuta ninguna sentencia más: el
+    ' guardado se deshará, y el servidor puede haberla deshecho ya.
+    Public TransaccionConexion As SqlTransaction
+    Public ErrorTransaccion As Boolean
+
+    Public Sub IniciaTransaccionConexion()
+        If Conexion.State <> ConnectionState.Open Then Conexion.Open()
+        IniciaTransaccion(Conexion, TransaccionConexion)
+        ErrorTransaccion = False
+    End Sub
+
+    ''' <summary>
+    ''' Confirma la transacción de IniciaTransaccionConexion si Confirmar y nada ha fallado dentro; si no, la
+    ''' deshace. Cierra Conexion y devuelve si se ha confirmado.
+    ''' </summary>
+    Public Function FinTransaccionConexion(ByVal Confirmar As Boolean) As Boolean
+        Dim Transaccion As SqlTransaction = TransaccionConexion
+        TransaccionConexion = Nothing
+        Try
+            If Confirmar And Not ErrorTransaccion Then
+                Transaccion.Commit()
+                Return True
+            End If
+            If Transaccion.Connection IsNot Nothing Then Transaccion.Rollback()
+        Catch ex As Exception
+            MsgBox("Error al actualizar la base de datos:" & vbCrLf & ex.Message, MsgBoxStyle.Critical)
+        Finally
+            Conexion.Close()
+        End Try
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' Si el comando va sobre Conexion con TransaccionConexion abierta, lo une a ella y devuelve True.
+    ''' </summary>
+    Private Function EnTransaccion(ByVal Comando As SqlCommand) As Boolean
+        If TransaccionConexion Is Nothing OrElse Comando.Connection IsNot Conexion Then Return False
+        Comando.Transaction = TransaccionConexion
+        Return True
+    End Function
 
     ''' <summary>
     ''' Ejecuta una sentencia dentro de la transacción abierta sobre ConexionTPV, con parámetros @p0,
@@ -211,6 +258,7 @@ Partial Public Module ModuloComun
     Private Function ConsultaParametros(ByVal Sql As String, ByVal Con As SqlConnection, ByVal ParamArray Valores() As Object) As DataTable
         Dim Tabla As New DataTable
         Dim Comando As New SqlCommand(Sql, Con)
+        Dim Transaccion As Boolean = EnTransaccion(Comando)
         For i As Integer = 0 To Valores.Length - 1
             Comando.Parameters.AddWithValue("@p" & i, Valores(i))
         Next
@@ -219,8 +267,9 @@ Partial Public Module ModuloComun
             Adaptador.Fill(Tabla)
         Catch ex As Exception
             MsgBox("Error en la consulta a la base de datos:" & vbCrLf & ex.Message & vbCrLf & Sql, MsgBoxStyle.Critical)
+            If Transaccion Then ErrorTransaccion = True
         Finally
-            Con.Close()
+            If Not Transaccion Then Con.Close()
         End Try
         Return Tabla
     End Function

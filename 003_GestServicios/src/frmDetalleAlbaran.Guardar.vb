@@ -82,6 +82,10 @@ Partial Public Class frmDetalleAlbaran
             Else
 
                 'Borrar el albarán y sus posibles registros existentes en las tablas.
+                'Todo el guardado va en una transacción: si falla una sentencia (su error se muestra) o
+                'salta una excepción, no se graba nada y el albarán sigue en edición.
+                IniciaTransaccionConexion()
+                Try
                 EjecutaSQL("DELETE FROM Albaranes WHERE NAlbaran='" & NAlbaran & "'")
                 EjecutaSQL("DELETE FROM DetalleAlbaran WHERE NAlbaran='" & NAlbaran & "'")
                 EjecutaSQL("DELETE FROM DetalleAlbaran2 WHERE NAlbaran='" & NAlbaran & "'")
@@ -246,6 +250,11 @@ Partial Public Class frmDetalleAlbaran
                         EjecutaSQL("UPDATE Reparaciones SET NAlbaran ='" & cbSerie.Text & lbNAlbaran.Text & "' WHERE NReparacion='" & Reparaciones(I) & "'")
                     Next
                 End If
+                Catch
+                    FinTransaccionConexion(False)
+                    Throw
+                End Try
+                If Not FinTransaccionConexion(True) Then Exit Sub
 
                 NAlbaran = cbSerie.Text & lbNAlbaran.Text
                 Habilitar(False)

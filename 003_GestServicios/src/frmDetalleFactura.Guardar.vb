@@ -112,7 +112,12 @@ Partial Public Class frmDetalleFactura
 
         ' Saving rewrites the invoice instead of updating it. The header, lines, VAT breakdown and
         ' fees for this number are deleted and then inserted again from the form, so anything not
-        ' shown on the form is lost. Due dates are kept by number, below.
+        ' shown on the form is lost. Due dates are kept by number, below. All of it is one
+        ' transaction: if a statement fails (its error is shown) or an exception stops the save,
+        ' nothing is written and the form stays in edit mode.
+        Dim GuardadaAntes As Boolean = Guardada
+        IniciaTransaccionConexion()
+        Try
         EjecutaSQL("DELETE FROM Facturas WHERE NFactura='" & sNFacturaConsulta & "'")
         EjecutaSQL("DELETE FROM DetalleFactura WHERE NFactura='" & sNFacturaConsulta & "'")
         EjecutaSQL("DELETE FROM IvaFactura WHERE NFactura='" & sNFacturaConsulta & "'")
@@ -386,6 +391,15 @@ Partial Public Class frmDetalleFactura
                     EjecutaSQL("UPDATE Albaranes SET NFactura ='" & sNFacturaConsulta & "' WHERE NAlbaran='" & EscaparTexto(ExtraeCampo(dsAux.Tables(0).Rows(i).Item("NAlbaran"), "")) & "'")
                 Next
             End If
+        End If
+        Catch
+            FinTransaccionConexion(False)
+            Guardada = GuardadaAntes
+            Throw
+        End Try
+        If Not FinTransaccionConexion(True) Then
+            Guardada = GuardadaAntes
+            Exit Sub
         End If
         ' The form keeps the number actually saved, which may have been reassigned above.
         NFactura = cbSerie.Text & lbNFactura.Text

@@ -456,7 +456,20 @@ Public Class VentasTests
             DosLineas(a)
             Contestar(DialogResult.Yes)
             Boton(a, "btnGuardar")
+            ' Saved again with a manual number that the database refuses (another note holds it, and it is unique
+            ' there): nothing is saved and the note stays in editing.
+            Ejecuta("INSERT INTO Albaranes (NAlbaran, NManual) VALUES ('A00009', '7'); CREATE UNIQUE INDEX Manual ON Albaranes (NManual)")
+            Try
+                Boton(a, "btnModificar")
+                Ctl(Of TextBox)(a, "txtNManual").Text = "7"
+                Contestar(DialogResult.Yes)
+                Boton(a, "btnGuardar")
+                Assert.True(Ctl(Of ToolStrip)(a, "ToolStrip1").Items("btnGuardar").Enabled)
+            Finally
+                Ejecuta("DROP INDEX Albaranes.Manual; DELETE FROM Albaranes WHERE NAlbaran='A00009'")
+            End Try
         End Using
+        Assert.Equal(1, Mensajes.RemoveAll(Function(m) m.StartsWith("Error al actualizar")))
         Dim cab = Consulta("SELECT BaseImponible, ImporteIVA, Total FROM Albaranes")
         Assert.Equal(24.05, CDbl(cab.Rows(0)("BaseImponible")), 2)
         Assert.Equal(5.05, CDbl(cab.Rows(0)("ImporteIVA")), 2)
@@ -782,7 +795,22 @@ Public Class VentasTests
             Escribir(dg, 1, "cDto", "10")
             Contestar(DialogResult.Yes)
             Boton(f, "btnGuardar")
+            ' Saved again with the prompt payment discount typed as "2%": the invoice's row is refused, so nothing is
+            ' saved and the invoice stays in editing.
+            Boton(f, "btnModificar")
+            Ctl(Of TextBox)(f, "txtDtoPPago").Text = "2%"
+            Boton(f, "btnGuardar")
+            Assert.True(Ctl(Of ToolStrip)(f, "ToolStrip1").Items("btnGuardar").Enabled)
+            ' Nor is anything saved when the save stops on an exception: two tax types of one name fail its lookup.
+            Ctl(Of TextBox)(f, "txtDtoPPago").Text = ""
+            Ejecuta("INSERT INTO TiposIVA (NIVA, Nombre, Valor) VALUES ('02', 'IVA 21%', 21)")
+            Try
+                Assert.ThrowsAny(Of Exception)(Sub() Boton(f, "btnGuardar"))
+            Finally
+                Ejecuta("DELETE FROM TiposIVA WHERE NIVA='02'")
+            End Try
         End Using
+        Assert.Equal(1, Mensajes.RemoveAll(Function(m) m.StartsWith("Error al actualizar")))
         Assert.Empty(Mensajes.Where(Function(m) Not m.StartsWith("Atenci")))
         Dim fra = Consulta("SELECT NFactura, BaseImponible, ImporteIVA, Total FROM Facturas")
         Assert.Equal(24.05, CDbl(fra.Rows(0)("BaseImponible")), 2)
