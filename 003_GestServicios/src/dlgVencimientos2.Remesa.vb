@@ -42,9 +42,10 @@ Partial Public Class dlgVencimientos2
 
         ' When the dialog returns without Ok, no file is created and no instalment changes.
         If NuevaRemesa.Ok = True Then
-            ' The suggested file name is the remittance number plus ".txt".
+            ' The suggested file name is the remittance number plus ".txt". Cancelling the save
+            ' dialog writes no file and marks no instalment.
             sdGuardarFichero.FileName = NuevaRemesa.NRemesa & ".txt"
-            sdGuardarFichero.ShowDialog()
+            If sdGuardarFichero.ShowDialog() <> DialogResult.OK Then Exit Sub
 
             ' The file is overwritten, not appended. ASCII encoding turns non-ASCII characters
             ' into '?', which is why names and addresses pass through QuitarAcentos.

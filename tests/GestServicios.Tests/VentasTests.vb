@@ -1119,10 +1119,9 @@ Public Class VentasTests
         For Each i As ListViewItem In Ctl(Of ListView)(v, "Tabla").Items
             i.Selected = True
         Next
+        ' Cancelled in the save dialog: no file is written and no due date is remitted.
         Responder(Of dlgGenerarRemesa)(Sub(d) Pulsar(d, "btnAceptar"))
-        ' The file goes where the save dialog says: cancelled, the name it suggests, in the current folder.
         Responder(Of Form)(Sub(d) d.Close())
-        Contestar(DialogResult.No)
         Dim Antes = Environment.CurrentDirectory
         Environment.CurrentDirectory = Carpeta
         Try
@@ -1130,6 +1129,14 @@ Public Class VentasTests
         Finally
             Environment.CurrentDirectory = Antes
         End Try
+        Assert.Empty(Directory.GetFiles(Carpeta))
+        Assert.Equal(0.0, Valor("SELECT COUNT(*) FROM VencimientosFacturas WHERE Cobrado=1"))
+        ' Saved: the file goes where the save dialog says, under the name it suggests.
+        CType(ArticulosTests.Campo(v, "sdGuardarFichero"), SaveFileDialog).InitialDirectory = Carpeta
+        Responder(Of dlgGenerarRemesa)(Sub(d) Pulsar(d, "btnAceptar"))
+        Responder(Of Form)(Sub(d) PulsarEnFichero(d, "Save"))
+        Contestar(DialogResult.No)
+        Barra(v, 12)
         Dim Lineas = File.ReadAllLines(Directory.GetFiles(Carpeta, "*.txt").Single)
         Assert.Equal({"5180", "5380", "5680", "5686", "5680", "5686", "5880", "5980"}, Lineas.Select(Function(r) r.Substring(0, 4)).ToArray)
         Assert.StartsWith("5180A11111111000", Lineas(0))
