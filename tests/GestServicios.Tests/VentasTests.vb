@@ -1332,6 +1332,7 @@ Public Class VentasTests
         FacturaGuardada()
         Ejecuta("UPDATE Facturas SET NCuenta=''")
         Dim v = Vencimientos()
+        CType(ArticulosTests.Campo(v, "sdGuardarFichero"), SaveFileDialog).InitialDirectory = Carpeta
         Dim Remesar = Sub(Norma58 As Boolean, Generada As Boolean)
                           For Each i As ListViewItem In Ctl(Of ListView)(v, "Tabla").Items
                               i.Selected = True
@@ -1340,16 +1341,10 @@ Public Class VentasTests
                                                              Ctl(Of RadioButton)(d, "opNorma58").Checked = Norma58
                                                              Pulsar(d, "btnAceptar")
                                                          End Sub)
-                          Responder(Of Form)(Sub(d) d.Close())
+                          Responder(Of Form)(Sub(d) PulsarEnFichero(d, "Save"))
                           ' "Remesa generada correctamente. ¿Desea imprimirla?"
                           If Generada Then Contestar(DialogResult.No)
-                          Dim Antes = Environment.CurrentDirectory
-                          Environment.CurrentDirectory = Carpeta
-                          Try
-                              Barra(v, 12)
-                          Finally
-                              Environment.CurrentDirectory = Antes
-                          End Try
+                          Barra(v, 12)
                       End Sub
         Remesar(False, False)
         Assert.Contains("Debe introducir la cuenta bancaria para el cliente", Mensajes)
