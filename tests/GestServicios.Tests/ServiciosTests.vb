@@ -528,6 +528,8 @@ Public Class ServiciosTests
         Contestar(DialogResult.Yes)
         Herramienta(Albaranes, "btnArchivar")
         Herramienta(Albaranes, "btnCerrar")
+        ' Back in the list, Timer1 builds it again 500 ms after it is activated, which drops a selection made before.
+        Esperar(Function() False, 1)
 
         Fila("A260001").Selected = False
         Fila("A260002").Selected = True
