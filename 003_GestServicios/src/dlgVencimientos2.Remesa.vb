@@ -148,6 +148,11 @@ Partial Public Class dlgVencimientos2
 
                 'Registros individuales... Tenemos que hacer un barrido por cada vencimiento remesado en el 
                 'actual listview
+                ' The instalments are marked in one transaction, kept only when every selected one is
+                ' written: a stop at a missing account undoes the marks of those before it.
+                Dim Completa As Boolean = False
+                IniciaTransaccionConexion()
+                Try
                 For Each Item As ListViewItem In Tabla.SelectedItems
                     ConsultaSQL("SELECT Facturas.*, Clientes.Nombre as Cliente,Clientes.*,CuentasBancarias.* FROM Facturas LEFT OUTER JOIN CuentasBancarias ON CuentasBancarias.NCuenta=Facturas.NCuenta AND Facturas.NCliente=CuentasBancarias.NCliente INNER JOIN Clientes ON Facturas.NCliente=Clientes.NCliente WHERE NFactura='" & Replace(Item.SubItems(1).Text, "'", "''") & "'", DatosCliente)
 
@@ -164,7 +169,7 @@ Partial Public Class dlgVencimientos2
 
                     ' The LEFT OUTER JOIN leaves the bank columns empty when the invoice has no
                     ' matching customer account. These checks stop the remittance there.
-                    ' Instalments handled in earlier iterations stay updated in the database.
+                    ' Instalments handled in earlier iterations are not marked either.
                     If EntidadBancaria = "" Then
                         MsgBox("Debe introducir la cuenta bancaria para el cliente", MsgBoxStyle.Exclamation)
                         Remesa.Close()
@@ -218,6 +223,10 @@ Partial Public Class dlgVencimientos2
                     EjecutaSQL("UPDATE VencimientosFacturas SET Norma='" & Replace(NuevaRemesa.TipoRemesa, "'", "''") & "', NRemesa='" & Replace(NuevaRemesa.NRemesa, "'", "''") & "', NEntidad='" & Replace(NuevaRemesa.NEntidad, "'", "''") & "',Clase='2' ,Cobrado='1',FechaCobro='" & Format(Now.Date, "dd/MM/yyyy") & "', CantidadCobrada='" & Replace(CDbl(Item.SubItems(7).Text), ",", ".") & "' WHERE NFactura='" & Replace(Item.SubItems(1).Text, "'", "''") & "' AND Numero='" & Replace(Item.SubItems(5).Text, "'", "''") & "'")
 
                 Next
+                Completa = True
+                Finally
+                    FinTransaccionConexion(Completa)
+                End Try
 
                 'Codigo de registro de total de cuenta de presentador
                 IdRegistro = "5880"
@@ -302,6 +311,10 @@ Partial Public Class dlgVencimientos2
 
                 'Registros individuales... Tenemos que hacer un barrido por cada vencimiento remesado en el 
                 'actual listview
+                ' Marked in one transaction, as in norm 19.
+                Dim Completa As Boolean = False
+                IniciaTransaccionConexion()
+                Try
                 For Each Item As ListViewItem In Tabla.SelectedItems
                     ' The query is the same as in norm 19, so the same missing-account checks
                     ' apply.
@@ -365,6 +378,10 @@ Partial Public Class dlgVencimientos2
                     EjecutaSQL("UPDATE VencimientosFacturas SET Norma='" & Replace(NuevaRemesa.TipoRemesa, "'", "''") & "', NRemesa='" & Replace(NuevaRemesa.NRemesa, "'", "''") & "', NEntidad='" & Replace(NuevaRemesa.NEntidad, "'", "''") & "',Clase='2', Cobrado='1',FechaCobro='" & Format(Now.Date, "dd/MM/yyyy") & "', CantidadCobrada='" & Replace(CDbl(Item.SubItems(7).Text), ",", ".") & "' WHERE NFactura='" & Replace(Item.SubItems(1).Text, "'", "''") & "' AND Numero='" & Replace(Item.SubItems(5).Text, "'", "''") & "'")
 
                 Next
+                Completa = True
+                Finally
+                    FinTransaccionConexion(Completa)
+                End Try
 
                 'Codigo de registro de total de cuenta de presentador
                 IdRegistro = "5870"

@@ -1325,14 +1325,18 @@ Public Class VentasTests
         Assert.True(CBool(Consulta("SELECT Cobrado FROM VencimientosFacturas").Rows(0)(0)))
     End Sub
 
-    ''' <summary>The remittance refuses a customer without a bank account (nothing is marked), and in norm 58 writes its
-    ''' own records, each due date with its date.</summary>
+    ''' <summary>The remittance stops at a customer without a bank account and marks nothing, not even the due dates
+    ''' before it; in norm 58 it writes its own records, each due date with its date.</summary>
     <Fact>
     Public Sub RemesaSinCuentaYNorma58()
         FacturaGuardada()
-        Ejecuta("UPDATE Facturas SET NCuenta=''")
+        ' A second invoice without a bank account, after the first in the list of both.
+        Ejecuta("INSERT INTO Facturas (NFactura, Fecha, NCliente, FPago, CPago, NCuenta, TipoIVA, BaseImponible, ImporteIVA, Total, Importe) VALUES ('A260002', '05/03/2026', '000002', 1, 'R3060', '', '01', 10, 2.1, 12.1, 10)")
+        Ejecuta("INSERT INTO VencimientosFacturas (NFactura, Numero, Clase, Fecha, Total, Cobrado) VALUES ('A260002', 1, 2, '05/04/2026', 12.1, 0)")
         Dim v = Vencimientos()
         CType(ArticulosTests.Campo(v, "sdGuardarFichero"), SaveFileDialog).InitialDirectory = Carpeta
+        Ctl(Of CheckBox)(v, "chNFactura").Checked = False
+        Esperar(Function() Ctl(Of ListView)(v, "Tabla").Items.Count = 3)
         Dim Remesar = Sub(Norma58 As Boolean, Generada As Boolean)
                           For Each i As ListViewItem In Ctl(Of ListView)(v, "Tabla").Items
                               i.Selected = True
@@ -1353,11 +1357,11 @@ Public Class VentasTests
         Ejecuta("UPDATE Facturas SET NCuenta='1'")
         Remesar(True, True)
         Dim Lineas = File.ReadAllLines(Directory.GetFiles(Carpeta, "*.txt").Single)
-        Assert.Equal({"5170", "5370", "5670", "5676", "5670", "5676", "5870", "5970"}, Lineas.Select(Function(r) r.Substring(0, 4)).ToArray)
+        Assert.Equal({"5170", "5370", "5670", "5676", "5670", "5676", "5670", "5676", "5870", "5970"}, Lineas.Select(Function(r) r.Substring(0, 4)).ToArray)
         Assert.Contains("0000001455" & Space(16) & "FRA. A260001  VTO. FECHA 03/05/2026", Lineas(4))
         Assert.Contains("030526", Lineas(4))
         Assert.Contains("C/ SOL 2", Lineas(5))
-        Assert.Equal(2, Valor("SELECT COUNT(*) FROM VencimientosFacturas WHERE Cobrado=1 AND Norma='58'"))
+        Assert.Equal(3, Valor("SELECT COUNT(*) FROM VencimientosFacturas WHERE Cobrado=1 AND Norma='58'"))
     End Sub
 
     ''' <summary>Delivery notes of two customers are not invoiced together, and a note without a customer is not saved.</summary>
