@@ -330,11 +330,12 @@ Partial Public Class frmDetalleReparacion
                 Dlg.TipoBuscador = 1
                 Dlg.ShowDialog()
                 If Not Dlg.Codigo = "" Then
-                    ' Only on an existing note with a different customer are prices recalculated.
-                    ' A new note, or re-picking the same customer, just loads the customer data.
+                    ' On an existing note the customer data is loaded and then prices are
+                    ' recalculated, as for a typed code; a new note just loads the customer data.
                     If Not NuevoAlbaran And Not txtNCliente.Text = Dlg.Codigo Then
                         txtNCliente.Text = Dlg.Codigo
                         txtCliente.Text = Dlg.Nombre
+                        CargarDatosCliente()
                         RecalcularPrecios(sender, e)
                     Else
                         txtNCliente.Text = Dlg.Codigo

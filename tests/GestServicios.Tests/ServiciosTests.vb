@@ -595,6 +595,24 @@ Public Class ServiciosTests
         Dim Trabajo = Consulta("SELECT Cantidad, Referencia, Operario FROM DetalleReparacion2 WHERE NReparacion='" & Numero & "'").Rows(0)
         Assert.Equal({"2", "0001", "MANO DE OBRA"}, {CStr(CDbl(Trabajo(0))), Trabajo(1), Trabajo(2)})
 
+        ' On the saved repair, modified, another customer picked with the search of the emptied customer box (Enter)
+        ' brings that customer's data.
+        Ejecuta("UPDATE Clientes SET NIF='', MostrarObservacionesAlb=1, ObservacionesAlb='LLAMAR ANTES' WHERE NCliente='000002'")
+        Try
+            Herramienta(r, "btnModificar")
+            Dim Cliente = Ctl(Of TextBox)(r, "txtNCliente")
+            Cliente.Text = ""
+            Responder(Of dlgBuscador)(Sub(b)
+                                          Ctl(Of ListView)(b, "Tabla").Items.Cast(Of ListViewItem).First(Function(i) i.Text = "000002").Selected = True
+                                          Pulsar(b, "btnAceptar")
+                                      End Sub)
+            Llamar(r, "txtNCliente_KeyDown", Cliente, New KeyEventArgs(Keys.Enter))
+            Assert.Equal({"000002", "LLAMAR ANTES"}, {Cliente.Text, Ctl(Of TextBox)(r, "txtObservaciones").Text})
+            Herramienta(r, "btnGuardar")
+        Finally
+            Ejecuta("UPDATE Clientes SET NIF=NULL, MostrarObservacionesAlb=0, ObservacionesAlb=NULL WHERE NCliente='000002'")
+        End Try
+
         Herramienta(r, "ImprimirParteInicioToolStripMenuItem")
         Herramienta(r, "ImprimirParteFinalToolStripMenuItem")
         Dim Partes = ModuloComun.Principal.MdiChildren.OfType(Of frmImprimir).Select(Function(v) Ctl(Of Control)(v, "Impresora").Text).ToArray
