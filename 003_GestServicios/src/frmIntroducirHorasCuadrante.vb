@@ -41,8 +41,8 @@ Public Class frmIntroducirHorasCuadrante
         bloqueo = True
         udAño.Value = Year(Now)
         bloqueo = False
-        ' Week number counted with Sunday as first day and week 1 holding 1 January.
-        udSemana.Value = DatePart("ww", Now.Date, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
+        ' Week number counted with Monday as first day, as CargarDatos does, and week 1 holding 1 January.
+        udSemana.Value = DatePart("ww", Now.Date, FirstDayOfWeek.Monday, FirstWeekOfYear.Jan1)
 
         CargarComboOperarios()
         CargarOperarios()

@@ -650,6 +650,8 @@ Public Class ServiciosTests
         Using f As New frmCuadranteHoras
             f.Show()
             Responder(Of frmIntroducirHorasCuadrante)(Sub(d)
+                                                          ' It opens on this week, Monday to Sunday.
+                                                          Assert.Equal(Lunes, CDate(Ctl(Of Label)(d, "lbDesde").Text))
                                                           Herramienta(d, "btnModificar")
                                                           Dim Tabla = Ctl(Of DataGridView)(d, "Tabla")
                                                           Tabla.Rows.Add()
