@@ -312,9 +312,9 @@ Module Module1
 
         ConsultaSQL("SELECT * FROM Articulos WHERE Referencia='" & Replace(Referencia, "'", "''") & "'", Rs)
         If Rs.Tables(0).Rows.Count > 0 Then
-            NFamilia = ExtraeCampo(Rs.Tables(0).Rows(0).Item("NFamilia"), Rs)
-            NSubfamilia = ExtraeCampo(Rs.Tables(0).Rows(0).Item("NSubfamilia"), Rs)
-            GrupoM = ExtraeCampo(Rs.Tables(0).Rows(0).Item("NGrupo"), Rs)
+            NFamilia = ExtraeCampo(Rs.Tables(0).Rows(0).Item("NFamilia"), "")
+            NSubfamilia = ExtraeCampo(Rs.Tables(0).Rows(0).Item("NSubfamilia"), "")
+            GrupoM = ExtraeCampo(Rs.Tables(0).Rows(0).Item("NGrupo"), "")
             NArticulo = ExtraeCampo(Rs.Tables(0).Rows(0).Item("NArticulo"), 0)
         End If
 
@@ -448,9 +448,9 @@ Module Module1
 
         ConsultaSQL("SELECT * FROM Articulos WHERE Referencia='" & Replace(Referencia, "'", "''") & "'", Rs)
         If Rs.Tables(0).Rows.Count > 0 Then
-            NFamilia = ExtraeCampo(Rs.Tables(0).Rows(0).Item("NFamilia"), Rs)
-            NSubfamilia = ExtraeCampo(Rs.Tables(0).Rows(0).Item("NSubfamilia"), Rs)
-            GrupoM = ExtraeCampo(Rs.Tables(0).Rows(0).Item("NGrupo"), Rs)
+            NFamilia = ExtraeCampo(Rs.Tables(0).Rows(0).Item("NFamilia"), "")
+            NSubfamilia = ExtraeCampo(Rs.Tables(0).Rows(0).Item("NSubfamilia"), "")
+            GrupoM = ExtraeCampo(Rs.Tables(0).Rows(0).Item("NGrupo"), "")
             NArticulo = ExtraeCampo(Rs.Tables(0).Rows(0).Item("NArticulo"), 0)
         End If
 

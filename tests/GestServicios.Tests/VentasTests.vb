@@ -624,6 +624,9 @@ Public Class VentasTests
                                                                             End Sub))
             Assert.Equal("6,0000", dg.Rows(0).Cells("cPrecioNetoMaterial").Value)
             Opcion("RadioButton1", Sub() Exit Sub)
+            ' Pliers, which have no family, subfamily or group, are priced for the customer at their sale price.
+            Escribir(dg, 2, "cReferenciaMaterial", "TEN")
+            Assert.Equal("5,0000", dg.Rows(2).Cells("cPrecioMaterial").Value)
         End Using
         Assert.Equal({"Precio especial insertado correctamente."}, Mensajes.ToArray)
         Assert.Equal({"0", "1", "1", "10"}, Consulta("SELECT Tipo, Codigo, PVP, Neto FROM DescuentosClientes WHERE NCliente='000001'").Rows(0).ItemArray.Select(Function(c) CStr(c)).ToArray)
