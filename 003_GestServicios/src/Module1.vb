@@ -283,12 +283,12 @@ Module Module1
             ImporteFacturas = ExtraeCampo(Rs.Tables(0).Rows(0).Item("Suma"), 0)
         End If
 
-        ConsultaSQL("SELECT SUM(Total) AS Suma FROM Albaranes  WHERE NCliente='" & Replace(NCliente, "'", "''") & "' AND (NAlbaran NOT IN (SELECT NAlbaran FROM Facturas))", Rs)
+        ConsultaSQL("SELECT SUM(Total) AS Suma FROM Albaranes  WHERE NCliente='" & Replace(NCliente, "'", "''") & "' AND ISNULL(NFactura,'')=''", Rs)
         If Rs.Tables(0).Rows.Count Then
             ImporteAlbaranes = ExtraeCampo(Rs.Tables(0).Rows(0).Item("Suma"), 0)
         End If
 
-        ConsultaSQL("SELECT SUM(Total) AS Suma FROM Pedidos  WHERE NCliente='" & Replace(NCliente, "'", "''") & "' AND (NPedido NOT IN (SELECT NPedido FROM Albaranes))", Rs)
+        ConsultaSQL("SELECT SUM(Total) AS Suma FROM Pedidos  WHERE NCliente='" & Replace(NCliente, "'", "''") & "' AND (NPedido NOT IN (SELECT NPedido FROM DetalleAlbaran WHERE NPedido IS NOT NULL))", Rs)
         If Rs.Tables(0).Rows.Count Then
             ImportePedidos = ExtraeCampo(Rs.Tables(0).Rows(0).Item("Suma"), 0)
         End If
