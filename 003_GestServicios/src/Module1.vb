@@ -269,14 +269,14 @@ Module Module1
 
     ''' <summary>
     ''' Customer exposure is the sum of three amounts. The first is the due dates of the customer's
-    ''' invoices with Cobrado = '1'. The second is delivery notes not yet on any invoice, and the
+    ''' invoices not yet collected (Cobrado '0' or NULL). The second is delivery notes not yet on any invoice, and the
     ''' third is orders not yet on any delivery note. A document leaves one total as it enters the
     ''' next, so it is counted once. For example, 500 + 200 + 100 gives 800.
     ''' </summary>
     Function ComprobarRiesgoMaximo(ByVal NCliente As String) As Double
         Dim Rs As DataSet, ImporteFacturas As Double, ImporteAlbaranes As Double, ImportePedidos As Double
 
-        ConsultaSQL("SELECT SUM(VencimientosFacturas.Total) AS Suma FROM VencimientosFacturas INNER JOIN Facturas ON VencimientosFacturas.NFactura = Facturas.NFactura WHERE Facturas.NCliente = '" & Replace(NCliente, "'", "''") & "' AND VencimientosFacturas.Cobrado='1'", Rs)
+        ConsultaSQL("SELECT SUM(VencimientosFacturas.Total) AS Suma FROM VencimientosFacturas INNER JOIN Facturas ON VencimientosFacturas.NFactura = Facturas.NFactura WHERE Facturas.NCliente = '" & Replace(NCliente, "'", "''") & "' AND (VencimientosFacturas.Cobrado='0' OR VencimientosFacturas.Cobrado IS NULL)", Rs)
         ' SUM always returns exactly one row, holding NULL when nothing matches, so this test is
         ' always true.
         If Rs.Tables(0).Rows.Count Then

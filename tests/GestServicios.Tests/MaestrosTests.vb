@@ -728,8 +728,8 @@ Public Class MaestrosTests
         Next
     End Sub
 
-    ''' <summary>The customer's rules: the risk button counts the delivery notes not yet invoiced and the orders not yet
-    ''' delivered against the maximum risk only when its control is on, and the demo edition keeps to four customers.</summary>
+    ''' <summary>The customer's rules: the risk button counts the due dates not yet collected, the delivery notes not yet
+    ''' invoiced and the orders not yet delivered against the maximum risk only when its control is on, and the demo edition keeps to four customers.</summary>
     <Fact>
     Public Sub RiesgoMaximoYLimiteDeLaDemo()
         Ejecuta("DELETE FROM Clientes; DELETE FROM Albaranes; DELETE FROM Pedidos; DELETE FROM Facturas")
@@ -739,6 +739,8 @@ Public Class MaestrosTests
         Ejecuta("INSERT INTO Albaranes (NAlbaran, NCliente, Total) VALUES ('A0001', '000001', 150); INSERT INTO Albaranes (NAlbaran, NCliente, Total) VALUES ('A0002', '000002', 150)")
         ' Another customer's invoice, and an order not yet on a delivery note: the note and the order count.
         Ejecuta("DELETE FROM DetalleAlbaran; INSERT INTO Facturas (NFactura, NCliente, Total) VALUES ('F0001', '000003', 10); INSERT INTO Pedidos (NPedido, NCliente, Total) VALUES ('P0001', '000001', 20)")
+        ' His invoice's due dates: only the one not yet collected counts.
+        Ejecuta("DELETE FROM VencimientosFacturas; INSERT INTO Facturas (NFactura, NCliente, Total) VALUES ('F0002', '000001', 70); INSERT INTO VencimientosFacturas (NFactura, Numero, Total, Cobrado) VALUES ('F0002', 0, 40, 1), ('F0002', 1, 30, 0)")
         For Each Cliente In {"000001", "000002"}
             Using f = AbrirClientes(Cliente)
                 Herramienta(f, "ToolStripButton1")
@@ -748,7 +750,7 @@ Public Class MaestrosTests
             Herramienta(f, "btnNuevo")
             Assert.Equal("", Ctl(Of TextBox)(f, "txtCodigo").Text)
         End Using
-        Assert.Equal({"El cliente supera su riesgo máximo, la deuda actual es de 170 €", "El cliente no supera su riesgo máximo.", "En la versión demo no es posible guardar mas de cuatro clientes."}, Mensajes)
+        Assert.Equal({"El cliente supera su riesgo máximo, la deuda actual es de 200 €", "El cliente no supera su riesgo máximo.", "En la versión demo no es posible guardar mas de cuatro clientes."}, Mensajes)
     End Sub
 
     ''' <summary>The NIF, NIE and CIF check that the customer and supplier forms run when the document is left.</summary>
