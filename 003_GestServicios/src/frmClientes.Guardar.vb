@@ -147,7 +147,7 @@ Partial Public Class frmClientes
                 & ",@p12" _
                 & ",@p13" _
                 & ",@p14" _
-                & ",'" & Replace(txtDto.Text, ",", ".") _
+                & ",'" & Replace(nDtoPP, ",", ".") _
                 & "',@p15" _
                 & ",@p16" _
                 & ",@p17,'" _
