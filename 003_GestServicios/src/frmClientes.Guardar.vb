@@ -71,6 +71,10 @@ Partial Public Class frmClientes
             End If
         End If
 
+        'Borrar y volver a grabar el cliente y sus fichas va en una transacción: si falla una sentencia (su error
+        'se muestra) o salta una excepción, no se graba nada y el cliente sigue en edición.
+        IniciaTransaccionConexion()
+        Try
         EjecutaSQLParametros("DELETE FROM CuentasBancarias WHERE NCliente=@p0", txtCodigo.Text)
         EjecutaSQLParametros("DELETE FROM ContactosCliente WHERE NCliente=@p0", txtCodigo.Text)
         EjecutaSQLParametros("DELETE FROM DireccionesEntregaCliente WHERE NCliente=@p0", txtCodigo.Text)
@@ -343,6 +347,11 @@ Partial Public Class frmClientes
                 & "','" & nPVP & "'," & sOficina & "," & sEntidad & "," & sIBAN & ")", txtCodigo.Text)
         Next
         ' ***************************************************************************************
+        Catch
+            FinTransaccionConexion(False)
+            Throw
+        End Try
+        If Not FinTransaccionConexion(True) Then Exit Sub
 
         lbNCliente.Text = txtCodigo.Text
         lbCliente.Text = txtNombre.Text

@@ -85,7 +85,7 @@ Public Class MaestrosTests
     End Function
 
     ''' <summary>A new customer with two contacts (one refused first for its empty name) and a bank account is saved
-    ''' with them.</summary>
+    ''' with them; a change that the database refuses saves nothing.</summary>
     <Fact>
     Public Sub ClienteNuevoConDosContactos()
         Ejecuta("DELETE FROM Clientes; DELETE FROM ContactosCliente")
@@ -116,6 +116,28 @@ Public Class MaestrosTests
         Assert.Equal({"000001|FERRETERIA LOPEZ|12345678Z|HUESCA"}, Filas("SELECT NCliente, Nombre, NIF, Poblacion FROM Clientes"))
         Assert.Equal({"01|ANA RUIZ|COMPRAS", "02|LUIS PEREZ|"}, Filas("SELECT NContacto, Nombre, Cargo FROM ContactosCliente WHERE NCliente='000001' ORDER BY NContacto"))
         Assert.Equal({"01|CAJA|ES91|2100|0418|45|0200051332"}, Filas("SELECT NCuenta, Nombre, IBAN, Entidad, Oficina, DC, Cuenta FROM CuentasBancarias WHERE NCliente='000001'"))
+        ' Modified with a third contact and the NIF of another customer, which the database refuses (it is unique
+        ' there): nothing is saved, the contacts included, and the customer stays in editing.
+        Ejecuta("INSERT INTO Clientes (NCliente, Nombre, NIF) VALUES ('000002', 'BAR PEPE', '11111111H'); CREATE UNIQUE INDEX NIF ON Clientes (NIF)")
+        Try
+            Using f = AbrirClientes("000001")
+                Herramienta(f, "btnModificar")
+                Escribir(f, "txtNIF", "11111111H")
+                Pestaña(f, "Contactos")
+                Responder(Of dlgAñadirContacto)(Sub(d)
+                                                    Escribir(d, "txtNombre", "EVA SANZ")
+                                                    Pulsar(d, "btnAceptar")
+                                                End Sub)
+                Pulsar(f, "btnAñadirContacto")
+                Herramienta(f, "btnGuardar")
+                Assert.True(Ctl(Of ToolStrip)(f, "ToolStrip1").Items("btnGuardar").Enabled)
+            End Using
+        Finally
+            Ejecuta("DROP INDEX Clientes.NIF; DELETE FROM Clientes WHERE NCliente='000002'")
+        End Try
+        Assert.Equal(1, Mensajes.RemoveAll(Function(m) m.StartsWith("Error al actualizar")))
+        Assert.Equal({"000001|FERRETERIA LOPEZ|12345678Z|HUESCA"}, Filas("SELECT NCliente, Nombre, NIF, Poblacion FROM Clientes"))
+        Assert.Equal({"01|ANA RUIZ|COMPRAS", "02|LUIS PEREZ|"}, Filas("SELECT NContacto, Nombre, Cargo FROM ContactosCliente WHERE NCliente='000001' ORDER BY NContacto"))
     End Sub
 
     ''' <summary>A new customer named with an apostrophe is saved with his contact and exception concept; a new one given the code of an
