@@ -179,7 +179,7 @@ Public Class dlgImpresionEtiquetas
                     For i = 0 To Indc - 1
                         ' Each "^Vnn" in the line is replaced by its declared value. For example,
                         ' "^V01" becomes "12.10" if variable 01 was declared as PRECIO.
-                        linea = Replace(linea, "^V" & Format(i, "00"), Parametro(i))
+                        If linea <> "" Then linea = Replace(linea, "^V" & Format(i, "00"), Parametro(i))
                     Next i
 
                     ' Accents are stripped and each command ends with a carriage return. Empty

@@ -234,7 +234,7 @@ Partial Public Class frmArticulos
                 ' so far. A placeholder must therefore appear on or after the line that declares
                 ' its slot, and must use two digits: ^V05, not ^V5.
                 For numV = 0 To i - 1
-                    sValor = Replace(sValor, "^V" & Format(numV, "00"), Valores(numV))
+                    If sValor <> "" Then sValor = Replace(sValor, "^V" & Format(numV, "00"), Valores(numV))
                 Next
                 If sValor <> "" Then
                     ' Accents are stripped and a carriage return ends each command.

@@ -835,7 +835,7 @@ Public Class ArticulosTests
         Assert.Equal({16.0, 50.0}, Consulta("SELECT Precio, Beneficio1 FROM Articulos WHERE NArticulo=1").Rows(0).ItemArray.Select(Function(v) CDbl(v)))
     End Sub
 
-    ''' <summary>Labels from a template with variables, sent to the label printer of PuertoImpresora (the Ezttnt
+    ''' <summary>Labels from a template with variables (and a blank line after them), sent to the label printer of PuertoImpresora (the Ezttnt
     ''' stand-in writes what port 1 is sent): two of an article from frmArticulos (first asked with a count that is not
     ''' a number, which prints nothing), then those of a purchase delivery note's lines (dlgImpresionEtiquetas), where
     ''' the line of an article with no label model is refused.</summary>
@@ -847,7 +847,7 @@ Public Class ArticulosTests
         Dim Spool = Path.Combine(Dispositivos, "Ezttnt-puerto1.txt")
         File.Delete(Spool)
         Dim Plantilla = Path.Combine(Dispositivos, "precio.lbl")
-        File.WriteAllLines(Plantilla, {"V00,30,NOMARTICULO", "V01,10,PRECIO", "V02,13,EAN", "A50,10,0,3,1,1,N,""^V00""", "B50,40,0,E30,2,4,60,B,""^V02""", "A50,110,0,4,1,1,N,""^V01 EUR""", "P1"})
+        File.WriteAllLines(Plantilla, {"V00,30,NOMARTICULO", "V01,10,PRECIO", "V02,13,EAN", "", "A50,10,0,3,1,1,N,""^V00""", "B50,40,0,E30,2,4,60,B,""^V02""", "A50,110,0,4,1,1,N,""^V01 EUR""", "P1"})
         Ejecuta("DELETE FROM ModelosEtiquetas; DELETE FROM PuertoImpresora; DELETE FROM DetalleAlbaranEntrada")
         Ejecuta("INSERT INTO ModelosEtiquetas (NModelo, Nombre, Ruta) VALUES ('01', 'PRECIO', '" & Plantilla & "')")
         Ejecuta("INSERT INTO PuertoImpresora (Puerto) VALUES ('COM1')")
