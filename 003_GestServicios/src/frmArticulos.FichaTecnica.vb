@@ -179,8 +179,8 @@ Partial Public Class frmArticulos
             Dim datas As New DataSet
             Dim Credentials As New NetworkCredential
             Dim Credenciales As New CredentialCache
-            Credenciales.Add(New System.Uri("http://newintouch.techdata.com/xml/xmlonl.asp?custid=" & Usuario & "&vp=" & Referencia & "&Country=40"), "Basic", Credentials)
-            Dim request2 As HttpWebRequest = DirectCast(WebRequest.Create("http://newintouch.techdata.com/xml/xmlonl.asp?custid=" & Usuario & "&vp=" & Referencia & "&Country=40"), HttpWebRequest)
+            Credenciales.Add(New System.Uri("http://newintouch.techdata.com/xml/xmlonl.asp?custid=" & Usuario & "&vp=" & System.Uri.EscapeDataString(Referencia) & "&Country=40"), "Basic", Credentials)
+            Dim request2 As HttpWebRequest = DirectCast(WebRequest.Create("http://newintouch.techdata.com/xml/xmlonl.asp?custid=" & Usuario & "&vp=" & System.Uri.EscapeDataString(Referencia) & "&Country=40"), HttpWebRequest)
             request2.Credentials = Credenciales
 
             Dim response As HttpWebResponse = DirectCast(request2.GetResponse, HttpWebResponse)
@@ -222,8 +222,8 @@ Partial Public Class frmArticulos
                 Dim datas As New DataSet
                 Dim Credentials As New NetworkCredential
                 Dim Credenciales As New CredentialCache
-                Credenciales.Add(New System.Uri("http://newintouch.techdata.com/xml/xmlonl.asp?custid=" & Usuario & "&vp=" & Referencia.Replace("-", "") & "&Country=40"), "Basic", Credentials)
-                Dim request2 As HttpWebRequest = DirectCast(WebRequest.Create("http://newintouch.techdata.com/xml/xmlonl.asp?custid=" & Usuario & "&vp=" & Referencia.Replace("-", "") & "&Country=40"), HttpWebRequest)
+                Credenciales.Add(New System.Uri("http://newintouch.techdata.com/xml/xmlonl.asp?custid=" & Usuario & "&vp=" & System.Uri.EscapeDataString(Referencia.Replace("-", "")) & "&Country=40"), "Basic", Credentials)
+                Dim request2 As HttpWebRequest = DirectCast(WebRequest.Create("http://newintouch.techdata.com/xml/xmlonl.asp?custid=" & Usuario & "&vp=" & System.Uri.EscapeDataString(Referencia.Replace("-", "")) & "&Country=40"), HttpWebRequest)
                 request2.Credentials = Credenciales
 
                 Dim response As HttpWebResponse = DirectCast(request2.GetResponse, HttpWebResponse)

@@ -1063,7 +1063,8 @@ Public Class ArticulosTests
     ''' <summary>The reference price sources set in dlgPreciosReferencia: the TechData customer and a supplier's
     ''' price file (dlgAñadirFicheroPrecios, first given a file that doesn't exist, refused); then the article's
     ''' reference prices in frmArticulos, TechData's price and stock read from its XML service through a local proxy
-    ''' (the spreadsheet would need the Jet provider, which Mono lacks).</summary>
+    ''' for a reference with a # in it, as vendors' part numbers have (the spreadsheet would need the Jet provider,
+    ''' which Mono lacks).</summary>
     <Fact>
     Public Sub PreciosDeReferencia()
         Ejecuta("DELETE FROM ServidoresPrecios; DELETE FROM FicherosPrecios")
@@ -1093,6 +1094,7 @@ Public Class ArticulosTests
         ' Mono has no OleDb (Jet) to open the spreadsheet with, and its stand-in fails again when collected: the file
         ' is gone before the prices load, so the program passes it by.
         File.Delete(Tarifa)
+        Ejecuta("UPDATE Articulos SET Referencia='MAR-1#ABE' WHERE NArticulo=1")
         Using TechData As New ServidorDePrueba(New Dictionary(Of String, String) From {{"newintouch.techdata.com/xml/xmlonl.asp", "<XML_Response><RealData><ITEM><REF>MAR-1</REF><DESC>MARTILLO</DESC><PRICE>7,25</PRICE><AVAIL>14</AVAIL></ITEM></RealData></XML_Response>"}}),
               f = AbrirArticulos()
             Llamar(f, "CargarArticulo", "1")
@@ -1101,6 +1103,7 @@ Public Class ArticulosTests
             Dim Precios = CType(Campo(f, "dgPreciosReferencia"), DataGridView)
             Assert.Equal({"TECHDATA", "7,25", "14"}, Precios.Rows(0).Cells.Cast(Of DataGridViewCell).Take(3).Select(Function(c) CStr(c.Value)))
             Assert.Equal(1, Precios.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+            Assert.Equal("http://newintouch.techdata.com/xml/xmlonl.asp?custid=C12345&vp=MAR-1%23ABE&Country=40", TechData.Pedidos(0))
         End Using
     End Sub
 
