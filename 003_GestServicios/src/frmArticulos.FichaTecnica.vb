@@ -103,7 +103,7 @@ Partial Public Class frmArticulos
                             Datos = ds.Tables(0)
                             ' The first pass is an exact match, and only the first matching row is
                             ' used.
-                            MiDataView = New DataView(Datos, "[" & ds.Tables(0).Columns(ColReferencia - 1).ColumnName & "]='" & txtReferencia.Text & "'", "", DataViewRowState.CurrentRows)
+                            MiDataView = New DataView(Datos, "[" & ds.Tables(0).Columns(ColReferencia - 1).ColumnName & "]='" & Replace(txtReferencia.Text, "'", "''") & "'", "", DataViewRowState.CurrentRows)
                             If MiDataView.ToTable.Rows.Count > 0 Then
                                 FiladeLaTabla = MiDataView.ToTable.Rows(0)
                                 dgPreciosReferencia.Rows.Add()
@@ -128,7 +128,7 @@ Partial Public Class frmArticulos
                             Else
                                 ' A contains match, so reference "AB1" also matches "XAB12", is
                                 ' tried only when no row equals the reference.
-                                MiDataView = New DataView(Datos, "[" & ds.Tables(0).Columns(ColReferencia - 1).ColumnName & "] like '%" & txtReferencia.Text & "%'", "", DataViewRowState.CurrentRows)
+                                MiDataView = New DataView(Datos, "[" & ds.Tables(0).Columns(ColReferencia - 1).ColumnName & "] like '%" & Replace(txtReferencia.Text, "'", "''") & "%'", "", DataViewRowState.CurrentRows)
 
                                 If MiDataView.ToTable.Rows.Count > 0 Then
                                     FiladeLaTabla = MiDataView.ToTable.Rows(0)
@@ -153,9 +153,9 @@ Partial Public Class frmArticulos
                             End If
 
                         Catch ex As Exception
-                            ' An error while filtering a sheet ends the whole load, so price lists
-                            ' after it add no row.
-                            Exit Sub
+                            ' An error while filtering a sheet (a numeric reference column) adds no
+                            ' row for this price list; the load goes on with the next one.
+                            Continue For
                         End Try
                         conn.Close()
                     End If
