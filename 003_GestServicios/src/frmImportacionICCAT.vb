@@ -30,11 +30,11 @@ Public Class frmImportacionICCAT
         CargaFechas()
     End Sub
     ''' <summary>
-    ''' Only the first row of each query is shown.
+    ''' Only the first row of each query is shown: for the dates, that of the latest full import.
     ''' </summary>
     Private Sub CargaFechas()
         Dim dtsFechas As DataSet
-        ConsultaSQL("Select * from FechasImportaciones", dtsFechas)
+        ConsultaSQL("Select * from FechasImportaciones ORDER BY FechaTotal DESC", dtsFechas)
         If dtsFechas.Tables(0).Rows.Count > 0 Then
             lbFechaActFiles.Text = ExtraeCampo(dtsFechas.Tables(0).Rows(0).Item("FechaTotal"), "")
             lbFechaActDaily.Text = ExtraeCampo(dtsFechas.Tables(0).Rows(0).Item("FechaDiario"), "")

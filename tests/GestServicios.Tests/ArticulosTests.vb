@@ -1273,12 +1273,14 @@ Public Class CatalogoTests
         Return Fichero
     End Function
 
-    ''' <summary>frmImportacionICCAT: the whole catalogue from a file (Importar Fichero de Todo) twice, then a file of
+    ''' <summary>frmImportacionICCAT: the whole catalogue from a file (Importar Fichero de Todo) twice, after one of last
+    ''' year (the window then shows today's as the last), then a file of
     ''' changes (Importar Fichero Manual) first while another computer holds the update lock (nothing is done), again
     ''' once unlocked (Desbloquear Actualizaciones); its log seen in dlgLogActualizaciones.</summary>
     <Fact>
     Public Sub ImportacionDeFicherosYRegistro()
         Ejecuta("DELETE FROM FechasImportaciones; DELETE FROM LogActualizaciones; DELETE FROM DetalleLogActualizaciones; DELETE FROM BloqueoActu")
+        Ejecuta("INSERT INTO FechasImportaciones (FechaTotal) VALUES ('" & New Date(Today.Year - 1, 1, 31).ToString("dd/MM/yyyy") & "')")
         Dim Todo = Exportacion(Path.Combine(Path.GetTempPath(), "catalogo-todo.xml"), {101, "L1940", "MONITOR L1940", "9001", #12/1/2025#}, {102, "L2245", "MONITOR L2245", "9002", #12/1/2025#})
         Dim Cambios = Exportacion(Path.Combine(Path.GetTempPath(), "catalogo-cambios.xml"), {101, "L1940", "MONITOR L1940 HP", "9001", #12/10/2025#}, {7, "W2207", "MONITOR W2207", "9003", #12/10/2025#})
         Using f As New frmImportacionICCAT
@@ -1301,10 +1303,13 @@ Public Class CatalogoTests
                 Responder(Of Form)(Sub(g) PulsarEnFichero(g, "Open"))
                 Contestar(DialogResult.Yes)
                 Pulsar(f, "Button1")
-                Assert.True(Esperar(Function() Valor("SELECT COUNT(*) FROM FechasImportaciones") = Vez, 30))
+                Assert.True(Esperar(Function() Valor("SELECT COUNT(*) FROM FechasImportaciones") = Vez + 1, 30))
                 ' The timer's tick (every 3 s), which the user's pause before the next import lets run.
                 Llamar(f, "tmrEstado_Tick", Nothing, EventArgs.Empty)
             Next
+            ' The dates as the window shows them when opened.
+            Llamar(f, "CargaFechas")
+            Assert.Equal(Today, CDate(Ctl(Of Label)(f, "lbFechaActFiles").Text))
             Ejecuta("INSERT INTO BloqueoActu (Bloqueo, NomEquipo) VALUES (1, 'OTRO-PC')")
             For Each Desbloquear In {False, True}
                 If Desbloquear Then
