@@ -3,8 +3,8 @@ Imports System.Threading
 
 ''' <summary>
 ''' Window for importing the catalogue from an XML export. One path replaces every table and the
-''' other merges changes with logging and a database lock. Both run on a background thread and
-''' report progress through Estado.
+''' other merges changes with logging; both take the database lock and run on a background thread
+''' and report progress through Estado.
 ''' </summary>
 Public Class frmImportacionICCAT
     Private ConSQL As SqlConnection
@@ -160,12 +160,24 @@ Public Class frmImportacionICCAT
             MsgBox("El fichero indicado no es valido.", MsgBoxStyle.Information)
             Exit Sub
         End Try
+        ' The update lock of BloqueoActu, taken as the merge (ImportaFichero) takes it, so no merge
+        ' runs while the tables are emptied and refilled, and no import starts while one runs.
+        Dim dtsBloqueo As DataSet
+        ConsultaSQL("Select Bloqueo from BloqueoActu", dtsBloqueo)
+        If dtsBloqueo.Tables(0).Rows.Count = 0 Then
+            EjecutaSQL("Insert into BloqueoActu (Bloqueo) values ('True')")
+        ElseIf ExtraeCampo(dtsBloqueo.Tables(0).Rows(0).Item(0), False) = True Then
+            MsgBox("El proceso de actualización esta en marcha. Espere a que acabe.", MsgBoxStyle.Information)
+            Exit Sub
+        Else
+            EjecutaSQL("Update  BloqueoActu set Bloqueo='True'")
+        End If
 
         '---------------------Borramos todas las tablas-----------------
         Estado = "Importando Marcas"
         ' Each table is emptied and then refilled from the file, one statement at a time. Nothing
-        ' here catches exceptions; a failure part way leaves tables partly filled, and an
-        ' unhandled exception on this worker thread ends the process.
+        ' here catches exceptions; a failure part way leaves tables partly filled and the lock
+        ' set, and an unhandled exception on this worker thread ends the process.
         EjecutaSQL("Delete Marcas")
         For Each drImport As DataRow In dsImport.Marcas
             EjecutaSQL("Insert into Marcas (NMarca,Nombre,codExterno) values ('" & TextoSQL(drImport.Item("NMarca")) & "','" & TextoSQL(drImport.Item("Nombre")) & "','" & TextoSQL(drImport.Item("CodExterno")) & "')")
@@ -206,6 +218,7 @@ Public Class frmImportacionICCAT
         ' Each full import adds a new row with the short date in the current culture and
         ' FechaDiario null.
         EjecutaSQL("Insert into FechasImportaciones (FechaTotal,FechaDiario) values ('" & Now.ToShortDateString & "',null)")
+        EjecutaSQL("Update  BloqueoActu set Bloqueo='False'")
         Estado = "Esperando..."
     End Sub
 

@@ -1274,8 +1274,9 @@ Public Class CatalogoTests
     End Function
 
     ''' <summary>frmImportacionICCAT: the whole catalogue from a file (Importar Fichero de Todo) twice, after one of last
-    ''' year (the window then shows today's as the last), then a file of
-    ''' changes (Importar Fichero Manual) first while another computer holds the update lock (nothing is done), again
+    ''' year (the window then shows today's as the last), the first a long one while which a file of changes (Importar
+    ''' Fichero Manual) is asked for (not merged: the import holds the update lock); then the file of changes first
+    ''' while another computer holds the update lock (nothing is done, nor is the whole catalogue imported), again
     ''' once unlocked (Desbloquear Actualizaciones); its log seen in dlgLogActualizaciones.</summary>
     <Fact>
     Public Sub ImportacionDeFicherosYRegistro()
@@ -1283,6 +1284,7 @@ Public Class CatalogoTests
         Ejecuta("INSERT INTO FechasImportaciones (FechaTotal) VALUES ('" & New Date(Today.Year - 1, 1, 31).ToString("dd/MM/yyyy") & "')")
         Dim Todo = Exportacion(Path.Combine(Path.GetTempPath(), "catalogo-todo.xml"), {101, "L1940", "MONITOR L1940", "9001", #12/1/2025#}, {102, "L2245", "MONITOR L2245", "9002", #12/1/2025#})
         Dim Cambios = Exportacion(Path.Combine(Path.GetTempPath(), "catalogo-cambios.xml"), {101, "L1940", "MONITOR L1940 HP", "9001", #12/10/2025#}, {7, "W2207", "MONITOR W2207", "9003", #12/10/2025#})
+        Dim Largo = Exportacion(Path.Combine(Path.GetTempPath(), "catalogo-largo.xml"), Enumerable.Range(101, 1500).Select(Function(n) New Object() {n, "L" & n, "MONITOR L" & n, CStr(8900 + n), #12/1/2025#}).ToArray())
         Using f As New frmImportacionICCAT
             f.Show()
             Dim Abrir = CType(ArticulosTests.Campo(f, "Abrir"), OpenFileDialog)
@@ -1299,22 +1301,42 @@ Public Class CatalogoTests
             For Each Vez In {1, 2}
                 ' The window reads itself idle from its status label, which its timer fills.
                 Assert.True(Esperar(Function() Ctl(Of Label)(f, "lbEstado").Text = "Esperando...", 30))
-                Abrir.FileName = Todo
+                Abrir.FileName = If(Vez = 1, Largo, Todo)
                 Responder(Of Form)(Sub(g) PulsarEnFichero(g, "Open"))
                 Contestar(DialogResult.Yes)
                 Pulsar(f, "Button1")
-                Assert.True(Esperar(Function() Valor("SELECT COUNT(*) FROM FechasImportaciones") = Vez + 1, 30))
+                If Vez = 1 Then
+                    ' The file of changes, asked for while the long import writes its barcodes.
+                    Assert.True(Esperar(Function()
+                                            Llamar(f, "tmrEstado_Tick", Nothing, EventArgs.Empty)
+                                            Return Ctl(Of Label)(f, "lbEstado").Text.StartsWith("Importando C")
+                                        End Function, 30))
+                    Abrir.FileName = Cambios
+                    Responder(Of Form)(Sub(g) PulsarEnFichero(g, "Open"))
+                    Pulsar(f, "Button3")
+                End If
+                Assert.True(Esperar(Function() Valor("SELECT COUNT(*) FROM FechasImportaciones") = Vez + 1, 60))
+                Assert.Equal(0.0, Valor("SELECT COUNT(*) FROM LogActualizaciones"))
                 ' The timer's tick (every 3 s), which the user's pause before the next import lets run.
                 Llamar(f, "tmrEstado_Tick", Nothing, EventArgs.Empty)
             Next
             ' The dates as the window shows them when opened.
             Llamar(f, "CargaFechas")
             Assert.Equal(Today, CDate(Ctl(Of Label)(f, "lbFechaActFiles").Text))
-            Ejecuta("INSERT INTO BloqueoActu (Bloqueo, NomEquipo) VALUES (1, 'OTRO-PC')")
+            Ejecuta("DELETE FROM BloqueoActu; INSERT INTO BloqueoActu (Bloqueo, NomEquipo) VALUES (1, 'OTRO-PC')")
             For Each Desbloquear In {False, True}
                 If Desbloquear Then
                     Contestar(DialogResult.Yes)
                     ArticulosTests.Barra(f, "ToolStripButton2")
+                Else
+                    Abrir.FileName = Todo
+                    Responder(Of Form)(Sub(g) PulsarEnFichero(g, "Open"))
+                    Contestar(DialogResult.Yes)
+                    Contestar(DialogResult.OK)
+                    Mensajes.Clear()
+                    Pulsar(f, "Button1")
+                    Assert.True(Esperar(Function() Mensajes.Contains("El proceso de actualización esta en marcha. Espere a que acabe."), 30))
+                    Assert.Equal(3.0, Valor("SELECT COUNT(*) FROM FechasImportaciones"))
                 End If
                 Abrir.FileName = Cambios
                 Responder(Of Form)(Sub(g) PulsarEnFichero(g, "Open"))
@@ -1333,6 +1355,7 @@ Public Class CatalogoTests
         End Using
         File.Delete(Todo)
         File.Delete(Cambios)
+        File.Delete(Largo)
         Dim a = Consulta("SELECT NArticulo, Referencia, Nombre, PvpRecomendado FROM Articulos ORDER BY NArticulo")
         Assert.Equal({"101 L1940 MONITOR L1940 HP 100,5", "102 L2245 MONITOR L2245 100,5", "103 W2207 MONITOR W2207 100,5"}, a.Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray)))
         Assert.Equal("103", CStr(Consulta("SELECT NArticulo FROM CodigosBarras WHERE CodigoBarras='840000007'").Rows(0)(0)))
