@@ -212,6 +212,11 @@ Public Class dlgImportacionArticulos
         Dim dsSubFamilias As DataSet
         ConsultaSQL("Select * from SubFamilias ", dsSubFamilias)
 
+        ' The old articles and barcodes are deleted and the new ones written in one transaction on
+        ' Conexion, kept only when every article is read and written: an error (a product the
+        ' catalogue server can't give) leaves both tables as they were.
+        IniciaTransaccionConexion()
+        Try
         EjecutaSQL("Delete Articulos")
         EjecutaSQL("Delete CodigosBarras")
 
@@ -347,10 +352,14 @@ Public Class dlgImportacionArticulos
             If Barra.Value + 1 < Barra.Maximum Then Barra.Value += 1
             Application.DoEvents()
         Next
+        Catch
+            FinTransaccionConexion(False)
+            Throw
+        End Try
         Barra.Value = 0
 
 
-        MsgBox("Fin de la importacion.")
+        If FinTransaccionConexion(True) Then MsgBox("Fin de la importacion.")
     End Sub
 
 End Class

@@ -1209,7 +1209,8 @@ Public Class CatalogoTests
     ''' <summary>The ICECAT import (dlgImportacionArticulos) from the catalogue's files, where the code looks for
     ''' them (E:\iccat, here a file of that name in the program's working folder): its brands and categories (Importar
     ''' Datos), then its articles on the market in Spain, each read from the catalogue server (a product off the market
-    ''' is left out).</summary>
+    ''' is left out): first while the server can't give one of them (the import fails and the old articles and barcodes
+    ''' stay as they were), then once it can.</summary>
     <Fact>
     Public Sub ImportacionICECAT()
         ' Mono reads the drives of these paths as folders of the working folder: E:\iccat, and C: where the product
@@ -1222,11 +1223,16 @@ Public Class CatalogoTests
         Dim Fichero = "<file path=""export/freexml.int/ES/{0}.xml"" Product_ID=""{0}"" Prod_ID=""{1}"" Supplier_id=""{2}"" Catid=""{3}"" On_Market=""{4}""><EAN_UPCS><EAN_UPC Value=""{5}""/></EAN_UPCS><Country_Markets><Country_Market Value=""ES""/></Country_Markets></file>"
         File.WriteAllText("E:/iccat/files.index.xml", "<ICECAT-interface><files.index Generated=""20251215"">" & String.Format(Fichero, 101, "KDL-32", 5, 2001, 1, "4905524000001") & String.Format(Fichero, 102, "L1940", 1, 220, 1, "0882780000002") & String.Format(Fichero, 103, "OLD-1", 1, 220, 0, "0882780000003") & "</files.index></ICECAT-interface>")
         Dim Producto = "<ICECAT-interface><Product ID=""{0}"" Name=""{1}"" LowPic=""http://images.icecat.biz/{0}.jpg"" HighPic=""http://images.icecat.biz/{0}g.jpg""><ProductDescription LangId=""1"" ShortDesc=""{1} TV""/><ProductDescription LangId=""6"" ShortDesc=""{2}""/></Product></ICECAT-interface>"
-        Using Catalogo As New ServidorDePrueba(New Dictionary(Of String, String) From {
-                {"data.icecat.biz/export/freexml.int/ES/101.xml", String.Format(Producto, 101, "KDL-32 BRAVIA", "Televisor 32 pulgadas")},
-                {"data.icecat.biz/export/freexml.int/ES/102.xml", String.Format(Producto, 102, "L1940", "Monitor 19 pulgadas")}})
+        Ejecuta("INSERT INTO Articulos (NArticulo, Referencia, Nombre) VALUES (90, 'VIEJO-1', 'VIEJO'); INSERT INTO CodigosBarras (NArticulo, CodigoBarras) VALUES (90, '8400000000090')")
+        Dim Productos As New Dictionary(Of String, String) From {
+                {"data.icecat.biz/export/freexml.int/ES/101.xml", String.Format(Producto, 101, "KDL-32 BRAVIA", "Televisor 32 pulgadas")}}
+        Using Catalogo As New ServidorDePrueba(Productos)
             Responder(Of dlgImportacionArticulos)(Sub(d)
                                                       Pulsar(d, "btnImportar")
+                                                      Assert.ThrowsAny(Of Net.WebException)(Sub() Pulsar(d, "btnImportarArticulos"))
+                                                      Assert.Equal({"90 VIEJO"}, Consulta("SELECT NArticulo, Nombre FROM Articulos").Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray)))
+                                                      Assert.Equal(1.0, Valor("SELECT COUNT(*) FROM CodigosBarras WHERE NArticulo=90"))
+                                                      Productos.Add("data.icecat.biz/export/freexml.int/ES/102.xml", String.Format(Producto, 102, "L1940", "Monitor 19 pulgadas"))
                                                       Pulsar(d, "btnImportarArticulos")
                                                       Pulsar(d, "btnCerrar")
                                                   End Sub)
