@@ -206,8 +206,8 @@ namespace GarreTo
             }
             catch (Exception ex)
             {
-                // Write failures are passed to Logger instead of reaching the caller.
-                Logger(ExceptionType.Error, ex.Message);
+                // Write failures reach the caller, so a file that was not written is not taken as saved.
+                LanzaExcepcion(ex.Message);
             }
         }
 

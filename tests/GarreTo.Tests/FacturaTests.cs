@@ -52,6 +52,11 @@ namespace GarreTo.Tests
             cargada = new Facturae();
             cargada.CargaFactura(ruta);
             Assert.Equal("A0001", ((Factura)cargada.Facturas[0]).NumeroFactura);
+
+            // En una carpeta que no existe no se escribe nada, y quien guarda se entera.
+            string sinCarpeta = Path.Combine(Datos.Carpeta(), "NoExiste", "A0001.xml");
+            Assert.ThrowsAny<Exception>(() => Datos.Factura().Guardar(sinCarpeta, false, version));
+            Assert.False(File.Exists(sinCarpeta));
         }
     
         [Fact]
