@@ -296,6 +296,8 @@ namespace GarreTo
 
                     // Read response
                     OcspResp httpResponseOCSP = new OcspResp(httpStream);
+                    // The response is read; closing its stream frees the connection for the next request.
+                    httpStream.Close();
                     if (debugger)
                     {
                         log.info("RESPUESTA SERVIDOR --> " + System.Text.Encoding.UTF8.GetString(httpResponseOCSP.GetEncoded()));

@@ -33,6 +33,8 @@ namespace GarreTo.Tests
                 validador.URLOcsp = servidor.Url;
                 validador.AddCertificadoConfianza(ca);
                 Assert.Equal(OcspValidator.CodigoError.ERROR_OCSP_INTERNAL_ERROR, validador.validarOCSP(revocado.GuardaCer(carpeta)));
+                // Cada consulta deja libre la conexion: la siguiente se contesta en seguida.
+                Assert.Equal(OcspValidator.CodigoError.OK_CERTIFICADO_VALIDADO, validador.validarOCSP(firmante.GuardaCer(carpeta)));
             }
         }
     }
