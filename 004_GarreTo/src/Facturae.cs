@@ -212,6 +212,8 @@ namespace GarreTo
                         Org.BouncyCastle.X509.X509Certificate X509Cert = parser.ReadCertificate(certificates.RawData);
                         parser = null;
                         codigoError = OcspValidador.validarOCSP(X509Cert);
+                        // The first certificate that does not validate decides the result; a later one does not hide it.
+                        if (codigoError != OcspValidator.CodigoError.OK_CERTIFICADO_VALIDADO) return codigoError;
                     }
                 }
             }

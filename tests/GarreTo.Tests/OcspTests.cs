@@ -1,6 +1,7 @@
 using System;
 using System.IO;
 using System.Net;
+using System.Text.RegularExpressions;
 using GarreTo;
 using Xunit;
 
@@ -28,6 +29,19 @@ namespace GarreTo.Tests
                 recibida.CargaFactura(ruta);
                 recibida.AddCertificadoConfianza(ca);
                 Assert.Equal(OcspValidator.CodigoError.OK_CERTIFICADO_VALIDADO, recibida.ValidarOCSP(servidor.Url));
+
+                // Una firma que trae su cadena (el firmante, aqui revocado, y detras su autoridad) no vale por la autoridad.
+                string conCadena = Path.Combine(carpeta, "A0002.xml");
+                emitida = Datos.Factura();
+                emitida.LoadCertificado(revocado.GuardaPfx(carpeta), Certificados.Clave);
+                emitida.Guardar(conCadena, true);
+                string cadena = Convert.ToBase64String(autoridad.Certificado.GetEncoded());
+                File.WriteAllText(conCadena, Regex.Replace(File.ReadAllText(conCadena), "(<(\\w+:)?X509Certificate>[^<]*</(\\w+:)?X509Certificate>)", "$1<$2X509Certificate>" + cadena + "</$2X509Certificate>"));
+                recibida = new Facturae();
+                recibida.CargaFactura(conCadena);
+                recibida.AddCertificadoConfianza(ca);
+                Assert.Equal(2, recibida.Certificados.Count);
+                Assert.Equal(OcspValidator.CodigoError.ERROR_OCSP_INTERNAL_ERROR, recibida.ValidarOCSP(servidor.Url));
 
                 OcspValidator validador = new OcspValidator();
                 validador.URLOcsp = servidor.Url;
