@@ -73,9 +73,10 @@ namespace GarreTo
                     mem.Seek(0, SeekOrigin.Begin);
                     mem.Flush();
                     // Extracted attachments get no name or description. They are appended to
-                    // lst_attach, so each load on the same instance adds to the attachments
-                    // already listed.
+                    // lst_attach marked as already in the document, so ProcesarAdjuntos does not
+                    // embed them again and the next load drops them.
                     this.AddAttachFile(mem, null, null);
+                    lst_attach[lst_attach.Count - 1].b_incrustado = true;
                     mem = null;
 				    
                     stream = null;
@@ -180,17 +181,18 @@ namespace GarreTo
 
             if (lst_attach != null)
             {
-                // Every listed item is written, including the ones GetAttachments extracted when
-                // the file was loaded.
+                // Only the items not yet in the document are written; the stamper keeps the ones
+                // GetAttachments extracted when the file was loaded and the ones embedded before.
                 foreach (PdfAttachmentStream fil in this.lst_attach)
                 {
-                    pdfw.AddFileAttachment(fil.Descripcion, fil.ToArray(), "", fil.Nombre);
+                    if (!fil.b_incrustado) pdfw.AddFileAttachment(fil.Descripcion, fil.ToArray(), "", fil.Nombre);
                 }
             }
             pst.Close();
+            foreach (PdfAttachmentStream fil in this.lst_attach) fil.b_incrustado = true;
             pdfw = null;
-            // The loaded document is replaced by the stamped one. The attachment list is left as
-            // it was.
+            // The loaded document is replaced by the stamped one. The attachment list keeps its
+            // items, all now marked as in the document.
             this.ms_pdf = new MemoryStream();
             byte[] b = baos.ToArray();
             this.ms_pdf.Write(b, 0, b.Length);
@@ -264,6 +266,9 @@ namespace GarreTo
             {
                 this.ms_pdf = new MemoryStream();
                 Util.SaveFileToStream(this.ms_pdf, ruta);
+                // The attachments of the document loaded before are dropped; added ones not yet
+                // embedded stay.
+                for (int k = lst_attach.Count - 1; k >= 0; k--) { if (lst_attach[k].b_incrustado) lst_attach.RemoveAt(k); }
                 GetAttachments();
             }
         }
@@ -496,6 +501,8 @@ namespace GarreTo
     {
         private string s_descripcion;
         private string s_nombre;
+        // True once the attachment is in the document of its PdfUtil (read on load or embedded).
+        internal bool b_incrustado;
 
         /// <summary>
         /// Constructor por Defecto de la clase

@@ -76,6 +76,22 @@ namespace GarreTo.Tests
             pdf.AddAttachFile(new MemoryStream(File.ReadAllBytes(xml)), "A0001.xml", "Factura electrónica");
             pdf.ProcesarAdjuntos();
             Assert.True(TerminaEnEof(pdf.PdfStream.ToArray()));
+
+            // Un PDF cargado con su adjunto guarda ese y los que se le añaden, cada uno una vez, aunque se
+            // procese tras cada añadido; y otro PDF cargado después en el mismo objeto trae solo los suyos.
+            pdf = new PdfUtil();
+            pdf.LoadPdfFile(salida);
+            pdf.AddAttachFile(xml, "A0001.xml", "Factura electrónica");
+            pdf.ProcesarAdjuntos();
+            pdf.AddAttachFile(Path.Combine(carpeta, "nota.txt"), "otra.txt", "Otra nota");
+            pdf.ProcesarAdjuntos();
+            string conTres = Path.Combine(carpeta, "contres.pdf");
+            pdf.SaveToFile(conTres);
+            leido = new PdfUtil();
+            leido.LoadPdfFile(conTres);
+            Assert.Equal(3, leido.Attachments.Count);
+            leido.LoadPdfFile(salida);
+            Assert.Single(leido.Attachments);
         }
 
         [Fact]
