@@ -102,38 +102,38 @@ Partial Public Class frmClientes
         ' so the stored attachments are kept unless the whole list is written.
         Conexion.Open()
         Try
-            comando.Transaction = Conexion.BeginTransaction()
-            comando.CommandText = "DELETE AdjuntosSeguimientoClientes WHERE NCliente='" & lbNCliente.Text.Replace("'", "''") & "' AND IndiceSeguimiento='" & CodHistorico & "'"
-            comando.ExecuteNonQuery()
+        comando.Transaction = Conexion.BeginTransaction()
+        comando.CommandText = "DELETE AdjuntosSeguimientoClientes WHERE NCliente='" & lbNCliente.Text.Replace("'", "''") & "' AND IndiceSeguimiento='" & CodHistorico & "'"
+        comando.ExecuteNonQuery()
 
-            ' Attachments are renumbered 0, 1, 2… in list order each time the note is saved.
-            For Each lstAdjunto In TablaAdjuntos.Items
-                sentenciaSQL = "INSERT INTO AdjuntosSeguimientoClientes (NCliente,IndiceSeguimiento,Indice,Nombre,Documento) VALUES (@NCliente,@IndiceSeguimiento,@Indice,@Nombre,@Documento)"
-                Param1 = New SqlParameter("@NCliente", SqlDbType.Int)
-                Param2 = New SqlParameter("@IndiceSeguimiento", SqlDbType.Int)
-                Param3 = New SqlParameter("@Indice", SqlDbType.Int)
-                Param4 = New SqlParameter("@Nombre", SqlDbType.Char)
-                Param5 = New SqlParameter("@Documento", SqlDbType.Image)
-                Param1.Value = lbNCliente.Text
-                Param2.Value = CodHistorico
-                Param3.Value = ContDoc
-                Param4.Value = lstAdjunto.Text
-                ' Each list item's Tag must hold the file's bytes; an item whose Tag is Nothing would
-                ' throw at datos.Length.
-                datos = CType(lstAdjunto.Tag, Byte())
-                longitud = datos.Length
-                Param5.Value = datos
-                comando.Parameters.Add(Param1)
-                comando.Parameters.Add(Param2)
-                comando.Parameters.Add(Param3)
-                comando.Parameters.Add(Param4)
-                comando.Parameters.Add(Param5)
-                comando.CommandText = sentenciaSQL
-                comando.ExecuteNonQuery()
-                comando.Parameters.Clear()
-                ContDoc += 1
-            Next
-            comando.Transaction.Commit()
+        ' Attachments are renumbered 0, 1, 2… in list order each time the note is saved.
+        For Each lstAdjunto In TablaAdjuntos.Items
+            sentenciaSQL = "INSERT INTO AdjuntosSeguimientoClientes (NCliente,IndiceSeguimiento,Indice,Nombre,Documento) VALUES (@NCliente,@IndiceSeguimiento,@Indice,@Nombre,@Documento)"
+            Param1 = New SqlParameter("@NCliente", SqlDbType.Int)
+            Param2 = New SqlParameter("@IndiceSeguimiento", SqlDbType.Int)
+            Param3 = New SqlParameter("@Indice", SqlDbType.Int)
+            Param4 = New SqlParameter("@Nombre", SqlDbType.Char)
+            Param5 = New SqlParameter("@Documento", SqlDbType.Image)
+            Param1.Value = lbNCliente.Text
+            Param2.Value = CodHistorico
+            Param3.Value = ContDoc
+            Param4.Value = lstAdjunto.Text
+            ' Each list item's Tag must hold the file's bytes; an item whose Tag is Nothing would
+            ' throw at datos.Length.
+            datos = CType(lstAdjunto.Tag, Byte())
+            longitud = datos.Length
+            Param5.Value = datos
+            comando.Parameters.Add(Param1)
+            comando.Parameters.Add(Param2)
+            comando.Parameters.Add(Param3)
+            comando.Parameters.Add(Param4)
+            comando.Parameters.Add(Param5)
+            comando.CommandText = sentenciaSQL
+            comando.ExecuteNonQuery()
+            comando.Parameters.Clear()
+            ContDoc += 1
+        Next
+        comando.Transaction.Commit()
         Finally
             comando.Transaction = Nothing
             comando.Parameters.Clear()

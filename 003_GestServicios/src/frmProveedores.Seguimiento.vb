@@ -315,39 +315,39 @@ Partial Public Class frmProveedores
         ' are kept unless the whole list is written.
         Conexion.Open()
         Try
-            ComandoSeguimiento.Transaction = Conexion.BeginTransaction()
-            ComandoSeguimiento.CommandText = "DELETE AdjuntosSeguimientoProveedores WHERE NProveedor='" & Replace(lbNProveedor.Text, "'", "''") & "' AND IndiceSeguimiento='" & Indice & "'"
+        ComandoSeguimiento.Transaction = Conexion.BeginTransaction()
+        ComandoSeguimiento.CommandText = "DELETE AdjuntosSeguimientoProveedores WHERE NProveedor='" & Replace(lbNProveedor.Text, "'", "''") & "' AND IndiceSeguimiento='" & Indice & "'"
+        ComandoSeguimiento.ExecuteNonQuery()
+        For Each Elemento In TablaAdjuntos.Items
+            Comando = Conexion.CreateCommand()
+            ' From here on the parameter variables keep their note names. Fecha_ carries @Indice
+            ' and Asunto_ carries @Nombre.
+            Consulta = "INSERT INTO AdjuntosSeguimientoProveedores (NProveedor,IndiceSeguimiento,Indice,Nombre,Documento) VALUES (@NCliente,@IndiceSeguimiento,@Indice,@Nombre,@Documento)"
+            NCliente_ = New SqlClient.SqlParameter("@NCliente", SqlDbType.Int)
+            Indice_ = New SqlClient.SqlParameter("@IndiceSeguimiento", SqlDbType.Int)
+            Fecha_ = New SqlClient.SqlParameter("@Indice", SqlDbType.Int)
+            Asunto_ = New SqlClient.SqlParameter("@Nombre", SqlDbType.Char)
+            RTB_ = New SqlClient.SqlParameter("@Documento", SqlDbType.Image)
+            NCliente_.Value = lbNProveedor.Text
+            Indice_.Value = Indice
+            ' Attachments are numbered by list position starting at 0. Three items are stored as
+            ' 0, 1 and 2.
+            Fecha_.Value = IndiceAdjunto
+            Asunto_.Value = Elemento.Text
+            Contenido = Elemento.Tag
+            TamañoRTB = Contenido.Length
+            RTB_.Value = Contenido
+            ComandoSeguimiento.Parameters.Add(NCliente_)
+            ComandoSeguimiento.Parameters.Add(Indice_)
+            ComandoSeguimiento.Parameters.Add(Fecha_)
+            ComandoSeguimiento.Parameters.Add(Asunto_)
+            ComandoSeguimiento.Parameters.Add(RTB_)
+            ComandoSeguimiento.CommandText = Consulta
             ComandoSeguimiento.ExecuteNonQuery()
-            For Each Elemento In TablaAdjuntos.Items
-                Comando = Conexion.CreateCommand()
-                ' From here on the parameter variables keep their note names. Fecha_ carries @Indice
-                ' and Asunto_ carries @Nombre.
-                Consulta = "INSERT INTO AdjuntosSeguimientoProveedores (NProveedor,IndiceSeguimiento,Indice,Nombre,Documento) VALUES (@NCliente,@IndiceSeguimiento,@Indice,@Nombre,@Documento)"
-                NCliente_ = New SqlClient.SqlParameter("@NCliente", SqlDbType.Int)
-                Indice_ = New SqlClient.SqlParameter("@IndiceSeguimiento", SqlDbType.Int)
-                Fecha_ = New SqlClient.SqlParameter("@Indice", SqlDbType.Int)
-                Asunto_ = New SqlClient.SqlParameter("@Nombre", SqlDbType.Char)
-                RTB_ = New SqlClient.SqlParameter("@Documento", SqlDbType.Image)
-                NCliente_.Value = lbNProveedor.Text
-                Indice_.Value = Indice
-                ' Attachments are numbered by list position starting at 0. Three items are stored as
-                ' 0, 1 and 2.
-                Fecha_.Value = IndiceAdjunto
-                Asunto_.Value = Elemento.Text
-                Contenido = Elemento.Tag
-                TamañoRTB = Contenido.Length
-                RTB_.Value = Contenido
-                ComandoSeguimiento.Parameters.Add(NCliente_)
-                ComandoSeguimiento.Parameters.Add(Indice_)
-                ComandoSeguimiento.Parameters.Add(Fecha_)
-                ComandoSeguimiento.Parameters.Add(Asunto_)
-                ComandoSeguimiento.Parameters.Add(RTB_)
-                ComandoSeguimiento.CommandText = Consulta
-                ComandoSeguimiento.ExecuteNonQuery()
-                ComandoSeguimiento.Parameters.Clear()
-                IndiceAdjunto += 1
-            Next
-            ComandoSeguimiento.Transaction.Commit()
+            ComandoSeguimiento.Parameters.Clear()
+            IndiceAdjunto += 1
+        Next
+        ComandoSeguimiento.Transaction.Commit()
         Finally
             ComandoSeguimiento.Transaction = Nothing
             ComandoSeguimiento.Parameters.Clear()
